@@ -1,0 +1,231 @@
+namespace BelbeLia {
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    
+    
+    /// <summary>
+    /// TypeLibType 16 marks these delegates hidden. ComVisible(false) keeps them out of any
+    /// exported type library, so they serve only managed handlers.
+    /// </summary>
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_ClickEventHandler();
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_KeyPressEventHandler(ref short KeyAscii);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_MouseDownEventHandler(short Button, short Shift, 
+                [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
+                [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_MouseMoveEventHandler(short Button, short Shift, 
+                [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
+                [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_MouseUpEventHandler(short Button, short Shift, 
+                [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
+                [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_ReadyStateChangeEventHandler();
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_ChangeEventHandler(short PointerNo, [MarshalAs(UnmanagedType.Struct)] object Value);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_LinkCloseEventHandler(short ptrIndex);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_LinkErrorEventHandler(short ptrIndex, short linkerr);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_LinkNotifyEventHandler(short ptrIndex);
+    
+    [TypeLibTypeAttribute(((short)(16)))]
+    [ComVisibleAttribute(false)]
+    public delegate void _DDSlideEvents_LinkOpenEventHandler(short ptrIndex, short Cancel);
+    
+    /// <summary>
+    /// This is a dispinterface, so every call goes through IDispatch by DispId. Each DispId must
+    /// match the control's type library, while member order here has no effect. TypeLibType 4112
+    /// combines the dispatchable flag (4096) with the hidden flag (16).
+    /// </summary>
+    [ComImport]
+    [GuidAttribute("112E500C-79CE-11D5-BB68-0060976FED15")]
+    [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
+    [TypeLibTypeAttribute(((short)(4112)))]
+    public interface _DDSlide {
+        
+        /// <summary>
+        /// ptrIndex selects the pointer whose data link is used. LinkPoke, LinkClose, LinkError,
+        /// LinkNotify and LinkOpen use the same index.
+        /// </summary>
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(18)))]
+        void LinkRequest(short ptrIndex);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(19)))]
+        void SetNumericMinMax(double Min, double Max);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(20)))]
+        void SetNumericLog(int IsLog);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(21)))]
+        void SetNumericInverted(int IsInverted);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(22)))]
+        void SetNumericMapping(int IsMapping, double MappingMin, double MappingMax);
+        
+        /// <summary>
+        /// TickMode is passed as a short; enumSpacing holds the matching values.
+        /// </summary>
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(23)))]
+        void SetTickSpacing(short TickMode, double MajorNumber, double MinorNumber, 
+                            double BaseNumber);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(24)))]
+        void SetTickMark(int TopLeftTick, int BottomRightTick, int MajorTick, 
+                         int MinorTick);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(25)))]
+        void SetTickLabel(int TopLeftLabel, int BottomRightLabel);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(26)))]
+        void SetPointerParam(short PointerNumber, short Mode, short FillStyle, 
+                             short Style, int IsVisible);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(27)))]
+        void SetPointerColor(short PointerNumber, [ComAliasName("stdole.OLE_COLOR")] uint FillColor, 
+                             [ComAliasName("stdole.OLE_COLOR")] uint PointerColor);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(28)))]
+        void SetLabelFormat([MarshalAs(UnmanagedType.BStr)] string FormatString);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(29)))]
+        void SetPointerValue(short PointerNumber, double Value);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(30)))]
+        double GetPointerValue(short PointerNumber);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(31)))]
+        void LinkPoke(short ptrIndex, short datatype);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(35)))]
+        void InternalTest(int ADLINK);
+        
+        /// <summary>
+        /// -552 is the standard DISPID for a control's About box.
+        /// </summary>
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-552)))]
+        void AboutBox();
+    }
+    
+    /// <summary>
+    /// This is the source interface the control fires events on; TypeLibType 4096 marks it
+    /// dispatchable only. The _DDSlideEvents_*EventHandler delegates mirror these signatures one
+    /// for one. A change to one must be matched in the other.
+    /// </summary>
+    [ComImport]
+    [GuidAttribute("112E500D-79CE-11D5-BB68-0060976FED15")]
+    [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
+    [TypeLibTypeAttribute(((short)(4096)))]
+    public interface _DDSlideEvents {
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(1)))]
+        void Change(short PointerNo, [MarshalAs(UnmanagedType.Struct)] object Value);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(2)))]
+        void LinkClose(short ptrIndex);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(3)))]
+        void LinkError(short ptrIndex, short linkerr);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(4)))]
+        void LinkNotify(short ptrIndex);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(5)))]
+        void LinkOpen(short ptrIndex, short Cancel);
+        
+        /// <summary>
+        /// Negative DispIds from -600 to -609 are the standard stock-event ids: click, key, mouse
+        /// and ready-state. The control's stock events arrive on these ids.
+        /// </summary>
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-600)))]
+        void Click();
+        
+        /// <summary>
+        /// A handler that changes KeyCode sends the new value back to the control.
+        /// </summary>
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-602)))]
+        void KeyDown(ref short KeyCode, short Shift);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-603)))]
+        void KeyPress(ref short KeyAscii);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-604)))]
+        void KeyUp(ref short KeyCode, short Shift);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-605)))]
+        void MouseDown(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
+                       [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-606)))]
+        void MouseMove(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
+                       [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-607)))]
+        void MouseUp(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
+                     [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
+        
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispIdAttribute(((int)(-609)))]
+        void ReadyStateChange();
+    }
+}

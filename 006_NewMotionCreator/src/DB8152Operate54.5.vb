@@ -1,0 +1,251 @@
+Option Strict Off
+Option Explicit On
+Imports System.Threading
+Imports AxDorvaTor
+Imports AxBelbeLia
+Partial Friend Class DB8152Operate54
+	Inherits System.Windows.Forms.Form
+	
+	Private Sub txtint_factor1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The value is handled only while IsInitializing is True; at any other time the event is
+        ' ignored.
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo check_number_1
+		
+		
+		' While para_flag is 1, edits are neither stored nor reverted, so the card's factor stays
+		' as it was.
+		If para_flag = 1 Then Exit Sub
+		
+		' IsNumeric("") is False, so an empty or non-numeric box gets the card's stored factor
+		' written back. That write raises TextChanged again, which stores the same value.
+		If IsNumeric(txtint_factor1.Text) Then
+			' CInt rounds fractions to the nearest even number, so "2.5" stores 2 and "3.5" stores
+			' 4. Text outside the Integer range raises an error, which goes to the message below.
+			DB8152_int1_factor(intChoiceCardNo) = CInt(txtint_factor1.Text)
+		Else
+			txtint_factor1.Text = CStr(DB8152_int1_factor(intChoiceCardNo))
+		End If
+		
+		Exit Sub
+		
+check_number_1: 
+        MsgBox("Float Number required ")
+	End Sub
+	
+	Private Sub txtint_factor2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo check_number_2
+		
+		
+		If para_flag = 1 Then Exit Sub
+		
+		If IsNumeric(txtint_factor2.Text) Then
+			DB8152_int2_factor(intChoiceCardNo) = CInt(txtint_factor2.Text)
+		Else
+			txtint_factor2.Text = CStr(DB8152_int2_factor(intChoiceCardNo))
+		End If
+		
+		Exit Sub
+		
+check_number_2: 
+        MsgBox("Float Number required ")
+	End Sub
+	
+	Private Sub txtint_factor3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo check_number_3
+		
+		
+		If para_flag = 1 Then Exit Sub
+		
+		If IsNumeric(txtint_factor3.Text) Then
+			DB8152_int3_factor(intChoiceCardNo) = CInt(txtint_factor3.Text)
+		Else
+			txtint_factor3.Text = CStr(DB8152_int3_factor(intChoiceCardNo))
+		End If
+		
+		Exit Sub
+		
+check_number_3: 
+        MsgBox("Float Number required ")
+	End Sub
+	
+	Private Sub txtint_factor4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo check_number_4
+		
+		
+		If para_flag = 1 Then Exit Sub
+		
+		If IsNumeric(txtint_factor4.Text) Then
+			DB8152_int4_factor(intChoiceCardNo) = CInt(txtint_factor4.Text)
+		Else
+			txtint_factor4.Text = CStr(DB8152_int4_factor(intChoiceCardNo))
+		End If
+		
+		Exit Sub
+		
+check_number_4: 
+        MsgBox("Float Number required ")
+	End Sub
+	
+	
+	Private Sub Int_Start_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+		
+		Start_Wait_Interrupt()
+	End Sub
+	
+	Private Sub Int_Stop_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+		' The interrupt factor for the selected card is cleared to 0 before interrupt control is
+		' turned off with 0, and then the UI thread is blocked for 100 ms.
+		PCI_8154.B_8154_db52_set_ecam_int_factor(intChoiceCardNo, 0)
+		PCI_8154.B_8154_db52_int_control(intChoiceCardNo, 0)
+		
+		Thread.Sleep(100)
+	End Sub
+	
+	
+    Private Sub DBoolean5_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+        Dim Button0, Button1, Button2 As Boolean
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If para_flag = 1 Then Exit Sub
+		' Only buttons 0 to 2 choose a cam mode. Exactly one of them must be on: button 0 sets
+		' mode 2 (EZ), button 1 sets mode 1 (SRST) and button 2 sets mode 0 (Normal). Any other
+		' combination leaves the mode and both labels unchanged.
+		If e.buttonNo > 2 Then Exit Sub
+		Button0 = CBool(DBoolean5.GetState(0))
+		Button1 = CBool(DBoolean5.GetState(1))
+		Button2 = CBool(DBoolean5.GetState(2))
+		If (Button0 = True) And (Button1 = False) And (Button2 = False) Then 
+			Play_Key2.Text = "EZ Mode Start"
+			Play_Key1.Text = "EZ Mode Start"
+			DB8152_ECAM_Mode(intChoiceCardNo) = 2
+		ElseIf (Button0 = False) And (Button1 = True) And (Button2 = False) Then 
+			DB8152_ECAM_Mode(intChoiceCardNo) = 1
+			Play_Key2.Text = "SRST Mode Start"
+			Play_Key1.Text = "SRST Mode Start"
+		ElseIf (Button0 = False) And (Button1 = False) And (Button2 = True) Then 
+			Play_Key2.Text = "Normal Mode Start"
+			Play_Key1.Text = "Normal Mode Start"
+			DB8152_ECAM_Mode(intChoiceCardNo) = 0
+		End If
+	End Sub
+	
+    Private Sub DBoolean6_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+        Dim Button0, Button1 As Boolean
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If para_flag = 1 Then Exit Sub
+		' Only state 1 carries on to choose master or slave. Any other state re-enables DBoolean2
+		' and returns before DB8152_Mode changes.
+		If e.state = 1 Then
+			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ADUI_DISABLED
+			' OLE colors are stored as BGR, so &HFF8080 is a light blue used for the disabled
+			' look, and &HC0C0C0 is the gray normal look.
+			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
+			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+		Else
+			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ADUI_NORMAL
+			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			Exit Sub
+		End If
+		If e.buttonNo > 1 Then Exit Sub
+		Button0 = CBool(DBoolean6.GetState(0))
+		Button1 = CBool(DBoolean6.GetState(1))
+		' Button 0 alone sets mode 1: it enables the slave group and DBoolean5 and locks DBoolean1
+		' and the cam group. Button 1 alone sets mode 0 and reverses all four. Any other
+		' combination changes nothing.
+		If (Button0 = True) And (Button1 = False) Then 
+			
+			DB8152_Mode(intChoiceCardNo) = 1
+			GroupSlave_Motion.Enabled = True
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.ADUI_DISABLED
+			DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
+			DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+			DBoolean5.ControlMode = BelbeLia.enumCtrlMode.ADUI_NORMAL
+			DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			
+			GroupECAM.Enabled = False
+		ElseIf (Button0 = False) And (Button1 = True) Then 
+			
+			DB8152_Mode(intChoiceCardNo) = 0
+			GroupECAM.Enabled = True
+			
+			DBoolean5.ControlMode = BelbeLia.enumCtrlMode.ADUI_DISABLED
+			DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
+			DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.ADUI_NORMAL
+			DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			GroupSlave_Motion.Enabled = False
+		End If
+		
+	End Sub
+	
+	Private Sub Setup_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' ShowDialog is modal, so this screen waits until the setup dialog closes.
+        DB8152Config54.DefInstance.ShowDialog()  ' setup configuration
+	End Sub
+	
+	Private Sub chk_int1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		' An Indeterminate check state matches neither branch, so the card's stored flag keeps its
+		' previous value.
+		If chk_int1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+			DB8152_int1_enable(intChoiceCardNo) = 0
+		ElseIf chk_int1.CheckState = System.Windows.Forms.CheckState.Checked Then 
+			DB8152_int1_enable(intChoiceCardNo) = 1
+		End If
+	End Sub
+	
+	Private Sub chk_int2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		If chk_int2.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+			DB8152_int2_enable(intChoiceCardNo) = 0
+		ElseIf chk_int2.CheckState = System.Windows.Forms.CheckState.Checked Then 
+			DB8152_int2_enable(intChoiceCardNo) = 1
+		End If
+	End Sub
+	
+	Private Sub chk_int3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		If chk_int3.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+			DB8152_int3_enable(intChoiceCardNo) = 0
+		ElseIf chk_int3.CheckState = System.Windows.Forms.CheckState.Checked Then 
+			DB8152_int3_enable(intChoiceCardNo) = 1
+		End If
+	End Sub
+	
+	Private Sub chk_int4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		If chk_int4.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+			DB8152_int4_enable(intChoiceCardNo) = 0
+		ElseIf chk_int4.CheckState = System.Windows.Forms.CheckState.Checked Then 
+			DB8152_int4_enable(intChoiceCardNo) = 1
+		End If
+	End Sub
+	
+	Private Sub chk_err_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		If chk_err.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+			DB8152_err_enable(intChoiceCardNo) = 0
+		ElseIf chk_err.CheckState = System.Windows.Forms.CheckState.Checked Then 
+			DB8152_err_enable(intChoiceCardNo) = 1
+		End If
+	End Sub
+	
+	''' <summary>
+	''' As with the interrupt flags, Indeterminate leaves bolpulsecontinuous54 unchanged. This flag
+	''' is not stored per card.
+	''' </summary>
+	Private Sub chk_pulsecontinuous54_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+		If chk_pulsecontinuous54.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+			bolpulsecontinuous54 = False
+		ElseIf chk_pulsecontinuous54.CheckState = System.Windows.Forms.CheckState.Checked Then 
+			bolpulsecontinuous54 = True
+		End If
+	End Sub
+End Class

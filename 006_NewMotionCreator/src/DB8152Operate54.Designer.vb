@@ -1,0 +1,65 @@
+Partial Class DB8152Operate54
+	Inherits System.Windows.Forms.Form
+#Region "Windows 窗体设计器生成的代码 "
+	Public WithEvents _Label1_4 As System.Windows.Forms.Label
+	Public WithEvents _Label1_5 As System.Windows.Forms.Label
+	Public WithEvents _Label1_6 As System.Windows.Forms.Label
+	Public WithEvents _Label1_7 As System.Windows.Forms.Label
+	Public WithEvents _Label1_8 As System.Windows.Forms.Label
+	Public WithEvents _Label1_9 As System.Windows.Forms.Label
+	Public WithEvents _Label3_1 As System.Windows.Forms.Label
+	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents _Label2_8 As System.Windows.Forms.Label
+	Public WithEvents _Label2_7 As System.Windows.Forms.Label
+	Public WithEvents _Label2_6 As System.Windows.Forms.Label
+	Public WithEvents _Frame6_1 As System.Windows.Forms.GroupBox
+	Public WithEvents DBoolean2 As AxBelbeLia.AxDBoolean
+	Public WithEvents Image1 As System.Windows.Forms.PictureBox
+	Public WithEvents Play_Key2 As System.Windows.Forms.Label
+	Public WithEvents Play_Key1 As System.Windows.Forms.Label
+	Public WithEvents DBoolean3 As AxBelbeLia.AxDBoolean
+	Public WithEvents DBoolean1 As AxBelbeLia.AxDBoolean
+	Public WithEvents Distance As System.Windows.Forms.TextBox
+	Public WithEvents Label20 As System.Windows.Forms.Label
+	Public WithEvents Label18 As System.Windows.Forms.Label
+	Public WithEvents Label16 As System.Windows.Forms.Label
+	Public WithEvents Label15 As System.Windows.Forms.Label
+	Public WithEvents Operate_Card_Label As System.Windows.Forms.Label
+	Public WithEvents _Frame5_1 As System.Windows.Forms.GroupBox
+	Public WithEvents labTimeOut_ms As System.Windows.Forms.Label
+	Public WithEvents INT_S As AxBelbeLia.AxDBoolean
+	Public WithEvents INT_B As AxBelbeLia.AxDBoolean
+	Public WithEvents INT_E As AxBelbeLia.AxDBoolean
+	Public WithEvents _Label1_10 As System.Windows.Forms.Label
+	Public WithEvents Timer1 As System.Windows.Forms.Timer
+	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents Next_Card As System.Windows.Forms.Button
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents Label12 As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents Label14 As System.Windows.Forms.Label
+	Public WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+	Public WithEvents Label21 As System.Windows.Forms.Label
+	Public WithEvents Label22 As System.Windows.Forms.Label
+	Public WithEvents Label8 As System.Windows.Forms.Label
+	Public WithEvents Label17 As System.Windows.Forms.Label
+	Public WithEvents Label19 As System.Windows.Forms.Label
+	Public WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+	Public WithEvents DChart1 As AxDBGRAPHLib.AxDChart
+	Public WithEvents Label27 As System.Windows.Forms.Label
+	Public WithEvents Set_ECAM_Tab_Bn As System.Windows.Forms.Button
+	Public WithEvents Velocity As System.Windows.Forms.TextBox
+	Public WithEvents Set_Slave_Comm_Bn As System.Windows.Forms.Button
+	Public WithEvents Set_Slave_Position_Bn As System.Windows.Forms.Button
+	Public WithEvents Set_Slave_Comm As System.Windows.Forms.TextBox
+	Public WithEvents Set_Slave_Position As System.Windows.Forms.TextBox
+	Public WithEvents Set_Master_Position As System.Windows.Forms.TextBox
+	Public WithEvents Set_Master_Position_Bn As System.Windows.Forms.Button
+	Public WithEvents SRST_Point As System.Windows.Forms.TextBox
+	Public WithEvents Set_Comp_data_Bn As System.Windows.Forms.Button
+	Public WithEvents grp_Erc_logic As System.Windows.Forms.GroupBox
+	Public WithEvents grp_Erc_logic_1 As System.Windows.Forms.RadioButton
+	Public WithEvents grp_Erc_logic_0 As System.Windows.Forms.RadioButton
+#End Region
+End Class

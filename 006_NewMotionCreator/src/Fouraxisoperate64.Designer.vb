@@ -1,0 +1,65 @@
+Partial Class fouraxisoperate64
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents T_Deceleration_2 As System.Windows.Forms.TextBox
+    Public WithEvents T_Acceleration_2 As System.Windows.Forms.TextBox
+    Public WithEvents Maximum_Velocity_2 As System.Windows.Forms.TextBox
+    Public WithEvents Start_Velocity_2 As System.Windows.Forms.TextBox
+    Public WithEvents Label41 As System.Windows.Forms.Label
+    Public WithEvents Label61 As System.Windows.Forms.Label
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Public WithEvents Label63 As System.Windows.Forms.Label
+    Public WithEvents Label64 As System.Windows.Forms.Label
+    Public WithEvents Label65 As System.Windows.Forms.Label
+    Public WithEvents Label66 As System.Windows.Forms.Label
+    Public WithEvents Label67 As System.Windows.Forms.Label
+    Public WithEvents Label68 As System.Windows.Forms.Label
+    Public WithEvents Label69 As System.Windows.Forms.Label
+    Public WithEvents Label70 As System.Windows.Forms.Label
+    Public WithEvents Label71 As System.Windows.Forms.Label
+    Public WithEvents Label72 As System.Windows.Forms.Label
+    Public WithEvents Label73 As System.Windows.Forms.Label
+    Public WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Public WithEvents Move_Delay_4 As System.Windows.Forms.TextBox
+    Public WithEvents Label74 As System.Windows.Forms.Label
+    Public WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Public WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Public WithEvents Label75 As System.Windows.Forms.Label
+    Public WithEvents Label76 As System.Windows.Forms.Label
+    Public WithEvents Label77 As System.Windows.Forms.Label
+    Public WithEvents Label78 As System.Windows.Forms.Label
+    Public WithEvents Label79 As System.Windows.Forms.Label
+    Public WithEvents T_Deceleration_4 As System.Windows.Forms.TextBox
+    Public WithEvents T_Acceleration_4 As System.Windows.Forms.TextBox
+    Public WithEvents Maximum_Velocity_4 As System.Windows.Forms.TextBox
+    Public WithEvents Start_Velocity_4 As System.Windows.Forms.TextBox
+    Public WithEvents Label80 As System.Windows.Forms.Label
+    Public WithEvents Label81 As System.Windows.Forms.Label
+    Public WithEvents Label82 As System.Windows.Forms.Label
+    Public WithEvents Label83 As System.Windows.Forms.Label
+    Public WithEvents _Frame5_2 As System.Windows.Forms.GroupBox
+    Public WithEvents _Frame5_1 As System.Windows.Forms.GroupBox
+    Public WithEvents _Frame5_3 As System.Windows.Forms.GroupBox
+    Public WithEvents Frame8 As System.Windows.Forms.GroupBox
+    Public WithEvents S_Deceleration_2 As System.Windows.Forms.TextBox
+    Public WithEvents S_Acceleration_2 As System.Windows.Forms.TextBox
+    Public WithEvents Position2_1 As System.Windows.Forms.TextBox
+    Public WithEvents Position2_2 As System.Windows.Forms.TextBox
+    Public WithEvents cbo_Operation_Mode_2 As System.Windows.Forms.ComboBox
+    Public WithEvents Distance2 As System.Windows.Forms.TextBox
+    Public WithEvents Next_Card_2 As System.Windows.Forms.Button
+    Public WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents Vel_S_Curve_2 As System.Windows.Forms.RadioButton
+    Public WithEvents Vel_T_Curve_2 As System.Windows.Forms.RadioButton
+    Public WithEvents Repeat_Mode_ON_2 As System.Windows.Forms.RadioButton
+    Public WithEvents Repeat_Mode_OFF_2 As System.Windows.Forms.RadioButton
+    Public WithEvents grp_SVON_logic_B_1 As System.Windows.Forms.RadioButton
+    Public WithEvents grp_SVON_logic_B_0 As System.Windows.Forms.RadioButton
+    Public WithEvents grp_SVON_logic_C_1 As System.Windows.Forms.RadioButton
+    Public WithEvents grp_SVON_logic_C_0 As System.Windows.Forms.RadioButton
+    Public WithEvents Next_Card_3 As System.Windows.Forms.Button
+    Public WithEvents Vel_S_Curve_3 As System.Windows.Forms.RadioButton
+#End Region 
+End Class

@@ -1,0 +1,66 @@
+Partial Class TwoDMotion32
+    Inherits System.Windows.Forms.Form
+	#Region "Windows 窗体设计器生成的代码 "
+	Public WithEvents T_ArcDegree As System.Windows.Forms.TextBox
+	Public WithEvents T_CmdY As System.Windows.Forms.TextBox
+	Public WithEvents T_CmdX As System.Windows.Forms.TextBox
+	Public WithEvents DBoolean1 As AxBelbeLia.AxDBoolean
+	Public WithEvents DBoolean2 As AxBelbeLia.AxDBoolean
+	Public WithEvents Label20 As System.Windows.Forms.Label
+	Public WithEvents Label21 As System.Windows.Forms.Label
+	Public WithEvents Label19 As System.Windows.Forms.Label
+	Public WithEvents Label18 As System.Windows.Forms.Label
+	Public WithEvents Label17 As System.Windows.Forms.Label
+	Public WithEvents Frame7 As System.Windows.Forms.GroupBox
+	Public WithEvents Timer1 As System.Windows.Forms.Timer
+	Public WithEvents HScroll1 As System.Windows.Forms.HScrollBar
+	Public WithEvents T_CardNo As System.Windows.Forms.TextBox
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents C_YF As System.Windows.Forms.Button
+	Public WithEvents C_YB As System.Windows.Forms.Button
+	Public WithEvents C_XB As System.Windows.Forms.Button
+	Public WithEvents C_XF As System.Windows.Forms.Button
+	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents C_Clear As System.Windows.Forms.Button
+	Public WithEvents T_CurX As System.Windows.Forms.TextBox
+	Public WithEvents T_CurY As System.Windows.Forms.TextBox
+	Public WithEvents Label3 As System.Windows.Forms.Label
+	Public WithEvents Label4 As System.Windows.Forms.Label
+	Public WithEvents Frame4 As System.Windows.Forms.GroupBox
+	Public WithEvents Option2 As System.Windows.Forms.RadioButton
+	Public WithEvents Option1 As System.Windows.Forms.RadioButton
+	Public WithEvents Frame5 As System.Windows.Forms.GroupBox
+	Public WithEvents Close_Renamed As System.Windows.Forms.Button
+	Public WithEvents T_DivDegree As System.Windows.Forms.TextBox
+	Public WithEvents T_DivAxis As System.Windows.Forms.TextBox
+	Public WithEvents CK_Optimize As System.Windows.Forms.CheckBox
+	Public WithEvents T_SVel As System.Windows.Forms.TextBox
+	Public WithEvents T_MVel As System.Windows.Forms.TextBox
+	Public WithEvents T_Tacc As System.Windows.Forms.TextBox
+	Public WithEvents Line1 As System.Windows.Forms.Label
+	Public WithEvents Label16 As System.Windows.Forms.Label
+	Public WithEvents Label15 As System.Windows.Forms.Label
+	Public WithEvents Label14 As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents T_JogMax As System.Windows.Forms.TextBox
+	Public WithEvents T_JogSVel As System.Windows.Forms.TextBox
+	Public WithEvents T_JogMVel As System.Windows.Forms.TextBox
+	Public WithEvents T_JogTacc As System.Windows.Forms.TextBox
+	Public WithEvents Label22 As System.Windows.Forms.Label
+	Public WithEvents Label7 As System.Windows.Forms.Label
+	Public WithEvents Label8 As System.Windows.Forms.Label
+	Public WithEvents Label9 As System.Windows.Forms.Label
+	Public WithEvents Frame6 As System.Windows.Forms.GroupBox
+	Public WithEvents B_CJog As System.Windows.Forms.RadioButton
+	Public WithEvents B_IJog As System.Windows.Forms.RadioButton
+	Public WithEvents Frame11 As System.Windows.Forms.GroupBox
+	Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents Command2 As System.Windows.Forms.Button
+	Public WithEvents Command3 As System.Windows.Forms.Button
+	Public WithEvents T_Room As System.Windows.Forms.TextBox
+	Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	#End Region 
+End Class

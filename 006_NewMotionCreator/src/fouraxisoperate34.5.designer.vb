@@ -1,0 +1,593 @@
+Partial Class fouraxisoperate34
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+		'NOTE: The following procedure is required by the Windows Form Designer
+		'It can be modified using the Windows Form Designer.
+		'Do not modify it using the code editor.
+		Me.cmd_STOP_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cmd_STOP_2.Size = New System.Drawing.Size(64, 20)
+		Me.cmd_STOP_2.TabIndex = 67
+		Me.cmd_STOP_2.Text = "STOP"
+		Me.cmd_GO_DOWN_2.BackColor = System.Drawing.SystemColors.Control
+		Me.cmd_GO_DOWN_2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cmd_GO_DOWN_2.Font = New System.Drawing.Font("Arial", 12!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.cmd_GO_DOWN_2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.cmd_GO_DOWN_2.Location = New System.Drawing.Point(176, 32)
+		Me.cmd_GO_DOWN_2.Name = "cmd_GO_DOWN_2"
+		Me.cmd_GO_DOWN_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cmd_GO_DOWN_2.Size = New System.Drawing.Size(64, 20)
+		Me.cmd_GO_DOWN_2.TabIndex = 66
+		Me.cmd_GO_DOWN_2.Text = "-  >>"
+		Me.Line2.BackColor = System.Drawing.Color.Yellow
+		Me.Line2.Location = New System.Drawing.Point(328, 28)
+		Me.Line2.Name = "Line2"
+		Me.Line2.Size = New System.Drawing.Size(32, 1)
+		Me.Line2.TabIndex = 88
+		Me.Line1.BackColor = System.Drawing.Color.Red
+		Me.Line1.Location = New System.Drawing.Point(248, 28)
+		Me.Line1.Name = "Line1"
+		Me.Line1.Size = New System.Drawing.Size(32, 1)
+		Me.Line1.TabIndex = 89
+		Me.Label21.BackColor = System.Drawing.SystemColors.Control
+		Me.Label21.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label21.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label21.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Label21.Location = New System.Drawing.Point(288, 18)
+		Me.Label21.Name = "Label21"
+		Me.Label21.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label21.Size = New System.Drawing.Size(41, 20)
+		Me.Label21.TabIndex = 64
+		Me.Label21.Text = "Axis 1 :"
+		Me.Label20.BackColor = System.Drawing.SystemColors.Control
+		Me.Label20.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label20.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label20.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Label20.Location = New System.Drawing.Point(208, 18)
+		Me.Label20.Name = "Label20"
+		Me.Label20.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label20.Size = New System.Drawing.Size(41, 20)
+		Me.Label20.TabIndex = 63
+		Me.Label20.Text = "Axis 0 :"
+		Me.Label7.BackColor = System.Drawing.SystemColors.Control
+		Me.Label7.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label7.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label7.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label7.Location = New System.Drawing.Point(8, 24)
+		Me.Label7.Name = "Label7"
+		Me.Label7.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label7.Size = New System.Drawing.Size(33, 20)
+		Me.Label7.TabIndex = 62
+		Me.Label7.Text = "PPS"
+		Me.Label6.BackColor = System.Drawing.SystemColors.Control
+		Me.Label6.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label6.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label6.ForeColor = System.Drawing.SystemColors.Highlight
+		Me.Label6.Location = New System.Drawing.Point(104, 24)
+		Me.Label6.Name = "Label6"
+		Me.Label6.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label6.Size = New System.Drawing.Size(96, 20)
+		Me.Label6.TabIndex = 61
+		Me.Label6.Text = "Velocity Profile"
+		Me.Frame8.BackColor = System.Drawing.SystemColors.Control
+		Me.Frame8.Controls.Add(Me.Label11)
+		Me.Frame8.Controls.Add(Me.Label12)
+		Me.Frame8.Controls.Add(Me.Label14)
+		Me.Frame8.Controls.Add(Me.Label23)
+		Me.Frame8.Controls.Add(Me.Label28)
+		Me.Frame8.Controls.Add(Me.Label30)
+		Me.Frame8.Controls.Add(Me.Label31)
+		Me.Frame8.Controls.Add(Me.Label32)
+		Me.Frame8.Controls.Add(Me.Label36)
+		Me.Frame8.Controls.Add(Me.Label37)
+		Me.Frame8.Controls.Add(Me.IO_Status_INP2)
+		Me.Frame8.Controls.Add(Me.IO_Status_ALM2)
+		Me.Frame8.Controls.Add(Me.IO_Status_SVON2)
+		Me.Frame8.Controls.Add(Me.IO_Status_RDY2)
+		Me.Frame8.Controls.Add(Me.IO_Status_MSD2)
+		Me.Frame8.Controls.Add(Me.IO_Status_ORG2)
+		Me.Frame8.Controls.Add(Me.IO_Status_EZ2)
+		Me.Frame8.Controls.Add(Me.IO_Status_PEL2)
+		Me.Frame8.Controls.Add(Me.IO_Status_MEL2)
+		Me.Frame8.Controls.Add(Me.IO_Status_PSD2)
+		Me.Frame8.Controls.Add(Me.Move_Delay_2)
+		Me.Frame8.Controls.Add(Me.Label25)
+		Me.Frame8.Controls.Add(Me.Next_Axis_2)
+		Me.Frame8.Controls.Add(Me.Next_Card_2)
+		Me.Frame8.Controls.Add(Me.Frame1)
+		Me.Frame8.Controls.Add(Me.Start_Velocity_2)
+		Me.Frame8.Controls.Add(Me.Maximum_Velocity_2)
+		Me.Frame8.Controls.Add(Me.T_Acceleration_2)
+		Me.Frame8.Controls.Add(Me.T_Deceleration_2)
+		Me.Frame8.Controls.Add(Me.Label24)
+		Me.Frame8.Controls.Add(Me._Label25_0)
+		Me.Frame8.Controls.Add(Me.Accel_Label)
+		Me.Frame8.Controls.Add(Me.Decel_Label)
+		Me.Frame8.Controls.Add(Me.GroupBox6)
+		Me.Frame8.Controls.Add(Me._Frame5_1)
+		Me.Frame8.Controls.Add(Me.GroupBox2)
+		Me.Frame8.Font = New System.Drawing.Font("Arial", 12!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Frame8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Frame8.Location = New System.Drawing.Point(384, 8)
+		Me.Frame8.Name = "Frame8"
+		Me.Frame8.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Frame8.Size = New System.Drawing.Size(368, 192)
+		Me.Frame8.TabIndex = 30
+		Me.Frame8.TabStop = False
+		Me.Frame8.Text = "Card 0 Axis 1"
+		Me.Label11.BackColor = System.Drawing.SystemColors.Control
+		Me.Label11.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label11.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label11.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label11.Location = New System.Drawing.Point(272, 168)
+		Me.Label11.Name = "Label11"
+		Me.Label11.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label11.Size = New System.Drawing.Size(24, 16)
+		Me.Label11.TabIndex = 151
+		Me.Label11.Text = "INP"
+		Me.Label12.BackColor = System.Drawing.SystemColors.Control
+		Me.Label12.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label12.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label12.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label12.Location = New System.Drawing.Point(176, 168)
+		Me.Label12.Name = "Label12"
+		Me.Label12.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label12.Size = New System.Drawing.Size(32, 16)
+		Me.Label12.TabIndex = 150
+		Me.Label12.Text = "ALM"
+		Me.Label14.BackColor = System.Drawing.SystemColors.Control
+		Me.Label14.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label14.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label14.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label14.Location = New System.Drawing.Point(208, 168)
+		Me.Label14.Name = "Label14"
+		Me.Label14.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label14.Size = New System.Drawing.Size(40, 16)
+		Me.Label14.TabIndex = 149
+		Me.Label14.Text = "SVON"
+		Me.Label23.BackColor = System.Drawing.SystemColors.Control
+		Me.Label23.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label23.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label23.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label23.Location = New System.Drawing.Point(248, 168)
+		Me.Label23.Name = "Label23"
+		Me.Label23.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label23.Size = New System.Drawing.Size(32, 16)
+		Me.Label23.TabIndex = 148
+		Me.Label23.Text = "RDY"
+		Me.Label28.BackColor = System.Drawing.SystemColors.Control
+		Me.Label28.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label28.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label28.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label28.Location = New System.Drawing.Point(88, 168)
+		Me.Label28.Name = "Label28"
+		Me.Label28.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label28.Size = New System.Drawing.Size(32, 16)
+		Me.Label28.TabIndex = 147
+		Me.Label28.Text = "- SD"
+		Me.Label30.BackColor = System.Drawing.SystemColors.Control
+		Me.Label30.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label30.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label30.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label30.Location = New System.Drawing.Point(120, 168)
+		Me.Label30.Name = "Label30"
+		Me.Label30.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label30.Size = New System.Drawing.Size(32, 16)
+		Me.Label30.TabIndex = 146
+		Me.Label30.Text = "ORG"
+		Me.Label31.BackColor = System.Drawing.SystemColors.Control
+		Me.Label31.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label31.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label31.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label31.Location = New System.Drawing.Point(152, 168)
+		Me.Label31.Name = "Label31"
+		Me.Label31.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label31.Size = New System.Drawing.Size(20, 16)
+		Me.Label31.TabIndex = 145
+		Me.Label31.Text = "EZ"
+		Me.Label32.BackColor = System.Drawing.SystemColors.Control
+		Me.Label32.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label32.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label32.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label32.Location = New System.Drawing.Point(0, 168)
+		Me.Label32.Name = "Label32"
+		Me.Label32.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label32.Size = New System.Drawing.Size(32, 16)
+		Me.Label32.TabIndex = 144
+		Me.Label32.Text = "+ EL"
+		Me.Label36.BackColor = System.Drawing.SystemColors.Control
+		Me.Label36.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label36.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label36.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label36.Location = New System.Drawing.Point(32, 168)
+		Me.Label36.Name = "Label36"
+		Me.Label36.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label36.Size = New System.Drawing.Size(32, 16)
+		Me.Label36.TabIndex = 143
+		Me.Label36.Text = "- EL"
+		Me.Label37.BackColor = System.Drawing.SystemColors.Control
+		Me.Label37.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label37.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label37.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label37.Location = New System.Drawing.Point(56, 168)
+		Me.Label37.Name = "Label37"
+		Me.Label37.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label37.Size = New System.Drawing.Size(32, 16)
+		Me.Label37.TabIndex = 142
+		Me.Label37.Text = "+ SD"
+		Me.IO_Status_INP2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_INP2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_INP2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_INP2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_INP2.Location = New System.Drawing.Point(272, 152)
+		Me.IO_Status_INP2.Name = "IO_Status_INP2"
+		Me.IO_Status_INP2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_INP2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_INP2.TabIndex = 141
+		Me.IO_Status_INP2.TabStop = False
+		Me.IO_Status_ALM2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_ALM2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_ALM2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_ALM2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_ALM2.Location = New System.Drawing.Point(184, 152)
+		Me.IO_Status_ALM2.Name = "IO_Status_ALM2"
+		Me.IO_Status_ALM2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_ALM2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_ALM2.TabIndex = 140
+		Me.IO_Status_ALM2.TabStop = False
+		Me.IO_Status_SVON2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_SVON2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_SVON2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_SVON2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_SVON2.Location = New System.Drawing.Point(216, 152)
+		Me.IO_Status_SVON2.Name = "IO_Status_SVON2"
+		Me.IO_Status_SVON2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_SVON2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_SVON2.TabIndex = 139
+		Me.IO_Status_SVON2.TabStop = False
+		Me.IO_Status_RDY2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_RDY2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_RDY2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_RDY2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_RDY2.Location = New System.Drawing.Point(248, 152)
+		Me.IO_Status_RDY2.Name = "IO_Status_RDY2"
+		Me.IO_Status_RDY2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_RDY2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_RDY2.TabIndex = 138
+		Me.IO_Status_RDY2.TabStop = False
+		Me.IO_Status_MSD2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_MSD2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_MSD2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_MSD2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_MSD2.Location = New System.Drawing.Point(96, 152)
+		Me.IO_Status_MSD2.Name = "IO_Status_MSD2"
+		Me.IO_Status_MSD2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_MSD2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_MSD2.TabIndex = 137
+		Me.IO_Status_MSD2.TabStop = False
+		Me.IO_Status_ORG2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_ORG2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_ORG2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_ORG2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_ORG2.Location = New System.Drawing.Point(128, 152)
+		Me.IO_Status_ORG2.Name = "IO_Status_ORG2"
+		Me.IO_Status_ORG2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_ORG2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_ORG2.TabIndex = 136
+		Me.IO_Status_ORG2.TabStop = False
+		Me.IO_Status_EZ2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_EZ2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_EZ2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_EZ2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_EZ2.Location = New System.Drawing.Point(152, 152)
+		Me.IO_Status_EZ2.Name = "IO_Status_EZ2"
+		Me.IO_Status_EZ2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_EZ2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_EZ2.TabIndex = 135
+		Me.IO_Status_EZ2.TabStop = False
+		Me.IO_Status_PEL2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_PEL2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_PEL2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_PEL2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_PEL2.Location = New System.Drawing.Point(8, 152)
+		Me.IO_Status_PEL2.Name = "IO_Status_PEL2"
+		Me.IO_Status_PEL2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_PEL2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_PEL2.TabIndex = 134
+		Me.IO_Status_PEL2.TabStop = False
+		Me.IO_Status_MEL2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_MEL2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_MEL2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_MEL2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_MEL2.Location = New System.Drawing.Point(32, 152)
+		Me.IO_Status_MEL2.Name = "IO_Status_MEL2"
+		Me.IO_Status_MEL2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_MEL2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_MEL2.TabIndex = 133
+		Me.IO_Status_MEL2.TabStop = False
+		Me.IO_Status_PSD2.BackColor = System.Drawing.Color.Black
+		Me.IO_Status_PSD2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.IO_Status_PSD2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.IO_Status_PSD2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.IO_Status_PSD2.Location = New System.Drawing.Point(64, 152)
+		Me.IO_Status_PSD2.Name = "IO_Status_PSD2"
+		Me.IO_Status_PSD2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.IO_Status_PSD2.Size = New System.Drawing.Size(17, 16)
+		Me.IO_Status_PSD2.TabIndex = 132
+		Me.IO_Status_PSD2.TabStop = False
+		Me.Move_Delay_2.AcceptsReturn = True
+		Me.Move_Delay_2.AutoSize = False
+		Me.Move_Delay_2.BackColor = System.Drawing.SystemColors.Window
+		Me.Move_Delay_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Move_Delay_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.Move_Delay_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Move_Delay_2.Location = New System.Drawing.Point(288, 32)
+		Me.Move_Delay_2.MaxLength = 0
+		Me.Move_Delay_2.Name = "Move_Delay_2"
+		Me.Move_Delay_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Move_Delay_2.Size = New System.Drawing.Size(65, 16)
+		Me.Move_Delay_2.TabIndex = 102
+		Me.Move_Delay_2.Text = "0"
+		Me.Move_Delay_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Label25.BackColor = System.Drawing.SystemColors.Control
+		Me.Label25.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label25.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.Label25.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label25.Location = New System.Drawing.Point(184, 32)
+		Me.Label25.Name = "Label25"
+		Me.Label25.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label25.Size = New System.Drawing.Size(113, 19)
+		Me.Label25.TabIndex = 101
+		Me.Label25.Text = "Move Delay (sec) :"
+		Me.Next_Axis_2.BackColor = System.Drawing.SystemColors.Control
+		Me.Next_Axis_2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Next_Axis_2.Font = New System.Drawing.Font("新細明體", 9.0!)
+		Me.Next_Axis_2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Next_Axis_2.Location = New System.Drawing.Point(296, 152)
+		Me.Next_Axis_2.Name = "Next_Axis_2"
+		Me.Next_Axis_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Next_Axis_2.Size = New System.Drawing.Size(64, 24)
+		Me.Next_Axis_2.TabIndex = 73
+		Me.Next_Axis_2.Text = "Next Axis"
+		Me.Next_Axis_2.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+		Me.Next_Card_2.BackColor = System.Drawing.SystemColors.Control
+		Me.Next_Card_2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Next_Card_2.Font = New System.Drawing.Font("新細明體", 9.0!)
+		Me.Next_Card_2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Next_Card_2.Location = New System.Drawing.Point(296, 120)
+		Me.Next_Card_2.Name = "Next_Card_2"
+		Me.Next_Card_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Next_Card_2.Size = New System.Drawing.Size(64, 24)
+		Me.Next_Card_2.TabIndex = 72
+		Me.Next_Card_2.Text = "Next Card"
+		Me.Next_Card_2.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+		Me.Frame1.BackColor = System.Drawing.SystemColors.Control
+		Me.Frame1.Controls.Add(Me.S_Acceleration_2)
+		Me.Frame1.Controls.Add(Me.S_Deceleration_2)
+		Me.Frame1.Controls.Add(Me.Label9)
+		Me.Frame1.Controls.Add(Me.Label10)
+		Me.Frame1.Controls.Add(Me.Label1)
+		Me.Frame1.Controls.Add(Me.Label26)
+		Me.Frame1.Controls.Add(Me.Label40)
+		Me.Frame1.Controls.Add(Me.Position2_1)
+		Me.Frame1.Controls.Add(Me.Position2_2)
+		Me.Frame1.Controls.Add(Me.Distance2)
+		Me.Frame1.Controls.Add(Me.cbo_Operation_Mode_2)
+		Me.Frame1.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Frame1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Frame1.Location = New System.Drawing.Point(8, 48)
+		Me.Frame1.Name = "Frame1"
+		Me.Frame1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Frame1.Size = New System.Drawing.Size(344, 64)
+		Me.Frame1.TabIndex = 40
+		Me.Frame1.TabStop = False
+		Me.Frame1.Text = "Mode"
+		Me.S_Acceleration_2.AcceptsReturn = True
+		Me.S_Acceleration_2.AutoSize = False
+		Me.S_Acceleration_2.BackColor = System.Drawing.SystemColors.Window
+		Me.S_Acceleration_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.S_Acceleration_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.S_Acceleration_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.S_Acceleration_2.Location = New System.Drawing.Point(296, 16)
+		Me.S_Acceleration_2.MaxLength = 0
+		Me.S_Acceleration_2.Name = "S_Acceleration_2"
+		Me.S_Acceleration_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.S_Acceleration_2.Size = New System.Drawing.Size(48, 16)
+		Me.S_Acceleration_2.TabIndex = 107
+		Me.S_Acceleration_2.Text = "0.1"
+		Me.S_Acceleration_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.S_Deceleration_2.AcceptsReturn = True
+		Me.S_Deceleration_2.AutoSize = False
+		Me.S_Deceleration_2.BackColor = System.Drawing.SystemColors.Window
+		Me.S_Deceleration_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.S_Deceleration_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.S_Deceleration_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.S_Deceleration_2.Location = New System.Drawing.Point(296, 40)
+		Me.S_Deceleration_2.MaxLength = 0
+		Me.S_Deceleration_2.Name = "S_Deceleration_2"
+		Me.S_Deceleration_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.S_Deceleration_2.Size = New System.Drawing.Size(48, 16)
+		Me.S_Deceleration_2.TabIndex = 106
+		Me.S_Deceleration_2.Text = "0.1"
+		Me.S_Deceleration_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Label9.BackColor = System.Drawing.SystemColors.Control
+		Me.Label9.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label9.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label9.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label9.Location = New System.Drawing.Point(232, 16)
+		Me.Label9.Name = "Label9"
+		Me.Label9.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label9.Size = New System.Drawing.Size(64, 19)
+		Me.Label9.TabIndex = 109
+		Me.Label9.Text = "Sacc(pps)"
+		Me.Label10.BackColor = System.Drawing.SystemColors.Control
+		Me.Label10.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label10.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label10.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label10.Location = New System.Drawing.Point(232, 40)
+		Me.Label10.Name = "Label10"
+		Me.Label10.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label10.Size = New System.Drawing.Size(64, 20)
+		Me.Label10.TabIndex = 108
+		Me.Label10.Text = "Sdec(pps)"
+		Me.Label1.BackColor = System.Drawing.SystemColors.Control
+		Me.Label1.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label1.Location = New System.Drawing.Point(8, 40)
+		Me.Label1.Name = "Label1"
+		Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label1.Size = New System.Drawing.Size(56, 16)
+		Me.Label1.TabIndex = 105
+		Me.Label1.Text = "Position1:"
+		Me.Label26.BackColor = System.Drawing.SystemColors.Control
+		Me.Label26.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label26.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label26.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label26.Location = New System.Drawing.Point(128, 40)
+		Me.Label26.Name = "Label26"
+		Me.Label26.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label26.Size = New System.Drawing.Size(56, 16)
+		Me.Label26.TabIndex = 104
+		Me.Label26.Text = "Position2:"
+		Me.Label40.BackColor = System.Drawing.SystemColors.Control
+		Me.Label40.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label40.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label40.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label40.Location = New System.Drawing.Point(128, 16)
+		Me.Label40.Name = "Label40"
+		Me.Label40.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label40.Size = New System.Drawing.Size(56, 19)
+		Me.Label40.TabIndex = 103
+		Me.Label40.Text = "Distance :"
+		Me.Position2_1.AcceptsReturn = True
+		Me.Position2_1.AutoSize = False
+		Me.Position2_1.BackColor = System.Drawing.SystemColors.Window
+		Me.Position2_1.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Position2_1.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.Position2_1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Position2_1.Location = New System.Drawing.Point(72, 40)
+		Me.Position2_1.MaxLength = 0
+		Me.Position2_1.Name = "Position2_1"
+		Me.Position2_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Position2_1.Size = New System.Drawing.Size(57, 16)
+		Me.Position2_1.TabIndex = 100
+		Me.Position2_1.Text = "0"
+		Me.Position2_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Position2_2.AcceptsReturn = True
+		Me.Position2_2.AutoSize = False
+		Me.Position2_2.BackColor = System.Drawing.SystemColors.Window
+		Me.Position2_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Position2_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.Position2_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Position2_2.Location = New System.Drawing.Point(184, 40)
+		Me.Position2_2.MaxLength = 0
+		Me.Position2_2.Name = "Position2_2"
+		Me.Position2_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Position2_2.Size = New System.Drawing.Size(64, 16)
+		Me.Position2_2.TabIndex = 97
+		Me.Position2_2.Text = "0"
+		Me.Position2_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Distance2.AcceptsReturn = True
+		Me.Distance2.AutoSize = False
+		Me.Distance2.BackColor = System.Drawing.SystemColors.Window
+		Me.Distance2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Distance2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Distance2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Distance2.Location = New System.Drawing.Point(184, 18)
+		Me.Distance2.MaxLength = 0
+		Me.Distance2.Name = "Distance2"
+		Me.Distance2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Distance2.Size = New System.Drawing.Size(64, 16)
+		Me.Distance2.TabIndex = 42
+		Me.Distance2.Text = "100000"
+		Me.Distance2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.cbo_Operation_Mode_2.BackColor = System.Drawing.SystemColors.Window
+		Me.cbo_Operation_Mode_2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cbo_Operation_Mode_2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me.cbo_Operation_Mode_2.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.cbo_Operation_Mode_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.cbo_Operation_Mode_2.Items.AddRange(New Object(){"Absolute", "Relative"})
+		Me.cbo_Operation_Mode_2.Location = New System.Drawing.Point(16, 16)
+		Me.cbo_Operation_Mode_2.Name = "cbo_Operation_Mode_2"
+		Me.cbo_Operation_Mode_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cbo_Operation_Mode_2.Size = New System.Drawing.Size(112, 20)
+		Me.cbo_Operation_Mode_2.TabIndex = 41
+		Me.Start_Velocity_2.AcceptsReturn = True
+		Me.Start_Velocity_2.AutoSize = False
+		Me.Start_Velocity_2.BackColor = System.Drawing.SystemColors.Window
+		Me.Start_Velocity_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Start_Velocity_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.Start_Velocity_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Start_Velocity_2.Location = New System.Drawing.Point(112, 16)
+		Me.Start_Velocity_2.MaxLength = 0
+		Me.Start_Velocity_2.Name = "Start_Velocity_2"
+		Me.Start_Velocity_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Start_Velocity_2.Size = New System.Drawing.Size(64, 16)
+		Me.Start_Velocity_2.TabIndex = 34
+		Me.Start_Velocity_2.Text = "100"
+		Me.Start_Velocity_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Maximum_Velocity_2.AcceptsReturn = True
+		Me.Maximum_Velocity_2.AutoSize = False
+		Me.Maximum_Velocity_2.BackColor = System.Drawing.SystemColors.Window
+		Me.Maximum_Velocity_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Maximum_Velocity_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.Maximum_Velocity_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Maximum_Velocity_2.Location = New System.Drawing.Point(112, 32)
+		Me.Maximum_Velocity_2.MaxLength = 0
+		Me.Maximum_Velocity_2.Name = "Maximum_Velocity_2"
+		Me.Maximum_Velocity_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Maximum_Velocity_2.Size = New System.Drawing.Size(64, 16)
+		Me.Maximum_Velocity_2.TabIndex = 33
+		Me.Maximum_Velocity_2.Text = "1000"
+		Me.Maximum_Velocity_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.T_Acceleration_2.AcceptsReturn = True
+		Me.T_Acceleration_2.AutoSize = False
+		Me.T_Acceleration_2.BackColor = System.Drawing.SystemColors.Window
+		Me.T_Acceleration_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.T_Acceleration_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.T_Acceleration_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.T_Acceleration_2.Location = New System.Drawing.Point(224, 16)
+		Me.T_Acceleration_2.MaxLength = 0
+		Me.T_Acceleration_2.Name = "T_Acceleration_2"
+		Me.T_Acceleration_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.T_Acceleration_2.Size = New System.Drawing.Size(40, 16)
+		Me.T_Acceleration_2.TabIndex = 32
+		Me.T_Acceleration_2.Text = "0.1"
+		Me.T_Acceleration_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.T_Deceleration_2.AcceptsReturn = True
+		Me.T_Deceleration_2.AutoSize = False
+		Me.T_Deceleration_2.BackColor = System.Drawing.SystemColors.Window
+		Me.T_Deceleration_2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.T_Deceleration_2.Font = New System.Drawing.Font("Arial", 9.0!)
+		Me.T_Deceleration_2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.T_Deceleration_2.Location = New System.Drawing.Point(312, 16)
+		Me.T_Deceleration_2.MaxLength = 0
+		Me.T_Deceleration_2.Name = "T_Deceleration_2"
+		Me.T_Deceleration_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.T_Deceleration_2.Size = New System.Drawing.Size(40, 16)
+		Me.T_Deceleration_2.TabIndex = 31
+		Me.T_Deceleration_2.Text = "0.1"
+		Me.T_Deceleration_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Label24.BackColor = System.Drawing.SystemColors.Control
+		Me.Label24.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label24.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label24.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label24.Location = New System.Drawing.Point(8, 16)
+		Me.Label24.Name = "Label24"
+		Me.Label24.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label24.Size = New System.Drawing.Size(120, 19)
+		Me.Label24.TabIndex = 56
+		Me.Label24.Text = "Start Velocity(pps) :"
+		Me._Label25_0.BackColor = System.Drawing.SystemColors.Control
+		Me._Label25_0.Cursor = System.Windows.Forms.Cursors.Default
+		Me._Label25_0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me._Label25_0.ForeColor = System.Drawing.SystemColors.ControlText
+		Me._Label25_0.Location = New System.Drawing.Point(8, 32)
+		Me._Label25_0.Name = "_Label25_0"
+		Me._Label25_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me._Label25_0.Size = New System.Drawing.Size(112, 20)
+		Me._Label25_0.TabIndex = 55
+	End Sub
+#End Region 
+End Class

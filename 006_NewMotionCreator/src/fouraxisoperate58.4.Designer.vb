@@ -1,0 +1,581 @@
+Partial Class fouraxisoperate58
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(fouraxisoperate58))
+        Me.Label67.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label67.Location = New System.Drawing.Point(240, 40)
+        Me.Label67.Name = "Label67"
+        Me.Label67.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label67.Size = New System.Drawing.Size(80, 20)
+        Me.Label67.TabIndex = 100
+        Me.Label67.Text = "Sdec(pps)"
+        Me.S_Acceleration_3.AcceptsReturn = True
+        Me.S_Acceleration_3.AutoSize = False
+        Me.S_Acceleration_3.BackColor = System.Drawing.SystemColors.Window
+        Me.S_Acceleration_3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S_Acceleration_3.Font = New System.Drawing.Font("Arial", 9!)
+        Me.S_Acceleration_3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S_Acceleration_3.Location = New System.Drawing.Point(296, 16)
+        Me.S_Acceleration_3.MaxLength = 0
+        Me.S_Acceleration_3.Name = "S_Acceleration_3"
+        Me.S_Acceleration_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S_Acceleration_3.Size = New System.Drawing.Size(48, 16)
+        Me.S_Acceleration_3.TabIndex = 97
+        Me.S_Acceleration_3.Text = "0.1"
+        Me.S_Acceleration_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label68.BackColor = System.Drawing.SystemColors.Control
+        Me.Label68.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label68.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label68.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label68.Location = New System.Drawing.Point(240, 16)
+        Me.Label68.Name = "Label68"
+        Me.Label68.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label68.Size = New System.Drawing.Size(72, 19)
+        Me.Label68.TabIndex = 98
+        Me.Label68.Text = "Sacc(pps)"
+        Me.Position3_1.AcceptsReturn = True
+        Me.Position3_1.AutoSize = False
+        Me.Position3_1.BackColor = System.Drawing.SystemColors.Window
+        Me.Position3_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Position3_1.Font = New System.Drawing.Font("Arial", 9!)
+        Me.Position3_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Position3_1.Location = New System.Drawing.Point(56, 40)
+        Me.Position3_1.MaxLength = 0
+        Me.Position3_1.Name = "Position3_1"
+        Me.Position3_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Position3_1.Size = New System.Drawing.Size(64, 16)
+        Me.Position3_1.TabIndex = 96
+        Me.Position3_1.Text = "0"
+        Me.Position3_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Position3_2.AcceptsReturn = True
+        Me.Position3_2.AutoSize = False
+        Me.Position3_2.BackColor = System.Drawing.SystemColors.Window
+        Me.Position3_2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Position3_2.Font = New System.Drawing.Font("Arial", 9!)
+        Me.Position3_2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Position3_2.Location = New System.Drawing.Point(176, 40)
+        Me.Position3_2.MaxLength = 0
+        Me.Position3_2.Name = "Position3_2"
+        Me.Position3_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Position3_2.Size = New System.Drawing.Size(64, 16)
+        Me.Position3_2.TabIndex = 93
+        Me.Position3_2.Text = "0"
+        Me.Position3_2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label69.BackColor = System.Drawing.SystemColors.Control
+        Me.Label69.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label69.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label69.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label69.Location = New System.Drawing.Point(2, 40)
+        Me.Label69.Name = "Label69"
+        Me.Label69.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label69.Size = New System.Drawing.Size(64, 20)
+        Me.Label69.TabIndex = 95
+        Me.Label69.Text = "Position1"
+        Me.Label70.BackColor = System.Drawing.SystemColors.Control
+        Me.Label70.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label70.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label70.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label70.Location = New System.Drawing.Point(120, 40)
+        Me.Label70.Name = "Label70"
+        Me.Label70.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label70.Size = New System.Drawing.Size(64, 20)
+        Me.Label70.TabIndex = 94
+        Me.Label70.Text = "Position2"
+        Me.cbo_Operation_Mode_3.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_Operation_Mode_3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_Operation_Mode_3.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_Operation_Mode_3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_Operation_Mode_3.Items.AddRange(New Object() {"Absolute", "Relative"})
+        Me.cbo_Operation_Mode_3.Location = New System.Drawing.Point(16, 16)
+        Me.cbo_Operation_Mode_3.Name = "cbo_Operation_Mode_3"
+        Me.cbo_Operation_Mode_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_Operation_Mode_3.Size = New System.Drawing.Size(104, 20)
+        Me.cbo_Operation_Mode_3.TabIndex = 12
+        Me.Distance3.AcceptsReturn = True
+        Me.Distance3.AutoSize = False
+        Me.Distance3.BackColor = System.Drawing.SystemColors.Window
+        Me.Distance3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Distance3.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Distance3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Distance3.Location = New System.Drawing.Point(176, 16)
+        Me.Distance3.MaxLength = 0
+        Me.Distance3.Name = "Distance3"
+        Me.Distance3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Distance3.Size = New System.Drawing.Size(64, 16)
+        Me.Distance3.TabIndex = 11
+        Me.Distance3.Text = "100000"
+        Me.Distance3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label71.BackColor = System.Drawing.SystemColors.Control
+        Me.Label71.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label71.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label71.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label71.Location = New System.Drawing.Point(120, 16)
+        Me.Label71.Name = "Label71"
+        Me.Label71.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label71.Size = New System.Drawing.Size(65, 19)
+        Me.Label71.TabIndex = 13
+        Me.Label71.Text = "Distance"
+        Me.T_Deceleration_3.AcceptsReturn = True
+        Me.T_Deceleration_3.AutoSize = False
+        Me.T_Deceleration_3.BackColor = System.Drawing.SystemColors.Window
+        Me.T_Deceleration_3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.T_Deceleration_3.Font = New System.Drawing.Font("Arial", 9!)
+        Me.T_Deceleration_3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.T_Deceleration_3.Location = New System.Drawing.Point(312, 16)
+        Me.T_Deceleration_3.MaxLength = 0
+        Me.T_Deceleration_3.Name = "T_Deceleration_3"
+        Me.T_Deceleration_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.T_Deceleration_3.Size = New System.Drawing.Size(48, 16)
+        Me.T_Deceleration_3.TabIndex = 9
+        Me.T_Deceleration_3.Text = "0.1"
+        Me.T_Deceleration_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.T_Acceleration_3.AcceptsReturn = True
+        Me.T_Acceleration_3.AutoSize = False
+        Me.T_Acceleration_3.BackColor = System.Drawing.SystemColors.Window
+        Me.T_Acceleration_3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.T_Acceleration_3.Font = New System.Drawing.Font("Arial", 9!)
+        Me.T_Acceleration_3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.T_Acceleration_3.Location = New System.Drawing.Point(216, 16)
+        Me.T_Acceleration_3.MaxLength = 0
+        Me.T_Acceleration_3.Name = "T_Acceleration_3"
+        Me.T_Acceleration_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.T_Acceleration_3.Size = New System.Drawing.Size(48, 16)
+        Me.T_Acceleration_3.TabIndex = 8
+        Me.T_Acceleration_3.Text = "0.1"
+        Me.T_Acceleration_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Maximum_Velocity_3.AcceptsReturn = True
+        Me.Maximum_Velocity_3.AutoSize = False
+        Me.Maximum_Velocity_3.BackColor = System.Drawing.SystemColors.Window
+        Me.Maximum_Velocity_3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Maximum_Velocity_3.Font = New System.Drawing.Font("Arial", 9!)
+        Me.Maximum_Velocity_3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Maximum_Velocity_3.Location = New System.Drawing.Point(108, 32)
+        Me.Maximum_Velocity_3.MaxLength = 0
+        Me.Maximum_Velocity_3.Name = "Maximum_Velocity_3"
+        Me.Maximum_Velocity_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Maximum_Velocity_3.Size = New System.Drawing.Size(60, 16)
+        Me.Maximum_Velocity_3.TabIndex = 7
+        Me.Maximum_Velocity_3.Text = "1000000"
+        Me.Maximum_Velocity_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Start_Velocity_3.AcceptsReturn = True
+        Me.Start_Velocity_3.AutoSize = False
+        Me.Start_Velocity_3.BackColor = System.Drawing.SystemColors.Window
+        Me.Start_Velocity_3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Start_Velocity_3.Font = New System.Drawing.Font("Arial", 9!)
+        Me.Start_Velocity_3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Start_Velocity_3.Location = New System.Drawing.Point(108, 16)
+        Me.Start_Velocity_3.MaxLength = 0
+        Me.Start_Velocity_3.Name = "Start_Velocity_3"
+        Me.Start_Velocity_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Start_Velocity_3.Size = New System.Drawing.Size(60, 16)
+        Me.Start_Velocity_3.TabIndex = 6
+        Me.Start_Velocity_3.Text = "100"
+        Me.Start_Velocity_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label72.BackColor = System.Drawing.SystemColors.Control
+        Me.Label72.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label72.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label72.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label72.Location = New System.Drawing.Point(264, 16)
+        Me.Label72.Name = "Label72"
+        Me.Label72.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label72.Size = New System.Drawing.Size(48, 20)
+        Me.Label72.TabIndex = 27
+        Me.Label72.Text = "Tdec(s)"
+        Me.Label73.BackColor = System.Drawing.SystemColors.Control
+        Me.Label73.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label73.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label73.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label73.Location = New System.Drawing.Point(168, 16)
+        Me.Label73.Name = "Label73"
+        Me.Label73.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label73.Size = New System.Drawing.Size(48, 19)
+        Me.Label73.TabIndex = 26
+        Me.Label73.Text = "Tacc(s)"
+        Me.Label74.BackColor = System.Drawing.SystemColors.Control
+        Me.Label74.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label74.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label74.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label74.Location = New System.Drawing.Point(8, 32)
+        Me.Label74.Name = "Label74"
+        Me.Label74.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label74.Size = New System.Drawing.Size(152, 20)
+        Me.Label74.TabIndex = 25
+        Me.Label74.Text = "Max  Velocity(pps)"
+        Me.Label75.BackColor = System.Drawing.SystemColors.Control
+        Me.Label75.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label75.Font = New System.Drawing.Font("Arial", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label75.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label75.Location = New System.Drawing.Point(8, 16)
+        Me.Label75.Name = "Label75"
+        Me.Label75.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label75.Size = New System.Drawing.Size(112, 19)
+        Me.Label75.TabIndex = 24
+        Me.Label75.Text = "Start Velocity(pps)"
+        Me.Frame12.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame12.Controls.Add(Me.Label76)
+        Me.Frame12.Controls.Add(Me.Label77)
+        Me.Frame12.Controls.Add(Me.Label78)
+        Me.Frame12.Controls.Add(Me.Label79)
+        Me.Frame12.Controls.Add(Me.Label80)
+        Me.Frame12.Controls.Add(Me.Label81)
+        Me.Frame12.Controls.Add(Me.Label82)
+        Me.Frame12.Controls.Add(Me.Label83)
+        Me.Frame12.Controls.Add(Me.Label84)
+        Me.Frame12.Controls.Add(Me.DBoolean10)
+        Me.Frame12.Controls.Add(Me.Label85)
+        Me.Frame12.Controls.Add(Me.Label86)
+        Me.Frame12.Controls.Add(Me.Label87)
+        Me.Frame12.Controls.Add(Me.Label88)
+        Me.Frame12.Controls.Add(Me.Label89)
+        Me.Frame12.Controls.Add(Me.Label90)
+        Me.Frame12.Controls.Add(Me.GroupBox13)
+        Me.Frame12.Controls.Add(Me.GroupBox14)
+        Me.Frame12.Controls.Add(Me.Move_Delay_4)
+        Me.Frame12.Controls.Add(Me.Label91)
+        Me.Frame12.Controls.Add(Me.Next_Axis_4)
+        Me.Frame12.Controls.Add(Me.Next_Card_4)
+        Me.Frame12.Controls.Add(Me.GroupBox15)
+        Me.Frame12.Controls.Add(Me.GroupBox16)
+        Me.Frame12.Controls.Add(Me.T_Deceleration_4)
+        Me.Frame12.Controls.Add(Me.T_Acceleration_4)
+        Me.Frame12.Controls.Add(Me.Maximum_Velocity_4)
+        Me.Frame12.Controls.Add(Me.Start_Velocity_4)
+        Me.Frame12.Controls.Add(Me.Label97)
+        Me.Frame12.Controls.Add(Me.Label98)
+        Me.Frame12.Controls.Add(Me.Label99)
+        Me.Frame12.Controls.Add(Me.Label100)
+        Me.Frame12.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Frame12.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Frame12.Location = New System.Drawing.Point(384, 200)
+        Me.Frame12.Name = "Frame12"
+        Me.Frame12.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Frame12.Size = New System.Drawing.Size(368, 200)
+        Me.Frame12.TabIndex = 110
+        Me.Frame12.TabStop = False
+        Me.Frame12.Text = "Card 0 Axis 3"
+        Me.Label76.BackColor = System.Drawing.SystemColors.Control
+        Me.Label76.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label76.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label76.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label76.Location = New System.Drawing.Point(192, 184)
+        Me.Label76.Name = "Label76"
+        Me.Label76.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label76.Size = New System.Drawing.Size(27, 13)
+        Me.Label76.TabIndex = 117
+        Me.Label76.Text = "ERC"
+        Me.Label77.BackColor = System.Drawing.SystemColors.Control
+        Me.Label77.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label77.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label77.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label77.Location = New System.Drawing.Point(124, 184)
+        Me.Label77.Name = "Label77"
+        Me.Label77.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label77.Size = New System.Drawing.Size(24, 13)
+        Me.Label77.TabIndex = 123
+        Me.Label77.Text = "DIR"
+        Me.Label78.BackColor = System.Drawing.SystemColors.Control
+        Me.Label78.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label78.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label78.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label78.Location = New System.Drawing.Point(100, 184)
+        Me.Label78.Name = "Label78"
+        Me.Label78.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label78.Size = New System.Drawing.Size(28, 13)
+        Me.Label78.TabIndex = 116
+        Me.Label78.Text = "ORG"
+        Me.Label79.BackColor = System.Drawing.SystemColors.Control
+        Me.Label79.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label79.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label79.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label79.Location = New System.Drawing.Point(256, 184)
+        Me.Label79.Name = "Label79"
+        Me.Label79.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label79.Size = New System.Drawing.Size(24, 13)
+        Me.Label79.TabIndex = 127
+        Me.Label79.Text = "LTC"
+        Me.Label80.BackColor = System.Drawing.SystemColors.Control
+        Me.Label80.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label80.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label80.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label80.Location = New System.Drawing.Point(320, 184)
+        Me.Label80.Name = "Label80"
+        Me.Label80.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label80.Size = New System.Drawing.Size(32, 13)
+        Me.Label80.TabIndex = 126
+        Me.Label80.Text = "SVON"
+        Me.Label81.BackColor = System.Drawing.SystemColors.Control
+        Me.Label81.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label81.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label81.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label81.Location = New System.Drawing.Point(168, 184)
+        Me.Label81.Name = "Label81"
+        Me.Label81.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label81.Size = New System.Drawing.Size(28, 13)
+        Me.Label81.TabIndex = 125
+        Me.Label81.Text = "PCS"
+        Me.Label82.BackColor = System.Drawing.SystemColors.Control
+        Me.Label82.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label82.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label82.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label82.Location = New System.Drawing.Point(146, 184)
+        Me.Label82.Name = "Label82"
+        Me.Label82.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label82.Size = New System.Drawing.Size(30, 13)
+        Me.Label82.TabIndex = 124
+        Me.Label82.Text = "EMG"
+        Me.Label83.BackColor = System.Drawing.SystemColors.Control
+        Me.Label83.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label83.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label83.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label83.Location = New System.Drawing.Point(302, 184)
+        Me.Label83.Name = "Label83"
+        Me.Label83.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label83.Size = New System.Drawing.Size(32, 13)
+        Me.Label83.TabIndex = 122
+        Me.Label83.Text = "INP"
+        Me.Label84.BackColor = System.Drawing.SystemColors.Control
+        Me.Label84.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label84.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label84.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label84.Location = New System.Drawing.Point(280, 184)
+        Me.Label84.Name = "Label84"
+        Me.Label84.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label84.Size = New System.Drawing.Size(24, 13)
+        Me.Label84.TabIndex = 121
+        Me.Label84.Text = "SD"
+        Me.DBoolean10.ContainingControl = Me
+        Me.DBoolean10.Enabled = True
+        Me.DBoolean10.Location = New System.Drawing.Point(16, 160)
+        Me.DBoolean10.Name = "DBoolean10"
+        Me.DBoolean10.OcxState = CType(resources.GetObject("DBoolean10.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.DBoolean10.Size = New System.Drawing.Size(338, 20)
+        Me.DBoolean10.TabIndex = 120
+        Me.Label85.BackColor = System.Drawing.SystemColors.Control
+        Me.Label85.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label85.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label85.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label85.Location = New System.Drawing.Point(232, 184)
+        Me.Label85.Name = "Label85"
+        Me.Label85.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label85.Size = New System.Drawing.Size(24, 13)
+        Me.Label85.TabIndex = 119
+        Me.Label85.Text = "CLR"
+        Me.Label86.BackColor = System.Drawing.SystemColors.Control
+        Me.Label86.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label86.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label86.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label86.Location = New System.Drawing.Point(216, 184)
+        Me.Label86.Name = "Label86"
+        Me.Label86.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label86.Size = New System.Drawing.Size(18, 13)
+        Me.Label86.TabIndex = 118
+        Me.Label86.Text = "EZ"
+        Me.Label87.BackColor = System.Drawing.SystemColors.Control
+        Me.Label87.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label87.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label87.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label87.Location = New System.Drawing.Point(80, 184)
+        Me.Label87.Name = "Label87"
+        Me.Label87.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label87.Size = New System.Drawing.Size(24, 13)
+        Me.Label87.TabIndex = 115
+        Me.Label87.Text = "-EL"
+        Me.Label88.BackColor = System.Drawing.SystemColors.Control
+        Me.Label88.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label88.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label88.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label88.Location = New System.Drawing.Point(56, 184)
+        Me.Label88.Name = "Label88"
+        Me.Label88.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label88.Size = New System.Drawing.Size(24, 13)
+        Me.Label88.TabIndex = 114
+        Me.Label88.Text = "+EL"
+        Me.Label89.BackColor = System.Drawing.SystemColors.Control
+        Me.Label89.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label89.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label89.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label89.Location = New System.Drawing.Point(34, 184)
+        Me.Label89.Name = "Label89"
+        Me.Label89.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label89.Size = New System.Drawing.Size(24, 13)
+        Me.Label89.TabIndex = 113
+        Me.Label89.Text = "ALM"
+        Me.Label90.BackColor = System.Drawing.SystemColors.Control
+        Me.Label90.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label90.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label90.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label90.Location = New System.Drawing.Point(10, 184)
+        Me.Label90.Name = "Label90"
+        Me.Label90.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label90.Size = New System.Drawing.Size(30, 13)
+        Me.Label90.TabIndex = 112
+        Me.Label90.Text = "RDY"
+        Me.GroupBox13.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox13.Controls.Add(Me.Repeat_Mode_ON_4)
+        Me.GroupBox13.Controls.Add(Me.Repeat_Mode_OFF_4)
+        Me.GroupBox13.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox13.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GroupBox13.Location = New System.Drawing.Point(8, 112)
+        Me.GroupBox13.Name = "GroupBox13"
+        Me.GroupBox13.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.GroupBox13.Size = New System.Drawing.Size(96, 48)
+        Me.GroupBox13.TabIndex = 111
+        Me.GroupBox13.TabStop = False
+        Me.GroupBox13.Text = "Repeat Mode"
+        Me.Repeat_Mode_ON_4.BackColor = System.Drawing.SystemColors.Control
+        Me.Repeat_Mode_ON_4.Checked = True
+        Me.Repeat_Mode_ON_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Repeat_Mode_ON_4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Repeat_Mode_ON_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Repeat_Mode_ON_4.Location = New System.Drawing.Point(48, 24)
+        Me.Repeat_Mode_ON_4.Name = "Repeat_Mode_ON_4"
+        Me.Repeat_Mode_ON_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Repeat_Mode_ON_4.Size = New System.Drawing.Size(48, 15)
+        Me.Repeat_Mode_ON_4.TabIndex = 38
+        Me.Repeat_Mode_ON_4.TabStop = True
+        Me.Repeat_Mode_ON_4.Text = "ON"
+        Me.Repeat_Mode_OFF_4.BackColor = System.Drawing.SystemColors.Control
+        Me.Repeat_Mode_OFF_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Repeat_Mode_OFF_4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Repeat_Mode_OFF_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Repeat_Mode_OFF_4.Location = New System.Drawing.Point(8, 24)
+        Me.Repeat_Mode_OFF_4.Name = "Repeat_Mode_OFF_4"
+        Me.Repeat_Mode_OFF_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Repeat_Mode_OFF_4.Size = New System.Drawing.Size(40, 15)
+        Me.Repeat_Mode_OFF_4.TabIndex = 37
+        Me.Repeat_Mode_OFF_4.TabStop = True
+        Me.Repeat_Mode_OFF_4.Text = "Off"
+        Me.GroupBox14.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox14.Controls.Add(Me.grp_SVON_logic_D_1)
+        Me.GroupBox14.Controls.Add(Me.grp_SVON_logic_D_0)
+        Me.GroupBox14.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox14.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GroupBox14.Location = New System.Drawing.Point(184, 112)
+        Me.GroupBox14.Name = "GroupBox14"
+        Me.GroupBox14.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.GroupBox14.Size = New System.Drawing.Size(104, 48)
+        Me.GroupBox14.TabIndex = 110
+        Me.GroupBox14.TabStop = False
+        Me.GroupBox14.Text = "Servo On"
+        Me.grp_SVON_logic_D_1.BackColor = System.Drawing.SystemColors.Control
+        Me.grp_SVON_logic_D_1.Checked = True
+        Me.grp_SVON_logic_D_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.grp_SVON_logic_D_1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grp_SVON_logic_D_1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.grp_SVON_logic_D_1.Location = New System.Drawing.Point(56, 24)
+        Me.grp_SVON_logic_D_1.Name = "grp_SVON_logic_D_1"
+        Me.grp_SVON_logic_D_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.grp_SVON_logic_D_1.Size = New System.Drawing.Size(48, 15)
+        Me.grp_SVON_logic_D_1.TabIndex = 3
+        Me.grp_SVON_logic_D_1.TabStop = True
+        Me.grp_SVON_logic_D_1.Text = "Low"
+        Me.grp_SVON_logic_D_0.BackColor = System.Drawing.SystemColors.Control
+        Me.grp_SVON_logic_D_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.grp_SVON_logic_D_0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grp_SVON_logic_D_0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.grp_SVON_logic_D_0.Location = New System.Drawing.Point(8, 24)
+        Me.grp_SVON_logic_D_0.Name = "grp_SVON_logic_D_0"
+        Me.grp_SVON_logic_D_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.grp_SVON_logic_D_0.Size = New System.Drawing.Size(56, 15)
+        Me.grp_SVON_logic_D_0.TabIndex = 2
+        Me.grp_SVON_logic_D_0.TabStop = True
+        Me.grp_SVON_logic_D_0.Text = "High"
+        Me.Move_Delay_4.AcceptsReturn = True
+        Me.Move_Delay_4.AutoSize = False
+        Me.Move_Delay_4.BackColor = System.Drawing.SystemColors.Window
+        Me.Move_Delay_4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Move_Delay_4.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.Move_Delay_4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Move_Delay_4.Location = New System.Drawing.Point(272, 32)
+        Me.Move_Delay_4.MaxLength = 0
+        Me.Move_Delay_4.Name = "Move_Delay_4"
+        Me.Move_Delay_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Move_Delay_4.Size = New System.Drawing.Size(88, 16)
+        Me.Move_Delay_4.TabIndex = 100
+        Me.Move_Delay_4.Text = "0"
+        Me.Move_Delay_4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label91.BackColor = System.Drawing.SystemColors.Control
+        Me.Label91.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label91.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.Label91.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label91.Location = New System.Drawing.Point(168, 32)
+        Me.Label91.Name = "Label91"
+        Me.Label91.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label91.Size = New System.Drawing.Size(113, 19)
+        Me.Label91.TabIndex = 99
+        Me.Label91.Text = "Move Delay (sec) :"
+        Me.Next_Axis_4.BackColor = System.Drawing.SystemColors.Control
+        Me.Next_Axis_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Next_Axis_4.Font = New System.Drawing.Font("新細明體", 9.0!)
+        Me.Next_Axis_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Next_Axis_4.Location = New System.Drawing.Point(296, 136)
+        Me.Next_Axis_4.Name = "Next_Axis_4"
+        Me.Next_Axis_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Next_Axis_4.Size = New System.Drawing.Size(64, 24)
+        Me.Next_Axis_4.TabIndex = 98
+        Me.Next_Axis_4.Text = "Next Axis"
+        Me.Next_Axis_4.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.Next_Card_4.BackColor = System.Drawing.SystemColors.Control
+        Me.Next_Card_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Next_Card_4.Font = New System.Drawing.Font("新細明體", 9.0!)
+        Me.Next_Card_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Next_Card_4.Location = New System.Drawing.Point(296, 112)
+        Me.Next_Card_4.Name = "Next_Card_4"
+        Me.Next_Card_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Next_Card_4.Size = New System.Drawing.Size(64, 24)
+        Me.Next_Card_4.TabIndex = 97
+        Me.Next_Card_4.Text = "Next Card"
+        Me.Next_Card_4.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.GroupBox15.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox15.Controls.Add(Me.Vel_S_Curve_4)
+        Me.GroupBox15.Controls.Add(Me.Vel_T_Curve_4)
+        Me.GroupBox15.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox15.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GroupBox15.Location = New System.Drawing.Point(104, 112)
+        Me.GroupBox15.Name = "GroupBox15"
+        Me.GroupBox15.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.GroupBox15.Size = New System.Drawing.Size(80, 48)
+        Me.GroupBox15.TabIndex = 96
+        Me.GroupBox15.TabStop = False
+        Me.GroupBox15.Text = "Vel. Profile"
+        Me.Vel_S_Curve_4.BackColor = System.Drawing.SystemColors.Control
+        Me.Vel_S_Curve_4.Checked = True
+        Me.Vel_S_Curve_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Vel_S_Curve_4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Vel_S_Curve_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Vel_S_Curve_4.Location = New System.Drawing.Point(40, 24)
+        Me.Vel_S_Curve_4.Name = "Vel_S_Curve_4"
+        Me.Vel_S_Curve_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Vel_S_Curve_4.Size = New System.Drawing.Size(32, 16)
+        Me.Vel_S_Curve_4.TabIndex = 3
+        Me.Vel_S_Curve_4.TabStop = True
+        Me.Vel_S_Curve_4.Text = "S"
+        Me.Vel_T_Curve_4.BackColor = System.Drawing.SystemColors.Control
+        Me.Vel_T_Curve_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Vel_T_Curve_4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Vel_T_Curve_4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Vel_T_Curve_4.Location = New System.Drawing.Point(8, 24)
+        Me.Vel_T_Curve_4.Name = "Vel_T_Curve_4"
+        Me.Vel_T_Curve_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Vel_T_Curve_4.Size = New System.Drawing.Size(32, 16)
+        Me.Vel_T_Curve_4.TabIndex = 2
+        Me.Vel_T_Curve_4.TabStop = True
+        Me.Vel_T_Curve_4.Text = "T"
+        Me.GroupBox16.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox16.Controls.Add(Me.S_Deceleration_4)
+        Me.GroupBox16.Controls.Add(Me.Label92)
+        Me.GroupBox16.Controls.Add(Me.S_Acceleration_4)
+        Me.GroupBox16.Controls.Add(Me.Label93)
+        Me.GroupBox16.Controls.Add(Me.Position4_1)
+        Me.GroupBox16.Controls.Add(Me.Position4_2)
+        Me.GroupBox16.Controls.Add(Me.Label94)
+        Me.GroupBox16.Controls.Add(Me.Label95)
+        Me.GroupBox16.Controls.Add(Me.cbo_Operation_Mode_4)
+        Me.GroupBox16.Controls.Add(Me.Distance4)
+        Me.GroupBox16.Controls.Add(Me.Label96)
+        Me.GroupBox16.Font = New System.Drawing.Font("Arial", 7.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox16.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+    End Sub
+
+End Class
