@@ -4,6 +4,7 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
 using stdole;
+using Font = System.Drawing.Font;
 using AxDorvaTor;
 using DorvaTor;
 

@@ -14,7 +14,6 @@ namespace BelbeLia {
     /// TypeLibType(16) is FHidden. ComVisible(false) keeps these managed delegates out of COM
     /// registration; they exist only for managed event wiring.
     /// </summary>
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_ButtonClickEventHandler(short ButtonNo, short state);
     
@@ -120,55 +119,42 @@ namespace BelbeLia {
         void LinkError(short linkerr);
     }
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_ClickEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_DblClickEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_KeyPressEventHandler(ref short KeyAscii);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_MouseDownEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_MouseMoveEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_ReadyStateChangeEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_LinkCloseEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_LinkNotifyEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_LinkOpenEventHandler(short Cancel);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDBooleanEvents_LinkErrorEventHandler(short linkerr);
     
@@ -181,7 +167,7 @@ namespace BelbeLia {
     [TypeLibType(4112)]
     [Guid("112E500F-79CE-11D5-BB68-0060976FED15")]
     [InterfaceType(2)]
-    public interface _DDKnob {
+    public partial interface _DDKnob {
         
         /// <summary>
         /// DispId -552 is the standard AboutBox ID.
@@ -302,43 +288,33 @@ namespace BelbeLia {
     /// Value arrives as a VARIANT that is marshalled to object. Handlers must check its runtime
     /// type before casting, because the type depends on what the control sends.
     /// </summary>
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_ChangeEventHandler(short PointerNo, [MarshalAs(UnmanagedType.Struct)] object Value);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_ClickEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_DblClickEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_KeyPressEventHandler(ref short KeyAscii);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_MouseDownEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_MouseMoveEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_ReadyStateChangeEventHandler();
     
@@ -346,19 +322,15 @@ namespace BelbeLia {
     /// The knob's link delegates carry ptrIndex first, unlike the boolean and LED meter delegates.
     /// Each signature must match its event interface method, or wiring the handler fails.
     /// </summary>
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_LinkCloseEventHandler(short ptrIndex);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_LinkNotifyEventHandler(short ptrIndex);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_LinkOpenEventHandler(short ptrIndex, short Cancel);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDKnobEvents_LinkErrorEventHandler(short ptrIndex, short linkerr);
     
@@ -457,7 +429,7 @@ namespace BelbeLia {
     [TypeLibType(4112)]
     [Guid("112E5018-79CE-11D5-BB68-0060976FED15")]
     [InterfaceType(2)]
-    public interface _DDLEDMeter {
+    public partial interface _DDLEDMeter {
         
         [DispId(-552)]
         [PreserveSig()]
@@ -485,19 +457,15 @@ namespace BelbeLia {
     }
     
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDLEDMeterEvents_LinkCloseEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDLEDMeterEvents_LinkNotifyEventHandler();
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDLEDMeterEvents_LinkOpenEventHandler(short Cancel);
     
-    [TypeLibType(16)]
     [ComVisible(false)]
     public delegate void _DDLEDMeterEvents_LinkErrorEventHandler(short linkerr);
     

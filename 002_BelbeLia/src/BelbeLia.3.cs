@@ -7,61 +7,48 @@ namespace BelbeLia {
     /// TypeLibType 16 marks these delegates hidden. ComVisible(false) keeps them out of any
     /// exported type library, so they serve only managed handlers.
     /// </summary>
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_ClickEventHandler();
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_KeyPressEventHandler(ref short KeyAscii);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_MouseDownEventHandler(short Button, short Shift, 
                 [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
                 [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_MouseMoveEventHandler(short Button, short Shift, 
                 [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
                 [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_MouseUpEventHandler(short Button, short Shift, 
                 [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
                 [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_ReadyStateChangeEventHandler();
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_ChangeEventHandler(short PointerNo, [MarshalAs(UnmanagedType.Struct)] object Value);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_LinkCloseEventHandler(short ptrIndex);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_LinkErrorEventHandler(short ptrIndex, short linkerr);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_LinkNotifyEventHandler(short ptrIndex);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDSlideEvents_LinkOpenEventHandler(short ptrIndex, short Cancel);
     
@@ -74,7 +61,7 @@ namespace BelbeLia {
     [GuidAttribute("112E500C-79CE-11D5-BB68-0060976FED15")]
     [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
     [TypeLibTypeAttribute(((short)(4112)))]
-    public interface _DDSlide {
+    public partial interface _DDSlide {
         
         /// <summary>
         /// ptrIndex selects the pointer whose data link is used. LinkPoke, LinkClose, LinkError,

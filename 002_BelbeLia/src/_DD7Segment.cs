@@ -9,7 +9,7 @@ namespace BelbeLia
     /// Hidden dispatch interface for the seven-segment display; it is reached through the coclass.
     /// </summary>
     [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("112E5015-79CE-11D5-BB68-0060976FED15"), TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
-    public interface _DD7Segment
+    public partial interface _DD7Segment
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-552)]
         void AboutBox();

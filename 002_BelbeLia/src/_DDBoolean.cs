@@ -10,7 +10,7 @@ namespace BelbeLia
     /// index.
     /// </summary>
     [ComImport, Guid("112E5012-79CE-11D5-BB68-0060976FED15"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
-    public interface _DDBoolean
+    public partial interface _DDBoolean
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-552)]
         void AboutBox();

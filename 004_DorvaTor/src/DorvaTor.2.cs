@@ -14,7 +14,7 @@ namespace DorvaTor
     /// the cast from the control's object fails.
     /// </summary>
     [ComImport, Guid("1083E7A1-799F-11D5-9E88-0080AD894B72"), TypeLibType(0x1010), InterfaceType(2)]
-    public interface _DDGraph
+    public partial interface _DDGraph
     {
         /// <summary>
         /// -552 is the standard OLE DispId for the About box, so this works on any control that

@@ -14,7 +14,7 @@ namespace DorvaTor
   [ComSourceInterfaces("DorvaTor._DDXYGraphEvents\0\0")]
   [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
   [Guid("1083E7A9-799F-11D5-9E88-0080AD894B72")]
-  public class DXYGraphClass : _DDXYGraph, DXYGraph, _DDXYGraphEvents_Event
+  public partial class DXYGraphClass : _DDXYGraph, DXYGraph, _DDXYGraphEvents_Event
   {
     /// <summary>
     /// Negative DispIds are standard OLE ones; -550 is the stock Refresh method, so it keeps this
@@ -411,49 +411,38 @@ namespace DorvaTor
   /// name in _DDChartEvents, with ref kept where the event has it.
   /// </summary>
   [ComVisible(false)]
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   public delegate void _DDChartEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
 
   [ComVisible(false)]
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   public delegate void _DDChartEvents_LinkOpenEventHandler(short plotIndex, short cancel);
 
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   [ComVisible(false)]
   public delegate void _DDChartEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
   [ComVisible(false)]
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   public delegate void _DDChartEvents_ClickEventHandler();
 
   [ComVisible(false)]
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   public delegate void _DDChartEvents_DblClickEventHandler();
 
   /// <summary>
   /// KeyCode is by ref so that changes made in the handler flow back to the control.
   /// </summary>
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   [ComVisible(false)]
   public delegate void _DDChartEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
 
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   [ComVisible(false)]
   public delegate void _DDChartEvents_KeyPressEventHandler(ref short KeyAscii);
 
   [ComVisible(false)]
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   public delegate void _DDChartEvents_LinkCloseEventHandler(short plotIndex);
 
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   [ComVisible(false)]
   public delegate void _DDChartEvents_LinkErrorEventHandler(short plotIndex, short Linkerr);
 
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   [ComVisible(false)]
   public delegate void _DDChartEvents_MouseDownEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
   [ComVisible(false)]
-  [TypeLibType(TypeLibTypeFlags.FHidden)]
   public delegate void _DDChartEvents_MouseMoveEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 }

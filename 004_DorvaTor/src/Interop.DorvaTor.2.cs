@@ -7,18 +7,15 @@ namespace DorvaTor {
     /// TypeLibType 16 marks this delegate as hidden in the type library. Button and Shift are bit
     /// masks of the pressed buttons and modifier keys, and x and y are container pixels.
     /// </summary>
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_MouseMoveEventHandler(short Button, short Shift, [ComAliasNameAttribute("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasNameAttribute("stdole.OLE_YPOS_PIXELS")] int y);
     
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasNameAttribute("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasNameAttribute("stdole.OLE_YPOS_PIXELS")] int y);
     
     /// <summary>
     /// Carries no arguments, so handlers must read the control's state themselves.
     /// </summary>
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_ReadyStateChangeEventHandler();
     

@@ -12,7 +12,7 @@ namespace DorvaTor
     [global::System.Runtime.InteropServices.ComImport()]
     [global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
-    public interface _DDIntenGraph
+    public partial interface _DDIntenGraph
     {
         /// <summary>
         /// DispId -550 is the standard OLE Refresh id, so containers that call the stock Refresh
@@ -278,63 +278,54 @@ namespace DorvaTor
     /// <summary>
     /// Delegate encapsulating the Click method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_ClickEventHandler();
 
     /// <summary>
     /// Delegate encapsulating the DblClick method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_DblClickEventHandler();
 
     /// <summary>
     /// Delegate encapsulating the KeyDown method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
 
     /// <summary>
     /// Delegate encapsulating the KeyPress method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_KeyPressEventHandler(ref short KeyAscii);
 
     /// <summary>
     /// Delegate encapsulating the KeyUp method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
 
     /// <summary>
     /// Delegate encapsulating the MouseDown method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_MouseDownEventHandler(short Button, short Shift, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_XPOS_PIXELS")] int x, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_YPOS_PIXELS")] int y);
 
     /// <summary>
     /// Delegate encapsulating the MouseMove method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_MouseMoveEventHandler(short Button, short Shift, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_XPOS_PIXELS")] int x, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_YPOS_PIXELS")] int y);
 
     /// <summary>
     /// Delegate encapsulating the MouseUp method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_MouseUpEventHandler(short Button, short Shift, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_XPOS_PIXELS")] int x, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_YPOS_PIXELS")] int y);
 
     /// <summary>
     /// Delegate encapsulating the ReadyStateChange method exposed by the COM source interface '_DDIntenGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDIntenGraphEvents_ReadyStateChangeEventHandler();
 
@@ -348,7 +339,7 @@ namespace DorvaTor
     [global::System.Runtime.InteropServices.ComImport()]
     [global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
-    public interface _DDXYGraph
+    public partial interface _DDXYGraph
     {
         /// <summary>
         /// This uses the standard Refresh DispId -550, the same id as on the intensity graph.
@@ -661,42 +652,36 @@ namespace DorvaTor
     /// <summary>
     /// Delegate encapsulating the Click method exposed by the COM source interface '_DDXYGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_ClickEventHandler();
 
     /// <summary>
     /// Delegate encapsulating the DblClick method exposed by the COM source interface '_DDXYGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_DblClickEventHandler();
 
     /// <summary>
     /// Delegate encapsulating the KeyDown method exposed by the COM source interface '_DDXYGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
 
     /// <summary>
     /// Delegate encapsulating the KeyPress method exposed by the COM source interface '_DDXYGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_KeyPressEventHandler(ref short KeyAscii);
 
     /// <summary>
     /// Delegate encapsulating the KeyUp method exposed by the COM source interface '_DDXYGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
 
     /// <summary>
     /// Delegate encapsulating the MouseDown method exposed by the COM source interface '_DDXYGraphEvents'.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _DDXYGraphEvents_MouseDownEventHandler(short Button, short Shift, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_XPOS_PIXELS")] int x, [global::System.Runtime.InteropServices.ComAliasNameAttribute("stdole.OLE_YPOS_PIXELS")] int y);
 

@@ -5,7 +5,6 @@ namespace DorvaTor {
     ///The CoClass DGraphClass.
     ///</summary>
     [System.Runtime.InteropServices.CoClassAttribute(typeof(DGraphClass))]
-    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDGraphEvents\0\0")]
     [System.Runtime.InteropServices.GuidAttribute("1083E7A3-799F-11D5-9E88-0080AD894B72")]
     public interface DGraph : _DDGraph, _DDGraphEvents_Event {
     }
@@ -14,7 +13,6 @@ namespace DorvaTor {
     ///The CoClass DIntenChartClass.
     ///</summary>
     [System.Runtime.InteropServices.CoClassAttribute(typeof(DIntenChartClass))]
-    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDIntenChartEvents\0\0")]
     [System.Runtime.InteropServices.GuidAttribute("1083E7AF-799F-11D5-9E88-0080AD894B72")]
     public interface DIntenChart : _DDIntenChart, _DDIntenChartEvents_Event {
     }
@@ -25,7 +23,6 @@ namespace DorvaTor {
     ///The CoClass DIntenGraphClass.
     ///</summary>
     [System.Runtime.InteropServices.CoClassAttribute(typeof(DIntenGraphClass))]
-    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDIntenGraphEvents\0\0")]
     [System.Runtime.InteropServices.GuidAttribute("1083E7AC-799F-11D5-9E88-0080AD894B72")]
     public interface DIntenGraph : _DDIntenGraph, _DDIntenGraphEvents_Event {
     }
@@ -38,7 +35,7 @@ namespace DorvaTor {
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDGraphEvents\0\0")]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
-    public class DGraphClass : _DDGraph, DGraph, _DDGraphEvents_Event {
+    public partial class DGraphClass : _DDGraph, DGraph, _DDGraphEvents_Event {
         /// <summary>
         /// Refresh carries DispId -550, the standard dispatch ID for a control's Refresh, so the
         /// control's own repaint runs. Every member here binds by its DispId, so each number must
@@ -308,7 +305,7 @@ namespace DorvaTor {
     [System.Runtime.InteropServices.GuidAttribute("1083E7AC-799F-11D5-9E88-0080AD894B72")]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDIntenGraphEvents\0\0")]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
-    public class DIntenGraphClass : _DDIntenGraph, DIntenGraph, _DDIntenGraphEvents_Event {
+    public partial class DIntenGraphClass : _DDIntenGraph, DIntenGraph, _DDIntenGraphEvents_Event {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(-550)]
         public virtual extern void Refresh();
