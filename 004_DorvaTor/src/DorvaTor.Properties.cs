@@ -151,4 +151,12 @@ namespace DorvaTor
         public virtual extern DColorMap ColorMap { get; set; }
         public virtual extern bool Border { get; set; }
     }
+    public partial interface _DDChart
+    {
+        DAxis YAxis { get; set; }
+    }
+    public partial class DChartClass
+    {
+        public virtual extern DAxis YAxis { get; set; }
+    }
 }

@@ -14,7 +14,7 @@ namespace DorvaTor
 	[Guid("1083E7A6-799F-11D5-9E88-0080AD894B72")]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces(typeof(_DDChartEvents))]
-	public class DChartClass : _DDChart, DChart, _DDChartEvents_Event
+	public partial class DChartClass : _DDChart, DChart, _DDChartEvents_Event
 	{
 		/// <summary>
 		/// -550 is the standard OLE dispatch id for Refresh, so the control handles it as its stock

@@ -179,7 +179,7 @@ namespace DorvaTor
   [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
   [Guid("1083E7A4-799F-11D5-9E88-0080AD894B72")]
   [ComImport]
-  public interface _DDChart
+  public partial interface _DDChart
   {
     [DispId(-550)]
     [MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig)]

@@ -1,6 +1,7 @@
 Partial Class Config64
     Inherits System.Windows.Forms.Form
 
+    Public WithEvents Timer1 As System.Windows.Forms.Timer
     Public WithEvents grp_ERC_time_2 As System.Windows.Forms.RadioButton
     Public WithEvents grp_ERC_time_1 As System.Windows.Forms.RadioButton
     Public WithEvents grp_ERC_time_0 As System.Windows.Forms.RadioButton
