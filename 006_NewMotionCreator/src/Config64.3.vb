@@ -268,7 +268,7 @@ Partial Class Config64
     ''' Redraws the screen from stored data each time the form is activated. It has no Handles
     ''' clause, so it runs only where it is attached with AddHandler.
     ''' </summary>
-    Private Sub Config64_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Config64_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Call DisplayData()
     End Sub
     ''' <summary>

@@ -5,7 +5,7 @@ Partial Friend Class Config64
     Inherits System.Windows.Forms.Form
     '2007.06.26
 
-    Private Sub Config64_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Config64_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         [Global].bolConfig64a = False
         DefInstance.IsInitializing = False
     End Sub

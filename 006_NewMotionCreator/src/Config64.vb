@@ -39,13 +39,13 @@ Partial Friend Class Config64
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         DisplayData()
     End Sub
-    Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         ' Clear the application's flag marking this window as open before it closes.
         bolConfig64a = False
         DefInstance.IsInitializing = False
         Me.Close()
     End Sub
-    Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
         Save_Config64()
         MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
     End Sub
