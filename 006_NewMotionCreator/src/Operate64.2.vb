@@ -82,11 +82,11 @@ Partial Friend Class Operate64
 		If para_flag = 1 Then Exit Sub
 		'** Selecet operation mode
 		If (e.state = 1) Then
-			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.SHOTMODE
+			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 		Else
-			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.SWITCHMODE
+			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
 			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Exit Sub
@@ -150,7 +150,7 @@ Partial Friend Class Operate64
 			Next_Axis.Enabled = True
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
-			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.SHOTMODE
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 			DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 			grp_Single_axis_move_repeat_mode_0.Enabled = True
@@ -172,7 +172,7 @@ Partial Friend Class Operate64
 		Next_Axis.Enabled = False
 		Save_Config.Enabled = False
 		Close_Renamed.Enabled = False
-		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.SWITCHMODE
+		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
 		DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 		DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 		grp_Single_axis_move_repeat_mode_0.Enabled = False

@@ -336,30 +336,30 @@ Partial Friend Class Operate64
         If 4 - Single_axis_move_mode(intChoiceAxisNo) = 0 Then
             DBoolean1.SetState(0, -1)
 
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         ElseIf 4 - Single_axis_move_mode(intChoiceAxisNo) = 1 Then
             DBoolean1.SetState(1, -1)
 
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         ElseIf 4 - Single_axis_move_mode(intChoiceAxisNo) = 2 Then
             DBoolean1.SetState(2, -1)
 
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         ElseIf 4 - Single_axis_move_mode(intChoiceAxisNo) = 3 Then
             DBoolean1.SetState(3, -1)
 
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         ElseIf 4 - Single_axis_move_mode(intChoiceAxisNo) = 4 Then
             DBoolean1.SetState(4, -1)
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         End If
@@ -404,8 +404,8 @@ Partial Friend Class Operate64
 
         End If
 
-        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
-        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.ctrlLED
+        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
         DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
         DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
