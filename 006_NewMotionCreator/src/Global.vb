@@ -132,6 +132,7 @@ Module [Global]
     Public fouraxisoperate44a As New fouraxisoperate44
     Public fouraxisoperate58a As New fouraxisoperate58
     Public fouraxisoperate64a As New fouraxisoperate64
+    Public XYInterpolation64a As XYInterpolation64
     Public fouraxisoperate54a As New fouraxisoperate54
     Public TwoDMotion32a As New TwoDMotion32
     Public TwoDMotion02a As New TwoDMotion02

@@ -40,7 +40,7 @@ Partial Friend Class Operate64
 			m_IsInitializing = Value
 		End Set
 	End Property
-	Private Sub CMD_P_change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CMD_P_change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_P_change.Click
 		Dim Para_OK As Integer
 		'** Change target position
 
@@ -59,7 +59,7 @@ Partial Friend Class Operate64
 			CMD_Show_Vel.Text = "Show Curve"
 		End If
 	End Sub
-	Private Sub CMD_V_Change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CMD_V_Change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_V_Change.Click
 		Dim Para_OK As Integer
 
 		'** Change target velocity
@@ -454,7 +454,7 @@ Partial Friend Class Operate64
 		bolOperate64a = False
 		DefInstance.IsInitializing = False
 	End Sub
-	Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Position_Bn.Click
 		Dim Para_OK As Integer
 
 
@@ -468,7 +468,7 @@ Partial Friend Class Operate64
 
 
 	End Sub
-	Private Sub Text4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Text4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text4.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim Para_OK As Integer
 		On Error GoTo ErrorHandler
@@ -483,7 +483,7 @@ ErrorHandler:
 
 	End Sub
 	' ===================================================================================
-	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim para_temp As Double
 		On Error GoTo ErrorHandler

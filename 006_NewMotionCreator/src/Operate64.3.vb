@@ -9,7 +9,7 @@ Partial Friend Class Operate64
     Public WithEvents DBoolean3 As AxBelbeLia.AxDBoolean
     Public WithEvents DBoolean4 As AxBelbeLia.AxDBoolean
 
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         ' Any runtime error jumps to err_, which clears timer1go so later ticks are not locked
         ' out.
         On Error GoTo err_
@@ -135,7 +135,7 @@ err_:
 
     End Sub
 
-    Private Sub DBoolean3_ButtonClick_1(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+    Private Sub DBoolean3_ButtonClick_1(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -175,7 +175,7 @@ err_:
         End If
     End Sub
 
-    Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
         timer1go = False
         DBoolean2go = False
         in_move = 0
@@ -189,7 +189,7 @@ err_:
 
     End Sub
 
-    Private Sub Next_Axis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Axis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis.Click
         timer1go = False
         DBoolean2go = False
         in_move = 0
@@ -203,7 +203,7 @@ err_:
 
     End Sub
 
-    Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
         bolInRWData = True
 
         Save_Config64()
@@ -214,7 +214,7 @@ err_:
 
     End Sub
 
-    Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         bolOperate64a = False
         ' Clearing IsInitializing makes Timer1_Tick and the stop-button handler exit from now on.
         DefInstance.IsInitializing = False

@@ -565,7 +565,7 @@ S_Acceleration_Error:
 
         MsgBox("Float Number required ")
     End Sub
-    Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo S_Deceleration_Error
         If para_flag = 1 Then Exit Sub
@@ -577,7 +577,7 @@ S_Deceleration_Error:
 
         MsgBox("Float Number required ")
     End Sub
-    Private Sub Move_Delay_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Move_Delay_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Move_Delay_Error
         If para_flag = 1 Then Exit Sub

@@ -135,13 +135,13 @@ Partial Friend Class Operate64
             Call frmhelp_txt("Text5_3")
         End If
 	End Sub
-	Private Sub Text6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Text6")
         End If
 	End Sub
-	Private Sub Set_Position_Bn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Set_Position_Bn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Set_Position_Bn")
@@ -207,13 +207,13 @@ Partial Friend Class Operate64
             Call frmhelp_txt("grp_SVON_logic_1")
         End If
 	End Sub
-	Private Sub CMD_P_change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub CMD_P_change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_P_change.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("CMD_P_change")
         End If
 	End Sub
-	Private Sub CMD_V_Change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub CMD_V_Change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_V_Change.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("CMD_V_Change")
@@ -222,37 +222,37 @@ Partial Friend Class Operate64
 	''' <summary>
 	''' The key "DBoolean3" follows the same naming rule as the Windows Forms controls.
 	''' </summary>
-	Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+	Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Return
         If e.button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("DBoolean3")
         End If
 	End Sub
-	Private Sub Label15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Label15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Label15")
         End If
 	End Sub
-	Private Sub Label16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Label16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Label16")
         End If
 	End Sub
-	Private Sub Label20_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Label20_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Label20")
         End If
 	End Sub
-	Private Sub Label21_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Label21_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Label21")
         End If
 	End Sub
-	Private Sub _Label2_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub _Label2_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("_Label2_0")
@@ -295,7 +295,7 @@ Partial Friend Class Operate64
             Call frmhelp_txt("grp_Single_axis_move_repeat_mode_1")
         End If
 	End Sub
-	Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Check1")
@@ -348,13 +348,13 @@ Partial Friend Class Operate64
             Call frmhelp_txt("T_Deceleration")
         End If
 	End Sub
-	Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("S_Deceleration")
         End If
 	End Sub
-	Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Move_Delay")
@@ -372,7 +372,7 @@ Partial Friend Class Operate64
             Call frmhelp_txt("grp_Fix_speed_flag_1")
         End If
 	End Sub
-	Private Sub Text4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text4.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Text4")
@@ -384,14 +384,14 @@ Partial Friend Class Operate64
             Call frmhelp_txt("grp_Fix_speed_flag_0")
         End If
 	End Sub
-	Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Next_Card")
         End If
 	End Sub
 
-	Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Next_Axis")

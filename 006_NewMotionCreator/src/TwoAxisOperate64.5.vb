@@ -325,7 +325,7 @@ Partial Friend Class twoaxisoperate64
 
 
     End Sub
-    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         ' bolInRWData is set only for the duration of the save. An exception from Save_Config64
         ' skips the reset below and leaves it set.
         bolInRWData = True
@@ -336,7 +336,7 @@ Partial Friend Class twoaxisoperate64
         bolInRWData = False
 
     End Sub
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
 
         ' The edit handlers act only while IsInitializing is True. Clearing it before Close keeps
         ' events raised during teardown from writing into the axis arrays.
@@ -347,7 +347,7 @@ Partial Friend Class twoaxisoperate64
 
 
     End Sub
-    Private Sub Distance1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
 
         ' Handlers in this form return unless IsInitializing is True.
         If Not DefInstance.IsInitializing Then
@@ -366,7 +366,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub Distance2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Distance2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -403,11 +403,11 @@ errors:
         Return CType(src.Clone(), System.Array)
     End Function
 
-    Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearPlots.Click
         DChart1.ClearPlots()
 
     End Sub
-    Private Sub S_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -421,7 +421,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub S_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -435,7 +435,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub S_Acceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_Acceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -449,7 +449,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub S_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -463,7 +463,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub Move_Delay_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -478,7 +478,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub Move_Delay_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Move_Delay_2.TextChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -492,7 +492,7 @@ errors:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -514,7 +514,7 @@ errors:
         End If
 
     End Sub
-    Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -533,7 +533,7 @@ errors:
 
 
     End Sub
-    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -553,7 +553,7 @@ errors:
 
 
     End Sub
-    Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -572,7 +572,7 @@ errors:
 
 
     End Sub
-    Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
 
         'Determine operation mode
         If cbo_Operation_Mode.SelectedIndex <> 0 Then
@@ -636,7 +636,7 @@ errors:
 
 
     End Sub
-    Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -671,7 +671,7 @@ errors:
 
 
     End Sub
-    Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis_1.Click
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -722,7 +722,7 @@ errors:
         End If
 
     End Sub
-    Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -734,7 +734,7 @@ errors:
             frmhelp_txt("Start_Velocity_1")
         End If
     End Sub
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -744,7 +744,7 @@ errors:
             frmhelp_txt("Maximum_Velocity_1")
         End If
     End Sub
-    Private Sub Move_Delay_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 
         If Not DefInstance.IsInitializing Then
             Return
@@ -754,7 +754,7 @@ errors:
             frmhelp_txt("Move_Delay_1")
         End If
     End Sub
-    Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 
         If Not DefInstance.IsInitializing Then
             Return

@@ -54,7 +54,7 @@ Partial Friend Class Velocity64
         End Set
     End Property
 
-    Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
         ' Ignored until Load has finished on the default instance.
         If DefInstance.IsInitializing = False Then Exit Sub
         AxDChart1.ClearPlots()

@@ -53,7 +53,7 @@ Partial Friend Class fouraxisoperate64
     ''' Locks every control that could change card, axis or mode, save, or close the screen while
     ''' axis slot 0 moves; the matching stop handler turns them back on.
     ''' </summary>
-    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
         Frame6.Enabled = False
@@ -67,7 +67,7 @@ Partial Friend Class fouraxisoperate64
         stratmove(0, 1)
 
     End Sub
-    Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
 
         ' Under Option Strict Off, False is stored as 0 in this Integer array.
         in_move(0) = False
@@ -93,7 +93,7 @@ Partial Friend Class fouraxisoperate64
         Close_Renamed.Enabled = True
 
     End Sub
-    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
         Frame6.Enabled = False
@@ -104,7 +104,7 @@ Partial Friend Class fouraxisoperate64
         Close_Renamed.Enabled = False
         stratmove(0, 0)
     End Sub
-    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
         Frame8.Enabled = False
@@ -115,7 +115,7 @@ Partial Friend Class fouraxisoperate64
         Close_Renamed.Enabled = False
         stratmove(1, 0)
     End Sub
-    Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
 
         in_move(1) = False
         Thread1_go = 0
@@ -133,7 +133,7 @@ Partial Friend Class fouraxisoperate64
         Save_Config.Enabled = True
         Close_Renamed.Enabled = True
     End Sub
-    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
         Frame8.Enabled = False
@@ -145,7 +145,7 @@ Partial Friend Class fouraxisoperate64
         stratmove(1, 1)
     End Sub
 
-    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1

@@ -5,7 +5,7 @@ Partial Friend Class fouraxisoperate64
 
 
     'Check the state of DI Point of Card 1
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 
         Dim status As Integer
         Dim temp As Integer
@@ -330,7 +330,7 @@ Errsub:
     End Sub
 
     'Input Start Velocity of Axis 1
-    Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -349,7 +349,7 @@ Errsub:
     End Sub
 
     'Input Maximum Velocity of Axis 1
-    Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -397,7 +397,7 @@ Errsub:
     End Sub
 
     'Input T-Curve Deceleration Time of Axis 1
-    Private Sub T_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub T_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -412,7 +412,7 @@ Errsub:
     End Sub
 
     'Input T-Curve Acceleration Time of Axis 1
-    Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -427,7 +427,7 @@ Errsub:
     End Sub
 
     'Select Repeat Mode OFF of Axis 1
-    Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -439,7 +439,7 @@ Errsub:
     End Sub
 
     'Select Repeat Mode ON of Axis 1
-    Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If

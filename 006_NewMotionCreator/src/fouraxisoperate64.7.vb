@@ -251,7 +251,7 @@ Partial Friend Class fouraxisoperate64
         FileClose(1)
     End Sub
 
-    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         ' bolInRWData stays True only while both files are being written.
         bolInRWData = True
         Save_Config64()
@@ -259,7 +259,7 @@ Partial Friend Class fouraxisoperate64
         bolInRWData = False
     End Sub
 
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         ' Clearing IsInitializing before Close makes every change and mouse handler below return
         ' at once, so nothing writes into the arrays while the form is torn down.
         bolfouraxisoperate64a = False
@@ -268,7 +268,7 @@ Partial Friend Class fouraxisoperate64
     End Sub
 
 
-    Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
         ' All handlers on this form act only while IsInitializing is True.
         If DefInstance.IsInitializing = False Then Exit Sub
         ' CDbl raises an error on empty or non-numeric text. The handler then jumps to ChkErr, and
@@ -312,7 +312,7 @@ ChkErr:
         End If
     End Function
 
-    Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearPlots.Click
         Me.DChart1.ClearPlots()
     End Sub
 
@@ -329,7 +329,7 @@ ChkErr:
         MsgBox("Float Number required ")
         Exit Sub
     End Sub
-    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         ' CheckedChanged fires both on the control being cleared and on the one being set. Only
         ' the control that became checked writes the profile.
@@ -347,7 +347,7 @@ ChkErr:
 
         End If
     End Sub
-    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If sender.Checked Then
             ' Profile 1 is the S-curve, which re-enables the S-curve acceleration and deceleration
@@ -363,7 +363,7 @@ ChkErr:
 
         End If
     End Sub
-    Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
         ' Any index other than 0 selects paired-axis operation.
         If cbo_Operation_Mode.SelectedIndex <> 0 Then 'two axes
             ' In paired mode, axis 1 and axis 2 are fixed to local axes 0 and 1 of the last card,
@@ -420,7 +420,7 @@ ChkErr:
     End Sub
 
 
-    Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
         If DefInstance.IsInitializing = False Then Exit Sub
         para_flag = 1
         ' NextChoiceCardNo works on the shared intChoiceCardNo and intChoiceAxisNo. Panel 1's
@@ -465,14 +465,14 @@ ChkErr:
             DisplayData()
         End If
     End Sub
-    Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         ' A right-click opens help keyed by the control's name. The string passed must match the
         ' help entry's key, so renaming a control does not rename its help.
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Start_Velocity_1")
     End Sub
 
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Maximum_Velocity_1")
     End Sub
@@ -482,110 +482,110 @@ ChkErr:
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Move_Delay_1")
     End Sub
 
-    Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Acceleration_1")
     End Sub
 
-    Private Sub T_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Deceleration_1")
     End Sub
 
-    Private Sub S_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Acceleration_1")
     End Sub
 
-    Private Sub S_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Deceleration_1")
     End Sub
-    Private Sub Distance1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Distance1")
     End Sub
 
-    Private Sub Next_Card_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Card_1")
     End Sub
     '***************************************************************************
-    Private Sub Next_Axis_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Axis_1")
     End Sub
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_OFF_1")
     End Sub
 
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_ON_1")
     End Sub
 
-    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Vel_T_Curve_1")
     End Sub
 
-    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Vel_S_Curve_1")
     End Sub
 
-    Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Start_Velocity_2")
     End Sub
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Maximum_Velocity_2")
     End Sub
 
-    Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Move_Delay_2")
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Acceleration_2")
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Deceleration_2")
     End Sub
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Acceleration_2")
     End Sub
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Deceleration_2")
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Distance2")
     End Sub
 
-    Private Sub Next_Card_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Card_2")
     End Sub
 
-    Private Sub Next_Axis_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Axis_2")
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_OFF_2")
     End Sub

@@ -15,7 +15,7 @@ Partial Friend Class fouraxisoperate64
 	Public WithEvents S_Acceleration_1 As System.Windows.Forms.TextBox
 	Public WithEvents Move_Delay_2 As System.Windows.Forms.TextBox
 	
-	Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
 		' The handler acts only while DefInstance.IsInitializing is True; the Closed handler sets
 		' it False.
 		If Not DefInstance.IsInitializing Then Return
@@ -24,14 +24,14 @@ Partial Friend Class fouraxisoperate64
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
 		If Not DefInstance.IsInitializing Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Vel_T_Curve_2")
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
 		If Not DefInstance.IsInitializing Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Vel_S_Curve_2")
@@ -158,14 +158,14 @@ errorhandler:
 		End If
 	End Sub
 	
-	Private Sub Position2_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Position2_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
 		If Not DefInstance.IsInitializing Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position2_1")
 		End If
 	End Sub
 	
-	Private Sub Position2_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Position2_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
 		If Not DefInstance.IsInitializing Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position2_2")
@@ -176,7 +176,7 @@ errorhandler:
 	''' On close, each of the four selected axes is stopped using its own deceleration value from
 	''' Single_axis_move_time_dec, and only then are the four worker threads aborted.
 	''' </summary>
-	Private Sub fouraxisoperate64_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub fouraxisoperate64_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 		Call PCI_8164.B_8164_sd_stop(intChoiceAxisNo1, Single_axis_move_time_dec(intChoiceAxisNo1))
 		Call PCI_8164.B_8164_sd_stop(intChoiceAxisNo2, Single_axis_move_time_dec(intChoiceAxisNo2))
 		Call PCI_8164.B_8164_sd_stop(intChoiceAxisNo3, Single_axis_move_time_dec(intChoiceAxisNo3))

@@ -318,6 +318,7 @@ Public Class frmTreeView
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
             MakeItemSameRoot("4-Axes Operate", 6)
+            MakeItemSameRoot("XY-Interpolation", 6)
         End If
 
         If Total_CARDS_PCI_8174 <> 0 Then
@@ -1022,6 +1023,17 @@ Public Class frmTreeView
                         fouraxisoperate64a.Show()
                     End If
                     bolfouraxisoperate64a = True
+                ElseIf (TreeViewCardNo = "XY-Interpolation") Then
+                    If bolXYInterpolation64a Then
+                        XYInterpolation64a.Show()
+                    Else
+                        XYInterpolation64a = New XYInterpolation64()
+                        XYInterpolation64a.MdiParent = frmTreeView0.MdiParent
+                        XYInterpolation64a.Location = New Point(260, 0)
+                        XYInterpolation64a.Size = New Size(760, 650)
+                        XYInterpolation64a.Show()
+                    End If
+                    bolXYInterpolation64a = True
                 Else
                     'Pic64
                     If bolfrmPic64a Then
@@ -1151,6 +1163,10 @@ Public Class frmTreeView
         If bolfouraxisoperate64a Then
             fouraxisoperate64a.Close()
             bolfouraxisoperate64a = False
+        End If
+        If bolXYInterpolation64a Then
+            XYInterpolation64a.Close()
+            bolXYInterpolation64a = False
         End If
         If bolTwoDMotion02a Then
             TwoDMotion02a.Close()

@@ -82,7 +82,7 @@ Partial Friend Class twoaxisoperate64
             m_IsInitializing = Value
         End Set
     End Property
-    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_UP_1.Click
 
         ' Panel 1's card, axis and parameter controls, the operation mode, save and close stay
         ' disabled until STOP 1 re-enables them.
@@ -96,7 +96,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(0, 1)
     End Sub
-    Private Sub Next_Axis_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub Next_Axis_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Axis_2.Click
         ' This is ignored until Load has finished and set IsInitializing to True.
         If DefInstance.IsInitializing = False Then Exit Sub
 
@@ -118,7 +118,7 @@ Partial Friend Class twoaxisoperate64
         para_flag = 0
 
     End Sub
-    Private Sub cmd_STOP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_STOP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_STOP_1.Click
 
         ' The repeat flags are cleared before the stop command, which withdraws the repeat request
         ' and lets stratmove accept this panel again.
@@ -142,7 +142,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = True
 
     End Sub
-    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_DOWN_1.Click
 
         ' The same lockout applies as for GO UP. Only STOP 1 lifts it.
         Next_Card_1.Enabled = False
@@ -155,7 +155,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(0, 0)
     End Sub
-    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_DOWN_2.Click
 
         ' Panel 2's controls stay disabled until STOP 2 re-enables them.
         Next_Card_2.Enabled = False
@@ -168,7 +168,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(1, 0)
     End Sub
-    Private Sub cmd_STOP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_STOP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_STOP_2.Click
 
         in_move(1) = 0
         Thread1_go = 0
@@ -187,7 +187,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = True
 
     End Sub
-    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_UP_2.Click
 
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
@@ -199,7 +199,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(1, 1)
     End Sub
-    Private Sub Next_Card_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub Next_Card_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Card_2.Click
         If DefInstance.IsInitializing = False Then Exit Sub
 
         para_flag = 1
@@ -218,7 +218,7 @@ Partial Friend Class twoaxisoperate64
         DisplayData()
         para_flag = 0
     End Sub
-    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
 
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1

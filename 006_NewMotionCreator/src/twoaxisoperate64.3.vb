@@ -58,7 +58,7 @@ Partial Friend Class twoaxisoperate64
     Public WithEvents grp_SVON_logic_B_1 As System.Windows.Forms.RadioButton
     Public WithEvents grp_SVON_logic_B_0 As System.Windows.Forms.RadioButton
 
-	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		' Any runtime error jumps to merror, which clears timer1go. Without that reset, one failed
 		' card call would block every later tick.
 		On Error GoTo merror
@@ -279,7 +279,7 @@ merror:
 		
 	End Sub
 	
-	Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
 		
 		' The handler acts only while IsInitializing is True.
 		If Not Me.IsInitializing Then
@@ -304,7 +304,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -353,7 +353,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub T_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -375,7 +375,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -395,7 +395,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
 		
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
@@ -411,7 +411,7 @@ PROC_ERR:
 		
 	End Sub
 	
-	Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
 		
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
@@ -424,7 +424,7 @@ PROC_ERR:
 		
 	End Sub
 	
-	Private Sub Start_Velocity_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Start_Velocity_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -446,7 +446,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -474,7 +474,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Acceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -494,7 +494,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub T_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
 		
 		If Not Me.IsInitializing Then
 			Exit Sub
@@ -514,7 +514,7 @@ PROC_ERR:
         MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
@@ -528,7 +528,7 @@ PROC_ERR:
 		
 	End Sub
 	
-	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 		
 		If Not DefInstance.IsInitializing Then
 			Exit Sub

@@ -13,7 +13,7 @@ Partial Friend Class twoaxisoperate64
     ''' is True. A left click, or any click after the screen closes, does nothing. The suffix 1 or 2
     ''' picks which axis selection the help text refers to.
     ''' </summary>
-    Private Sub T_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("T_Deceleration_1")
@@ -21,7 +21,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub S_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Acceleration_1")
@@ -29,7 +29,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub S_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Deceleration_1")
@@ -37,7 +37,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Distance1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Distance1")
@@ -45,7 +45,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Next_Card_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Card_1")
@@ -53,7 +53,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Next_Axis_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Axis_1")
@@ -61,7 +61,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_OFF_1")
@@ -69,7 +69,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_ON_1")
@@ -77,7 +77,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_T_Curve_1")
@@ -85,7 +85,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_S_Curve_1")
@@ -93,7 +93,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Start_Velocity_2")
@@ -101,7 +101,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Maximum_Velocity_2")
@@ -109,7 +109,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Move_Delay_2")
@@ -117,7 +117,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("T_Acceleration_2")
@@ -125,7 +125,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("T_Deceleration_2")
@@ -133,7 +133,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Acceleration_2")
@@ -141,7 +141,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Deceleration_2")
@@ -149,7 +149,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Distance2")
@@ -157,7 +157,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Next_Card_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Card_2")
@@ -165,7 +165,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Next_Axis_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Axis_2")
@@ -173,7 +173,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_OFF_2")
@@ -181,7 +181,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_ON_2")
@@ -189,7 +189,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_T_Curve_2")
@@ -197,7 +197,7 @@ Partial Friend Class twoaxisoperate64
         End If
     End Sub
 
-    Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_S_Curve_2")
@@ -346,7 +346,7 @@ Partial Friend Class twoaxisoperate64
     ''' Stores the first absolute position for the first axis on every keystroke. Handlers like this
     ''' act only while DefInstance.IsInitializing is True.
     ''' </summary>
-    Private Sub Position1_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Position1_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
         If DefInstance.IsInitializing Then
             ' Any error in the conversion or the store jumps to the message below. The array then
             ' keeps its previous value.
@@ -367,7 +367,7 @@ ErrHandler:
     ''' <summary>
     ''' Same rule as above, for the second absolute position of the first axis.
     ''' </summary>
-    Private Sub Position1_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Position1_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
         If DefInstance.IsInitializing Then
             On Error GoTo ErrHandler
 
@@ -382,7 +382,7 @@ ErrHandler:
     ''' <summary>
     ''' The second axis writes the same arrays as the first, at intChoiceAxisNo2.
     ''' </summary>
-    Private Sub Position2_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Position2_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
         If DefInstance.IsInitializing Then
             On Error GoTo ErrHandler
 
@@ -394,7 +394,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Position2_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Position2_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
         If DefInstance.IsInitializing Then
             On Error GoTo ErrHandler
 
@@ -406,7 +406,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Position1_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position1_1")
@@ -414,7 +414,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Position1_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position1_2")
@@ -422,7 +422,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Position2_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position2_1")
@@ -430,7 +430,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Position2_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position2_2")
@@ -442,7 +442,7 @@ ErrHandler:
     ''' Runs once the form has closed. It sends a decelerating stop to both selected axes, then ends
     ''' the worker threads.
     ''' </summary>
-    Private Sub twoaxisoperate64_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub twoaxisoperate64_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' Each axis stops using its own stored deceleration time, so the value last entered for
         ' that axis decides how long the stop takes.
         B_8164_sd_stop(intChoiceAxisNo1, Single_axis_move_time_dec(intChoiceAxisNo1))
