@@ -99,7 +99,7 @@ Partial Friend Class Velocity64
 
         ' The direction turns the shown magnitude into a signed speed. For example, "800" with
         ' direction -1 plots -800. Non-numeric text makes CDbl throw.
-        data = CDbl(Operate64.DefInstance.Show_Vel.Text) * Operate64a.move_direction(intChoiceAxisNo)         'Get data from somewhere
+        data = CDbl(Operate64a.Show_Vel.Text) * Operate64a.move_direction(intChoiceAxisNo)         'Get data from somewhere
         AxDChart1.PlotChart(data)
     End Sub
 End Class

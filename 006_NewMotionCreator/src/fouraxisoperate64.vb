@@ -121,7 +121,7 @@ Partial Friend Class fouraxisoperate64
     ''' before then throws NullReferenceException; the same holds for every unbounded array in this
     ''' region.
     ''' </summary>
-    Public move_direction() As Int32
+    Public move_direction(48) As Int32
 
     ' ---  ///  用来指示这个程序中的对话框中的数据是不是已经读入内存中了??  ///  ---
     ' ---  ///  否则就需要从卡上再次的读取数据  ///  ---
@@ -131,98 +131,98 @@ Partial Friend Class fouraxisoperate64
     ''' System.Int32, Int32 and Integer are one type in VB.NET, so the mixed spellings in this class
     ''' do not change size or range.
     ''' </summary>
-    Public hEvent() As System.Int32
-    Public Int_count() As System.Int32 '用来显示32位计数器
-    Public Event_int_factor() As Int32
-    Public Error_int_factor() As Int32
+    Public hEvent(48) As System.Int32
+    Public Int_count(48) As System.Int32 '用来显示32位计数器
+    Public Event_int_factor(48) As Int32
+    Public Error_int_factor(48) As Int32
 
-    Public alm_logic() As Int32
-    Public alm_mode() As Int32
+    Public alm_logic(48) As Int32
+    Public alm_mode(48) As Int32
 
-    Public inp_logic() As Int32
-    Public inp_enable() As Int32
+    Public inp_logic(48) As Int32
+    Public inp_enable(48) As Int32
 
-    Public SVON_logic() As Int32
-    Public el_mode() As Int32
-    Public org_logic() As Int32
+    Public SVON_logic(48) As Int32
+    Public el_mode(48) As Int32
+    Public org_logic(48) As Int32
 
-    Public ez_logic() As Int32
-    Public ez_count() As Int32
-    Public home_move_mode() As Int32
+    Public ez_logic(48) As Int32
+    Public ez_count(48) As Int32
+    Public home_move_mode(48) As Int32
 
-    Public ERC_output() As Int32
-    Public ltc_logic() As Int32
-    Public erc_logic() As Int32
-    Public ERC_time() As Int32
+    Public ERC_output(48) As Int32
+    Public ltc_logic(48) As Int32
+    Public erc_logic(48) As Int32
+    Public ERC_time(48) As Int32
 
-    Public sd_logic() As Int32
-    Public sd_enable() As Int32
-    Public sd_mode() As Int32
-    Public sd_latch() As Int32
+    Public sd_logic(48) As Int32
+    Public sd_enable(48) As Int32
+    Public sd_mode(48) As Int32
+    Public sd_latch(48) As Int32
 
-    Public Pulse_output_mode() As Int32
-    Public Pulse_input_source() As Int32
-    Public Pulse_input_mode() As Int32
-    Public Pulse_input_logic() As Int32
-    Public move_ratio() As Double
+    Public Pulse_output_mode(48) As Int32
+    Public Pulse_input_source(48) As Int32
+    Public Pulse_input_mode(48) As Int32
+    Public Pulse_input_logic(48) As Int32
+    Public move_ratio(48) As Double
 
-    Public INT_enable() As Int32
-    Public int_factor() As Int32
-    Public Soft_Limit_enable() As Int32
-    Public Soft_Limit_mode() As Int32
-    Public Soft_Limit_value_P() As Double
-    Public Soft_Limit_value_N() As Double
-    Public Speed_range() As Double
-    Public Fix_speed_flag() As Int32
+    Public INT_enable(48) As Int32
+    Public int_factor(48) As Int32
+    Public Soft_Limit_enable(48) As Int32
+    Public Soft_Limit_mode(48) As Int32
+    Public Soft_Limit_value_P(48) As Double
+    Public Soft_Limit_value_N(48) As Double
+    Public Speed_range(48) As Double
+    Public Fix_speed_flag(48) As Int32
 
-    Public Single_axis_move_profile() As Int32
-    Public Single_axis_move_mode() As Int32
-    Public Single_axis_move_repeat_mode() As Int32
-    Public Single_axis_move_position_abs1() As Double
-    Public Single_axis_move_position_abs2() As Double
-    Public Single_axis_move_position_rel() As Double
+    Public Single_axis_move_profile(48) As Int32
+    Public Single_axis_move_mode(48) As Int32
+    Public Single_axis_move_repeat_mode(48) As Int32
+    Public Single_axis_move_position_abs1(48) As Double
+    Public Single_axis_move_position_abs2(48) As Double
+    Public Single_axis_move_position_rel(48) As Double
 
-    Public Single_axis_move_speed_min() As Double
-    Public Single_axis_move_speed_max() As Double
+    Public Single_axis_move_speed_min(48) As Double
+    Public Single_axis_move_speed_max(48) As Double
     '加速的时间(ms)
-    Public Single_axis_move_time_acc() As Double
+    Public Single_axis_move_time_acc(48) As Double
     '减速的时间(ms)
-    Public Single_axis_move_time_dec() As Double
-    Public Single_axis_move_s_vsacc() As Double
-    Public Single_axis_move_s_vsdec() As Double
-    Public Single_axis_move_delay() As Double
+    Public Single_axis_move_time_dec(48) As Double
+    Public Single_axis_move_s_vsacc(48) As Double
+    Public Single_axis_move_s_vsdec(48) As Double
+    Public Single_axis_move_delay(48) As Double
 
-    Public Manual_Pulser_move_input_mode() As Int32
-    Public Manual_Pulser_move_input_inverse() As Int32
+    Public Manual_Pulser_move_input_mode(48) As Int32
+    Public Manual_Pulser_move_input_inverse(48) As Int32
 
-    Public Two_axis_linear_axis_select() As Int32
-    Public Two_axis_linear_move_profile() As Int32
-    Public Two_axis_linear_move_mode() As Int32
-    Public Two_axis_linear_move_position1() As Double
-    Public Two_axis_linear_move_position2() As Double
+    Public Two_axis_linear_axis_select(12) As Int32
+    Public Two_axis_linear_move_profile(12) As Int32
+    Public Two_axis_linear_move_mode(12) As Int32
+    Public Two_axis_linear_move_position1(12) As Double
+    Public Two_axis_linear_move_position2(12) As Double
 
-    Public Two_axis_linear_move_speed_min() As Double
-    Public Two_axis_linear_move_speed_max() As Double
-    Public Two_axis_linear_move_time_acc() As Double
-    Public Two_axis_linear_move_time_dec() As Double
-    Public Two_axis_linear_move_s_vsacc() As Double
-    Public Two_axis_linear_move_s_vsdec() As Double
+    Public Two_axis_linear_move_speed_min(12) As Double
+    Public Two_axis_linear_move_speed_max(12) As Double
+    Public Two_axis_linear_move_time_acc(12) As Double
+    Public Two_axis_linear_move_time_dec(12) As Double
+    Public Two_axis_linear_move_s_vsacc(12) As Double
+    Public Two_axis_linear_move_s_vsdec(12) As Double
 
-    Public Two_axis_circular_axis_select() As Int32
-    Public Two_axis_circular_move_profile() As Int32
-    Public Two_axis_circular_move_mode() As Int32
-    Public Two_axis_circular_move_direction() As Int32
-    Public Two_axis_circular_move_end_pos1() As Double
-    Public Two_axis_circular_move_end_pos2() As Double
-    Public Two_axis_circular_move_center_pos1() As Double
-    Public Two_axis_circular_move_center_pos2() As Double
+    Public Two_axis_circular_axis_select(12) As Int32
+    Public Two_axis_circular_move_profile(12) As Int32
+    Public Two_axis_circular_move_mode(12) As Int32
+    Public Two_axis_circular_move_direction(12) As Int32
+    Public Two_axis_circular_move_end_pos1(12) As Double
+    Public Two_axis_circular_move_end_pos2(12) As Double
+    Public Two_axis_circular_move_center_pos1(12) As Double
+    Public Two_axis_circular_move_center_pos2(12) As Double
 
-    Public Two_axis_circular_move_speed_min() As Double
-    Public Two_axis_circular_move_speed_max() As Double
-    Public Two_axis_circular_move_time_acc() As Double
-    Public Two_axis_circular_move_time_dec() As Double
-    Public Two_axis_circular_move_s_vsacc() As Double
-    Public Two_axis_circular_move_s_vsdec() As Double
+    Public Two_axis_circular_move_speed_min(12) As Double
+    Public Two_axis_circular_move_speed_max(12) As Double
+    Public Two_axis_circular_move_time_acc(12) As Double
+    Public Two_axis_circular_move_time_dec(12) As Double
+    Public Two_axis_circular_move_s_vsacc(12) As Double
+    Public Two_axis_circular_move_s_vsdec(12) As Double
 
     ' ---  ///  用来记录在各个轴的，对话框中所指定的，也就是用户所选择的轴  ///  ---
     Private intChoiceCardNo1 As Integer
@@ -248,7 +248,7 @@ Partial Friend Class fouraxisoperate64
     ''' velcityarray is Nothing until it is sized, so any reader must wait until it has been
     ''' assigned.
     ''' </summary>
-    Dim velcityarray() As Double
+    Dim velcityarray(3) As Double
 
     ''' <summary>
     ''' Code running on these worker threads must not change controls directly; any update to a text
@@ -272,7 +272,7 @@ Partial Friend Class fouraxisoperate64
     ''' in_move is unbounded like the arrays above and must be sized before any axis entry is read
     ''' or written.
     ''' </summary>
-    Dim in_move() As Int32
+    Dim in_move(3) As Int32
 
     '用于控制“轴选择”下拉控件的行为
     '---------------------------------------
@@ -280,8 +280,8 @@ Partial Friend Class fouraxisoperate64
     'intChoiceAxisNoa()用于保存：用户总共在对话框上“轴选择“所选择轴序号
     'intSelectedIndexa()用于保存：刚刚用户所选择轴序号。intSelectedIndexa()主保护intChoiceAxisNoa()
 
-    Dim intChoiceAxisNoa() As Int32
-    Dim intSelectedIndexa() As Int32
+    Dim intChoiceAxisNoa(3) As Int32
+    Dim intSelectedIndexa(3) As Int32
 
 #End Region
 

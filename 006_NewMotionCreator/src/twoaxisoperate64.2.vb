@@ -8,18 +8,18 @@ Partial Friend Class twoaxisoperate64
     ''' The Public per-axis arrays are indexed by global axis number. move_direction holds 1 for
     ''' positive travel and -1 for negative.
     ''' </summary>
-    Public move_direction() As Integer '=0 af go +
-    Public Single_axis_move_profile() As Integer   '=0 T  =1 S
-    Public Single_axis_move_repeat_mode() As Integer    ' =0 singel mode =1 repeat
-    Public Single_axis_move_position_abs1() As Double
-    Public Single_axis_move_position_abs2() As Double
-    Public Single_axis_move_position_rel() As Double
-    Public Single_axis_move_speed_min() As Double
-    Public Single_axis_move_speed_max() As Double
-    Public Single_axis_move_time_acc() As Double
-    Public Single_axis_move_time_dec() As Double
-    Public Single_axis_move_s_vsacc() As Double
-    Public Single_axis_move_s_vsdec() As Double  'S-Curve 不对止距离
+    Public move_direction(48) As Integer '=0 af go +
+    Public Single_axis_move_profile(48) As Integer   '=0 T  =1 S
+    Public Single_axis_move_repeat_mode(48) As Integer    ' =0 singel mode =1 repeat
+    Public Single_axis_move_position_abs1(48) As Double
+    Public Single_axis_move_position_abs2(48) As Double
+    Public Single_axis_move_position_rel(48) As Double
+    Public Single_axis_move_speed_min(48) As Double
+    Public Single_axis_move_speed_max(48) As Double
+    Public Single_axis_move_time_acc(48) As Double
+    Public Single_axis_move_time_dec(48) As Double
+    Public Single_axis_move_s_vsacc(48) As Double
+    Public Single_axis_move_s_vsdec(48) As Double  'S-Curve 不对止距离
     Private intChoiceCardNo1 As Integer
     Private intChoiceAxisNo1 As Integer
     Private intChoiceCardNo2 As Integer
@@ -38,9 +38,9 @@ Partial Friend Class twoaxisoperate64
     ''' <summary>
     ''' in_move, intChoiceAxisNoa and intSelectedIndexa are indexed by panel, 0 or 1.
     ''' </summary>
-    Private in_move() As Integer   '是否在做循环运动
-    Private intChoiceAxisNoa() As Integer
-    Private intSelectedIndexa() As Integer
+    Private in_move(1) As Integer   '是否在做循环运动
+    Private intChoiceAxisNoa(1) As Integer
+    Private intSelectedIndexa(1) As Integer
     Private m_IsInitializing As Boolean
     Public WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button

@@ -4,15 +4,15 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class twoaxisoperate64
 	Inherits System.Windows.Forms.Form
 	
-    Public SVON_logic() As Integer
-    Public Single_axis_move_delay() As Double
+    Public SVON_logic(48) As Integer
+    Public Single_axis_move_delay(48) As Double
 
 
 	Dim timer1go As Boolean
 	''' <summary>
 	''' velcityarray holds one signed speed per panel and is sent to the chart as two series.
 	''' </summary>
-	Dim velcityarray() As Double
+	Dim velcityarray(1) As Double
 
     Public WithEvents Command_Position_1 As System.Windows.Forms.TextBox
 	Public WithEvents Frame9 As System.Windows.Forms.GroupBox
