@@ -386,4 +386,14 @@ ErrorHandler:
             Call frmhelp_txt("ErrorDetectOff")
         End If
     End Sub
+
+    Private Sub CMD_Speed_Profile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Speed_Profile.Click
+        If CMD_Speed_Profile.Text = "Show Speed_Profile" Then
+            SpeedProfile64b.DefInstance.Show()
+            CMD_Speed_Profile.Text = "Close Speed_Profile"
+        Else
+            SpeedProfile64b.DefInstance.Close()
+            CMD_Speed_Profile.Text = "Show Speed_Profile"
+        End If
+    End Sub
 End Class
