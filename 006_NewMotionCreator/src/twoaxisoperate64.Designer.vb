@@ -1,6 +1,15 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Friend Class twoaxisoperate64
     Inherits System.Windows.Forms.Form
     Private components As System.ComponentModel.IContainer
+    ''' <summary>
+    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
+    ''' default instance, so handlers raised by InitializeComponent do not build another one.
+    ''' </summary>
+    Dim m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
     Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents Timer1 As System.Windows.Forms.Timer
     Public PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
