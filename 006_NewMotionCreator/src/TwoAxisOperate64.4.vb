@@ -22,7 +22,7 @@ Partial Friend Class twoaxisoperate64
             ' With no record number given, each FilePut and FileGet uses the next record, one
             ' array element per record. The record number is therefore set only by call order. For
             ' example, hEvent fills records 1 to 48 and Int_count fills records 49 to 96.
-            FileOpen(3, desFile, OpenMode.Random)
+            FileOpen(3, desFile, OpenMode.Binary)
 
             Seek(3, 1)
             j = 0
@@ -174,7 +174,7 @@ Partial Friend Class twoaxisoperate64
                 j = j + 1
             Loop
         Else
-            FileOpen(3, desFile, OpenMode.Random)
+            FileOpen(3, desFile, OpenMode.Binary)
         End If
 
         ' This Seek is required. After the create branch the file position is past the last
@@ -356,7 +356,7 @@ Partial Friend Class twoaxisoperate64
         ' the 48-entry part moves all of it.
         desFile = WinDir & "\8164MC.ini"
         If Dir(desFile) = "" Then
-            FileOpen(1, desFile, OpenMode.Random)
+            FileOpen(1, desFile, OpenMode.Binary)
 
             Seek(1, 1)
             j = 0
@@ -590,7 +590,7 @@ Partial Friend Class twoaxisoperate64
                 j = j + 1
             Loop
         Else
-            FileOpen(1, desFile, OpenMode.Random)
+            FileOpen(1, desFile, OpenMode.Binary)
         End If
 
         ' Rewinds to record 1 for the same reason as file 3. Otherwise the position after the

@@ -18,7 +18,7 @@ Partial Friend Class XYInterpolation64
             ' record, so these loops define the file layout. They must stay in the same order as
             ' the FileGet loops below. Inserting, removing or reordering one array shifts every
             ' later value.
-            FileOpen(3, DesFile, OpenMode.Random)
+            FileOpen(3, DesFile, OpenMode.Binary)
             Seek(3, 1)
 
             For i = 0 To 47
@@ -111,7 +111,7 @@ Partial Friend Class XYInterpolation64
             Next i
         Else
             ' An existing file is opened as it is, and its values replace the ones in memory.
-            FileOpen(3, DesFile, OpenMode.Random)
+            FileOpen(3, DesFile, OpenMode.Binary)
         End If
 
         ' Rewind to the first record, because after a fresh write the position is past the last
@@ -230,7 +230,7 @@ Partial Friend Class XYInterpolation64
         DesFile = WinDir & "\8164MC.ini"
 
         If Dir(DesFile) = "" Then
-            FileOpen(1, DesFile, OpenMode.Random)
+            FileOpen(1, DesFile, OpenMode.Binary)
             Seek(1, 1)
 
             For i = 0 To 47
@@ -367,7 +367,7 @@ Partial Friend Class XYInterpolation64
                 FilePut(1, Two_axis_circular_move_s_vsdec(i))
             Next i
         Else
-            FileOpen(1, DesFile, OpenMode.Random)
+            FileOpen(1, DesFile, OpenMode.Binary)
         End If
 
         ' Rewind before reading, for the same reason as with the first file.
