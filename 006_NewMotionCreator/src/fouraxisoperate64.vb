@@ -254,10 +254,10 @@ Partial Friend Class fouraxisoperate64
     ''' Code running on these worker threads must not change controls directly; any update to a text
     ''' box or the chart from them has to go through Invoke or BeginInvoke on the form.
     ''' </summary>
-    Private Thread_0 As System.Threading.Thread '线程
-    Private Thread_1 As System.Threading.Thread '线程
-    Private Thread_2 As System.Threading.Thread '线程
-    Private Thread_3 As System.Threading.Thread '线程
+    Private Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0) '线程
+    Private Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1) '线程
+    Private Thread_2 As New System.Threading.Thread(AddressOf Thread_repeat_mode_2) '线程
+    Private Thread_3 As New System.Threading.Thread(AddressOf Thread_repeat_mode_3) '线程
     ''' <summary>
     ''' In VB.NET the As clause applies to every name in the list, so all four run flags are Int32
     ''' and start at 0 until a thread or handler sets them.

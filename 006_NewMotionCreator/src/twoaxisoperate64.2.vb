@@ -25,8 +25,8 @@ Partial Friend Class twoaxisoperate64
     Private intChoiceCardNo2 As Integer
     Private intChoiceAxisNo2 As Integer
     Private para_flag As Integer ' 卡 轴 初始化标签:0可用，1 不可用
-    Private Thread_0 As System.Threading.Thread
-    Private Thread_1 As System.Threading.Thread
+    Private Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+    Private Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
     ''' <summary>
     ''' A ThreadN_go of 1 requests repeat motion for panel N, and ThreadN_plus holds the direction
     ''' it was started with. STOP resets ThreadN_go to 0.
@@ -219,6 +219,7 @@ Partial Friend Class twoaxisoperate64
         para_flag = 0
     End Sub
     Private Sub frmtwoaxesoperate_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
+        DefInstance = Me
 
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1
