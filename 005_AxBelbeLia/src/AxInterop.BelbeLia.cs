@@ -788,6 +788,11 @@ namespace AxBelbeLia
             }
         }
 
+        /// <summary>
+        /// The frame the designer code sets; the control has no such property, so the host keeps it.
+        /// </summary>
+        public virtual BorderStyle BorderStyle { get; set; }
+
 
         #endregion
 
