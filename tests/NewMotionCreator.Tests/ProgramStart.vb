@@ -1,0 +1,49 @@
+Imports System.IO
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once for all tests as its start command does: the card stand-in's settings
+''' (two 8158 and two 8164 cards; no 8102 card, whose tree load waits on an InputBox), a system
+''' folder of the test's own, then MotionCreatorPro shown, which detects the cards and builds the tree.
+''' </summary>
+Public Module ProgramStart
+    Public ReadOnly SysDir As String = Path.Combine(Path.GetTempPath(), "nmct" & Process.GetCurrentProcess().Id)
+    Private Main As MotionCreatorPro
+
+    Public Function Started() As MotionCreatorPro
+        If Main Is Nothing Then
+            Directory.CreateDirectory(SysDir)
+            Environment.SetEnvironmentVariable("NMC_SYSDIR", SysDir)
+            Environment.SetEnvironmentVariable("NMC_CARDS_8102", "0")
+            Environment.SetEnvironmentVariable("NMC_CARDS_8158", "2")
+            Environment.SetEnvironmentVariable("NMC_CARDS_8164", "2")
+            Main = New MotionCreatorPro()
+            Main.Show()
+            Application.DoEvents()
+        End If
+        Return Main
+    End Function
+
+    ''' <summary>Selects the tree node of this path, as a click on it does.</summary>
+    Public Sub SelectNode(ByVal FullPath As String)
+        Started()
+        Dim n As TreeNode = FindNode(frmTreeView0.TreeView1.Nodes, FullPath)
+        Assert.NotNull(n)
+        frmTreeView0.TreeView1.SelectedNode = n
+        Application.DoEvents()
+    End Sub
+
+    Public Function FindNode(ByVal Nodes As TreeNodeCollection, ByVal FullPath As String) As TreeNode
+        For Each n As TreeNode In Nodes
+            If n.FullPath = FullPath Then Return n
+            Dim c As TreeNode = FindNode(n.Nodes, FullPath)
+            If c IsNot Nothing Then Return c
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Raises a control's MouseDown as a press of a mouse button on it does.</summary>
+    Public Sub PressOn(ByVal c As Control, Optional ByVal Button As MouseButtons = MouseButtons.Left)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {New MouseEventArgs(Button, 1, 1, 1, 0)})
+    End Sub
+End Module
