@@ -1,6 +1,49 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class TwoDMotion02
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents T_Step As System.Windows.Forms.TextBox
+    Friend WithEvents O_Mode1 As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode0 As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents O_HY As System.Windows.Forms.RadioButton
+    Friend WithEvents O_HX As System.Windows.Forms.RadioButton
+    Friend WithEvents T_CmdY As System.Windows.Forms.TextBox
+    Private components As System.ComponentModel.IContainer
+    Private bolInRWData As Boolean
+    Private Shared m_vb6FormDefInstance As TwoDMotion02
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    Public Shared Property DefInstance() As TwoDMotion02
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New TwoDMotion02()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal Value As TwoDMotion02)
+            m_vb6FormDefInstance = Value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal Value As Boolean)
+            m_IsInitializing = Value
+        End Set
+    End Property
+    Private intChoiceCardNo1 As Integer
+    Private intChoiceAxisNo1 As Integer
+    Private intChoiceCardNo2 As Integer
+    Private intChoiceAxisNo2 As Integer
+    Private para_flag As Integer
+    Private PPdataCount As Integer
+    Private srtDIR As Integer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(TwoDMotion02))
