@@ -402,7 +402,7 @@ Partial Friend Class Operate02
     ''' <summary>
     ''' Copies the typed position into Single_axis_move_position_abs1 for the selected axis.
     ''' </summary>
-    Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
         ' The edit is stored only while DefInstance.IsInitializing is True and para_flag is not 1.
         ' Otherwise the box can show a value that is not in the array.
         If Not DefInstance.IsInitializing Then Exit Sub
@@ -424,7 +424,7 @@ Position1_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Position2_Error
         If para_flag = 1 Then Exit Sub
@@ -439,7 +439,7 @@ Position2_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Distance_Error
         If para_flag = 1 Then Exit Sub
@@ -472,7 +472,7 @@ Start_Velocity_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Maximum_Velocity_Error
         If para_flag = 1 Then Exit Sub
@@ -487,7 +487,7 @@ Maximum_Velocity_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo T_Acceleration_Error
         If para_flag = 1 Then Exit Sub
@@ -502,7 +502,7 @@ T_Acceleration_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo T_Deceleration_Error
         If para_flag = 1 Then Exit Sub
@@ -517,7 +517,7 @@ T_Deceleration_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo S_Acceleration_Error
         If para_flag = 1 Then Exit Sub
@@ -532,7 +532,7 @@ S_Acceleration_Error:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo S_Deceleration_Error
         If para_flag = 1 Then Exit Sub

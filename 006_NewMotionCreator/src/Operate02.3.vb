@@ -48,7 +48,7 @@ Partial Friend Class Operate02
     ''' Copies the Move_Delay text into the selected axis's delay entry, scaled by 1000. Non-numeric
     ''' text is replaced by the last stored value, so the box and the array stay in step.
     ''' </summary>
-    Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Err1
 		' This check comes before any array access, so a guarded update never touches
@@ -161,27 +161,27 @@ Err1:
     ''' This handler has no Handles clause, so it runs only for controls that are attached to it
     ''' elsewhere. The same holds for every handler below that lacks one.
     ''' </summary>
-    Private Sub Text5_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text5_1")
     End Sub
-    Private Sub Text5_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text5_2")
     End Sub
-    Private Sub Text5_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text5_3")
     End Sub
-    Private Sub Text6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text6")
     End Sub
-    Private Sub Set_Position_Bn_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_Position_Bn_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Set_Position_Bn")
     End Sub
-    Private Sub Text7_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text7_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text7.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text7")
     End Sub
@@ -204,11 +204,11 @@ Err1:
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("CMDClearINT")
     End Sub
 
-    Private Sub Show_Vel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Show_Vel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Show_Vel")
     End Sub
-    Private Sub CMD_Show_Vel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CMD_Show_Vel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_Show_Vel.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("CMD_Show_Vel")
     End Sub
@@ -233,40 +233,40 @@ Err1:
     ''' The ActiveX control raises its own event type, so the button value comes from AxBelbeLia's
     ''' event arguments rather than from a Windows Forms MouseEventArgs.
     ''' </summary>
-    Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("DBoolean3")
     End Sub
 
-    Private Sub Label15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label15")
     End Sub
-    Private Sub Label16_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label16_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label16")
     End Sub
-    Private Sub Label20_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label20_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label20")
     End Sub
-    Private Sub Label21_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label21_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label21")
     End Sub
-    Private Sub _Label2_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub _Label2_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("_Label2_0")
     End Sub
-    Private Sub Position1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Position1")
     End Sub
-    Private Sub Position2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Position2")
     End Sub
-    Private Sub Distance_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Distance")
     End Sub
@@ -278,7 +278,7 @@ Err1:
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Single_axis_move_repeat_mode_1")
     End Sub
-    Private Sub Check1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Check1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Check1")
     End Sub
@@ -294,27 +294,27 @@ Err1:
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Start_Velocity")
     End Sub
-    Private Sub Maximum_Velocity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Maximum_Velocity")
     End Sub
-    Private Sub T_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Acceleration")
     End Sub
-    Private Sub S_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Acceleration")
     End Sub
-    Private Sub T_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Deceleration")
     End Sub
-    Private Sub S_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Deceleration")
     End Sub
-    Private Sub Move_Delay_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Move_Delay")
     End Sub
@@ -331,11 +331,11 @@ Err1:
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Fix_speed_flag_0")
     End Sub
-    Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Card")
     End Sub
-    Private Sub Next_Axis_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Axis")
     End Sub

@@ -44,7 +44,7 @@ Partial Friend Class Operate02
     End Sub
 
 
-    Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Show_Vel.Click
         ' The button text itself records whether the curve window is open.
         If CMD_Show_Vel.Text = "Show Curve" Then
             Velocity02.DefInstance.Show()
@@ -63,7 +63,7 @@ Partial Friend Class Operate02
     ''' Starts on the last card and that card's first axis, with two axes per card. For example, if
     ''' MAX_CARDS_PCI_8102 = 4, this selects card 3 and axis 6.
     ''' </summary>
-    Private Sub Operate02_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Operate02_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         intChoiceCardNo = MAX_CARDS_PCI_8102 - 1
         intChoiceAxisNo = (MAX_CARDS_PCI_8102 - 1) * 2
         '*****************************************************
@@ -86,7 +86,7 @@ Partial Friend Class Operate02
     ''' The axis is stopped before the threads are aborted. Text7 showing "Wait INP" selects an
     ''' emergency stop; otherwise a slow-down stop uses the configured deceleration time.
     ''' </summary>
-    Private Sub Operate02_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Operate02_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 
         If Text7.Text = "Wait INP" Then
             Call B_8102_emg_stop(intChoiceAxisNo)
@@ -106,7 +106,7 @@ Partial Friend Class Operate02
         DefInstance.IsInitializing = False
     End Sub
 
-    Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Position_Bn.Click
         ' Position and command are set to the same value. The error counter is then reset so the
         ' deviation shown by Timer1 starts from zero.
         Call B_8102_set_position(intChoiceAxisNo, CDbl(Text6.Text))
@@ -120,7 +120,7 @@ Partial Friend Class Operate02
     ''' Runs only after Load and outside DisplayData. old_num is local and starts at 0 on each call,
     ''' so non-numeric text is replaced by 0.
     ''' </summary>
-    Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
         Dim old_num As Double
         If Not DefInstance.IsInitializing Then
             Exit Sub
@@ -147,7 +147,7 @@ old1:
     ''' and DBoolean2go checks skip a tick that starts while a poll or the DBoolean2 handler is
     ''' still running. The bolInRWData check skips polling while the configuration is being saved.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim CMD_POS As Integer
         Dim ENC_POS As Double
         Dim TARGET_POS As Double
@@ -343,7 +343,7 @@ Timer1_Tick_Error:
     ''' Clearing timer1go and DBoolean2go lets polling resume at once on the newly selected card.
     ''' para_flag suppresses Text6 validation while the new values are displayed.
     ''' </summary>
-    Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card.Click
         timer1go = False
         DBoolean2go = False
         in_move = 0
@@ -359,7 +359,7 @@ Timer1_Tick_Error:
     ''' Same reset as Next_Card_Click. The curve window title is also updated to show the new card
     ''' and axis numbers.
     ''' </summary>
-    Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis.Click
         timer1go = False
         DBoolean2go = False
         in_move = 0
@@ -372,7 +372,7 @@ Timer1_Tick_Error:
         para_flag = 0
     End Sub
 
-    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         ' bolInRWData pauses Timer1 polling while the files are written.
         bolInRWData = True
         Call Save_Config02()
@@ -383,7 +383,7 @@ Timer1_Tick_Error:
     ''' <summary>
     ''' Clears the flags before Close so no further timer tick acts on the closing form.
     ''' </summary>
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolOperate02a = False
         DefInstance.IsInitializing = False
         Close()

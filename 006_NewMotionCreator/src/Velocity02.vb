@@ -51,7 +51,7 @@ Friend Class Velocity02
 			m_IsInitializing = Value
 		End Set
 	End Property
-	Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         AxDChart1.ClearPlots()
         If Operate02a.Fix_speed_flag(intChoiceAxisNo) = 0 Then

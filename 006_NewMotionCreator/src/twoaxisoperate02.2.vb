@@ -153,7 +153,7 @@ Partial Friend Class twoaxisoperate02
         Me.Cursor = OldCursour
     End Sub
 	
-	Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
 		' bolInRWData stays True until the user dismisses the message box.
 		bolInRWData = True
 		Call Save_Config02()
@@ -163,7 +163,7 @@ Partial Friend Class twoaxisoperate02
 		bolInRWData = False
 	End Sub
 	
-	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		' Both flags are cleared before Close. Events raised while the form closes then exit at
 		' their IsInitializing check.
 		boltwoaxisoperate02a = False
@@ -171,7 +171,7 @@ Partial Friend Class twoaxisoperate02
 		Me.Close()
 	End Sub
 	
-	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
 		' These handlers act only while DefInstance.IsInitializing is True. Close_Renamed_Click
 		' clears it, so later events are ignored.
 		If Not DefInstance.IsInitializing Then
@@ -200,7 +200,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -246,11 +246,11 @@ Err_Renamed:
 		Return CType(src.Clone, System.Array)
 	End Function
 	
-	Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearPlots.Click
 		DChart1.ClearPlots()
 	End Sub
 	
-	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -270,7 +270,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -290,7 +290,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -310,7 +310,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -330,7 +330,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -351,7 +351,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -371,7 +371,7 @@ Err_Renamed:
 		
 	End Sub
 	
-	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -392,7 +392,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -409,7 +409,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -427,7 +427,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -444,7 +444,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub Frame6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Frame6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Frame6.Enter
 		
 	End Sub
 	
@@ -475,7 +475,7 @@ Err_Renamed:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -496,7 +496,7 @@ Err_Renamed:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -515,7 +515,7 @@ Err_Renamed:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -525,7 +525,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -534,7 +534,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -543,7 +543,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -552,7 +552,7 @@ Err_Renamed:
 		End If
 	End Sub
 	
-	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
