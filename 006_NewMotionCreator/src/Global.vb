@@ -135,6 +135,7 @@ Module [Global]
     Public fouraxisoperate54a As New fouraxisoperate54
     Public TwoDMotion32a As New TwoDMotion32
     Public TwoDMotion02a As New TwoDMotion02
+    Public XYInterpolation02a As XYInterpolation02
     Public TwoDMotion58a As New TwoDMotion58
     Public TwoDMotion54a As New TwoDMotion54
     Public bolCallBackProc As Boolean = False

@@ -200,6 +200,16 @@ Partial Friend Class Operate02
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Body of the three interrupt threads. The card module has no 8102 interrupt wait call, so each
+    ''' status stays "no interrupt" (1000, the time-out code the timer reads).
+    ''' </summary>
+    Private Sub Thread_wait_interrupt()
+        retwait_Normal_interrupt = &H3E8
+        retwait_Error_interrupt = &H3E8
+        retwait_gpio_interrupt = &H3E8
+    End Sub
+
     Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
         If Not DefInstance.IsInitializing Then Exit Sub
         ' Button n drives general output bit n of the card.

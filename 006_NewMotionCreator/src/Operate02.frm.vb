@@ -12,7 +12,7 @@ Partial Friend Class Operate02
     Dim DBoolean2go As Boolean
     '*************************************************************
     'Check progrem
-    Private Thread_0 As Thread
+    Private Thread_0 As New Thread(AddressOf Thread_repeat_mode_0)
     '
     Dim DI_Data As Integer
     Dim Do_Data As Integer
@@ -23,9 +23,9 @@ Partial Friend Class Operate02
     Dim retwait_Error_interrupt As Integer
     Dim retwait_Normal_interrupt As Integer
     Dim retwait_gpio_interrupt As Integer
-    Dim Thread_normal_int As Thread
-    Dim Thread_error_int As Thread
-    Dim Thread_gpio_int As Thread
+    Dim Thread_normal_int As New Thread(AddressOf Thread_wait_interrupt)
+    Dim Thread_error_int As New Thread(AddressOf Thread_wait_interrupt)
+    Dim Thread_gpio_int As New Thread(AddressOf Thread_wait_interrupt)
 
 	Public WithEvents Close_Renamed As System.Windows.Forms.Button
 	Public WithEvents Save_Config As System.Windows.Forms.Button

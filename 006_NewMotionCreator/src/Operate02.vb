@@ -427,69 +427,69 @@ Partial Friend Class Operate02
     ''' All of these arrays are indexed by global axis number (2 * Card + 0 or 1), so each needs at
     ''' least 2 * MAX_CARDS_PCI_8102 elements before Load_Config02 runs.
     ''' </summary>
-    Private alm_logic() As Integer
-    Private alm_mode() As Integer
-    Private inp_logic() As Integer
-    Private inp_enable() As Integer
-    Private SVON_logic() As Integer
-	Private LIMIT_Logic() As Integer
-	Public org_logic() As Integer
-	Public ez_logic() As Integer
-	Public ez_count() As Integer
-	Public Home_mode() As Integer
-	Public ERC_Out() As Integer
-	Private ltc_logic() As Integer
-	Private ltc_src() As Integer
-	Private pcs_logic() As Integer
-	Private erc_logic() As Integer
-	Private ERC_Pulse_Width() As Integer
-	Private sd_logic() As Integer
-	Private sd_enable() As Integer
-	Private sd_mode() As Integer
-	Private sd_latch() As Integer
+    Private alm_logic(32) As Integer
+    Private alm_mode(32) As Integer
+    Private inp_logic(32) As Integer
+    Private inp_enable(32) As Integer
+    Private SVON_logic(32) As Integer
+	Private LIMIT_Logic(32) As Integer
+	Public org_logic(32) As Integer
+	Public ez_logic(32) As Integer
+	Public ez_count(32) As Integer
+	Public Home_mode(32) As Integer
+	Public ERC_Out(32) As Integer
+	Private ltc_logic(32) As Integer
+	Private ltc_src(32) As Integer
+	Private pcs_logic(32) As Integer
+	Private erc_logic(32) As Integer
+	Private ERC_Pulse_Width(32) As Integer
+	Private sd_logic(32) As Integer
+	Private sd_enable(32) As Integer
+	Private sd_mode(32) As Integer
+	Private sd_latch(32) As Integer
 
-	Private PLS_outmode() As Integer
-	Private Feedback_Src() As Integer
-	Private PLS_Iptmode() As Integer
-	Private PLS_logic() As Integer
+	Private PLS_outmode(32) As Integer
+	Private Feedback_Src(32) As Integer
+	Private PLS_Iptmode(32) As Integer
+	Private PLS_logic(32) As Integer
 	''' <summary>
 	''' Double, so a fractional ratio from the file is kept. Load_Config02 turns 0 into 1.
 	''' </summary>
-	Private move_ratio() As Double
+	Private move_ratio(32) As Double
 	''' <summary>
 	''' Only even indices (2 * Card) are written, one per card.
 	''' </summary>
-	Private INT_enable() As Integer
-	Private int_factor() As Integer
-	Private Soft_Limit_enable() As Integer
-	Private Soft_Limit_mode() As Integer
-	Private Limit_mode() As Integer
+	Private INT_enable(32) As Integer
+	Private int_factor(32) As Integer
+	Private Soft_Limit_enable(32) As Integer
+	Private Soft_Limit_mode(32) As Integer
+	Private Limit_mode(32) As Integer
 	''' <summary>
 	''' Soft limit positions passed to B_8102_set_soft_limit, whether or not the limit is enabled.
 	''' </summary>
-	Private PLUS_Limit() As Double
-	Private NEG_Limit() As Double
-	Private FA_Speed() As Double
+	Private PLUS_Limit(32) As Double
+	Private NEG_Limit(32) As Double
+	Private FA_Speed(32) As Double
 
 	''' <summary>
 	''' Read from 8102MC.ini. It holds 0 when the key is missing there.
 	''' </summary>
-	Public Speed_range() As Double
-	Public Fix_speed_flag() As Integer
-	Public Single_axis_move_profile() As Integer
-	Private Single_axis_move_mode() As Integer
-	Private Single_axis_move_repeat_mode() As Integer
-    Private Single_axis_move_position_abs1() As Double
-	Private Single_axis_move_position_abs2() As Double
-	Private Single_axis_move_position_rel() As Double
-	Private Single_axis_move_speed_min() As Double
-    Public Single_axis_move_speed_max() As Double
-    Private Single_axis_move_time_acc() As Double
-	Private Single_axis_move_time_dec() As Double
-	Private Single_axis_move_s_vsacc() As Double
-	Private Single_axis_move_s_vsdec() As Double
-	Private Single_axis_move_delay() As Double
-	Public Manual_Pulser_move_input_mode() As Integer
-	Public Manual_Pulser_move_input_inverse() As Integer
+	Public Speed_range(32) As Double
+	Public Fix_speed_flag(32) As Integer
+	Public Single_axis_move_profile(32) As Integer
+	Private Single_axis_move_mode(32) As Integer
+	Private Single_axis_move_repeat_mode(32) As Integer
+    Private Single_axis_move_position_abs1(32) As Double
+	Private Single_axis_move_position_abs2(32) As Double
+	Private Single_axis_move_position_rel(32) As Double
+	Private Single_axis_move_speed_min(32) As Double
+    Public Single_axis_move_speed_max(32) As Double
+    Private Single_axis_move_time_acc(32) As Double
+	Private Single_axis_move_time_dec(32) As Double
+	Private Single_axis_move_s_vsacc(32) As Double
+	Private Single_axis_move_s_vsdec(32) As Double
+	Private Single_axis_move_delay(32) As Double
+	Public Manual_Pulser_move_input_mode(32) As Integer
+	Public Manual_Pulser_move_input_inverse(32) As Integer
 
 End Class

@@ -6,61 +6,61 @@ Partial Friend Class TwoDMotion02
     ''' They stay Nothing until sized, so they must hold at least 2 * MAX_CARDS_PCI_8102 entries
     ''' before Load_Config02 runs.
     ''' </summary>
-    Dim alm_logic() As Integer
-    Dim alm_mode() As Integer
-    Dim inp_logic() As Integer
-    Dim inp_enable() As Integer
+    Dim alm_logic(32) As Integer
+    Dim alm_mode(32) As Integer
+    Dim inp_logic(32) As Integer
+    Dim inp_enable(32) As Integer
 
-    Dim SVON_logic() As Integer
+    Dim SVON_logic(32) As Integer
 
-    Dim LIMIT_Logic() As Integer
-    Dim org_logic() As Integer
-    Dim ez_logic() As Integer
-    Dim ez_count() As Integer
-    Dim Home_mode() As Integer
-    Dim ERC_Out() As Integer
-    Dim ltc_logic() As Integer
-    Dim ltc_src() As Integer
-    Dim pcs_logic() As Integer
-    Dim erc_logic() As Integer
-    Dim ERC_Pulse_Width() As Integer
-    Dim sd_logic() As Integer
-    Dim sd_enable() As Integer
-    Dim sd_mode() As Integer
-    Dim sd_latch() As Integer
+    Dim LIMIT_Logic(32) As Integer
+    Dim org_logic(32) As Integer
+    Dim ez_logic(32) As Integer
+    Dim ez_count(32) As Integer
+    Dim Home_mode(32) As Integer
+    Dim ERC_Out(32) As Integer
+    Dim ltc_logic(32) As Integer
+    Dim ltc_src(32) As Integer
+    Dim pcs_logic(32) As Integer
+    Dim erc_logic(32) As Integer
+    Dim ERC_Pulse_Width(32) As Integer
+    Dim sd_logic(32) As Integer
+    Dim sd_enable(32) As Integer
+    Dim sd_mode(32) As Integer
+    Dim sd_latch(32) As Integer
     'move
-    Dim PLS_outmode() As Integer
-    Dim Feedback_Src() As Integer
-    Dim PLS_Iptmode() As Integer
-    Dim PLS_logic() As Integer
-    Dim move_ratio() As Double
+    Dim PLS_outmode(32) As Integer
+    Dim Feedback_Src(32) As Integer
+    Dim PLS_Iptmode(32) As Integer
+    Dim PLS_logic(32) As Integer
+    Dim move_ratio(32) As Double
     'int
-    Dim INT_enable() As Integer
-    Dim int_factor() As Integer
-    Dim Soft_Limit_enable() As Integer
-    Dim Soft_Limit_mode() As Integer
-    Dim Limit_mode() As Integer
-    Dim PLUS_Limit() As Double
-    Dim NEG_Limit() As Double
-    Dim FA_Speed() As Double
-    Dim Speed_range() As Double
-    Dim Single_axis_move_profile() As Integer
+    Dim INT_enable(32) As Integer
+    Dim int_factor(32) As Integer
+    Dim Soft_Limit_enable(32) As Integer
+    Dim Soft_Limit_mode(32) As Integer
+    Dim Limit_mode(32) As Integer
+    Dim PLUS_Limit(32) As Double
+    Dim NEG_Limit(32) As Double
+    Dim FA_Speed(32) As Double
+    Dim Speed_range(32) As Double
+    Dim Single_axis_move_profile(32) As Integer
     ''' <summary>
     ''' PIN23, PIN57 and the Two_axis_circular_move arrays are indexed by card number, so
     ''' MAX_CARDS_PCI_8102 entries are enough.
     ''' </summary>
-    Dim PIN23() As Integer
-    Dim PIN57() As Integer
-    Dim Two_axis_circular_move_end_pos1() As Double
-    Dim Two_axis_circular_move_end_pos2() As Double
-    Dim Two_axis_circular_move_center_pos1() As Double
-    Dim Two_axis_circular_move_center_pos2() As Double
-    Dim Two_axis_circular_move_speed_min() As Double
-    Dim Two_axis_circular_move_speed_max() As Double
-    Dim Two_axis_circular_move_time_acc() As Double
-    Dim Two_axis_circular_move_time_dec() As Double
-    Dim Two_axis_circular_move_s_vsacc() As Double
-    Dim Two_axis_circular_move_s_vsdec() As Double
+    Dim PIN23(32) As Integer
+    Dim PIN57(32) As Integer
+    Dim Two_axis_circular_move_end_pos1(32) As Double
+    Dim Two_axis_circular_move_end_pos2(32) As Double
+    Dim Two_axis_circular_move_center_pos1(32) As Double
+    Dim Two_axis_circular_move_center_pos2(32) As Double
+    Dim Two_axis_circular_move_speed_min(32) As Double
+    Dim Two_axis_circular_move_speed_max(32) As Double
+    Dim Two_axis_circular_move_time_acc(32) As Double
+    Dim Two_axis_circular_move_time_dec(32) As Double
+    Dim Two_axis_circular_move_s_vsacc(32) As Double
+    Dim Two_axis_circular_move_s_vsdec(32) As Double
     ''' <summary>
     ''' Reads per-card and per-axis settings from two ini files under WinDir, then applies them to
     ''' every card whose status flag is set. Cards without that flag are skipped, so their array

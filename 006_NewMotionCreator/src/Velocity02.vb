@@ -89,7 +89,7 @@ Friend Class Velocity02
         If Not DefInstance.IsInitializing Then Exit Sub
         ' The displayed speed is always positive, so the axis direction gives it a sign: text
         ' "1500" with direction -1 plots -1500. CDbl raises an error if the text is not numeric.
-        data = CDbl(Operate02.DefInstance.Show_Vel.Text) * Operate02a.move_direction(intChoiceAxisNo)
+        data = CDbl(Operate02a.Show_Vel.Text) * Operate02a.move_direction(intChoiceAxisNo)
         AxDChart1.PlotChart(data)
     End Sub
 End Class

@@ -209,6 +209,7 @@ Public Class frmTreeView
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
             MakeItemSameRoot("2D-Motion", 6)
+            MakeItemSameRoot("XY-Interpolation", 6)
         End If
 
         If Total_CARDS_PCI_8144 <> 0 Then
@@ -687,6 +688,18 @@ Public Class frmTreeView
                         TwoDMotion02a.Show()
                     End If
                     bolTwoDMotion02a = True
+                ElseIf (TreeViewCardNo = "XY-Interpolation") Then
+                    'XYInterpolation02
+                    If bolXYInterpolation02a Then
+                        XYInterpolation02a.Show()
+                    Else
+                        XYInterpolation02a = New XYInterpolation02()
+                        XYInterpolation02a.MdiParent = frmTreeView0.MdiParent
+                        XYInterpolation02a.Location = New Point(260, 0)
+                        XYInterpolation02a.Size = New Size(760, 650)
+                        XYInterpolation02a.Show()
+                    End If
+                    bolXYInterpolation02a = True
                 Else
                     'Pic02
                     If bolfrmPic02a Then
@@ -1155,6 +1168,10 @@ Public Class frmTreeView
         If bolTwoDMotion02a Then
             TwoDMotion02a.Close()
             bolTwoDMotion02a = False
+        End If
+        If bolXYInterpolation02a Then
+            XYInterpolation02a.Close()
+            bolXYInterpolation02a = False
         End If
         If bolTwoDMotion58a Then
             TwoDMotion58a.Close()

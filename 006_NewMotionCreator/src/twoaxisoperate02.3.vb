@@ -7,7 +7,7 @@ Partial Friend Class twoaxisoperate02
 	''' intChoiceAxisNo2. Both axes share the same arrays, so each array must be large enough for
 	''' the higher of the two chosen axis numbers.
 	''' </summary>
-	Dim move_direction() As Integer
+	Dim move_direction(32) As Integer
 	''' <summary>
 	''' The card and axis number of the first axis the form drives. intChoiceCardNo2 and
 	''' intChoiceAxisNo2 hold the same for the second axis.
@@ -23,7 +23,7 @@ Partial Friend Class twoaxisoperate02
 	''' <summary>
 	''' Slot 0 holds the signed speed of the first axis and slot 1 that of the second.
 	''' </summary>
-	Dim velcityarray() As Double
+	Dim velcityarray(1) As Double
 	''' <summary>
 	''' Thread_0 and Thread_1 are aborted when the form closes, after both axes have been told to
 	''' stop.

@@ -4,62 +4,62 @@ Partial Friend Class twoaxisoperate02
     ''' Every per-axis array is indexed by global axis number: card i owns axes 2*i and 2*i+1. Each
     ''' array must therefore hold at least 2*MAX_CARDS_PCI_8102 entries before Load_Config02 runs.
     ''' </summary>
-    Private alm_logic() As Integer
-    Private alm_mode() As Integer
-    Private inp_logic() As Integer
-    Private inp_enable() As Integer
-    Private SVON_logic() As Integer
-    Private LIMIT_Logic() As Integer
-    Private org_logic() As Integer
-    Private ez_logic() As Integer
-    Private ez_count() As Integer
-    Private Home_mode() As Integer
-    Private ERC_Out() As Integer
-    Private ltc_logic() As Integer
-    Private ltc_src() As Integer
-    Private pcs_logic() As Integer
-    Private erc_logic() As Integer
-    Private ERC_Pulse_Width() As Integer
-    Private sd_logic() As Integer
-    Private sd_enable() As Integer
-    Private sd_mode() As Integer
-    Private sd_latch() As Integer
+    Private alm_logic(32) As Integer
+    Private alm_mode(32) As Integer
+    Private inp_logic(32) As Integer
+    Private inp_enable(32) As Integer
+    Private SVON_logic(32) As Integer
+    Private LIMIT_Logic(32) As Integer
+    Private org_logic(32) As Integer
+    Private ez_logic(32) As Integer
+    Private ez_count(32) As Integer
+    Private Home_mode(32) As Integer
+    Private ERC_Out(32) As Integer
+    Private ltc_logic(32) As Integer
+    Private ltc_src(32) As Integer
+    Private pcs_logic(32) As Integer
+    Private erc_logic(32) As Integer
+    Private ERC_Pulse_Width(32) As Integer
+    Private sd_logic(32) As Integer
+    Private sd_enable(32) As Integer
+    Private sd_mode(32) As Integer
+    Private sd_latch(32) As Integer
 
-    Private PLS_outmode() As Integer
-    Private Feedback_Src() As Integer
-    Private PLS_Iptmode() As Integer
-    Private PLS_logic() As Integer
+    Private PLS_outmode(32) As Integer
+    Private Feedback_Src(32) As Integer
+    Private PLS_Iptmode(32) As Integer
+    Private PLS_logic(32) As Integer
 
-    Private move_ratio() As Double
+    Private move_ratio(32) As Double
 
-    Private INT_enable() As Integer
-    Private int_factor() As Integer
-    Private Soft_Limit_enable() As Integer
-    Private Soft_Limit_mode() As Integer
-    Private Limit_mode() As Integer
-    Private PLUS_Limit() As Double
-    Private NEG_Limit() As Double
-    Private FA_Speed() As Double
-    Private Speed_range() As Double
-    Private Fix_speed_flag() As Integer
+    Private INT_enable(32) As Integer
+    Private int_factor(32) As Integer
+    Private Soft_Limit_enable(32) As Integer
+    Private Soft_Limit_mode(32) As Integer
+    Private Limit_mode(32) As Integer
+    Private PLUS_Limit(32) As Double
+    Private NEG_Limit(32) As Double
+    Private FA_Speed(32) As Double
+    Private Speed_range(32) As Double
+    Private Fix_speed_flag(32) As Integer
 
-    Private Single_axis_move_profile() As Integer
+    Private Single_axis_move_profile(32) As Integer
     'axis control mode
-    Private Single_axis_move_mode() As Integer
-    Private Single_axis_move_repeat_mode() As Integer
-    Private Single_axis_move_position_abs1() As Double
-    Private Single_axis_move_position_abs2() As Double
-    Private Single_axis_move_position_rel() As Double
+    Private Single_axis_move_mode(32) As Integer
+    Private Single_axis_move_repeat_mode(32) As Integer
+    Private Single_axis_move_position_abs1(32) As Double
+    Private Single_axis_move_position_abs2(32) As Double
+    Private Single_axis_move_position_rel(32) As Double
     'speed
-    Private Single_axis_move_speed_min() As Double
-    Private Single_axis_move_speed_max() As Double
+    Private Single_axis_move_speed_min(32) As Double
+    Private Single_axis_move_speed_max(32) As Double
     'acc
-    Private Single_axis_move_time_acc() As Double
-    Private Single_axis_move_time_dec() As Double
+    Private Single_axis_move_time_acc(32) As Double
+    Private Single_axis_move_time_dec(32) As Double
     'vs acc
-    Private Single_axis_move_s_vsacc() As Double
-    Private Single_axis_move_s_vsdec() As Double
-    Private Single_axis_move_delay() As Double
+    Private Single_axis_move_s_vsacc(32) As Double
+    Private Single_axis_move_s_vsdec(32) As Double
+    Private Single_axis_move_delay(32) As Double
     ''' <summary>
     ''' Reads each installed card's axis settings from two INI files in the Windows folder and
     ''' programs the card. The first pass reads 8102.ini only. The second pass reads 8102MC.ini,
