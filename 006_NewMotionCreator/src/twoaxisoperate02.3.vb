@@ -28,8 +28,8 @@ Partial Friend Class twoaxisoperate02
 	''' Thread_0 and Thread_1 are aborted when the form closes, after both axes have been told to
 	''' stop.
 	''' </summary>
-	Dim Thread_0 As System.Threading.Thread
-	Dim Thread_1 As System.Threading.Thread
+	Dim Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+	Dim Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
 
     Public WithEvents Command_Position_1 As System.Windows.Forms.TextBox
     Public WithEvents cmd_STOP_1 As System.Windows.Forms.Button
