@@ -1,0 +1,221 @@
+Option Strict Off
+Option Explicit On
+Partial Friend Class TwoDMotion02
+    Inherits System.Windows.Forms.Form
+
+    Private Sub C_XFYF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseDown
+        If OpMode = 2 Then
+            Jog = 1
+        End If
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("C_XFYF")
+        End If
+    End Sub
+
+    Private Sub C_XFYF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseUp
+        Jog = 0
+        If JogType = 2 Then
+            Call B_8102_sd_stop(intChoiceAxisNo1, 0.1)
+            Call B_8102_sd_stop(intChoiceAxisNo2, 0.1)
+        End If
+    End Sub
+
+    Private Sub C_XBYF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYF.MouseDown
+        If OpMode = 2 Then
+            Jog = 2
+        End If
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("C_XBYF")
+        End If
+    End Sub
+
+    Private Sub C_XBYF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYF.MouseUp
+        Jog = 0
+        If JogType = 2 Then
+            Call B_8102_sd_stop(intChoiceAxisNo1, 0.1)
+            Call B_8102_sd_stop(intChoiceAxisNo2, 0.1)
+        End If
+    End Sub
+
+    Private Sub C_XBYB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYB.MouseDown
+        If OpMode = 2 Then
+            Jog = 3
+        End If
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("C_XBYB")
+        End If
+    End Sub
+
+    Private Sub C_XBYB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYB.MouseUp
+        Jog = 0
+        If JogType = 2 Then
+            Call B_8102_sd_stop(intChoiceAxisNo1, 0.1)
+            Call B_8102_sd_stop(intChoiceAxisNo2, 0.1)
+        End If
+    End Sub
+
+    Private Sub C_XFYB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYB.MouseDown
+        If OpMode = 2 Then
+            Jog = 4
+        End If
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("C_XFYB")
+        End If
+    End Sub
+
+    Private Sub C_XFYB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYB.MouseUp
+        Jog = 0
+        If JogType = 2 Then
+            Call B_8102_sd_stop(intChoiceAxisNo1, 0.1)
+            Call B_8102_sd_stop(intChoiceAxisNo2, 0.1)
+        End If
+    End Sub
+
+    ' Span (SX, SY) and offset (SXO, SYO) of the XY plot in units of 1000 pulses, as TwoDMotion32 sets them.
+    Private Sub Scope_Range()
+        XRatio = (SXO.Maximum - SXO.LargeChange + 1 - SXO.Value) / (SXO.Maximum - SXO.LargeChange + 1)
+        YRatio = (SYO.Maximum - SYO.LargeChange + 1 - SYO.Value) / (SYO.Maximum - SYO.LargeChange + 1)
+        Scope.XAxis.Maximum = (2 * SX.Value) * XRatio
+        Scope.XAxis.Minimum = (-2 * SX.Value) * (1 - XRatio)
+        Scope.YAxis.Maximum = (2 * SY.Value) * YRatio
+        Scope.YAxis.Minimum = (-2 * SY.Value) * (1 - YRatio)
+    End Sub
+
+    Private Sub SX_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles SX.Scroll, SY.Scroll, SXO.Scroll, SYO.Scroll
+        sender.Value = e.NewValue
+        Call Scope_Range()
+    End Sub
+
+    ' Center: puts zero back in the middle of the plot and redraws the path kept so far.
+    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
+        SXO.Value = (SXO.Maximum - SXO.LargeChange + 1) / 2
+        SYO.Value = (SYO.Maximum - SYO.LargeChange + 1) / 2
+        Call Scope_Range()
+        Scope.ClearPlots()
+        RunPPdataCount = 0
+        bolcenter = True
+    End Sub
+
+    Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
+        If (cbo_Operation_Mode.SelectedIndex = 0) Then
+            labDistance1.Text = "Position X:"
+            labDistance2.Text = "Position Y:"
+        Else
+            labDistance1.Text = "Distance X:"
+            labDistance2.Text = "Distance Y:"
+        End If
+    End Sub
+
+    Private Sub B_CJog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles B_CJog.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("B_CJog")
+        End If
+    End Sub
+
+    Private Sub B_IJog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles B_IJog.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("B_IJog")
+        End If
+    End Sub
+
+    Private Sub C_Clear_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_Clear.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("C_Clear")
+        End If
+    End Sub
+
+    Private Sub C_Clear_Command_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_Clear_Command.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("C_Clear_Command")
+        End If
+    End Sub
+
+    Private Sub Close_Renamed_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Close_Renamed.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("Close_Renamed")
+        End If
+    End Sub
+
+    Private Sub Home_Backward_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Home_Backward.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("Home_Backward")
+        End If
+    End Sub
+
+    Private Sub Home_Forward_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Home_Forward.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("Home_Forward")
+        End If
+    End Sub
+
+    Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("Next_Card")
+        End If
+    End Sub
+
+    Private Sub Save_Config_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Save_Config.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("Save_Config")
+        End If
+    End Sub
+
+    Private Sub T_CmdX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CmdX.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("T_CmdX")
+        End If
+    End Sub
+
+    Private Sub T_CurX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CurX.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("T_CurX")
+        End If
+    End Sub
+
+    Private Sub T_CurY_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CurY.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("T_CurY")
+        End If
+    End Sub
+
+    Private Sub T_JogMVel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogMVel.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("T_JogMVel")
+        End If
+    End Sub
+
+    Private Sub T_JogSVel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogSVel.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("T_JogSVel")
+        End If
+    End Sub
+
+    Private Sub T_JogTacc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogTacc.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("T_JogTacc")
+        End If
+    End Sub
+
+    Private Sub btnClearPlots_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnClearPlots.MouseDown
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            Call frmhelp_txt("btnClearPlots")
+        End If
+    End Sub
+
+End Class
