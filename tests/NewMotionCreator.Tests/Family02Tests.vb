@@ -252,10 +252,12 @@ Public Class Family02Tests
         f.Distance2.Text = "1000"
         Raise(f, "DBoolean1_MouseDownEvent", f.DBoolean1, New _DDBooleanEvents_MouseDownEvent(1, 0, 0, 0))
         Assert.Equal(1000.0, Called("B_8102_start_tr_move_xy", card, 3))
+        Raise(f, "DBoolean1_MouseUpEvent", f.DBoolean1, New _DDBooleanEvents_MouseUpEvent(1, 0, 0, 0))
         f.O_Mode1.Checked = True                                     ' arc
         f.Pos_Center_X.Text = "500"
         Raise(f, "DBoolean1_MouseDownEvent", f.DBoolean1, New _DDBooleanEvents_MouseDownEvent(1, 0, 0, 0))
         Assert.Equal(500.0, Called("B_8102_start_tr_arc_xy", card, 2))
+        Raise(f, "DBoolean1_MouseUpEvent", f.DBoolean1, New _DDBooleanEvents_MouseUpEvent(1, 0, 0, 0))
         f.O_Mode2.Checked = True
         f.O_Mode0.Checked = True
         Raise(f, "Home_Forward_Click", f, EventArgs.Empty)
