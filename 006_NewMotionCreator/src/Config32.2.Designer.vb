@@ -1,6 +1,11 @@
 Partial Friend Class Config32
     Inherits System.Windows.Forms.Form
 #Region "Windows 窗体设计器生成的代码 "
+    Friend WithEvents Frame22 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Private components As System.ComponentModel.IContainer
     Public WithEvents MPIM_4X_AB_Phase_Mode As System.Windows.Forms.RadioButton
     Public WithEvents Frame21 As System.Windows.Forms.GroupBox
 	Public WithEvents HM_ORG_ILS As System.Windows.Forms.RadioButton

@@ -2,6 +2,30 @@ Option Strict Off
 Option Explicit On
 Partial Friend Class Config32
     Inherits System.Windows.Forms.Form
+    Private Shared m_vb6FormDefInstance As Config32
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    Public Shared Property DefInstance() As Config32
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Config32()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As Config32)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInitializing = value
+        End Set
+    End Property
     ''' <summary>
     ''' Per-axis settings indexed by intChoiceAxisNo, read by ConfigurateData on every timer tick.
     ''' The help snippets in frmhelp_txt show the code each option stands for.

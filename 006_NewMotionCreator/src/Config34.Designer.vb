@@ -1,8 +1,52 @@
 Option Strict Off
 Option Explicit On
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class Config34
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
+    Friend WithEvents Close_Renamed As System.Windows.Forms.Button
+    Friend WithEvents Configurate_Axis_Label As System.Windows.Forms.Label
+    Friend WithEvents Configurate_Card_Label As System.Windows.Forms.Label
+    Friend WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame13 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame14 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame15 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame16 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame17 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame18 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame19 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame20 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame21 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame22 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Save_Config As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Private components As System.ComponentModel.IContainer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)

@@ -1,6 +1,30 @@
 Partial Friend Class Config34
 	Inherits System.Windows.Forms.Form
 	'PCI-8134
+    Private Shared m_vb6FormDefInstance As Config34
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    Public Shared Property DefInstance() As Config34
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Config34()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As Config34)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInitializing = value
+        End Set
+    End Property
 	
 	Public PLS_outmode_340() As Byte
 	''' <summary>

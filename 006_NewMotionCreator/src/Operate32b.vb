@@ -3,6 +3,30 @@ Option Explicit On
 
 Partial Friend Class Operate32
     Inherits System.Windows.Forms.Form
+    Private Shared m_vb6FormDefInstance As Operate32
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    Public Shared Property DefInstance() As Operate32
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Operate32()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As Operate32)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInitializing = value
+        End Set
+    End Property
 
     ''' <summary>
     ''' Per-axis settings and status. The help samples index these arrays by intChoiceAxisNo, so

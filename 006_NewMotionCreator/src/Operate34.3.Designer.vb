@@ -1,6 +1,19 @@
 Partial Class Operate34
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
+    Friend WithEvents DBoolean1 As AxBelbeLia.AxDBoolean
+    Friend WithEvents Distance As System.Windows.Forms.TextBox
+    Friend WithEvents Frame10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Position1 As System.Windows.Forms.TextBox
+    Friend WithEvents Position2 As System.Windows.Forms.TextBox
+    Friend WithEvents Repeat_Mode_OFF As System.Windows.Forms.RadioButton
+    Friend WithEvents Repeat_Mode_ON As System.Windows.Forms.RadioButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Vel_S_Curve As System.Windows.Forms.RadioButton
+    Friend WithEvents Vel_T_Curve As System.Windows.Forms.RadioButton
+    Private components As System.ComponentModel.IContainer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.components = New System.ComponentModel.Container
 		Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Operate34))

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Operate34
     Inherits System.Windows.Forms.Form
     Public WithEvents Label16 As System.Windows.Forms.Label

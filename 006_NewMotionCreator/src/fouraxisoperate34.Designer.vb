@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class fouraxisoperate34
 	Inherits System.Windows.Forms.Form
 #Region "Windows 窗体设计器生成的代码 "

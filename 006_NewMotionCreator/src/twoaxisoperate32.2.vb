@@ -25,6 +25,7 @@ Partial Friend Class twoaxisoperate32
     Public MANU_iptmode_320() As Byte
     Public INT_factor_320() As Integer
     Public SCALING_factor_ratio_320() As Double
+    Public OP_mode_320() As Byte
 	
     Public Pos_Err_Range() As Double
     Public Move_Mode() As Byte
@@ -58,6 +59,12 @@ Partial Friend Class twoaxisoperate32
     Dim switch4 As Boolean
     Public enc_ratio32() As Double
     Private m_IsInitializing As Boolean
+    Dim timer1go As Boolean
+    Dim velcityarray(1) As Double
+    ' OLE colours (0x00BBGGRR) of VB6's vbRed, vbGreen and vbBlack, for ColorTranslator.FromOle.
+    Const vbRed As Integer = &HFF
+    Const vbGreen As Integer = &HFF00
+    Const vbBlack As Integer = &H0
 
     Public WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
