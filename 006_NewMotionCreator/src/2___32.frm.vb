@@ -5,7 +5,7 @@ Partial Friend Class twoaxisoperate32
     ''' Every handler here does nothing unless DefInstance.IsInitializing is True; Close clears it
     ''' so that events raised during teardown write nothing.
     ''' </summary>
-    Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         ' para_flag is 1 while a card or axis switch is in progress, so text changes made then are
@@ -26,7 +26,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -41,14 +41,14 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         ' Only the button that became checked writes the mode, so the partner's unchecking event
         ' changes nothing.
         If sender.Checked Then Repeat_Mode(intChoiceAxisNo2) = 0
     End Sub
 
-    Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If sender.Checked Then Repeat_Mode(intChoiceAxisNo2) = 1
     End Sub
@@ -186,14 +186,14 @@ error01:
         MsgBox("Save to " & WinDir & "\8132.par")
     End Sub
 
-    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         'System Configuration
         bolInRWData = True
         Save_Config32()
         bolInRWData = False
     End Sub
 
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         'System Configuration
         boltwoaxisoperate32a = False
         DefInstance.IsInitializing = False
@@ -204,7 +204,7 @@ error01:
 
     End Sub
 
-    Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -221,7 +221,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -257,11 +257,11 @@ error01:
         Return CType(src.Clone(), System.Array)
     End Function
 
-    Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearPlots.Click
         DChart1.ClearPlots()
     End Sub
 
-    Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -276,7 +276,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -291,7 +291,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -306,7 +306,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -321,7 +321,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Move_Delay_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -339,7 +339,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Move_Delay_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
@@ -354,7 +354,7 @@ error01:
         errmeg = MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         ' Only the newly checked button acts. Curve mode 0 disables the S-curve fields and mode 1
         ' enables them.
@@ -370,7 +370,7 @@ error01:
         End If
     End Sub
 
-    Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If sender.Checked Then
             Curve_Mode(intChoiceAxisNo2) = 0
@@ -388,7 +388,7 @@ error01:
     ''' <summary>
     ''' Curve mode 1 enables the S-curve acceleration and deceleration boxes so they can be edited.
     ''' </summary>
-    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If sender.Checked Then
             Curve_Mode(intChoiceAxisNo1) = 1
@@ -402,7 +402,7 @@ error01:
         End If
     End Sub
 
-    Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If sender.Checked Then
             Curve_Mode(intChoiceAxisNo2) = 1
@@ -416,7 +416,7 @@ error01:
         End If
     End Sub
 
-    Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
         If DefInstance.IsInitializing = False Then Exit Sub
         ' para_flag stays 1 through ConfigurateData1 and DisplayData and is reset only at the end.
         ' Any TextChanged raised in between returns before writing into the parameter arrays.
@@ -435,7 +435,7 @@ error01:
         para_flag = 0
     End Sub
 
-    Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis_1.Click
         If DefInstance.IsInitializing = False Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo1
@@ -452,105 +452,105 @@ error01:
         para_flag = 0
     End Sub
 
-    Private Sub Start_Velocity_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         ' Only the right button opens help. The string passed is the control's own name, which
         ' serves as the help key.
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Start_Velocity_1")
     End Sub
 
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Maximum_Velocity_1")
     End Sub
 
-    Private Sub Move_Delay_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Move_Delay_1")
     End Sub
 
-    Private Sub T_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Acceleration_1")
     End Sub
 
-    Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Deceleration_1")
     End Sub
 
-    Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Acceleration_1")
     End Sub
 
-    Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Deceleration_1")
     End Sub
 
-    Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Distance1")
     End Sub
 
-    Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Next_Card_1")
     End Sub
 
-    Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Next_Axis_1")
     End Sub
 
-    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Vel_T_Curve_1")
     End Sub
 
-    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Vel_S_Curve_1")
     End Sub
 
 
-    Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Start_Velocity_2")
     End Sub
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Maximum_Velocity_2")
     End Sub
 
-    Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Move_Delay_2")
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Acceleration_2")
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Deceleration_2")
     End Sub
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Acceleration_2")
     End Sub
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Deceleration_2")
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Distance2")
     End Sub

@@ -221,7 +221,7 @@ Partial Friend Class Config32
         frmhelpa.TextBox1.Text = txtfrmhelp
     End Sub
 
-    Private Sub Config32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Config32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         ' Clearing IsInitializing makes Timer1_Tick return at once. The timer itself is not
         ' stopped here.
         bolConfig32a = False

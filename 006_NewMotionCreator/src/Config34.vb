@@ -247,7 +247,7 @@ Partial Friend Class Config34
 	''' Clearing IsInitializing makes Timer1_Tick exit at once, so the closed form stops writing
 	''' settings to the card.
 	''' </summary>
-	Private Sub Config34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Config34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		bolConfig34a = False
 		DefInstance.IsInitializing = False
 	End Sub
@@ -279,7 +279,7 @@ Partial Friend Class Config34
 	''' Ticks act only for a PCI-8134 card and only while IsInitializing is True. Each tick writes
 	''' all settings again, then reads and shows the status of the same axis.
 	''' </summary>
-	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		Dim io_sts As Integer
 		If (ChoiceCardType = "PCI-8134") Then
 			' Settings are applied only while this flag is True, and closing the form sets it to

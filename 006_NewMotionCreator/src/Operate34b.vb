@@ -74,25 +74,25 @@ Partial Friend Class Operate34
     ''' Only a right mouse button press shows help; other buttons fall through without changing the
     ''' help window.
     ''' </summary>
-    Private Sub SVON_High_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SVON_High_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SVON_High.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("SVON_High")
 
     End Sub
-    Private Sub SVON_Low_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SVON_Low_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SVON_Low.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("SVON_Low")
 
     End Sub
-    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Next_Card")
 
     End Sub
-    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Next_Axis")
@@ -102,12 +102,12 @@ Partial Friend Class Operate34
     ''' The ActiveX event exposes the button as e.button. Option Strict Off lets it be compared
     ''' directly with MouseButtons.Right.
     ''' </summary>
-    Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.button = MouseButtons.Right Then frmhelp_txt("DBoolean3")
     End Sub
-    Private Sub Int_Occur_Lab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Int_Occur_Lab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Int_Occur_Lab.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Int_Occur_Lab")

@@ -488,14 +488,14 @@ Partial Friend Class fouraxisoperate34
 		End If
 	End Sub
 	
-	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("cmd_STOP_1")
 		End If
 	End Sub
 	
-	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("cmd_STOP_2")
@@ -522,14 +522,14 @@ Partial Friend Class fouraxisoperate34
 	''' <summary>
 	''' Same right-click help pattern, keyed by "Command_Position_1".
 	''' </summary>
-	Private Sub Command_Position_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Command_Position_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Command_Position_1")
 		End If
 	End Sub
 	
-	Private Sub Command_Position_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Command_Position_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_2.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Command_Position_2")
@@ -539,14 +539,14 @@ Partial Friend Class fouraxisoperate34
 	''' <summary>
 	''' Same right-click help pattern, keyed by "Show_Vel_1".
 	''' </summary>
-	Private Sub Show_Vel_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Show_Vel_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Show_Vel_1")
 		End If
 	End Sub
 	
-	Private Sub Show_Vel_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Show_Vel_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Show_Vel_2")

@@ -33,7 +33,7 @@ Partial Friend Class fouraxisoperate34
 		End Set
 	End Property
 
-	Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' While axis 1 moves, card and axis selection, save and close are disabled so the moving
 		' axis cannot be reselected or reconfigured. Only the matching stop button re-enables
@@ -49,7 +49,7 @@ Partial Friend Class fouraxisoperate34
 		stratmove(0, 1)
 	End Sub
 
-	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' para_flag stays 1 while the new axis is configured and displayed, and goes back to 0
 		' afterwards.
@@ -78,7 +78,7 @@ Partial Friend Class fouraxisoperate34
 		para_flag = 0
 	End Sub
 
-	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' Slot 1's move flag and its axis's repeat mode are cleared together with the stop.
 		in_move(0) = 0
@@ -97,7 +97,7 @@ Partial Friend Class fouraxisoperate34
 		Close_Renamed.Enabled = True
 	End Sub
 
-	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Next_Card_1.Enabled = False
 		Next_Axis_1.Enabled = False
@@ -110,7 +110,7 @@ Partial Friend Class fouraxisoperate34
 		stratmove(0, 0)
 	End Sub
 
-	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' While axis 2 moves, its selection, save and close are disabled until its stop button is
 		' pressed.
@@ -125,7 +125,7 @@ Partial Friend Class fouraxisoperate34
 		stratmove(1, 0)
 	End Sub
 
-	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		in_move(1) = 0
 		ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo2) = 0
@@ -142,7 +142,7 @@ Partial Friend Class fouraxisoperate34
 		Close_Renamed.Enabled = True
 	End Sub
 
-	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Next_Card_2.Enabled = False
 		Next_Axis_2.Enabled = False
@@ -154,7 +154,7 @@ Partial Friend Class fouraxisoperate34
 		stratmove(1, 1)
 	End Sub
 
-	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo2
@@ -178,7 +178,7 @@ Partial Friend Class fouraxisoperate34
 		para_flag = 0
 	End Sub
 
-	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		cbo_Operation_Mode_1.SelectedIndex = 1
 		cbo_Operation_Mode_2.SelectedIndex = 1
 		cbo_Operation_Mode_3.SelectedIndex = 1

@@ -348,7 +348,7 @@ Partial Friend Class fouraxisoperate34
     ''' axes. It also re-enables a panel's controls once its single move ends. Work is done only for
     ''' the PCI-8134 card type while DefInstance.IsInitializing is true.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim i As Integer
         Dim temp_double_cur_vel As Double
 

@@ -164,7 +164,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub Maximum_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Maximum_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -206,7 +206,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub T_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -223,7 +223,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub T_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -238,7 +238,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -254,7 +254,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Maximum_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Maximum_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -283,7 +283,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -298,7 +298,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
@@ -315,7 +315,7 @@ Start_tLimit_err:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Checked. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		If eventSender.Checked Then
@@ -323,7 +323,7 @@ Start_tLimit_err:
 		End If
 	End Sub
 
-	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Checked. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		If eventSender.Checked Then

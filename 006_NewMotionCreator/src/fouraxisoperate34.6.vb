@@ -88,7 +88,7 @@ Partial Friend Class fouraxisoperate34
         in_move(3) = 0
     End Sub
         
-    Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
         ' Handlers act only while DefInstance.IsInitializing is True. Close_Renamed_Click clears
         ' it before closing, so events raised afterwards return here.
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
@@ -115,7 +115,7 @@ Errblk:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -348,7 +348,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -366,7 +366,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -375,7 +375,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -384,7 +384,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -393,7 +393,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -402,7 +402,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -447,7 +447,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -456,7 +456,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -474,7 +474,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -483,7 +483,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -492,7 +492,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -501,7 +501,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -510,7 +510,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -519,7 +519,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Next_Card_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -528,7 +528,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Next_Axis_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -537,7 +537,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -546,7 +546,7 @@ Errblk:
         End If
     End Sub
 
-    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
         If fouraxisoperate34.DefInstance.IsInitializing = False Then
             Exit Sub
         End If

@@ -258,7 +258,7 @@ ErrHandler:
     ''' Stops motion on all four axes before aborting the workers. The workers could otherwise keep
     ''' driving the card while the screen goes away.
     ''' </summary>
-    Private Sub fouraxisoperate34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub fouraxisoperate34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         ' Each axis gets the same stop call with 0.1 as the second argument. An axis number that
         ' two panels share is stopped twice.
         Call Pci_8134.v_stop(intChoiceAxisNo1, 0.1)

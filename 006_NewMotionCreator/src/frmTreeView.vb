@@ -157,6 +157,7 @@ Public Class frmTreeView
             TreeView1.SelectedNode = NewNodeCardFuncNode8132
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
+            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Four axes per card. Card 2 has Axis 8 to 11.
@@ -561,6 +562,18 @@ Public Class frmTreeView
                         twoaxisoperate32a.Show()
                     End If
                     boltwoaxisoperate32a = True
+                ElseIf (TreeViewCardNo = "2D-Motion") Then
+                    'TwoDMotion32
+                    If bolTwoDMotion32a Then
+                        TwoDMotion32a.Show()
+                    Else
+                        TwoDMotion32a = New TwoDMotion32()
+                        TwoDMotion32a.MdiParent = frmTreeView0.MdiParent
+                        TwoDMotion32a.Location = New Point(260, 0)
+                        TwoDMotion32a.Size = New Size(760, 650)
+                        TwoDMotion32a.Show()
+                    End If
+                    bolTwoDMotion32a = True
                 Else
                     'Pic32
                     If bolfrmPic32a Then
@@ -1155,6 +1168,10 @@ Public Class frmTreeView
         If bolTwoDMotion02a Then
             TwoDMotion02a.Close()
             bolTwoDMotion02a = False
+        End If
+        If bolTwoDMotion32a Then
+            TwoDMotion32a.Close()
+            bolTwoDMotion32a = False
         End If
         If bolTwoDMotion58a Then
             TwoDMotion58a.Close()

@@ -108,7 +108,7 @@ Partial Friend Class twoaxisoperate32
         End Set
     End Property
 
-    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' While an axis moves, its selection buttons, its parameter frame, both of its move
         ' buttons, Save and Close are disabled. Only the matching stop handler enables them again,
@@ -125,7 +125,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(0, 1) 'move up
     End Sub
 
-    Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' para_flag stays 1 only while the new axis is configured and shown, and is cleared
         ' afterwards.
@@ -147,7 +147,7 @@ Partial Friend Class twoaxisoperate32
         para_flag = 0
     End Sub
 
-    Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' in_move is indexed by side, not by axis. Slot 0 belongs to side 1 and slot 1 to side 2.
         in_move(0) = 0
@@ -165,7 +165,7 @@ Partial Friend Class twoaxisoperate32
         Close_Renamed.Enabled = True
     End Sub
 
-    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
@@ -177,7 +177,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(0, 0) 'move down
     End Sub
 
-    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
@@ -189,7 +189,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(1, 0) 'move down
     End Sub
 
-    Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' Slot 1 belongs to side 2, matching stratmove(1, ...).
         in_move(1) = 0
@@ -206,7 +206,7 @@ Partial Friend Class twoaxisoperate32
         Close_Renamed.Enabled = True
     End Sub
 
-    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
@@ -218,7 +218,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(1, 1) 'move up
     End Sub
 
-    Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo2
@@ -236,7 +236,7 @@ Partial Friend Class twoaxisoperate32
         para_flag = 0
     End Sub
 
-    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1
         ' Each card has two axes, so axis = card * 2 + 0 or 1. With 12 cards, both sides start on

@@ -439,7 +439,7 @@ Partial Friend Class twoaxisoperate32
     ''' two repeat modes read different counters. Absolute targets are measured from this new zero
     ''' afterward.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Feedback position counter.
         Call Pci_8132.B_8132_set_position(intChoiceAxisNo1, 0)
         ' Command counter; zeroing only one of the two would leave them offset by the old
@@ -450,7 +450,7 @@ Partial Friend Class twoaxisoperate32
     ''' <summary>
     ''' Same reset for the second axis.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Call Pci_8132.B_8132_set_position(intChoiceAxisNo2, 0)
         Call Pci_8132.B_8132_set_command(intChoiceAxisNo2, 0)
     End Sub
@@ -462,7 +462,7 @@ Partial Friend Class twoaxisoperate32
     ''' unchecked; only the newly checked one acts. sender is read late-bound, so this compiles only
     ''' with Option Strict Off.
     ''' </summary>
-    Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
         ' Acts only while DefInstance.IsInitializing is True; otherwise the change reaches neither
         ' SVON_State nor the card.
         If DefInstance.IsInitializing Then
@@ -477,7 +477,7 @@ Partial Friend Class twoaxisoperate32
     ''' <summary>
     ''' Servo off for the first axis: writes 0 to both SVON_State and the card.
     ''' </summary>
-    Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
         If DefInstance.IsInitializing Then
             If sender.Checked Then
                 SVON_State(intChoiceAxisNo1) = 0
@@ -489,7 +489,7 @@ Partial Friend Class twoaxisoperate32
     ''' <summary>
     ''' Servo off for the second axis, which is intChoiceAxisNo2.
     ''' </summary>
-    Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
         If DefInstance.IsInitializing Then
             If sender.Checked Then
                 SVON_State(intChoiceAxisNo2) = 0
@@ -501,7 +501,7 @@ Partial Friend Class twoaxisoperate32
     ''' <summary>
     ''' Servo on for the second axis.
     ''' </summary>
-    Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
         If DefInstance.IsInitializing Then
             If sender.Checked Then
                 SVON_State(intChoiceAxisNo2) = 1
@@ -515,7 +515,7 @@ Partial Friend Class twoaxisoperate32
     ''' Clears Repeat_Mode for the first axis only; the thread shown keeps its own in_move and
     ''' ABSOLUTE_Move_Repeat_Mode flags.
     ''' </summary>
-    Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_11.CheckedChanged
         If DefInstance.IsInitializing Then
             If sender.Checked Then
                 Repeat_Mode(intChoiceAxisNo1) = 0
@@ -528,7 +528,7 @@ Partial Friend Class twoaxisoperate32
     ''' Sets Repeat_Mode for the first axis, under the same IsInitializing condition as the servo
     ''' options.
     ''' </summary>
-    Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_11.CheckedChanged
         If DefInstance.IsInitializing Then
             If sender.Checked Then
                 Repeat_Mode(intChoiceAxisNo1) = 1

@@ -274,7 +274,7 @@ Partial Friend Class twoaxisoperate32
 	''' renaming this key too. The handler returns at once unless DefInstance.IsInitializing is
 	''' true.
 	''' </summary>
-	Private Sub Repeat_Mode_OFF_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_OFF_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_11.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         ' Only the right button is handled here, so a left click does nothing in this handler.
@@ -283,7 +283,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub Repeat_Mode_ON_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_ON_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_11.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -291,7 +291,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub grp_SVON_logic_A_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_SVON_logic_A_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_0.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -299,7 +299,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub grp_SVON_logic_A_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_SVON_logic_A_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -307,7 +307,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub grp_SVON_logic_B_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_SVON_logic_B_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_0.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -315,7 +315,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub grp_SVON_logic_B_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_SVON_logic_B_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -323,7 +323,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -331,7 +331,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -339,7 +339,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-    Private Sub Button1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -348,7 +348,7 @@ Partial Friend Class twoaxisoperate32
 
     End Sub
 	
-	Private Sub Button2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Button2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Button2")
@@ -356,7 +356,7 @@ Partial Friend Class twoaxisoperate32
 
     End Sub
 	
-	Private Sub Command_Position_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Command_Position_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -364,7 +364,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-	Private Sub Command_Position_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Command_Position_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -372,7 +372,7 @@ Partial Friend Class twoaxisoperate32
 		End If
 		
 	End Sub
-    Private Sub Show_Vel_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Show_Vel_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -381,7 +381,7 @@ Partial Friend Class twoaxisoperate32
 
     End Sub
 	
-	Private Sub Show_Vel_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Show_Vel_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

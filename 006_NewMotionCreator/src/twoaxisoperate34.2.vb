@@ -58,7 +58,7 @@ Partial Friend Class twoaxisoperate34
     ''' and Close stay disabled. This keeps the selected axis, the settings and the form unchanged
     ''' while the axis moves.
     ''' </summary>
-    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -74,7 +74,7 @@ Partial Friend Class twoaxisoperate34
         Call stratmove(0, 1)
 	End Sub
 	
-	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -102,7 +102,7 @@ Partial Friend Class twoaxisoperate34
 	''' from issuing another move after the stop. The controls disabled by the Go handlers are then
 	''' re-enabled.
 	''' </summary>
-	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -134,7 +134,7 @@ Partial Friend Class twoaxisoperate34
         Call stratmove(0, 0)
 	End Sub
 	
-	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -152,7 +152,7 @@ Partial Friend Class twoaxisoperate34
 	''' Mirror of cmd_STOP_1_Click for panel 2, using in_move(1), intChoiceAxisNo2, switch3 and
 	''' switch4.
 	''' </summary>
-	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -170,7 +170,7 @@ Partial Friend Class twoaxisoperate34
         Close_Renamed.Enabled = True
 	End Sub
 	
-	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -184,7 +184,7 @@ Partial Friend Class twoaxisoperate34
         Call stratmove(1, 1)
 	End Sub
 	
-	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If

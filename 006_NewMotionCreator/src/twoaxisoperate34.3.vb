@@ -438,7 +438,7 @@ Exit_Renamed:
     ''' Copies the edited start velocity into the first axis's parameters. Non-numeric text is
     ''' replaced by the stored value, which raises TextChanged again with numeric text.
     ''' </summary>
-    Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Exit_Renamed
 
@@ -463,7 +463,7 @@ Exit_Renamed:
     ''' Stores the first axis's maximum velocity and rescales the chart to the larger of the two
     ''' maximum velocities.
     ''' </summary>
-    Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
@@ -498,7 +498,7 @@ Exit_Renamed:
     ''' Non-numeric text reverts to the stored deceleration. A value equal to the acceleration makes
     ''' stratmove use the symmetric profile calls.
     ''' </summary>
-    Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
@@ -518,7 +518,7 @@ Exit_Renamed:
     ''' Non-numeric text reverts to the stored acceleration. This value is compared with the
     ''' deceleration in stratmove to pick the profile call.
     ''' </summary>
-    Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
@@ -537,7 +537,7 @@ Exit_Renamed:
     ''' <summary>
     ''' Same rules as the first axis's start velocity, applied to the second panel's axis.
     ''' </summary>
-    Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
@@ -557,7 +557,7 @@ Exit_Renamed:
     ''' Same rules as the first axis's maximum velocity. Either edit rescales the chart to the
     ''' larger of the two.
     ''' </summary>
-    Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
         If Not DefInstance.IsInitializing Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub

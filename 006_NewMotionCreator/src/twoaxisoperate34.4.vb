@@ -3,7 +3,7 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Friend Class twoaxisoperate34
 	Inherits System.Windows.Forms.Form
-	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles T_Acceleration_2.TextChanged
 		' Every handler acts only while IsInitializing is True. The close handler clears it before
 		' Me.Close, so events raised while the form shuts down change nothing.
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -24,7 +24,7 @@ Partial Friend Class twoaxisoperate34
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles T_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -39,7 +39,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' This event fires for the radio being cleared as well as the one being set. Only the
 		' checked one may write Repeat_Mode, or the cleared one would overwrite it.
@@ -47,7 +47,7 @@ Inputerr:
 			Repeat_Mode(intChoiceAxisNo2) = 0
 		End If
 	End Sub
-	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			Repeat_Mode(intChoiceAxisNo2) = 1
@@ -178,7 +178,7 @@ Inputerr:
 		'close open file
 		FileClose(2)
 	End Sub
-	Private Sub Save_Config_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Save_Config_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Save_Config.Click
 		'Saving the current configuration parameters
 		'loop prevention when reading data
 		bolInRWData = True
@@ -187,7 +187,7 @@ Inputerr:
 		'loop prevention when reading data
 		bolInRWData = False
 	End Sub
-	Private Sub Close_Renamed_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Close_Renamed_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Close_Renamed.Click
 		' Clearing IsInitializing before Close keeps the handlers from acting on events raised
 		' during teardown.
 		boltwoaxisoperate34a = False
@@ -197,7 +197,7 @@ Inputerr:
 		in_move(0) = 0
 		in_move(1) = 0
 	End Sub
-	Private Sub Distance1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Distance1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Distance1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -212,7 +212,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub Distance2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Distance2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Distance2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -245,10 +245,10 @@ Inputerr:
 		If src Is Nothing Then Return Nothing
 		CopyArray = src.Clone
 	End Function
-	Private Sub btnClearPlots_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub btnClearPlots_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles btnClearPlots.Click
 		DChart1.ClearPlots()
 	End Sub
-	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -263,7 +263,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Deceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -278,7 +278,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -293,7 +293,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -308,7 +308,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Move_Delay_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -326,7 +326,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Move_Delay_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
@@ -341,7 +341,7 @@ Inputerr:
 Inputerr: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' Only the radio being checked acts. T-curve sets Curve_Mode to 0 and disables the S-curve
 		' boxes for this axis.
@@ -356,7 +356,7 @@ Inputerr:
 			End If
 		End If
 	End Sub
-	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			Curve_Mode(intChoiceAxisNo2) = 0
@@ -369,7 +369,7 @@ Inputerr:
 			End If
 		End If
 	End Sub
-	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			' S-curve sets Curve_Mode to 1 and enables the S-curve boxes for this axis.
@@ -383,7 +383,7 @@ Inputerr:
 			End If
 		End If
 	End Sub
-	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			Curve_Mode(intChoiceAxisNo2) = 1
@@ -400,7 +400,7 @@ Inputerr:
 	''' The shared intChoiceCardNo and intChoiceAxisNo are loaded with panel 1's selection, handed
 	''' to NextChoiceCardNo, and then copied back to panel 1.
 	''' </summary>
-	Private Sub Next_Card_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Next_Card_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Card_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'loop prevent
 		para_flag = 1
@@ -419,7 +419,7 @@ Inputerr:
 		DisplayData()
 		para_flag = 0
 	End Sub
-	Private Sub Next_Axis_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub Next_Axis_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Axis_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		'loop prevent
 		para_flag = 1
@@ -441,91 +441,91 @@ Inputerr:
 	''' A right-click opens help. The key passed to frmhelp_txt is the control's own name, so
 	''' renaming a control needs a matching help entry.
 	''' </summary>
-	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Start_Velocity_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Start_Velocity_1")
 		End If
 	End Sub
 	
-	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Maximum_Velocity_1")
 		End If
 	End Sub
 	
-	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Move_Delay_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Move_Delay_1")
 		End If
 	End Sub
 	
-	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles T_Acceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("T_Acceleration_1")
 		End If
 	End Sub
 	
-	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles T_Deceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("T_Deceleration_1")
 		End If
 	End Sub
 	
-	Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles S_Acceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("S_Acceleration_1")
 		End If
 	End Sub
 	
-	Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles S_Deceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("S_Deceleration_1")
 		End If
 	End Sub
 	
-	Private Sub Distance1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Distance1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Distance1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Distance1")
 		End If
 	End Sub
 	
-	Private Sub Next_Card_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Next_Card_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Next_Card_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Next_Card_1")
 		End If
 	End Sub
 	
-	Private Sub Next_Axis_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Next_Axis_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Next_Axis_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Next_Axis_1")
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Vel_T_Curve_1")
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Vel_S_Curve_1")
 		End If
 	End Sub
 	
-	Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs)
+	Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Start_Velocity_2.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Start_Velocity_2")

@@ -42,7 +42,7 @@ Partial Friend Class twoaxisoperate34
     Public WithEvents Repeat_Mode_ON_11 As System.Windows.Forms.RadioButton
     Public WithEvents Repeat_Mode_OFF_11 As System.Windows.Forms.RadioButton
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         ' A right click does nothing unless DefInstance.IsInitializing is True, the same guard
         ' every handler here uses.
         If Not DefInstance.IsInitializing Then Exit Sub
@@ -53,84 +53,84 @@ Partial Friend Class twoaxisoperate34
         End If
     End Sub
 
-    Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Move_Delay_2")
         End If
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_2")
         End If
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("T_Deceleration_2")
         End If
     End Sub
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_2")
         End If
     End Sub
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_2")
         End If
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Distance2")
         End If
     End Sub
 
-    Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Next_Card_2")
         End If
     End Sub
 
-    Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Next_Axis_2")
         End If
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_2")
         End If
     End Sub
 
-    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_2")
         End If
     End Sub
 
-    Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_2")
         End If
     End Sub
 
-    Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_2")
@@ -287,7 +287,7 @@ Partial Friend Class twoaxisoperate34
     ''' In these four handlers the first digit is the panel side and the second picks OM_Position1
     ''' or OM_Position2.
     ''' </summary>
-    Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_1.TextChanged
         ' The handler only runs while DefInstance.IsInitializing is True. The Closed handler sets
         ' it False, which turns every guarded handler on this form into a no-op.
         If Not DefInstance.IsInitializing Then Exit Sub
@@ -316,7 +316,7 @@ Err_Renamed:
     ''' Same rules as Position1_1, but it writes the second target of the side 1 axis into
     ''' OM_Position2.
     ''' </summary>
-    Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_2.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_Renamed
         If para_flag = 1 Then Exit Sub
@@ -333,7 +333,7 @@ Err_Renamed:
     ''' <summary>
     ''' Same rules, writing the first target of the side 2 axis, indexed by intChoiceAxisNo2.
     ''' </summary>
-    Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_1.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_Renamed
         If para_flag = 1 Then Exit Sub
@@ -350,7 +350,7 @@ Err_Renamed:
     ''' <summary>
     ''' Same rules, writing the second target of the side 2 axis into OM_Position2.
     ''' </summary>
-    Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_2.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_Renamed
         If para_flag = 1 Then Exit Sub
@@ -364,28 +364,28 @@ Err_Renamed:
         MsgBox("Float Number required ", MsgBoxStyle.OKOnly)
     End Sub
 
-    Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position1_1")
         End If
     End Sub
 
-    Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position1_2")
         End If
     End Sub
 
-    Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position2_1")
         End If
     End Sub
 
-    Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position2_2")

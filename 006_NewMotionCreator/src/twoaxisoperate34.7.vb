@@ -420,7 +420,7 @@ Partial Friend Class twoaxisoperate34
     ''' Zeroes both counters of the axis in intChoiceAxisNo1. Both must be cleared because the
     ''' repeat loop compares targets with get_position in mode 1 and with get_command in mode 2.
     ''' </summary>
-    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
         Pci_8134.set_position(intChoiceAxisNo1, 0)
         Pci_8134.set_command(intChoiceAxisNo1, 0)
     End Sub
@@ -428,7 +428,7 @@ Partial Friend Class twoaxisoperate34
     ''' <summary>
     ''' This is the same as Button1_Click, for the axis in intChoiceAxisNo2.
     ''' </summary>
-    Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
         Pci_8134.set_position(intChoiceAxisNo2, 0)
         Pci_8134.set_command(intChoiceAxisNo2, 0)
     End Sub
@@ -437,7 +437,7 @@ Partial Friend Class twoaxisoperate34
     ''' Changes apply only while DefInstance.IsInitializing is True; otherwise the click writes
     ''' nothing.
     ''' </summary>
-    Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
         If DefInstance.IsInitializing Then
             ' CheckedChanged fires for the button losing its check as well as the one gaining it.
             ' Acting only when Checked is True gives one servo write per change. Checked is read
@@ -451,7 +451,7 @@ Partial Friend Class twoaxisoperate34
             End If
         End If
     End Sub
-    Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
         If DefInstance.IsInitializing Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array SVON_State was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
@@ -465,7 +465,7 @@ Partial Friend Class twoaxisoperate34
     ''' <summary>
     ''' This is the same pattern as group A, acting on the axis in intChoiceAxisNo2.
     ''' </summary>
-    Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
         If DefInstance.IsInitializing Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array SVON_State was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
@@ -474,7 +474,7 @@ Partial Friend Class twoaxisoperate34
             End If
         End If
     End Sub
-    Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
         If DefInstance.IsInitializing Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array SVON_State was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
@@ -488,7 +488,7 @@ Partial Friend Class twoaxisoperate34
     ''' This acts only on the axis in intChoiceAxisNo1. Thread_repeat_mode_1 never reads
     ''' Repeat_Mode; its leg order comes from ABSOLUTE_Move_Repeat_Mode.
     ''' </summary>
-    Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_11.CheckedChanged
         If DefInstance.IsInitializing Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array Repeat_Mode was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
@@ -500,7 +500,7 @@ Partial Friend Class twoaxisoperate34
     ''' <summary>
     ''' Same condition as the OFF option; this one stores 1 for the axis in intChoiceAxisNo1.
     ''' </summary>
-    Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_11.CheckedChanged
         If DefInstance.IsInitializing Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array Repeat_Mode was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
