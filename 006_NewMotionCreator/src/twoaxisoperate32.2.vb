@@ -51,8 +51,8 @@ Partial Friend Class twoaxisoperate32
     Dim intChoiceAxisNo2 As Integer
     Dim para_flag As Integer
     Dim in_move() As Integer
-    Dim Thread_0 As Thread
-    Dim Thread_1 As Thread
+    Dim Thread_0 As New Thread(AddressOf Thread_repeat_mode_0)
+    Dim Thread_1 As New Thread(AddressOf Thread_repeat_mode_1)
     Dim switch1 As Boolean
     Dim switch2 As Boolean
     Dim switch3 As Boolean
@@ -237,6 +237,14 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' The per-axis arrays hold the 24 axes of 12 cards; the per-side ones two slots.
+        ReDim PLS_outmode_320(23) : ReDim PLS_iptmode_320(23) : ReDim CNT_src_320(23) : ReDim HOME_mode_320(23) : ReDim ORG_logic_320(23) : ReDim ORG_Latch_320(23)
+        ReDim EZ_logic_320(23) : ReDim SD_logic_320(23) : ReDim SD_Enable_320(23) : ReDim INP_logic_320(23) : ReDim INP_Enable_320(23) : ReDim ALM_logic_320(23)
+        ReDim ALM_mode_320(23) : ReDim MANU_iptmode_320(23) : ReDim OP_mode_320(23) : ReDim INT_factor_320(23) : ReDim SCALING_factor_ratio_320(23) : ReDim enc_ratio32(23)
+        ReDim Pos_Err_Range(23) : ReDim Move_Mode(23) : ReDim Repeat_Mode(23) : ReDim Curve_Mode(23) : ReDim ABSOLUTE_Move_Repeat_Mode(23) : ReDim SVON_State(23)
+        ReDim OM_Position1(23) : ReDim OM_Position2(23) : ReDim OM_Distance(23) : ReDim MP_Start_vel(23) : ReDim MP_Max_vel(23) : ReDim MP_Acceleration(23)
+        ReDim MP_Deceleration(23) : ReDim MP_S_Acceleration(23) : ReDim MP_S_Deceleration(23) : ReDim MP_Delay(23) : ReDim Motion_Status(23) : ReDim Interrupt_Status(23)
+        ReDim move_direction(23) : ReDim in_move(1) : ReDim intChoiceAxisNoa(1) : ReDim intSelectedIndexa(1)
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1
         ' Each card has two axes, so axis = card * 2 + 0 or 1. With 12 cards, both sides start on
