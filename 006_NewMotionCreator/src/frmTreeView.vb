@@ -1165,13 +1165,13 @@ Public Class frmTreeView
             fouraxisoperate64a.Close()
             bolfouraxisoperate64a = False
         End If
-        If bolTwoDMotion02a Then
-            TwoDMotion02a.Close()
-            bolTwoDMotion02a = False
-        End If
         If bolTwoDMotion32a Then
             TwoDMotion32a.Close()
             bolTwoDMotion32a = False
+        End If
+        If bolTwoDMotion02a Then
+            TwoDMotion02a.Close()
+            bolTwoDMotion02a = False
         End If
         If bolTwoDMotion58a Then
             TwoDMotion58a.Close()
