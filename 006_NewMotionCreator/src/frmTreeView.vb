@@ -1149,6 +1149,10 @@ Public Class frmTreeView
             fouraxisoperate34a.Close()
             bolfouraxisoperate34a = False
         End If
+        If bolTwoDMotion32a Then
+            TwoDMotion32a.Close()
+            bolTwoDMotion32a = False
+        End If
         If bolfouraxisoperate44a Then
             fouraxisoperate44a.Close()
             bolfouraxisoperate44a = False
@@ -1164,10 +1168,6 @@ Public Class frmTreeView
         If bolfouraxisoperate64a Then
             fouraxisoperate64a.Close()
             bolfouraxisoperate64a = False
-        End If
-        If bolTwoDMotion32a Then
-            TwoDMotion32a.Close()
-            bolTwoDMotion32a = False
         End If
         If bolTwoDMotion02a Then
             TwoDMotion02a.Close()
