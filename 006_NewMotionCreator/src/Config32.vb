@@ -5,6 +5,13 @@ Partial Friend Class Config32
     Private Shared m_vb6FormDefInstance As Config32
     Private Shared m_InitializingDefInstance As Boolean
     Private m_IsInitializing As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
     Public Shared Property DefInstance() As Config32
         Get
             If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then

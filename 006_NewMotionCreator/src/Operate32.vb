@@ -9,7 +9,6 @@ Partial Friend Class Operate32
     Private Declare Function B_8132_manu_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal max_vel As Double) As Integer
     Private Declare Function B_8132_fix_max_speed Lib "8132.dll" (ByVal AxisNo As Integer, ByVal max_vel As Double) As Integer
     Private Declare Function B_8132_unfix_speed_range Lib "8132.dll" (ByVal AxisNo As Integer, ByVal arg2 As Integer) As Integer
-    Private Declare Function B_8132_get_int_status Lib "8132.dll" (ByVal AxisNo As Integer, ByRef int_sts As Integer) As Integer
     Public move_direction() As Integer
     Dim para_flag As Integer
     Dim bolInRWData As Boolean
@@ -235,7 +234,7 @@ Partial Friend Class Operate32
         If DefInstance.IsInitializing = False Then Exit Sub
         If bolInRWData Then Exit Sub
         Dim cmd_pos, act_pos, error_pos, Speed As Double
-        Dim io_sts, int_sts, axis As Integer
+        Dim io_sts, axis As Integer
         axis = intChoiceAxisNo
         If ((Move_Mode(axis) = ABSOLUTE_MODE) Or (Move_Mode(axis) = RELATIVE_MODE)) Then
             B_8132_get_command(axis, cmd_pos)
@@ -253,11 +252,6 @@ Partial Friend Class Operate32
         Motion_Done_Status.Text = Str(Motion_Status(axis))
         In_Motion_Label.Text = IIf(Motion_Status(axis) = 0, "Yes", "No")
         In_Position_Label.Text = IIf(System.Math.Abs(error_pos) < Pos_Err_Range(axis) Or error_pos = 0, "Yes", "No")
-        B_8132_get_int_status(axis, int_sts)
-        If int_sts <> 0 Then
-            Interrupt_Status(axis) = int_sts
-            Current_INT_Axis = axis
-        End If
         If (Interrupt_Status(axis) <> 0) Then
             Int_Occur_Lab.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFF)
             Int_Occur_Lab.Text = "Yes"

@@ -230,7 +230,7 @@ Partial Friend Class Operate34
         If DefInstance.IsInitializing = False Then Exit Sub
         If bolInRWData Then Exit Sub
         Dim cmd_pos, act_pos, error_pos, Speed As Double
-        Dim io_sts, int_sts, axis As Integer
+        Dim io_sts, axis As Integer
         axis = intChoiceAxisNo
         If ((Move_Mode(axis) = ABSOLUTE_MODE) Or (Move_Mode(axis) = RELATIVE_MODE)) Then
             Pci_8134.get_command(axis, cmd_pos)
@@ -248,11 +248,6 @@ Partial Friend Class Operate34
         Motion_Done_Status.Text = Str(Motion_Status(axis))
         In_Motion_Label.Text = IIf(Motion_Status(axis) = 0, "Yes", "No")
         In_Position_Label.Text = IIf(System.Math.Abs(error_pos) < Pos_Err_Range(axis) Or error_pos = 0, "Yes", "No")
-        Pci_8134.get_int_status(axis, int_sts)
-        If int_sts <> 0 Then
-            Interrupt_Status(axis) = int_sts
-            Current_INT_Axis = axis
-        End If
         If (Interrupt_Status(axis) <> 0) Then
             Int_Occur_Lab.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFF)
             Int_Occur_Lab.Text = "Yes"

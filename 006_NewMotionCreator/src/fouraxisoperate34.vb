@@ -229,6 +229,13 @@ Partial Friend Class fouraxisoperate34
     ''' </summary>
     Private Shared m_vb6FormDefInstance As fouraxisoperate34
     Private Shared m_InitializingDefInstance As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
 
     ''' <summary>
     ''' Unlike the shared guard above, this flag is per instance, so each form object tracks its own

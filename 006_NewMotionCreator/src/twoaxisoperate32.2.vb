@@ -9,6 +9,13 @@ Partial Friend Class twoaxisoperate32
 	Inherits System.Windows.Forms.Form
     Private Shared m_vb6FormDefInstance As twoaxisoperate32
     Private Shared m_InitializingDefInstance As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
     Public PLS_outmode_320() As Byte
     Public PLS_iptmode_320() As Byte
     Public CNT_src_320() As Byte
