@@ -2,6 +2,37 @@ Option Strict Off
 Option Explicit On
 Partial Friend Class Config32
     Inherits System.Windows.Forms.Form
+    Private Shared m_vb6FormDefInstance As Config32
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
+    Public Shared Property DefInstance() As Config32
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Config32()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As Config32)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInitializing = value
+        End Set
+    End Property
     ''' <summary>
     ''' Per-axis settings indexed by intChoiceAxisNo, read by ConfigurateData on every timer tick.
     ''' The help snippets in frmhelp_txt show the code each option stands for.
@@ -197,7 +228,7 @@ Partial Friend Class Config32
         frmhelpa.TextBox1.Text = txtfrmhelp
     End Sub
 
-    Private Sub Config32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Config32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         ' Clearing IsInitializing makes Timer1_Tick return at once. The timer itself is not
         ' stopped here.
         bolConfig32a = False

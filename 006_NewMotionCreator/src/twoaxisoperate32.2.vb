@@ -9,6 +9,13 @@ Partial Friend Class twoaxisoperate32
 	Inherits System.Windows.Forms.Form
     Private Shared m_vb6FormDefInstance As twoaxisoperate32
     Private Shared m_InitializingDefInstance As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
     Public PLS_outmode_320() As Byte
     Public PLS_iptmode_320() As Byte
     Public CNT_src_320() As Byte
@@ -25,6 +32,7 @@ Partial Friend Class twoaxisoperate32
     Public MANU_iptmode_320() As Byte
     Public INT_factor_320() As Integer
     Public SCALING_factor_ratio_320() As Double
+    Public OP_mode_320() As Byte
 	
     Public Pos_Err_Range() As Double
     Public Move_Mode() As Byte
@@ -50,14 +58,20 @@ Partial Friend Class twoaxisoperate32
     Dim intChoiceAxisNo2 As Integer
     Dim para_flag As Integer
     Dim in_move() As Integer
-    Dim Thread_0 As Thread
-    Dim Thread_1 As Thread
+    Dim Thread_0 As New Thread(AddressOf Thread_repeat_mode_0)
+    Dim Thread_1 As New Thread(AddressOf Thread_repeat_mode_1)
     Dim switch1 As Boolean
     Dim switch2 As Boolean
     Dim switch3 As Boolean
     Dim switch4 As Boolean
     Public enc_ratio32() As Double
     Private m_IsInitializing As Boolean
+    Dim timer1go As Boolean
+    Dim velcityarray(1) As Double
+    ' OLE colours (0x00BBGGRR) of VB6's vbRed, vbGreen and vbBlack, for ColorTranslator.FromOle.
+    Const vbRed As Integer = &HFF
+    Const vbGreen As Integer = &HFF00
+    Const vbBlack As Integer = &H0
 
     Public WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
@@ -101,7 +115,7 @@ Partial Friend Class twoaxisoperate32
         End Set
     End Property
 
-    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' While an axis moves, its selection buttons, its parameter frame, both of its move
         ' buttons, Save and Close are disabled. Only the matching stop handler enables them again,
@@ -118,7 +132,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(0, 1) 'move up
     End Sub
 
-    Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' para_flag stays 1 only while the new axis is configured and shown, and is cleared
         ' afterwards.
@@ -140,7 +154,7 @@ Partial Friend Class twoaxisoperate32
         para_flag = 0
     End Sub
 
-    Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' in_move is indexed by side, not by axis. Slot 0 belongs to side 1 and slot 1 to side 2.
         in_move(0) = 0
@@ -158,7 +172,7 @@ Partial Friend Class twoaxisoperate32
         Close_Renamed.Enabled = True
     End Sub
 
-    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
@@ -170,7 +184,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(0, 0) 'move down
     End Sub
 
-    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
@@ -182,7 +196,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(1, 0) 'move down
     End Sub
 
-    Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         ' Slot 1 belongs to side 2, matching stratmove(1, ...).
         in_move(1) = 0
@@ -199,7 +213,7 @@ Partial Friend Class twoaxisoperate32
         Close_Renamed.Enabled = True
     End Sub
 
-    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
@@ -211,7 +225,7 @@ Partial Friend Class twoaxisoperate32
         stratmove(1, 1) 'move up
     End Sub
 
-    Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
         If Not DefInstance.IsInitializing Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo2
@@ -229,7 +243,15 @@ Partial Friend Class twoaxisoperate32
         para_flag = 0
     End Sub
 
-    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' The per-axis arrays hold the 24 axes of 12 cards; the per-side ones two slots.
+        ReDim PLS_outmode_320(23) : ReDim PLS_iptmode_320(23) : ReDim CNT_src_320(23) : ReDim HOME_mode_320(23) : ReDim ORG_logic_320(23) : ReDim ORG_Latch_320(23)
+        ReDim EZ_logic_320(23) : ReDim SD_logic_320(23) : ReDim SD_Enable_320(23) : ReDim INP_logic_320(23) : ReDim INP_Enable_320(23) : ReDim ALM_logic_320(23)
+        ReDim ALM_mode_320(23) : ReDim MANU_iptmode_320(23) : ReDim OP_mode_320(23) : ReDim INT_factor_320(23) : ReDim SCALING_factor_ratio_320(23) : ReDim enc_ratio32(23)
+        ReDim Pos_Err_Range(23) : ReDim Move_Mode(23) : ReDim Repeat_Mode(23) : ReDim Curve_Mode(23) : ReDim ABSOLUTE_Move_Repeat_Mode(23) : ReDim SVON_State(23)
+        ReDim OM_Position1(23) : ReDim OM_Position2(23) : ReDim OM_Distance(23) : ReDim MP_Start_vel(23) : ReDim MP_Max_vel(23) : ReDim MP_Acceleration(23)
+        ReDim MP_Deceleration(23) : ReDim MP_S_Acceleration(23) : ReDim MP_S_Deceleration(23) : ReDim MP_Delay(23) : ReDim Motion_Status(23) : ReDim Interrupt_Status(23)
+        ReDim move_direction(23) : ReDim in_move(1) : ReDim intChoiceAxisNoa(1) : ReDim intSelectedIndexa(1)
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1
         ' Each card has two axes, so axis = card * 2 + 0 or 1. With 12 cards, both sides start on
