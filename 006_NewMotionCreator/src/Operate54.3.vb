@@ -278,27 +278,27 @@ Partial Friend Class Operate54
             Case 4
                 ' -1 is True in VB.
                 DBoolean1.SetState(0, -1)
-                DBoolean2.ControlMode = enumCtrlMode.Off
+                DBoolean2.ControlMode = enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 3
                 DBoolean1.SetState(1, -1)
-                DBoolean2.ControlMode = enumCtrlMode.Off
+                DBoolean2.ControlMode = enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 2
                 DBoolean1.SetState(2, -1)
-                DBoolean2.ControlMode = enumCtrlMode.Off
+                DBoolean2.ControlMode = enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 1
                 DBoolean1.SetState(3, -1)
-                DBoolean2.ControlMode = enumCtrlMode.Off
+                DBoolean2.ControlMode = enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 0
                 DBoolean1.SetState(4, -1)
-                DBoolean2.ControlMode = enumCtrlMode.Off
+                DBoolean2.ControlMode = enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         End Select
@@ -340,8 +340,8 @@ Partial Friend Class Operate54
         End If
 
         ' OLE colors read as BGR, so these hex literals are not in RGB order.
-        Me.DBoolean2.ControlMode = enumCtrlMode.Off
-        Me.DBoolean1.ControlMode = enumCtrlMode.Off
+        Me.DBoolean2.ControlMode = enumCtrlMode.dbControl
+        Me.DBoolean1.ControlMode = enumCtrlMode.dbControl
         Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
         Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)

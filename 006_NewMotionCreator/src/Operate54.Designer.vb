@@ -49,4 +49,45 @@ Partial Class Operate54
     Public WithEvents INT_S As AxBelbeLia.AxDBoolean
     Public WithEvents INT_B As AxBelbeLia.AxDBoolean
     Public WithEvents INT_E As AxBelbeLia.AxDBoolean
+    Friend WithEvents Accel_Label As System.Windows.Forms.Label
+    Friend WithEvents Decel_Label As System.Windows.Forms.Label
+    Friend WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Play_Key1 As System.Windows.Forms.Label
+    Friend WithEvents Play_Key2 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents _Frame4_0 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Frame6_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Label1_0 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_1 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_12 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_13 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_2 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_3 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_4 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_5 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_6 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_7 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_8 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_9 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_5 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_6 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_7 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_8 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_1 As System.Windows.Forms.Label
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents grp_SVON_logic As System.Windows.Forms.GroupBox
+    Friend WithEvents grp_Single_axis_move_profile As System.Windows.Forms.GroupBox
+    Friend WithEvents grp_Single_axis_move_repeat_mode As System.Windows.Forms.GroupBox
 End Class

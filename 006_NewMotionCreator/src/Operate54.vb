@@ -11,6 +11,31 @@ Partial Friend Class Operate54
 	Dim DI_Data As Integer
 	Dim bolwait_Error_interrupt, bolwait_Normal_interrupt As Boolean
 	Dim retwait_Error_interrupt, retwait_Normal_interrupt As Integer
+	Public move_direction() As Integer
+	Private Shared m_vb6FormDefInstance As Operate54
+	Private Shared m_InitializingDefInstance As Boolean
+	Private m_IsInitializing As Boolean
+	Public Shared Property DefInstance() As Operate54
+		Get
+			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+				m_InitializingDefInstance = True
+				m_vb6FormDefInstance = New Operate54()
+				m_InitializingDefInstance = False
+			End If
+			DefInstance = m_vb6FormDefInstance
+		End Get
+		Set(ByVal Value As Operate54)
+			m_vb6FormDefInstance = Value
+		End Set
+	End Property
+	Public Property IsInitializing() As Boolean
+		Get
+			Return m_IsInitializing
+		End Get
+		Set(ByVal Value As Boolean)
+			m_IsInitializing = Value
+		End Set
+	End Property
 	
 	Public WithEvents Save_Config As System.Windows.Forms.Button
 	Public WithEvents Move_Delay As System.Windows.Forms.TextBox
@@ -105,8 +130,8 @@ Err_Renamed:
 					' Next_Card is disabled only while a move runs, so this restarts a finished
 					' move in repeat mode 0 by calling the DBoolean2 handler for states 0 and 1.
 					If grp_Single_axis_move_repeat_mode_0.Checked = True And PCI_8154.B_8154_motion_done(intChoiceAxisNo) = 0 And Next_Card.Enabled = False Then
-						DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ctrlPushButton
-						DBoolean1.ControlMode = BelbeLia.enumCtrlMode.ctrlPushButton
+						DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+						DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 						DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 						DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 						DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
@@ -188,7 +213,7 @@ Error_Renamed:
 			Next_Axis.Enabled = True
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
-			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.ctrlPushButton
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 			DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 			

@@ -208,9 +208,9 @@ Partial Friend Class fouraxisoperate54
         ' On non-numeric text the box is reset to the stored value. That raises TextChanged again,
         ' now with numeric text, so the same value is written back once.
         If IsNumeric(Distance1.Text) Then
-            Operate54a.Single_axis_move_position_rel(intChoiceAxisNo1) = CDbl(Distance1.Text)
+            Single_axis_move_position_rel(intChoiceAxisNo1) = CDbl(Distance1.Text)
         Else
-            Distance1.Text = CType(Operate54a.Single_axis_move_position_rel(intChoiceAxisNo1), String)
+            Distance1.Text = CType(Single_axis_move_position_rel(intChoiceAxisNo1), String)
         End If
         Exit Sub
 
@@ -224,9 +224,9 @@ TestErr:
         If para_flag = 1 Then Exit Sub
 
         If IsNumeric(Distance2.Text) Then
-            Operate54a.Single_axis_move_position_rel(intChoiceAxisNo2) = CDbl(Distance2.Text)
+            Single_axis_move_position_rel(intChoiceAxisNo2) = CDbl(Distance2.Text)
         Else
-            Distance2.Text = CStr(Operate54a.Single_axis_move_position_rel(intChoiceAxisNo2))
+            Distance2.Text = CStr(Single_axis_move_position_rel(intChoiceAxisNo2))
         End If
         Exit Sub
 
@@ -273,11 +273,11 @@ TestErr:
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Move_Delay_1.Text) Then
             ' The box value is multiplied by 1000 before it is stored. Entering 1.5 stores 1500.
-            Operate54a.Single_axis_move_delay(intChoiceAxisNo1) = CDbl(Move_Delay_1.Text) * 1000
+            Single_axis_move_delay(intChoiceAxisNo1) = CDbl(Move_Delay_1.Text) * 1000
         Else
             ' This is the reverse of the scaling above: a stored 1500 shows as 1.5. Setting Text
             ' here raises TextChanged again with numeric text.
-            Move_Delay_1.Text = CDbl(Operate54a.Single_axis_move_delay(intChoiceAxisNo1) / 1000)
+            Move_Delay_1.Text = CDbl(Single_axis_move_delay(intChoiceAxisNo1) / 1000)
         End If
         Exit Sub
 
@@ -296,9 +296,9 @@ TestErr:
 
             ' The scaling matches Move_Delay_1: the box value times 1000 is stored, so 0.25 stores
             ' 250.
-            Operate54a.Single_axis_move_delay(intChoiceAxisNo2) = CDbl(Move_Delay_2.Text) * 1000
+            Single_axis_move_delay(intChoiceAxisNo2) = CDbl(Move_Delay_2.Text) * 1000
         Else
-            Move_Delay_2.Text = CDbl(Operate54a.Single_axis_move_delay(intChoiceAxisNo2) / 1000)
+            Move_Delay_2.Text = CDbl(Single_axis_move_delay(intChoiceAxisNo2) / 1000)
         End If
         Exit Sub
 

@@ -244,5 +244,26 @@ Partial Friend Class fouraxisoperate54
 	Dim Thread2_plus As Integer
 	Dim Thread3_plus As Integer
 	Dim m_IsInitializing As Boolean
+	Public Shared Property DefInstance() As fouraxisoperate54
+		Get
+			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+				m_InitializingDefInstance = True
+				m_vb6FormDefInstance = New fouraxisoperate54()
+				m_InitializingDefInstance = False
+			End If
+			DefInstance = m_vb6FormDefInstance
+		End Get
+		Set(ByVal Value As fouraxisoperate54)
+			m_vb6FormDefInstance = Value
+		End Set
+	End Property
+	Public Property IsInitializing() As Boolean
+		Get
+			Return m_IsInitializing
+		End Get
+		Set(ByVal Value As Boolean)
+			m_IsInitializing = Value
+		End Set
+	End Property
 	
 End Class

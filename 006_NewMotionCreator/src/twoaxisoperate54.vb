@@ -27,6 +27,33 @@ Partial Friend Class twoaxisoperate54
 	Dim intChoiceCardNo2 As Integer
 	Dim intChoiceAxisNo2 As Integer
 	Dim para_flag As Integer
+	Dim bolInRWData As Boolean
+	Dim Thread_0 As System.Threading.Thread
+	Dim Thread_1 As System.Threading.Thread
+	Private Shared m_vb6FormDefInstance As twoaxisoperate54
+	Private Shared m_InitializingDefInstance As Boolean
+	Private m_IsInitializing As Boolean
+	Public Shared Property DefInstance() As twoaxisoperate54
+		Get
+			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+				m_InitializingDefInstance = True
+				m_vb6FormDefInstance = New twoaxisoperate54()
+				m_InitializingDefInstance = False
+			End If
+			DefInstance = m_vb6FormDefInstance
+		End Get
+		Set(ByVal Value As twoaxisoperate54)
+			m_vb6FormDefInstance = Value
+		End Set
+	End Property
+	Public Property IsInitializing() As Boolean
+		Get
+			Return m_IsInitializing
+		End Get
+		Set(ByVal Value As Boolean)
+			m_IsInitializing = Value
+		End Set
+	End Property
 
 	Public WithEvents Button1 As System.Windows.Forms.Button
 	Public WithEvents Button2 As System.Windows.Forms.Button
