@@ -43,7 +43,7 @@ Partial Friend Class Config54
     ''' <summary>
     ''' The settings are loaded and applied to the cards before DisplayData shows them.
     ''' </summary>
-    Private Sub Config54_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Config54_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Load_Config54()
         DisplayData()
 
@@ -52,13 +52,13 @@ Partial Friend Class Config54
         DefInstance.IsInitializing = True
     End Sub
 
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         ' The global flag is cleared before the form closes.
         bolConfig54a = False
         DefInstance.IsInitializing = False
         Me.Close()
     End Sub
-    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         ' Stays set until the user dismisses the modal message box below, not only until the files
         ' are written.
         bolInRWData = True

@@ -294,14 +294,14 @@ Partial Friend Class Config54
     ''' The card number must advance before DisplayData, which reads the current selection to fill
     ''' every control.
     ''' </summary>
-    Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card.Click
         Call NextChoiceCardNo(CARDS_PCI_8154_Status)
         Call DisplayData()
         Call DisplayCardInfo()
 
     End Sub
 
-    Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis.Click
         ' The axis advances first, because DisplayData indexes every array by intChoiceAxisNo.
         Call NextCoiceAxisNo(CARDS_PCI_8154_Status)
         Call DisplayData()
@@ -388,7 +388,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_erc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_erc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             erc_logic(intChoiceAxisNo) = 0
@@ -398,7 +398,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_erc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_erc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             erc_logic(intChoiceAxisNo) = 1
@@ -406,7 +406,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 0
@@ -415,7 +415,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 1
@@ -423,7 +423,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 2
@@ -431,7 +431,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 3
@@ -439,7 +439,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 4
@@ -447,7 +447,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 5
@@ -456,7 +456,7 @@ Partial Friend Class Config54
 
     End Sub
 
-    Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 6
@@ -464,7 +464,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_erc_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_erc_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_0.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ' The mode is stored before the call so the call reads the new value, while logic and
@@ -474,7 +474,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_erc_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_erc_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 1
@@ -482,7 +482,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_erc_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_erc_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_2.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 2
@@ -490,7 +490,7 @@ Partial Friend Class Config54
         End If
     End Sub
 
-    Private Sub grp_erc_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_erc_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_3.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 3

@@ -32,7 +32,7 @@ Partial Friend Class Config54
 		End If
 	End Sub
 
-	Private Sub Config54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Config54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		bolConfig54a = False
 		' Once this is False, every handler in this form returns at once.
 		DefInstance.IsInitializing = False

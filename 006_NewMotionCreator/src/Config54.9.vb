@@ -131,7 +131,7 @@ Err_input_function5:
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 
         ' Status is read only for a PCI-8154 card. The type test comes before the initialising
         ' guard.

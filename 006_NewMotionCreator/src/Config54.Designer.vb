@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class Config54
     Inherits System.Windows.Forms.Form
 #Region "Windows 窗體設計工具產生的程式碼 "

@@ -67,7 +67,7 @@ Friend Class HomeMove54
         HomeMove54.DefInstance.IsInitializing = False
     End Sub
 
-    Private Sub DBoolean1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+    Private Sub DBoolean1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
         If para_flag = 1 Then Exit Sub
         If eventArgs.state = 1 Then
             If eventArgs.buttonNo <= 12 Then

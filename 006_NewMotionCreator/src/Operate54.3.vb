@@ -396,7 +396,7 @@ Partial Friend Class Operate54
     ''' Stores the typed Position1 value for the selected axis. Text that is not numeric puts the
     ''' stored value back into the box.
     ''' </summary>
-    Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
         If DefInstance.IsInitializing = False Then Return
         ' A conversion error jumps to Handler, which shows a message and leaves the stored value
         ' unchanged.
@@ -426,7 +426,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged, for the second absolute position.
     ''' </summary>
-    Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -447,7 +447,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged, for the relative distance.
     ''' </summary>
-    Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -468,7 +468,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged, for the start speed.
     ''' </summary>
-    Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -490,7 +490,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged, for the maximum speed.
     ''' </summary>
-    Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -512,7 +512,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged, for the acceleration time.
     ''' </summary>
-    Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -534,7 +534,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged, for the deceleration time.
     ''' </summary>
-    Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -556,7 +556,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged. This box is disabled while the profile value is 0.
     ''' </summary>
-    Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
@@ -577,7 +577,7 @@ exitHandler:
     ''' <summary>
     ''' Same handling as Position1_TextChanged. This box is disabled while the profile value is 0.
     ''' </summary>
-    Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
         If DefInstance.IsInitializing = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler

@@ -21,7 +21,7 @@ Partial Friend Class Operate54
     ''' Copies the typed delay into the chosen axis's entry. When the text is not a number, it puts
     ''' the last stored value back into the box instead.
     ''' </summary>
-    Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
         If DefInstance.IsInitializing = True Then
             Exit Sub
         End If
@@ -55,7 +55,7 @@ NaNinput:
     ''' <summary>
     ''' Stores repeat mode 0 for the chosen axis. The handler below stores 1 in the same way.
     ''' </summary>
-    Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -67,7 +67,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -78,7 +78,7 @@ NaNinput:
     '*****************************************************************************************
     '*****************************************************************************************
     '*****************************************************************************************
-    Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -100,7 +100,7 @@ NaNinput:
 
     End Sub
 
-    Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -126,7 +126,7 @@ NaNinput:
     '*****************************************************************************************
 
 
-    Private Sub grp_SVON_logic_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grp_SVON_logic_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_0.CheckedChanged
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -141,7 +141,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_SVON_logic_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grp_SVON_logic_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_1.CheckedChanged
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -158,7 +158,7 @@ NaNinput:
     ''' literal key that matches the control's name. The key is a fixed string, so it does not
     ''' follow a renamed control.
     ''' </summary>
-    Private Sub Command_Position_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Command_Position_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -167,7 +167,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Text5_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -176,7 +176,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Text5_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -185,7 +185,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Text5_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -277,7 +277,7 @@ NaNinput:
     End Sub
 
 
-    Private Sub grp_SVON_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_SVON_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_0.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -286,7 +286,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_SVON_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_SVON_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_1.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -317,7 +317,7 @@ NaNinput:
     ''' The ActiveX control raises its own event type, so the button is read from
     ''' AxBelbeLia._DDBooleanEvents_MouseDownEvent rather than from a Windows Forms MouseEventArgs.
     ''' </summary>
-    Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -373,7 +373,7 @@ NaNinput:
     End Sub
 
 
-    Private Sub Position1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -382,7 +382,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Position2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -391,7 +391,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Distance_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -400,7 +400,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_0.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -409,7 +409,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -418,7 +418,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -427,7 +427,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -436,7 +436,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -446,7 +446,7 @@ NaNinput:
     End Sub
 
 
-    Private Sub Start_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -455,7 +455,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Maximum_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -464,7 +464,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub T_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -473,7 +473,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub S_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -482,7 +482,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub T_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -491,7 +491,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -500,7 +500,7 @@ NaNinput:
         End If
     End Sub
 
-    Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If

@@ -205,7 +205,7 @@ Partial Friend Class Operate54
 	''' The button caption holds the open or closed state of the chart. Renaming either caption
 	''' string without changing this comparison breaks the toggle.
 	''' </summary>
-	Private Sub CMD_Speed_Profile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CMD_Speed_Profile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Speed_Profile.Click
 		
 		If CMD_Speed_Profile.Text = "Show Speed_Profile" Then
 			SpeedProfile54b.DefInstance.Show()
@@ -223,7 +223,7 @@ Partial Friend Class Operate54
 	''' Applies the typed feed speed for the selected axis. Non-numeric text is put back to the last
 	''' accepted value, and that value is still sent to the driver.
 	''' </summary>
-	Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_FA_Speed.TextChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Operate54
 #Disable Warning CA1501 ' Avoid excessive inheritance
     Inherits System.Windows.Forms.Form

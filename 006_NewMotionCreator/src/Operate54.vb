@@ -259,7 +259,7 @@ Error_Renamed:
 		
 	End Sub
 	
-	Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
 		' The timer skips its refresh while this is True. It stays True until the message box is
 		' dismissed.
 		bolInRWData = True

@@ -84,7 +84,7 @@ Partial Friend Class TwoDMotion54
         End If
     End Sub
 
-    Private Sub DBoolean1_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean1_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean1.MouseDownEvent
 
         If RunButton = False Then
             StartX = CurPosX
@@ -103,14 +103,14 @@ Partial Friend Class TwoDMotion54
 
     End Sub
 
-    Private Sub DBoolean1_MouseUpEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseUpEvent)
+    Private Sub DBoolean1_MouseUpEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseUpEvent) Handles DBoolean1.MouseUpEvent
 
         RunButton = False
         DBoolean1.SetState(0, 0)
 
     End Sub
 
-    Private Sub DBoolean2_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean2_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean2.MouseDownEvent
 
         ' StopButton is held True until mouse-up, so holding the button issues the stop calls once
         ' rather than on repeated down events.
@@ -138,7 +138,7 @@ Partial Friend Class TwoDMotion54
         End If
     End Sub
 
-    Private Sub DBoolean2_MouseUpEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseUpEvent)
+    Private Sub DBoolean2_MouseUpEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseUpEvent) Handles DBoolean2.MouseUpEvent
 
         StopButton = False
         DBoolean2.SetState(0, 0)

@@ -195,7 +195,7 @@ Partial Friend Class fouraxisoperate54
         Me.Close()
     End Sub
 
-    Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
         ' Edits are applied only while DefInstance.IsInitializing is True.
         If DefInstance.IsInitializing = False Then Return
         ' IsNumeric can accept text that CDbl still fails on, such as a value too large for a
@@ -265,7 +265,7 @@ TestErr:
     Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearPlots.Click
         DChart1.ClearPlots()
     End Sub
-    Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
         If DefInstance.IsInitializing = False Then Return
 
         On Error GoTo TestErr
@@ -305,7 +305,7 @@ TestErr:
 TestErr:
         MsgBox("Float Number required ")
     End Sub
-    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Return
 
         ' CheckedChanged fires on the button being unchecked as well as the one being checked, so
@@ -343,7 +343,7 @@ TestErr:
             End If
         End If
     End Sub
-    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Return
 
         If CType(eventSender, Object).Checked Then
@@ -383,7 +383,7 @@ TestErr:
     ''' The shared working pair intChoiceCardNo/intChoiceAxisNo is loaded from slot 1, stepped, and
     ''' checked against the other slots.
     ''' </summary>
-    Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
         If DefInstance.IsInitializing = False Then Return
 
         Dim InnerLoop1 As Integer
@@ -418,7 +418,7 @@ TestErr:
     ''' Steps slot 1 to the next axis by the same rule as Next_Card_1, skipping pairs held by slots
     ''' 2 to 4.
     ''' </summary>
-    Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
         If DefInstance.IsInitializing = False Then Return
 
         Dim InnerLoop1 As Integer
@@ -450,7 +450,7 @@ TestErr:
     ''' Right-click opens help keyed by the string passed, which is the control's own name. Other
     ''' mouse buttons do nothing.
     ''' </summary>
-    Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -459,7 +459,7 @@ TestErr:
 
         End If
     End Sub
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -468,7 +468,7 @@ TestErr:
         End If
     End Sub
 
-    Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -476,7 +476,7 @@ TestErr:
             frmhelp_txt("Move_Delay_1")
         End If
     End Sub
-    Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -484,7 +484,7 @@ TestErr:
             frmhelp_txt("T_Acceleration_1")
         End If
     End Sub
-    Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -492,7 +492,7 @@ TestErr:
             frmhelp_txt("T_Deceleration_1")
         End If
     End Sub
-    Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -500,7 +500,7 @@ TestErr:
             frmhelp_txt("S_Acceleration_1")
         End If
     End Sub
-    Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -508,7 +508,7 @@ TestErr:
             frmhelp_txt("S_Deceleration_1")
         End If
     End Sub
-    Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -516,7 +516,7 @@ TestErr:
             frmhelp_txt("Distance1")
         End If
     End Sub
-    Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -524,7 +524,7 @@ TestErr:
             frmhelp_txt("Next_Card_1")
         End If
     End Sub
-    Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -532,7 +532,7 @@ TestErr:
             frmhelp_txt("Next_Axis_1")
         End If
     End Sub
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -540,7 +540,7 @@ TestErr:
             frmhelp_txt("Repeat_Mode_OFF_1")
         End If
     End Sub
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -548,7 +548,7 @@ TestErr:
             frmhelp_txt("Repeat_Mode_ON_1")
         End If
     End Sub
-    Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -556,7 +556,7 @@ TestErr:
             frmhelp_txt("Vel_T_Curve_1")
         End If
     End Sub
-    Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

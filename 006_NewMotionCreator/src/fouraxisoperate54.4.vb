@@ -37,7 +37,7 @@ Partial Friend Class fouraxisoperate54
     End Sub
 
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_2")
@@ -45,7 +45,7 @@ Partial Friend Class fouraxisoperate54
     End Sub
 
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_2")
@@ -192,7 +192,7 @@ Partial Friend Class fouraxisoperate54
         [Global].frmhelpa.TextBox1.Text = [Global].txtfrmhelp
     End Sub
 
-    Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_1.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         ' Any runtime error from here on shows the same message. If the error happens during the
         ' store, the array keeps its previous value.
@@ -217,7 +217,7 @@ error_case:
     End Sub
 
 
-    Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_2.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo error_case
         If para_flag = 1 Then Exit Sub
@@ -263,7 +263,7 @@ error_case:
         Exit Sub
     End Sub
 
-    Private Sub Position1_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1_1")
@@ -271,7 +271,7 @@ error_case:
     End Sub
 
 
-    Private Sub Position1_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1_2")
@@ -297,7 +297,7 @@ error_case:
     ''' <summary>
     ''' Stops all four selected axes, aborts the worker threads, and marks the form as closed.
     ''' </summary>
-    Private Sub fouraxisoperate54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub fouraxisoperate54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         ' Each axis is stopped using the deceleration time stored for that axis number. All four
         ' axes are stopped before any worker thread is aborted.
         Call PCI_8154.B_8154_sd_stop(CShort(intChoiceAxisNo1), Single_axis_move_time_dec(intChoiceAxisNo1))

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class fouraxisoperate54
     Inherits System.Windows.Forms.Form
 #Region "Windows Form 設計工具產生的程式碼 "

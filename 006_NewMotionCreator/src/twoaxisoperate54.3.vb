@@ -120,7 +120,7 @@ Partial Friend Class twoaxisoperate54
 		
 		Me.Cursor = OldCursor
 	End Sub
-	Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
 		' bolInRWData stays True through the save and while the confirmation box is open.
 		bolInRWData = True
 		Call Save_Config54()
@@ -128,13 +128,13 @@ Partial Friend Class twoaxisoperate54
 		bolInRWData = False
 	End Sub
 	
-	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		boltwoaxisoperate54a = False
 		DefInstance.IsInitializing = False
 		Me.Close()
 	End Sub
 	
-	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
 		' Handlers act only while IsInitializing is True. Close sets it to False first, so events
 		' raised while the form closes change nothing.
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -160,7 +160,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -203,11 +203,11 @@ W_error:
 		Return CType(src.Clone, System.Array)
 	End Function 'CopyArray
 	
-	Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearPlots.Click
 		DChart1.ClearPlots()
 	End Sub
 	
-	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -223,7 +223,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -239,7 +239,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -255,7 +255,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -271,7 +271,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -287,7 +287,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
@@ -303,7 +303,7 @@ W_error:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' CheckedChanged fires for the button being cleared as well as the one being set. Only the
 		' newly checked button changes the profile.
@@ -321,7 +321,7 @@ W_error:
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 0
@@ -335,7 +335,7 @@ W_error:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventSender.Checked Then
 			' Profile 1 is the S-curve, which enables its acceleration and deceleration boxes.
@@ -350,7 +350,7 @@ W_error:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 1
@@ -364,7 +364,7 @@ W_error:
 		End If
 	End Sub
 	
-	Private Sub Frame6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Frame6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Frame6.Enter
 		
 	End Sub
 	
@@ -393,7 +393,7 @@ W_error:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo1
@@ -413,7 +413,7 @@ W_error:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
 		If Not DefInstance.IsInitializing Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo1
@@ -431,7 +431,7 @@ W_error:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' MouseButtons values are bit flags, so Left (&H100000) divides to 1 and Right (&H200000)
 		' divides to 2. Help opens only on a right-click.
@@ -440,21 +440,21 @@ W_error:
 			Call frmhelp_txt("Start_Velocity_1")
 		End If
 	End Sub
-	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If Button = 2 Then
 			Call frmhelp_txt("Maximum_Velocity_1")
 		End If
 	End Sub
-	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If Button = 2 Then
 			Call frmhelp_txt("Move_Delay_1")
 		End If
 	End Sub
-	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If Button = 2 Then

@@ -10,7 +10,7 @@ Partial Friend Class twoaxisoperate54
     ''' these handlers show help. A new handler needs a matching Case in frmhelp_txt, with the exact
     ''' same spelling.
     ''' </summary>
-    Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -19,7 +19,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -28,7 +28,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -37,7 +37,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -46,7 +46,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -55,7 +55,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -64,7 +64,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -73,7 +73,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -82,7 +82,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -91,7 +91,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -100,7 +100,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -109,7 +109,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -118,7 +118,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -127,7 +127,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -136,7 +136,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -145,7 +145,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -154,7 +154,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -163,7 +163,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -172,7 +172,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -181,7 +181,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -190,7 +190,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -199,7 +199,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -208,7 +208,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -217,7 +217,7 @@ Partial Friend Class twoaxisoperate54
 
     End Sub
 
-    Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -399,7 +399,7 @@ Partial Friend Class twoaxisoperate54
     ''' again, but the restored text is numeric, so the second pass only stores the same value back.
     ''' For example, typing 12.5 stores 12.5, and clearing the box puts 12.5 back.
     ''' </summary>
-    Private Sub Position1_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Position1_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         ' Any runtime error in this handler shows the message box and leaves the stored target
         ' unchanged.
@@ -423,7 +423,7 @@ ErrHandler:
     ''' <summary>
     ''' Same rules as Position1_1, but the text is written to abs2 for axis 1.
     ''' </summary>
-    Private Sub Position1_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Position1_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo ErrHandler
 
@@ -445,7 +445,7 @@ ErrHandler:
     ''' Same rules as Position1_1, but the text is written to abs1 for the axis chosen in
     ''' intChoiceAxisNo2.
     ''' </summary>
-    Private Sub Position2_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Position2_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo ErrHandler
 
@@ -467,7 +467,7 @@ ErrHandler:
     ''' Same rules as Position1_1, but the text is written to abs2 for the axis chosen in
     ''' intChoiceAxisNo2.
     ''' </summary>
-    Private Sub Position2_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Position2_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo ErrHandler
 
@@ -485,7 +485,7 @@ ErrHandler:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -494,7 +494,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -503,7 +503,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -512,7 +512,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -526,7 +526,7 @@ ErrHandler:
     ''' deceleration time. Next both worker threads are aborted, then the open flag is cleared.
     ''' IsInitializing is cleared last, so the field handlers stop responding.
     ''' </summary>
-    Private Sub twoaxisoperate54_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub twoaxisoperate54_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 
         Call B_8154_sd_stop(intChoiceAxisNo1, Single_axis_move_time_dec(intChoiceAxisNo1))
         Call B_8154_sd_stop(intChoiceAxisNo2, Single_axis_move_time_dec(intChoiceAxisNo2))

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class twoaxisoperate54
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "

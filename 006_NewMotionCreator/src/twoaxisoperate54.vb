@@ -191,7 +191,7 @@ Private Sub DisplayData()
 
 End Sub
 
-Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
 	If Not DefInstance.IsInitializing Then
 		Exit Sub
 	End If
@@ -213,7 +213,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -256,7 +256,7 @@ ErrHandler:
     MsgBox("Float Number required ")
 End Sub
 
-Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
 	If Not DefInstance.IsInitializing Then
 		Exit Sub
 	End If
@@ -274,7 +274,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-	Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -293,7 +293,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 	If Not DefInstance.IsInitializing Then
 		Exit Sub
 	End If
@@ -311,7 +311,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -336,7 +336,7 @@ End Sub
 ErrHandler: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -355,7 +355,7 @@ ErrHandler:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -374,7 +374,7 @@ ErrHandler:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -386,7 +386,7 @@ ErrHandler:
 		End If
 
 	End Sub
-	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
