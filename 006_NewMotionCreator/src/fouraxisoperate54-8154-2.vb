@@ -240,7 +240,7 @@ TestErr:
     Private Sub DChartMaxMin(ByVal DChartMax As Double)
         '选定轴为非定长运动,脉冲数正好用来表示速度，
         DChart1.ClearPlots()
-        If Operate54a.Fix_speed_flag(intChoiceAxisNo) = 0 Then 'select the speed option
+        If Fix_speed_flag(intChoiceAxisNo) = 0 Then 'select the speed option
             DChart1.YAxis.Maximum = Math.Abs(DChartMax)
             DChart1.YAxis.Minimum = -1 * Math.Abs(DChartMax)
             '如果允许负运动，则坐标系中会有负假设

@@ -105,7 +105,7 @@ Partial Friend Class twoaxisoperate54
 					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_repeat_mode", CStr(Single_axis_move_repeat_mode(n)), DesFile)
 					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_position_abs1", CStr(Single_axis_move_position_abs1(n)), DesFile)
 					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_position_abs2", CStr(Single_axis_move_position_abs2(n)), DesFile)
-					lngBytes = WritePrivateProfileString(strTmp, " Single_axis_move_position_rel", CStr(Single_axis_move_position_rel(n)), DesFile)
+					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_position_rel", CStr(Single_axis_move_position_rel(n)), DesFile)
 					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_speed_min", CStr(Single_axis_move_speed_min(n)), DesFile)
 					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_speed_max", CStr(Single_axis_move_speed_max(n)), DesFile)
 					lngBytes = WritePrivateProfileString(strTmp, "Single_axis_move_time_acc", CStr(Single_axis_move_time_acc(n)), DesFile)
@@ -181,7 +181,7 @@ W_error:
 	''' </summary>
 	Private Sub DChartMaxMin(ByVal DChartMax As Double)
 		DChart1.ClearPlots()
-		If Operate54a.Fix_speed_flag(intChoiceAxisNo) = 0 Then
+		If Fix_speed_flag(intChoiceAxisNo) = 0 Then
 			DChart1.YAxis.Maximum = System.Math.Abs(DChartMax)
 			DChart1.YAxis.Minimum = -1 * System.Math.Abs(DChartMax)
 		Else
