@@ -2,6 +2,15 @@
 Partial Class Operate54
 #Disable Warning CA1501 ' Avoid excessive inheritance
     Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
+    ''' default instance, so handlers raised by InitializeComponent do not build another one.
+    ''' </summary>
+    Dim m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
 #Enable Warning CA1501 ' Avoid excessive inheritance
 
     Public WithEvents labError_INT As System.Windows.Forms.Label
