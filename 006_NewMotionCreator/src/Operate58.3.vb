@@ -302,27 +302,27 @@ Partial Friend Class Operate58
 		Select Case 4 - Single_axis_move_mode(intChoiceAxisNo)
 			Case 0
 				Me.DBoolean1.SetState(0, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 1
 				Me.DBoolean1.SetState(1, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 2
 				Me.DBoolean1.SetState(2, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 3
 				Me.DBoolean1.SetState(3, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 4
 				Me.DBoolean1.SetState(4, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 
@@ -366,8 +366,8 @@ Partial Friend Class Operate58
 			CMD_Speed_Profile.Enabled = True
 		End If
 		' Whatever branch ran, both controls end up in OffControl with the same colours.
-		DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
-		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.OffControl
+		DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 		Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 		Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 		Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))

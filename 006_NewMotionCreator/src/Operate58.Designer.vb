@@ -39,4 +39,48 @@ Partial Class Operate58
     Public WithEvents txtint_factor As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents BN_SetCurity_Code As System.Windows.Forms.Button
+    Friend WithEvents Accel_Label As System.Windows.Forms.Label
+    Friend WithEvents Decel_Label As System.Windows.Forms.Label
+    Friend WithEvents Frame11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Image1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Operate_Axis_Label As System.Windows.Forms.Label
+    Friend WithEvents Operate_Card_Label As System.Windows.Forms.Label
+    Friend WithEvents Play_Key1 As System.Windows.Forms.Label
+    Friend WithEvents Play_Key2 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents _Frame4_0 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Frame6_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Label1_0 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_1 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_10 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_12 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_13 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_2 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_3 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_4 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_5 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_6 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_7 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_8 As System.Windows.Forms.Label
+    Friend WithEvents _Label1_9 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_5 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_6 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_7 As System.Windows.Forms.Label
+    Friend WithEvents _Label2_8 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_0 As System.Windows.Forms.Label
+    Friend WithEvents _Label3_1 As System.Windows.Forms.Label
 End Class

@@ -20,6 +20,33 @@ Partial Friend Class Operate58
     Dim bolwait_Normal_interrupt As Boolean
     Dim retwait_Error_interrupt As Integer
     Dim retwait_Normal_interrupt As Integer
+    Private components As System.ComponentModel.IContainer
+    Private Shared m_vb6FormDefInstance As Operate58
+    Private Shared m_InitializingDefInstance As Boolean
+    Dim m_IsInitializing As Boolean = False
+    Public move_direction(128) As Integer
+
+    Public Shared Property DefInstance() As Operate58
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Operate58()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal Value As Operate58)
+            m_vb6FormDefInstance = Value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal Value As Boolean)
+            m_IsInitializing = Value
+        End Set
+    End Property
 
     Public WithEvents Show_Vel As System.Windows.Forms.TextBox
     Public WithEvents Text7 As System.Windows.Forms.TextBox
@@ -152,8 +179,8 @@ ErrHandler:
         If grp_Single_axis_move_repeat_mode_0.Checked = True AndAlso (B_8158_motion_done(intChoiceAxisNo) = 0 And Next_Card.Enabled = False) Then
             ' Next_Card is disabled only while a move started from this panel runs, so this resets
             ' both DBoolean2 buttons and simulates their release once a single run reports done.
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.CTRL_OUTPUT
-            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.CTRL_OUTPUT
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 
             DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
@@ -245,7 +272,7 @@ errhandle:
             Next_Axis.Enabled = True
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
-            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.CTRL_OUTPUT
+            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             grp_Single_axis_move_repeat_mode_0.Enabled = True

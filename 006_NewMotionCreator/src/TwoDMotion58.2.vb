@@ -1,6 +1,41 @@
 Partial Class TwoDMotion58
     Inherits System.Windows.Forms.Form
 
+    Public bolInRWData As Boolean = False
+    Private intChoiceCardNo1 As Integer = 0
+    Private intChoiceAxisNo1 As Integer = 0
+    Private intChoiceCardNo2 As Integer = 0
+    Private intChoiceAxisNo2 As Integer = 0
+    Private srtDIR As Integer = 0
+    Private para_flag As Integer
+    Private PPdataCount As Integer = 0
+    Private components As System.ComponentModel.IContainer
+    Private Shared m_vb6FormDefInstance As TwoDMotion58
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean = False
+
+    Public Shared Property DefInstance() As TwoDMotion58
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New TwoDMotion58()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal Value As TwoDMotion58)
+            m_vb6FormDefInstance = Value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal Value As Boolean)
+            m_IsInitializing = Value
+        End Set
+    End Property
+
     '************************************
     'Define the motion IC
     '************************************

@@ -47,4 +47,13 @@ Partial Friend Class TwoDMotion58
     Public WithEvents Next_Card As System.Windows.Forms.Button
     Public WithEvents Save_Config As System.Windows.Forms.Button
 #End Region 
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents O_HX As System.Windows.Forms.RadioButton
+    Friend WithEvents O_HY As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode0 As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode1 As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode2 As System.Windows.Forms.RadioButton
+    Friend WithEvents T_CmdY As System.Windows.Forms.TextBox
+    Friend WithEvents T_Step As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

@@ -227,6 +227,7 @@ Friend Partial Class fouraxisoperate58
     ''' </summary>
     Private move_direction() As Integer
     Private bolInRWData As Boolean
+    Private Const MAX_AXES_PER_CARD_PCI_8158 As Integer = 8
     Private alm_logic() As Integer
     Private alm_mode() As Integer
     Private inp_logic() As Integer

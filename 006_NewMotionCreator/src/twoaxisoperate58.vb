@@ -3,6 +3,39 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Friend Class twoaxisoperate58
 	Inherits System.Windows.Forms.Form
+    Private intChoiceCardNo1 As Integer
+    Private intChoiceAxisNo1 As Integer
+    Private intChoiceCardNo2 As Integer
+    Private intChoiceAxisNo2 As Integer
+    Private para_flag As Integer
+    Private Thread_0 As System.Threading.Thread
+    Private Thread_1 As System.Threading.Thread
+    Private components As System.ComponentModel.IContainer
+    Private Shared m_vb6FormDefInstance As twoaxisoperate58
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean = False
+
+    Public Shared Property DefInstance() As twoaxisoperate58
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New twoaxisoperate58()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal Value As twoaxisoperate58)
+            m_vb6FormDefInstance = Value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal Value As Boolean)
+            m_IsInitializing = Value
+        End Set
+    End Property
 	
 	
 	
