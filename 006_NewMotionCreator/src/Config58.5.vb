@@ -393,7 +393,7 @@ Partial Friend Class Config58
 	''' The ERC call takes logic, pulse width and mode together. This handler changes only the logic
 	''' and resends the stored width and mode.
 	''' </summary>
-	Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		If eventSender.Checked Then
 
@@ -402,7 +402,7 @@ Partial Friend Class Config58
 		End If
 	End Sub
 
-	Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		If eventSender.Checked Then
 
@@ -415,7 +415,7 @@ Partial Friend Class Config58
     ''' The width code passed is a literal equal to the value just stored, so the array and the card
     ''' get the same code.
     ''' </summary>
-    Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 
@@ -424,7 +424,7 @@ Partial Friend Class Config58
         End If
 	End Sub
 
-    Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 
@@ -433,7 +433,7 @@ Partial Friend Class Config58
         End If
 	End Sub
 
-    Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 
@@ -442,7 +442,7 @@ Partial Friend Class Config58
         End If
 	End Sub
 
-    Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 
@@ -451,7 +451,7 @@ Partial Friend Class Config58
         End If
 	End Sub
 
-    Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 
@@ -460,7 +460,7 @@ Partial Friend Class Config58
         End If
 	End Sub
 
-    Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 
@@ -469,7 +469,7 @@ Partial Friend Class Config58
         End If
 	End Sub
 
-    Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If eventSender.Checked Then
 

@@ -101,14 +101,14 @@ Partial Friend Class Config58
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
-	Private Sub grp_PLS_outmode_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_PLS_outmode_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_6.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 6
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
-	Private Sub grp_PLS_outmode_7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_PLS_outmode_7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_7.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 7
@@ -212,28 +212,28 @@ ErrHandler:
             PCI_8158.B_8158_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
         End If
     End Sub
-	Private Sub grp_ltc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_ltc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_0.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
         End If
     End Sub
-	Private Sub grp_ltc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_ltc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
         End If
     End Sub
-	Private Sub grp_ltc_src_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_ltc_src_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_src_0.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ltc_src(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_latch_source(intChoiceAxisNo, ltc_src(intChoiceAxisNo))
         End If
     End Sub
-	Private Sub grp_ltc_src_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_ltc_src_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_src_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             ltc_src(intChoiceAxisNo) = 1

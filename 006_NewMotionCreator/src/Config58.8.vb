@@ -14,7 +14,7 @@ Partial Friend Class Config58
     ''' <summary>
     ''' 必須依設定呼叫相關函式設定 I/O
     ''' </summary>
-        Private Sub Set_gpio_input_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Private Sub Set_gpio_input_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_0.CheckedChanged
             ' Handlers on this form act only while DefInstance.IsInitializing is True; otherwise
             ' the event is ignored.
             If DefInstance.IsInitializing Then
@@ -30,7 +30,7 @@ Partial Friend Class Config58
 ErrorHandler:
     End If
     End Sub
-    Private Sub Set_gpio_input_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_gpio_input_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_1.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
             PIN23(intChoiceAxisNo) = 1
@@ -39,7 +39,7 @@ ErrorHandler:
 ErrorHandler:
     End If
     End Sub
-    Private Sub Set_gpio_input_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_gpio_input_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_2.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
             PIN23(intChoiceAxisNo) = 2
@@ -48,7 +48,7 @@ ErrorHandler:
 ErrorHandler:
     End If
     End Sub
-    Private Sub Set_gpio_input_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_gpio_input_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_3.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
             PIN23(intChoiceAxisNo) = 3
@@ -57,7 +57,7 @@ ErrorHandler:
 ErrorHandler:
     End If
     End Sub
-    Private Sub Set_gpio_input_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_gpio_input_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_4.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
             PIN23(intChoiceAxisNo) = 4
@@ -66,7 +66,7 @@ ErrorHandler:
 ErrorHandler:
     End If
     End Sub
-    Private Sub Set_gpio_input_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_gpio_input_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_5.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
             PIN23(intChoiceAxisNo) = 5
@@ -75,7 +75,7 @@ ErrorHandler:
 ErrorHandler:
     End If
     End Sub
-    Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_gpio_logic_0.CheckedChanged
         If DefInstance.IsInitializing Then
         ' Only the button that became checked acts. The one being cleared makes no card call.
         If sender.Checked Then
@@ -86,7 +86,7 @@ ErrorHandler:
         End If
     End If
     End Sub
-    Private Sub grp_gpio_logic_1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grp_gpio_logic_1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_gpio_logic_1.CheckedChanged
         If DefInstance.IsInitializing Then
         If sender.Checked Then
             gpio_logic(intChoiceAxisNo) = 1
@@ -94,7 +94,7 @@ ErrorHandler:
         End If
     End If
     End Sub
-    Private Sub Set_gpio_input_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_gpio_input_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_0.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             ' The literal is the help key. It is not tied to the control, so renaming the control
@@ -103,49 +103,49 @@ ErrorHandler:
         End If
         End If
     End Sub
-    Private Sub Set_gpio_input_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_gpio_input_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_1.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_1")
         End If
         End If
     End Sub
-    Private Sub Set_gpio_input_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_gpio_input_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_2.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_2")
         End If
         End If
     End Sub
-    Private Sub Set_gpio_input_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_gpio_input_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_3.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_3")
         End If
         End If
     End Sub
-    Private Sub Set_gpio_input_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_gpio_input_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_4.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_4")
         End If
         End If
     End Sub
-    Private Sub Set_gpio_input_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_gpio_input_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_5.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_5")
         End If
         End If
     End Sub
-    Private Sub grp_gpio_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_gpio_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_gpio_logic_0.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_gpio_logic_0")
         End If
         End If
     End Sub
-    Private Sub grp_gpio_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_gpio_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_gpio_logic_1.MouseDown
         If DefInstance.IsInitializing Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_gpio_logic_1")
@@ -153,7 +153,7 @@ ErrorHandler:
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim io_status As Integer
         ' Status is read only when the selected card type is exactly "PCI-8158". With any other
         ' type the lamps keep their last state.
@@ -185,7 +185,7 @@ ErrorHandler:
     End If
     End Sub
 
-    Private Sub set_Hardware_Limit_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub set_Hardware_Limit_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles set_Hardware_Limit_mode_0.CheckedChanged
         If DefInstance.IsInitializing Then
         If sender.Checked Then
             Limit_mode(intChoiceAxisNo) = 0
@@ -196,7 +196,7 @@ ErrorHandler:
         End If
     End Sub
 
-    Private Sub set_Hardware_Limit_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub set_Hardware_Limit_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles set_Hardware_Limit_mode_1.CheckedChanged
         If DefInstance.IsInitializing Then
         If sender.Checked Then
             Limit_mode(intChoiceAxisNo) = 1

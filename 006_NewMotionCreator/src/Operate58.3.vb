@@ -425,7 +425,7 @@ Partial Friend Class Operate58
 	''' Copies the box into the array slot for intChoiceAxisNo. The handlers below follow the same
 	''' rules for their own field.
 	''' </summary>
-	Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
 		' The handler does its work only while IsInitializing is True; at any other time typing
 		' leaves the array unchanged.
 		If Not Me.IsInitializing Then Exit Sub
@@ -449,7 +449,7 @@ EventExitSub:
 
 	End Sub
 
-	Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -465,7 +465,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -498,7 +498,7 @@ EventExitSub:
 
 	End Sub
 
-	Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -514,7 +514,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -530,7 +530,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -546,7 +546,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -562,7 +562,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 

@@ -17,7 +17,7 @@ Partial Friend Class Operate58
     Public WithEvents Position1 As System.Windows.Forms.TextBox
     Public WithEvents Position2 As System.Windows.Forms.TextBox
 
-    Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
         ' Every handler in this form returns at once unless DefInstance.IsInitializing is True, so
         ' none of them changes a setting or opens help while it is False.
         If DefInstance.IsInitializing = False Then Exit Sub
@@ -150,7 +150,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Text5_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -158,7 +158,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Text5_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Text5_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -166,7 +166,7 @@ e:
         End If
 	End Sub
 	
-	Private Sub Text6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -174,7 +174,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Set_Position_Bn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Set_Position_Bn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -182,7 +182,7 @@ e:
         End If
 	End Sub
 	
-	Private Sub Text7_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text7_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text7.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -222,7 +222,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -230,7 +230,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub CMD_Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CMD_Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_Show_Vel.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -270,7 +270,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If DefInstance.IsInitializing = False Then Exit Sub
 
         ' The ActiveX control reports the button as a plain number; 2097152 is the value of
@@ -281,7 +281,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Label15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -289,7 +289,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Label16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -297,7 +297,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Label20_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label20_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -305,7 +305,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Label21_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label21_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -313,7 +313,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub _Label2_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub _Label2_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -321,7 +321,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Position1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -329,7 +329,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Position2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -337,7 +337,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Distance_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -361,7 +361,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -393,7 +393,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Maximum_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -401,7 +401,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub T_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -409,7 +409,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub S_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -417,7 +417,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub T_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -425,7 +425,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -433,7 +433,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -465,7 +465,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -473,7 +473,7 @@ e:
         End If
 	End Sub
 	
-    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then

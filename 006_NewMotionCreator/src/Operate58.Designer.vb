@@ -1,4 +1,4 @@
-Partial Class Operate58
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class Operate58
     Inherits System.Windows.Forms.Form
 
     Public WithEvents Text5_1 As System.Windows.Forms.TextBox

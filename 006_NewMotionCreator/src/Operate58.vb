@@ -68,7 +68,7 @@ Partial Friend Class Operate58
 	''' Validates Text6 as a number; para_flag 1 suppresses this while DisplayData refills the
 	''' fields.
 	''' </summary>
-	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
 		Dim val_double As Double
         ' IsInitializing is True while the panel is open and is cleared by Close, so handlers
         ' return early once the form is closing.
@@ -95,7 +95,7 @@ ErrHandler:
 	''' <summary>
 	''' Polls the selected axis and card and refreshes every indicator on the panel.
 	''' </summary>
-	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim rets As Double
         Dim tmp_io_sts As Double
 
@@ -247,7 +247,7 @@ errhandle:
         timer1go = False
 	End Sub
 	
-	Private Sub DBoolean3_ButtonClick_1(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+	Private Sub DBoolean3_ButtonClick_1(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -289,7 +289,7 @@ errhandle:
         End If
 	End Sub
 	
-	Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card.Click
 		' Clears both guards so polling resumes on the new card even if a tick ended midway.
 		timer1go = False
 		DBoolean2go = False
@@ -302,7 +302,7 @@ errhandle:
 		para_flag = 0
 	End Sub
 	 
-	Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis.Click
 		timer1go = False
 		DBoolean2go = False
         in_move = 0
@@ -314,14 +314,14 @@ errhandle:
 		para_flag = 0
 	End Sub
 		
-	Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
 		bolInRWData = True
 		Save_Config58()
 		MsgBox("Save to " & WinDir & "\8158.ini & 8158MC.ini")
 		bolInRWData = False
 	End Sub
 	
-	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolOperate58a = False
         ' Cleared before Close so pending handlers return without touching the card.
         DefInstance.IsInitializing = False

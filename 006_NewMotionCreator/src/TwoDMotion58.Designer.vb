@@ -1,4 +1,4 @@
-Partial Friend Class TwoDMotion58
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Friend Class TwoDMotion58
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
 	Public WithEvents T_CmdX As System.Windows.Forms.TextBox

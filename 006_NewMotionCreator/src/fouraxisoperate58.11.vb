@@ -361,7 +361,7 @@ Partial Friend Class fouraxisoperate58
 		End While
 	End Sub
 	
-	Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
 		' Position, command, error counter and target are all reset to 0. Afterwards get_position
 		' and get_target_pos agree at 0, and those are the two values the repeat loop compares for
 		' direction.
@@ -371,7 +371,7 @@ Partial Friend Class fouraxisoperate58
 		B_8158_reset_target_pos(CShort(intChoiceAxisNo1), 0)
 	End Sub
 	
-	Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
 		' This does the same zeroing for the axis in intChoiceAxisNo2.
 		B_8158_set_position(CShort(intChoiceAxisNo2), 0)
 		B_8158_set_command(CShort(intChoiceAxisNo2), 0)
@@ -379,7 +379,7 @@ Partial Friend Class fouraxisoperate58
 		B_8158_reset_target_pos(CShort(intChoiceAxisNo2), 0)
 	End Sub
 	
-	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
 		' These handlers act only while DefInstance.IsInitializing is True. Otherwise the change
 		' is ignored and nothing is sent to the card.
 		If DefInstance.IsInitializing Then
@@ -394,7 +394,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
 		If DefInstance.IsInitializing Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo1) = 1
@@ -403,7 +403,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
 		If DefInstance.IsInitializing Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo2) = 0
@@ -412,7 +412,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
 		If DefInstance.IsInitializing Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo2) = 1
@@ -421,7 +421,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_OFF_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
 		If DefInstance.IsInitializing Then
 			If eventSender.Checked Then
 				' The repeat mode is stored per card axis number, not per slot.
@@ -430,7 +430,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_ON_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Repeat_Mode_ON_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
 		If DefInstance.IsInitializing Then
 			If eventSender.Checked Then
 				Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
@@ -438,7 +438,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 	
-	Private Sub Start_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Start_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_3.TextChanged
 		If DefInstance.IsInitializing Then
 			On Error GoTo ErrHandler
 			' While para_flag is 1, text changes are not stored. This lets code fill the box

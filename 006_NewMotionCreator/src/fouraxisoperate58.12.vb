@@ -6,7 +6,7 @@ Partial Friend Class fouraxisoperate58
 	Inherits System.Windows.Forms.Form
 	
 	'軸速度(最大)
-	Private Sub Maximum_Velocity_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_3.TextChanged
 		' This handler returns at once unless DefInstance.IsInitializing is True, so the value is
 		' stored only while that flag is set.
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -83,7 +83,7 @@ UserVel4:
 	End Sub
 	
 	'加速時間
-	Private Sub T_Acceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_3.TextChanged
 		' Acceleration time is stored exactly as typed, with no scaling and no range check. Zero
 		' and negative values are accepted.
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -121,7 +121,7 @@ Taccel4:
 	End Sub
 	
 	'減速時間
-	Private Sub T_Deceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Deceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_3.TextChanged
 		' Deceleration time follows the same rules as acceleration time: stored as typed, restored
 		' on non-numeric text.
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -158,7 +158,7 @@ Tdecel4:
 	End Sub
 	
 	'待ち時間
-	Private Sub Move_Delay_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Move_Delay_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_3.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo Tmove_del3
@@ -179,7 +179,7 @@ Tmove_del3:
 		
 	End Sub
 	
-	Private Sub Move_Delay_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Move_Delay_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_4.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo Tmove_del4
@@ -198,7 +198,7 @@ Tmove_del4:
 	End Sub
 	
 	'移動距離
-	Private Sub Distance3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Distance3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance3.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo Rel3
@@ -232,7 +232,7 @@ Rel4:
 	End Sub
 	
 	'絶対位置
-	Private Sub Position3_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Position3_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position3_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo PosAbs3
@@ -266,7 +266,7 @@ PosAbs4:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Position3_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Position3_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position3_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo PosInpo3
@@ -304,7 +304,7 @@ PosInpo4:
 	''' S-curve acceleration value. These boxes are enabled only while the axis profile is 1, but
 	''' the stored value is kept when the profile changes.
 	''' </summary>
-	Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo S_Acc_VS1
@@ -323,7 +323,7 @@ S_Acc_VS1:
 		
 	End Sub
 	
-	Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo S_Acc_VS2
@@ -341,7 +341,7 @@ S_Acc_VS2:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub S_Acceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub S_Acceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_3.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo S_Acc_VS3
@@ -379,7 +379,7 @@ S_Acc_VS4:
 	''' <summary>
 	''' S-curve deceleration value, with the same enable rule as the S-curve acceleration boxes.
 	''' </summary>
-	Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs1
@@ -397,7 +397,7 @@ S_Decel_Vs1:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs2
@@ -414,7 +414,7 @@ S_Decel_Vs2:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub S_Deceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub S_Deceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_3.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs3
@@ -448,7 +448,7 @@ S_Decel_Vs4:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Repeat_Mode_OFF_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_3.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		' CheckedChanged fires for the button that is cleared as well as for the one that is set.
@@ -459,7 +459,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_OFF_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_4.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -467,7 +467,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_ON_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_3.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -475,7 +475,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_ON_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_4.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -483,7 +483,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Vel_T_Curve_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_3.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -501,7 +501,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Vel_T_Curve_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_4.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -517,7 +517,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Vel_S_Curve_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_3.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -534,7 +534,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Vel_S_Curve_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_4.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -550,7 +550,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_C_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_SVON_logic_C_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_C_0.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		' sender is late-bound here, so reading Checked depends on Option Strict Off.
@@ -563,7 +563,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_D_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_SVON_logic_D_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_D_0.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then
@@ -574,7 +574,7 @@ S_Decel_Vs4:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_C_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_SVON_logic_C_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_C_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If sender.Checked Then

@@ -12,7 +12,7 @@ Partial Friend Class fouraxisoperate58
 	Public WithEvents cmd_GO_UP_4 As System.Windows.Forms.Button
 	Public WithEvents cmd_GO_DOWN_4 As System.Windows.Forms.Button
 	
-	Private Sub grp_SVON_logic_D_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub grp_SVON_logic_D_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_D_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If sender.Checked Then
 			' Only the checked state acts here: it records 1 for slot 4's axis and sends it to the
@@ -22,7 +22,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Next_Card_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_3.Click
 		Dim i As Integer
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' para_flag stays 1 while the shared selection is repurposed and DisplayData runs; it
@@ -52,7 +52,7 @@ Partial Friend Class fouraxisoperate58
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Card_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_4.Click
 		Dim i As Integer
 		If Not DefInstance.IsInitializing Then Exit Sub
 		para_flag = 1
@@ -74,7 +74,7 @@ Partial Friend Class fouraxisoperate58
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Axis_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_3.Click
 		Dim i As Integer
 		If Not DefInstance.IsInitializing Then Exit Sub
 		para_flag = 1
@@ -96,7 +96,7 @@ Partial Friend Class fouraxisoperate58
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Axis_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_4.Click
 		Dim i As Integer
 		If Not DefInstance.IsInitializing Then Exit Sub
 		para_flag = 1
@@ -119,7 +119,7 @@ Partial Friend Class fouraxisoperate58
 		
 	End Sub   
 
-	Private Sub cmd_GO_UP_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmd_GO_UP_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_UP_3.Click
 		' Selection, jog buttons, save and close stay disabled until a stop handler enables them
 		' again, so the slot's pair cannot change and the form cannot close mid-jog.
 		Next_Card_3.Enabled = False
@@ -138,7 +138,7 @@ Partial Friend Class fouraxisoperate58
 		
 	End Sub
 	
-	Private Sub cmd_GO_UP_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmd_GO_UP_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_UP_4.Click
 		Next_Card_4.Enabled = False
 		Next_Axis_4.Enabled = False
 		Frame12.Enabled = False
@@ -153,7 +153,7 @@ Partial Friend Class fouraxisoperate58
 		
 	End Sub
 
-	Private Sub cmd_STOP_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmd_STOP_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_STOP_3.Click
 		' The slot's move flags are cleared before the stop command is sent.
 		in_move(2) = 0
 		Thread2_go = 0
@@ -179,7 +179,7 @@ Partial Friend Class fouraxisoperate58
 		Close_Renamed.Enabled = True
 	End Sub
 	
-	Private Sub cmd_STOP_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmd_STOP_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_STOP_4.Click
 		in_move(3) = 0
 		Thread3_go = 0
 		If B_8158_motion_done(intChoiceAxisNo4) = 14 Then
@@ -202,7 +202,7 @@ Partial Friend Class fouraxisoperate58
 	
 	'-----------------------------------------
 	'轴3
-	Private Sub cmd_GO_DOWN_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmd_GO_DOWN_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_DOWN_3.Click
 		Next_Card_3.Enabled = False
 		Next_Axis_3.Enabled = False
 		Frame10.Enabled = False
@@ -218,7 +218,7 @@ Partial Friend Class fouraxisoperate58
 		
 	End Sub
 	'轴4
-	Private Sub cmd_GO_DOWN_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmd_GO_DOWN_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_DOWN_4.Click
 		Next_Card_4.Enabled = False
 		Next_Axis_4.Enabled = False
 		Frame12.Enabled = False
@@ -234,7 +234,7 @@ Partial Friend Class fouraxisoperate58
 		
 	End Sub
 
-	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 		' Zeroes position, command, error counter and target for slot 3's axis.
 		B_8158_set_position(intChoiceAxisNo3, 0.0)
 		B_8158_set_command(intChoiceAxisNo3, 0)
@@ -242,7 +242,7 @@ Partial Friend Class fouraxisoperate58
 		B_8158_reset_target_pos(intChoiceAxisNo3, 0.0)
 	End Sub
 
-	Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 		B_8158_set_position(intChoiceAxisNo4, 0.0)
 		B_8158_set_command(intChoiceAxisNo4, 0)
 		B_8158_reset_error_counter(intChoiceAxisNo4)

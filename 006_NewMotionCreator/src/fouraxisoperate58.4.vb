@@ -49,7 +49,7 @@ Partial Friend Class fouraxisoperate58
 		End Set
 	End Property
 
-	Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
 
 		' Channel 1's selection, mode, Save and Close stay disabled until cmd_STOP_1_Click enables
 		' them again.
@@ -64,7 +64,7 @@ Partial Friend Class fouraxisoperate58
 
 	End Sub
 
-	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
 		Dim i As Integer
 
 		' IsInitializing becomes True only at the end of the Load handler, so this guard ignores
@@ -100,7 +100,7 @@ Partial Friend Class fouraxisoperate58
 
 	End Sub
 
-	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
 		' Clearing in_move lets stratmove accept a new move on this channel. Clearing Thread0_go
 		' withdraws the repeat request for channel 1.
 		in_move(0) = 0
@@ -121,7 +121,7 @@ Partial Friend Class fouraxisoperate58
 		Close_Renamed.Enabled = True
 	End Sub
 
-	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
 
 		Next_Card_1.Enabled = False
 		Next_Axis_1.Enabled = False
@@ -134,7 +134,7 @@ Partial Friend Class fouraxisoperate58
 
 	End Sub
 
-	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
 
 		Next_Card_2.Enabled = False
 		Next_Axis_2.Enabled = False
@@ -147,7 +147,7 @@ Partial Friend Class fouraxisoperate58
 
 	End Sub
 
-	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
 		in_move(1) = 0
 		Thread1_go = 0
 		If B_8158_motion_done(intChoiceAxisNo2) = 14 Then
@@ -164,7 +164,7 @@ Partial Friend Class fouraxisoperate58
 		Close_Renamed.Enabled = True
 	End Sub
 
-	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
 
 		Next_Card_2.Enabled = False
 		Next_Axis_2.Enabled = False
@@ -177,7 +177,7 @@ Partial Friend Class fouraxisoperate58
 
 	End Sub
 
-	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
 		Dim i As Integer
 
 		If DefInstance.IsInitializing = False Then
@@ -209,7 +209,7 @@ Partial Friend Class fouraxisoperate58
 		para_flag = 0
 	End Sub
 
-	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		' Index 1 is relative moving and index 0 is absolute moving, as stratmove reads them.
 		cbo_Operation_Mode_1.SelectedIndex = 1
 		cbo_Operation_Mode_2.SelectedIndex = 1

@@ -5,7 +5,7 @@ Partial Friend Class fouraxisoperate58
     ''' Runs on each timer tick and refreshes the I/O lamps, speeds, chart and positions of the
     ''' four axis slots. It also re-enables a slot's controls once its single move has finished.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim I As Long
         Dim Axis_IO0, Axis_IO1, Axis_IO2, Axis_IO3, Axis_IO4, Axis_IO5, Axis_IO6, Axis_IO7 As Integer
         Dim Axis_IO8, Axis_IO9, Axis_IO10, Axis_IO11, Axis_IO12, Axis_IO13, Axis_IO14 As Integer
@@ -456,7 +456,7 @@ err_Timer1_Tick:
     ''' Stores an edited start velocity for slot 1. Input is ignored until IsInitializing is
     ''' nonzero and while para_flag is 1.
     ''' </summary>
-    Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
         ' This test runs before On Error is set, so it can never reach the message box.
         If IsInitializing = 0 Then Exit Sub
         On Error GoTo err_Start_Velocity1
@@ -481,7 +481,7 @@ err_Start_Velocity1:
     ''' Stores the edited maximum velocity for slot 1 and then rescales the chart to the largest
     ''' maximum velocity of the four slots.
     ''' </summary>
-    Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
         If IsInitializing = 0 Then Exit Sub
         On Error GoTo err_Maximum_Velocity1
         If para_flag = 1 Then Exit Sub
@@ -528,7 +528,7 @@ err_Distance_1:
     ''' Same pattern as the start velocity: numeric text is stored as the slot 1 deceleration
     ''' time, and other text reverts to the stored value.
     ''' </summary>
-    Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
         If IsInitializing = 0 Then Exit Sub
         On Error GoTo err_T_Deceleration1
         If (para_flag = 1) Then Exit Sub
@@ -546,7 +546,7 @@ err_T_Deceleration1:
     ''' Same pattern for the slot 1 acceleration time. An empty box also reverts to the stored
     ''' value.
     ''' </summary>
-    Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
         If IsInitializing = 0 Then Exit Sub
         On Error GoTo err_T_Acceleration1
         If (para_flag = 1) Then Exit Sub

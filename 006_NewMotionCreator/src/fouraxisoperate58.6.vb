@@ -8,7 +8,7 @@ Partial Friend Class fouraxisoperate58
 	Public WithEvents T_Acceleration_2 As System.Windows.Forms.TextBox
 	Public WithEvents T_Deceleration_2 As System.Windows.Forms.TextBox
 
-    Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 
 
         ' Every edit handler below returns at once unless DefInstance.IsInitializing is True, so
@@ -38,7 +38,7 @@ MsgBoxErr:
     ''' Stores axis 2's maximum speed, then rescales the chart to the largest maximum speed of the
     ''' four axes.
     ''' </summary>
-    Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
@@ -80,7 +80,7 @@ MsgBoxErr:
         MsgBox("Float Number required ")
 
     End Sub
-    Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
@@ -97,7 +97,7 @@ MsgBoxErr:
         MsgBox("Float Number required ")
 
     End Sub
-	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		On Error GoTo MsgBoxErr
 
@@ -118,11 +118,11 @@ MsgBoxErr:
 	''' Checking or unchecking either button raises this event. Only the button that becomes checked
 	''' writes the repeat mode: 0 from this button, 1 from the ON button.
 	''' </summary>
-	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		If CBool(sender.Checked) = True Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 0
 	End Sub
-	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		If CBool(sender.Checked) = True Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1
 	End Sub

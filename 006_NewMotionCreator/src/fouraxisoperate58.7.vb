@@ -208,7 +208,7 @@ Partial Friend Class fouraxisoperate58
 
         Cursor = MyCursor
 	End Sub
-	Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
 		' bolInRWData stays True until the message box below is dismissed, not just while the
 		' files are written.
 		bolInRWData = True
@@ -217,7 +217,7 @@ Partial Friend Class fouraxisoperate58
         bolInRWData = False
 	End Sub
 	
-	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		' Both flags are cleared before Close so handlers fired during closing take their early
 		' exit.
 		bolfouraxisoperate58a = False
@@ -225,7 +225,7 @@ Partial Friend Class fouraxisoperate58
 		Close()
 	End Sub
 	
-	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
 		' Handlers do nothing unless DefInstance.IsInitializing is True. Close_Renamed_Click sets
 		' it to False, so events raised while the form closes are ignored.
 		If DefInstance.IsInitializing = False Then
@@ -253,7 +253,7 @@ L0:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -296,11 +296,11 @@ L0:
 		End If
 	End Function
 	
-	Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearPlots.Click
 		DChart1.ClearPlots()
 	End Sub
 	
-	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -316,7 +316,7 @@ L0:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -332,7 +332,7 @@ L0:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -353,7 +353,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -369,7 +369,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -387,7 +387,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -406,7 +406,7 @@ L0:
 	Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 	End Sub
 	
-	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -436,7 +436,7 @@ L0:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
 		End If
@@ -463,7 +463,7 @@ L0:
 		para_flag = 0
 	End Sub
 	
-	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
 		' MouseButtons keeps its button flags in the upper bits, with Left at &H100000, Right at
 		' &H200000 and Middle at &H400000. Integer division by &H100000 turns these into 1, 2 and
 		' 4, so Button = 2 below means the right button. The same test is repeated in every
@@ -477,7 +477,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -487,7 +487,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -497,7 +497,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -507,7 +507,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -517,7 +517,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -527,7 +527,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -537,7 +537,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -547,7 +547,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -557,7 +557,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -567,7 +567,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -577,7 +577,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -587,7 +587,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -597,7 +597,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -607,7 +607,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -617,7 +617,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -627,7 +627,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub Move_Delay_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Move_Delay_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub
@@ -637,7 +637,7 @@ L0:
 		End If
 	End Sub
 	
-	Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If DefInstance.IsInitializing = False Then
 			Exit Sub

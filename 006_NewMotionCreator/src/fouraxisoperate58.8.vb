@@ -41,7 +41,7 @@ Partial Friend Class fouraxisoperate58
 	Public WithEvents S_Acceleration_2 As System.Windows.Forms.TextBox
 	Public WithEvents S_Deceleration_2 As System.Windows.Forms.TextBox
 
-	Private Sub T_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub T_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
 		' Integer division of the .NET mouse button flag gives the older button number: Left
 		' (&H100000) becomes 1, Right (&H200000) becomes 2, Middle (&H400000) becomes 4. So every
 		' test for 2 below reacts to the right button alone.
@@ -55,7 +55,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -64,7 +64,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -73,7 +73,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -82,7 +82,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Next_Card_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Card_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -91,7 +91,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Next_Axis_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Axis_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -100,7 +100,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -109,7 +109,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Repeat_Mode_ON_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Repeat_Mode_ON_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -118,7 +118,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Vel_T_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Vel_T_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -127,7 +127,7 @@ Partial Friend Class fouraxisoperate58
 		End If
 	End Sub
 
-	Private Sub Vel_S_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Vel_S_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
 		If Not DefInstance.IsInitializing Then Exit Sub
@@ -225,7 +225,7 @@ Partial Friend Class fouraxisoperate58
     ''' labError, and that includes an index outside the array. All such errors end in the same
     ''' message, whatever the real cause.
     ''' </summary>
-    Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_1.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo labError
         ' While para_flag is 1, typed text is not stored. This lets code fill the boxes without
@@ -247,7 +247,7 @@ labError:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_2.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo labError
 
@@ -272,7 +272,7 @@ labError:
     ''' Panel 2 fields use intChoiceAxisNo2 as the array index, and panel 1 fields use
     ''' intChoiceAxisNo1. If both panels pick the same axis, they edit the same array entries.
     ''' </summary>
-    Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_1.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo labError
 
@@ -290,7 +290,7 @@ labError:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_2.TextChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo labError
 
@@ -311,7 +311,7 @@ labError:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Position1_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
         ' Same button decoding as above: 2 means the right button.
         Dim Button As Integer = eventArgs.Button \ &H100000
 
@@ -321,7 +321,7 @@ labError:
         End If
     End Sub
 
-    Private Sub Position1_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position1_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
         Dim Button As Integer = eventArgs.Button \ &H100000
 
         If Not DefInstance.IsInitializing Then Exit Sub
@@ -330,7 +330,7 @@ labError:
         End If
     End Sub
 
-    Private Sub Position2_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
         Dim Button As Integer = eventArgs.Button \ &H100000
 
         If Not DefInstance.IsInitializing Then Exit Sub
@@ -339,7 +339,7 @@ labError:
         End If
     End Sub
 
-    Private Sub Position2_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Position2_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
         Dim Button As Integer = eventArgs.Button \ &H100000
 
         If Not DefInstance.IsInitializing Then Exit Sub
@@ -353,7 +353,7 @@ labError:
 	''' uses the deceleration time stored for that axis, so the time comes from the arrays and not
 	''' from what the text box shows.
 	''' </summary>
-	Private Sub fouraxisoperate58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub fouraxisoperate58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
 		' CShort requires the axis number to fit in a Short. A larger value raises an overflow
 		' error here, before any axis is stopped.
 		PCI_8158.B_8158_sd_stop(CShort(intChoiceAxisNo1), Single_axis_move_time_dec(intChoiceAxisNo1))

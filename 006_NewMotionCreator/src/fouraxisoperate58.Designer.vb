@@ -1,4 +1,4 @@
-Partial Friend Class fouraxisoperate58
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Friend Class fouraxisoperate58
     Inherits System.Windows.Forms.Form
 
     Public WithEvents S_Deceleration_4 As System.Windows.Forms.TextBox

@@ -194,7 +194,7 @@ Partial Friend Class twoaxisoperate58
         DefInstance.IsInitializing = False
         Me.Close()
     End Sub
-    Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
 
 
         ' Edits are taken only while IsInitializing is True. Otherwise the handler returns at
@@ -218,7 +218,7 @@ err_renamed:
         MsgBox("Float Number required ")
     End Sub
 
-    Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
 
 
         If DefInstance.IsInitializing = False Then Exit Sub
@@ -534,7 +534,7 @@ err_renamed:
             frmhelp_txt("Start_Velocity_1")
         End If
     End Sub
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_1")
@@ -548,7 +548,7 @@ err_renamed:
         End If
     End Sub
 
-    Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_1")

@@ -8,7 +8,7 @@ Partial Friend Class twoaxisoperate58
     ''' Help lookup runs only while DefInstance.IsInitializing is True and only for the right
     ''' button. Left clicks and clicks after the form is closed do nothing here.
     ''' </summary>
-    Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("T_Deceleration_1")
@@ -33,7 +33,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Distance1")
@@ -57,7 +57,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_OFF_1")
@@ -65,7 +65,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_ON_1")
@@ -89,7 +89,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Start_Velocity_2")
@@ -97,7 +97,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Maximum_Velocity_2")
@@ -113,7 +113,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("T_Acceleration_2")
@@ -121,7 +121,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("T_Deceleration_2")
@@ -145,7 +145,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Distance2")
@@ -153,7 +153,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Card_2")
@@ -162,7 +162,7 @@ Partial Friend Class twoaxisoperate58
 
     End Sub
 
-    Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Axis_2")
@@ -170,7 +170,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_OFF_2")
@@ -178,7 +178,7 @@ Partial Friend Class twoaxisoperate58
         End If
     End Sub
 
-    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
         If DefInstance.IsInitializing Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_ON_2")
@@ -509,7 +509,7 @@ Exit_Renamed:
     ''' to stop even if a thread dies mid-command. Each axis decelerates over its own
     ''' Single_axis_move_time_dec value.
     ''' </summary>
-    Private Sub twoaxisoperate58_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub twoaxisoperate58_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Closed
         B_8158_sd_stop(intChoiceAxisNo1, Single_axis_move_time_dec(intChoiceAxisNo1))
         B_8158_sd_stop(intChoiceAxisNo2, Single_axis_move_time_dec(intChoiceAxisNo2))
 

@@ -1,4 +1,4 @@
-Partial Class twoaxisoperate58
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class twoaxisoperate58
     Inherits System.Windows.Forms.Form
 
     Public WithEvents _Label25_2 As System.Windows.Forms.Label
