@@ -231,7 +231,7 @@ Partial Friend Class Operate58
 					lreturn = WritePrivateProfileString(strAxisID_Selected, "Single_axis_move_position_abs2", str, DesFile)
 
 					str = CStr(Single_axis_move_position_rel(intAxisNo))
-					lreturn = WritePrivateProfileString(strAxisID_Selected, " Single_axis_move_position_rel", str, DesFile)
+					lreturn = WritePrivateProfileString(strAxisID_Selected, "Single_axis_move_position_rel", str, DesFile)
 
 					str = CStr(Single_axis_move_speed_min(intAxisNo))
 					lreturn = WritePrivateProfileString(strAxisID_Selected, "Single_axis_move_speed_min", str, DesFile)

@@ -210,6 +210,26 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 
 	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
+		ReDim move_direction(n), alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
+		ReDim org_logic(n), ez_logic(n), ez_count(n), Home_mode(n), ERC_Out(n), ltc_logic(n), ltc_src(n), pcs_logic(n)
+		ReDim erc_logic(n), ERC_Pulse_Width(n), erc_mode(n), sd_logic(n), sd_enable(n), sd_mode(n), sd_latch(n)
+		ReDim PLS_outmode(n), Feedback_Src(n), PLS_Iptmode(n), PLS_logic(n), move_ratio(n), INT_enable(n), int_factor(n)
+		ReDim Soft_Limit_enable(n), Soft_Limit_mode(n), Soft_Limit_value_P(n), Soft_Limit_value_N(n), Limit_mode(n)
+		ReDim PLUS_Limit(n), NEG_Limit(n), FA_Speed(n), Speed_range(n), Fix_speed_flag(n), Single_axis_move_profile(n)
+		ReDim Single_axis_move_mode(n), Single_axis_move_repeat_mode(n), Single_axis_move_position_abs1(n)
+		ReDim Single_axis_move_position_abs2(n), Single_axis_move_position_rel(n), Single_axis_move_speed_min(n)
+		ReDim Single_axis_move_speed_max(n), Single_axis_move_time_acc(n), Single_axis_move_time_dec(n)
+		ReDim Single_axis_move_s_vsacc(n), Single_axis_move_s_vsdec(n), Single_axis_move_delay(n)
+		ReDim in_move(3), velcityarray(3), intChoiceAxisNoa(3), intSelectedIndexa(3)
+		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+		Thread_1 = New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
+		Thread_2 = New System.Threading.Thread(AddressOf Thread_repeat_mode_2)
+		Thread_3 = New System.Threading.Thread(AddressOf Thread_repeat_mode_3)
+		Thread_0.IsBackground = True
+		Thread_1.IsBackground = True
+		Thread_2.IsBackground = True
+		Thread_3.IsBackground = True
 		' Index 1 is relative moving and index 0 is absolute moving, as stratmove reads them.
 		cbo_Operation_Mode_1.SelectedIndex = 1
 		cbo_Operation_Mode_2.SelectedIndex = 1

@@ -176,7 +176,7 @@ Partial Friend Class fouraxisoperate58
                     strKey = "Single_axis_move_position_abs2"
                     Ret_Code = WritePrivateProfileString(strSession, strKey, strTemp, DesFile)
                     strTemp = CStr(Single_axis_move_position_rel(i))
-                    strKey = " Single_axis_move_position_rel"
+                    strKey = "Single_axis_move_position_rel"
                     Ret_Code = WritePrivateProfileString(strSession, strKey, strTemp, DesFile)
                     strTemp = CStr(Single_axis_move_speed_min(i))
                     strKey = "Single_axis_move_speed_min"

@@ -153,7 +153,7 @@ Partial Friend Class twoaxisoperate58
                     cardregsvalue = CStr(Single_axis_move_position_abs2(axis))
                     result = WritePrivateProfileString(Axis_Name, "Single_axis_move_position_abs2", cardregsvalue, DesFile)
                     cardregsvalue = CStr(Single_axis_move_position_rel(axis))
-                    result = WritePrivateProfileString(Axis_Name, " Single_axis_move_position_rel", cardregsvalue, DesFile)
+                    result = WritePrivateProfileString(Axis_Name, "Single_axis_move_position_rel", cardregsvalue, DesFile)
                     cardregsvalue = CStr(Single_axis_move_speed_min(axis))
                     result = WritePrivateProfileString(Axis_Name, "Single_axis_move_speed_min", cardregsvalue, DesFile)
                     cardregsvalue = CStr(Single_axis_move_speed_max(axis))
