@@ -1,4 +1,4 @@
-Partial Class twoaxisoperate58
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class twoaxisoperate58
     Inherits System.Windows.Forms.Form
 
     Public WithEvents _Label25_2 As System.Windows.Forms.Label
@@ -51,4 +51,95 @@ Partial Class twoaxisoperate58
     Public WithEvents Label45 As System.Windows.Forms.Label
     Public WithEvents Label46 As System.Windows.Forms.Label
     Public WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Accel_Label As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Command_Position_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Command_Position_2 As System.Windows.Forms.TextBox
+    Friend WithEvents DBoolean5 As AxBelbeLia.AxDBoolean
+    Friend WithEvents DBoolean8 As AxBelbeLia.AxDBoolean
+    Friend WithEvents DChart1 As AxDBGRAPHLib.AxDChart
+    Friend WithEvents Decel_Label As System.Windows.Forms.Label
+    Friend WithEvents Distance1 As System.Windows.Forms.TextBox
+    Friend WithEvents Distance2 As System.Windows.Forms.TextBox
+    Friend WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Frame9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Line1 As System.Windows.Forms.Label
+    Friend WithEvents Line2 As System.Windows.Forms.Label
+    Friend WithEvents Maximum_Velocity_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Maximum_Velocity_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Next_Axis_2 As System.Windows.Forms.Button
+    Friend WithEvents Next_Card_2 As System.Windows.Forms.Button
+    Friend WithEvents Repeat_Mode_OFF_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Repeat_Mode_OFF_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Repeat_Mode_ON_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Repeat_Mode_ON_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Start_Velocity_2 As System.Windows.Forms.TextBox
+    Friend WithEvents T_Acceleration_1 As System.Windows.Forms.TextBox
+    Friend WithEvents T_Acceleration_2 As System.Windows.Forms.TextBox
+    Friend WithEvents T_Deceleration_1 As System.Windows.Forms.TextBox
+    Friend WithEvents T_Deceleration_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents _Frame5_0 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Frame5_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Label25_0 As System.Windows.Forms.Label
+    Friend WithEvents cbo_Operation_Mode_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo_Operation_Mode_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
+    Friend WithEvents cmd_GO_DOWN_2 As System.Windows.Forms.Button
+    Friend WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
+    Friend WithEvents cmd_GO_UP_2 As System.Windows.Forms.Button
+    Friend WithEvents cmd_STOP_1 As System.Windows.Forms.Button
+    Friend WithEvents cmd_STOP_2 As System.Windows.Forms.Button
+    Friend WithEvents grp_SVON_logic_A_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents grp_SVON_logic_A_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents grp_SVON_logic_B_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents grp_SVON_logic_B_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtMostat1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMostat2 As System.Windows.Forms.TextBox
 End Class
