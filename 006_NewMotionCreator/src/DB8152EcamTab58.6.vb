@@ -59,11 +59,11 @@ Partial Friend Class DB8152EcamTab58
 		' writes, so each switch makes one card call.
 		If sender.Checked Then
 			
-			ERC_Out(intChoiceAxisNo) = 1
+			Operate58a.ERC_Out(intChoiceAxisNo) = 1
 			' The card takes the whole home configuration in one call. The other arguments come
 			' from the stored per-axis arrays, so those arrays must hold the axis's current values
 			' or the call overwrites them.
-			Call B_8158_set_home_config(intChoiceAxisNo, Home_mode(intChoiceAxisNo), org_logic(intChoiceAxisNo), ez_logic(intChoiceAxisNo), ez_count(intChoiceAxisNo), ERC_Out(intChoiceAxisNo))
+			Call B_8158_set_home_config(intChoiceAxisNo, Operate58a.Home_mode(intChoiceAxisNo), Operate58a.org_logic(intChoiceAxisNo), Operate58a.ez_logic(intChoiceAxisNo), Operate58a.ez_count(intChoiceAxisNo), Operate58a.ERC_Out(intChoiceAxisNo))
 		End If
 		
 	End Sub
@@ -74,9 +74,9 @@ Partial Friend Class DB8152EcamTab58
 		' Same as the ERC-on handler, so only the newly checked button writes.
 		If sender.Checked Then
 			
-			ERC_Out(intChoiceAxisNo) = 0
+			Operate58a.ERC_Out(intChoiceAxisNo) = 0
 			' Resends the full home configuration with only ERC changed.
-			Call B_8158_set_home_config(intChoiceAxisNo, Home_mode(intChoiceAxisNo), org_logic(intChoiceAxisNo), ez_logic(intChoiceAxisNo), ez_count(intChoiceAxisNo), ERC_Out(intChoiceAxisNo))
+			Call B_8158_set_home_config(intChoiceAxisNo, Operate58a.Home_mode(intChoiceAxisNo), Operate58a.org_logic(intChoiceAxisNo), Operate58a.ez_logic(intChoiceAxisNo), Operate58a.ez_count(intChoiceAxisNo), Operate58a.ERC_Out(intChoiceAxisNo))
 		End If
 		
 	End Sub

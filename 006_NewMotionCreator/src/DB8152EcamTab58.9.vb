@@ -12,7 +12,7 @@ Partial Friend Class DB8152EcamTab58
         Dim i As Integer
 
         ' The count label shows how many table rows are in use for the selected card.
-        Sets_Count.Text = DB8152_Ecam_Table_Count(intChoiceCardNo)
+        Sets_Count.Text = DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo)
 
         DXYGraph1.ClearPlots()
         DXYGraph1.XAxis.Maximum = 360
@@ -31,20 +31,20 @@ Partial Friend Class DB8152EcamTab58
         ' earlier table get blanked.
         For i = 0 To 127
 
-            If i < DB8152_Ecam_Table_Count(intChoiceCardNo) Then
+            If i < DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) Then
                 Ecam_No = CStr(i)
-                Ecam_Master = CStr(DB8152_Ecam_Table_Master(intChoiceCardNo, i))
-                Ecam_Slave = CStr(DB8152_Ecam_Table_Slave(intChoiceCardNo, i))
+                Ecam_Master = CStr(DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i))
+                Ecam_Slave = CStr(DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i))
                 ' A slave value above the current maximum stretches both Y axes upward to that
                 ' value.
-                If DB8152_Ecam_Table_Slave(intChoiceCardNo, i) > DXYGraph1.YAxis.Maximum Then
-                    DXYGraph1.YAxis.Maximum = DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
-                    DB8152Operate58a.DChart1.YAxis.Maximum = DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
+                If DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i) > DXYGraph1.YAxis.Maximum Then
+                    DXYGraph1.YAxis.Maximum = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
+                    DB8152Operate58a.DChart1.YAxis.Maximum = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
                 End If
                 ' A negative slave value pulls both Y axes' minimum below 0.
-                If DB8152_Ecam_Table_Slave(intChoiceCardNo, i) < DXYGraph1.YAxis.Minimum Then
-                    DXYGraph1.YAxis.Minimum = DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
-                    DB8152Operate58a.DChart1.YAxis.Minimum = DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
+                If DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i) < DXYGraph1.YAxis.Minimum Then
+                    DXYGraph1.YAxis.Minimum = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
+                    DB8152Operate58a.DChart1.YAxis.Minimum = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
                 End If
             Else
                 ' Rows at or past the count show empty cells rather than stale numbers.
@@ -600,14 +600,14 @@ Partial Friend Class DB8152EcamTab58
         ' The profile always starts at X = 0 with row 0's slave value, whatever row 0's master
         ' holds.
         Ecam_Plot_XY_MarkActual(0) = 0
-        Ecam_Plot_XY_MarkActual(1) = DB8152_Ecam_Table_Slave(intChoiceCardNo, 0)
+        Ecam_Plot_XY_MarkActual(1) = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, 0)
 
         ' Each table row adds one line segment as four doubles, x1, y1, x2, y2, running from the
         ' previous point to this row's point. With a count of N, the loop adds N - 1 segments.
         For i = 1 To 127
-            If i < DB8152_Ecam_Table_Count(intChoiceCardNo) Then
-                Ecam_Plot_XY_MarkSearch(0) = DB8152_Ecam_Table_Master(intChoiceCardNo, i)
-                Ecam_Plot_XY_MarkSearch(1) = DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
+            If i < DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) Then
+                Ecam_Plot_XY_MarkSearch(0) = DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i)
+                Ecam_Plot_XY_MarkSearch(1) = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
 
                 Ecam_Plot_XY(Ecam_Plot_Point_Number) = Ecam_Plot_XY_MarkActual(0)
                 Ecam_Plot_XY(Ecam_Plot_Point_Number + 1) = Ecam_Plot_XY_MarkActual(1)
@@ -617,8 +617,8 @@ Partial Friend Class DB8152EcamTab58
 
                 ' This row's point becomes the start of the next segment, so the segments join end
                 ' to end.
-                Ecam_Plot_XY_MarkActual(0) = DB8152_Ecam_Table_Master(intChoiceCardNo, i)
-                Ecam_Plot_XY_MarkActual(1) = DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
+                Ecam_Plot_XY_MarkActual(0) = DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i)
+                Ecam_Plot_XY_MarkActual(1) = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i)
             End If
         Next
 
@@ -629,7 +629,7 @@ Partial Friend Class DB8152EcamTab58
         Ecam_Plot_XY_MarkSearch(0) = 360
         ' When the count is 0 or 1, the loop adds nothing and this segment alone draws a flat line
         ' at row 0's slave value across 0 to 360.
-        Ecam_Plot_XY_MarkSearch(1) = DB8152_Ecam_Table_Slave(intChoiceCardNo, 0)
+        Ecam_Plot_XY_MarkSearch(1) = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, 0)
         Ecam_Plot_XY(Ecam_Plot_Point_Number) = Ecam_Plot_XY_MarkActual(0)
         Ecam_Plot_XY(Ecam_Plot_Point_Number + 1) = Ecam_Plot_XY_MarkActual(1)
         Ecam_Plot_XY(Ecam_Plot_Point_Number + 2) = Ecam_Plot_XY_MarkSearch(0)
@@ -663,14 +663,14 @@ Partial Friend Class DB8152EcamTab58
 
         ' The search starts at row 1, so row 0 is never matched or overwritten here, and any
         ' insertion lands at row 1 or later.
-        For i As Integer = 1 To DB8152_Ecam_Table_Count(intChoiceCardNo) - 1
+        For i As Integer = 1 To DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) - 1
             ' CInt converts the text on every pass and throws on text that is not a number or is
             ' out of Integer range. It rounds halves to even, so "12.5" becomes 12 and "13.5"
             ' becomes 14.
-            If DB8152_Ecam_Table_Master(intChoiceCardNo, i) = CInt(Set_Master_axis.Text) Then
+            If DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i) = CInt(Set_Master_axis.Text) Then
                 Table_No = i
                 Exit For
-            ElseIf DB8152_Ecam_Table_Master(intChoiceCardNo, i) < CInt(Set_Master_axis.Text) Then
+            ElseIf DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i) < CInt(Set_Master_axis.Text) Then
                 ' There is no Exit For here, so the scan continues and this ends as the last row
                 ' whose master is below the entered value. If rows are in ascending master order,
                 ' that is the row just before the insertion point.
@@ -680,25 +680,25 @@ Partial Friend Class DB8152EcamTab58
 
         If Table_No >= 0 Then
             ' On an exact master match only the slave value changes, and the count stays the same.
-            DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No) = CInt(Set_Slave_axis.Text)
+            DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No) = CInt(Set_Slave_axis.Text)
         Else
             ' The count is raised before shifting so that the shift loop's upper bound already
             ' covers the new last slot.
-            DB8152_Ecam_Table_Count(intChoiceCardNo) += 1
+            DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) += 1
 
             ' Entries move up one slot from the new last index down to Table_No_Search + 2,
             ' walking downward so each entry is copied before it is overwritten. With masters 0,
             ' 90, 180, 270 and an entry of 200, Table_No_Search is 2, count becomes 5, row 4 takes
             ' 270, and row 3 is then free for 200.
-            For i As Integer = DB8152_Ecam_Table_Count(intChoiceCardNo) - 1 To Table_No_Search + 2 Step -1
-                DB8152_Ecam_Table_Master(intChoiceCardNo, i) = DB8152_Ecam_Table_Master(intChoiceCardNo, i - 1)
-                DB8152_Ecam_Table_Slave(intChoiceCardNo, i) = DB8152_Ecam_Table_Slave(intChoiceCardNo, i - 1)
+            For i As Integer = DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) - 1 To Table_No_Search + 2 Step -1
+                DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i) = DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, i - 1)
+                DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i) = DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, i - 1)
             Next i
 
             ' The new pair goes right after the last row whose master is below the entry, which
             ' keeps rows in ascending master order if they already were.
-            DB8152_Ecam_Table_Master(intChoiceCardNo, Table_No_Search + 1) = CInt(Set_Master_axis.Text)
-            DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No_Search + 1) = CInt(Set_Slave_axis.Text)
+            DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, Table_No_Search + 1) = CInt(Set_Master_axis.Text)
+            DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No_Search + 1) = CInt(Set_Slave_axis.Text)
         End If
 
         ' Refreshes the 128 rows and the profile so they show the changed table.

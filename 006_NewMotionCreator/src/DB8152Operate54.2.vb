@@ -103,7 +103,7 @@ Partial Friend Class DB8152Operate54
                 ' running, DBoolean6 switches to normal mode in grey. The stop handler restores
                 ' momentary mode and the orange colours.
                 If DBoolean6.GetState(1) = 1 Then  ' Master Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.CTRL_NORMAL  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     ' ECAM mode numbers passed to the card: DBoolean5 state 2 gives 0, state 1
@@ -124,15 +124,15 @@ Partial Friend Class DB8152Operate54
                         DBoolean2.SetState(1, 0)
                     End If
                 ElseIf DBoolean6.GetState(0) = 1 Then  ' Slave1 Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.CTRL_NORMAL  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     If DBoolean1.GetState(2) = 1 Then   ' Slave Velocity Mode
-                        PCI_8154.B_8154_db52_slave_v_move(intChoiceCardNo, Velocity.Text)
+                        PCI_8154.B_8154_db52_slave_v_move(intChoiceCardNo, CInt(Velocity.Text))
                     ElseIf DBoolean1.GetState(1) = 1 Then ' Slave Relative Position Mode
-                        PCI_8154.B_8154_db52_slave_r_move(intChoiceCardNo, Distance.Text, Velocity.Text)
+                        PCI_8154.B_8154_db52_slave_r_move(intChoiceCardNo, Distance.Text, CInt(Velocity.Text))
                     ElseIf DBoolean1.GetState(0) = 1 Then
-                        PCI_8154.B_8154_db52_slave_home_move(intChoiceCardNo, Velocity.Text)
+                        PCI_8154.B_8154_db52_slave_home_move(intChoiceCardNo, CInt(Velocity.Text))
                     Else
                         MsgBox("Press 'Slave Motion Mode' Button First")
                         DBoolean2.SetState(0, 0)
@@ -147,7 +147,7 @@ Partial Friend Class DB8152Operate54
                 ' Master ECAM start is the same for play and reverse. Only slave moves depend on
                 ' direction.
                 If DBoolean6.GetState(1) = 1 Then  ' Master Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.CTRL_NORMAL  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     If DBoolean5.GetState(2) = 1 Then   ' ECAM Mode
@@ -163,7 +163,7 @@ Partial Friend Class DB8152Operate54
                         DBoolean2.SetState(1, 0)
                     End If
                 ElseIf DBoolean6.GetState(0) = 1 Then  ' Slave1 Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.CTRL_NORMAL  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     If DBoolean1.GetState(2) = 1 Then   ' Slave Velocity Mode
@@ -362,7 +362,7 @@ abc:
         If DefInstance.IsInitializing = False Then Exit Sub
         ' Acts only on press (state 1). The release that follows is ignored.
         If e.state = 1 Then ' Stop Command
-            DBoolean6.ControlMode = BelbeLia.enumCtrlMode.CTRL_MOMENTARY  ' Momentary Mode
+            DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl  ' Momentary Mode
 
             DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8000)
             DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)

@@ -87,22 +87,22 @@ Partial Friend Class DB8152Operate54
         ' groups and key labels keep whatever they showed before.
         Select Case 1 - DB8152_Mode(intChoiceCardNo)
             Case 0 '标准马达方式
-                Me.DBoolean6.ControlMode = BelbeLia.enumCtrlMode.TYPE_LED
+                Me.DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 ' OLE colours are stored as blue, green, red, so &HFF8080 is red 128, green 128,
                 ' blue 255, and &HC0C0C0 is grey 192 in all three.
                 Me.DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.DBoolean6.SetState(0, -1)
-                Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.TYPE_LED
+                Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.GroupSlave_Motion.Enabled = True
-                Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.TYPE_LED
+                Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 ' The control of the inactive mode turns into a grey switch and its group is
                 ' disabled. The ECAM branch mirrors this with DBoolean1 and GroupSlave_Motion.
-                Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.TYPE_SWITCH
+                Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 Me.DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                 Me.DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                 Me.GroupECAM.Enabled = False
@@ -125,18 +125,18 @@ Partial Friend Class DB8152Operate54
                 End Select
 
             Case 1 'ECAM方式
-                Me.DBoolean6.ControlMode = BelbeLia.enumCtrlMode.TYPE_LED
+                Me.DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 Me.DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.DBoolean6.SetState(1, -1)
-                Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.TYPE_LED
+                Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.GroupECAM.Enabled = True
-                Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.TYPE_LED
+                Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 Me.DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.TYPE_SWITCH
+                Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                 Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                 Me.GroupSlave_Motion.Enabled = False
@@ -408,7 +408,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Label21")
 

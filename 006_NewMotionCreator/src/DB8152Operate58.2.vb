@@ -131,7 +131,7 @@ Partial Friend Class DB8152Operate58
             If DBoolean6.GetState(1) = 1 Then
                 ' Locks the run-mode selector until the stop handler restores modeTwoOneOn and its
                 ' colours.
-                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.modeOnlyOneButton
+                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(12632256)
                 DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(12632256)
 
@@ -152,7 +152,7 @@ Partial Friend Class DB8152Operate58
                 End If
 
             ElseIf DBoolean6.GetState(0) = 1 Then
-                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.modeOnlyOneButton
+                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(12632256)
                 DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(12632256)
 
@@ -174,7 +174,7 @@ Partial Friend Class DB8152Operate58
             End If
         Else
             If DBoolean6.GetState(1) = 1 Then
-                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.modeOnlyOneButton
+                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(12632256)
                 DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(12632256)
 
@@ -192,7 +192,7 @@ Partial Friend Class DB8152Operate58
                 End If
 
             ElseIf DBoolean6.GetState(0) = 1 Then
-                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.modeOnlyOneButton
+                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(12632256)
                 DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(12632256)
 
@@ -428,7 +428,7 @@ ErrorHandler:
         End If
 
         ' Unlocks the run-mode selector that Start locked with modeOnlyOneButton.
-        DBoolean6.ControlMode = BelbeLia.enumCtrlMode.modeTwoOneOn
+        DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl
         DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
         DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 

@@ -352,7 +352,7 @@ vError:
 
     End Sub
 
-    Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
 
         If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

@@ -5,7 +5,7 @@ Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class DB8152Operate58
 	Inherits System.Windows.Forms.Form
 
-    Private Sub txtint_factor1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtint_factor1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor1.TextChanged
         ' The handler acts only while IsInitializing is True. Otherwise the typed text is not
         ' stored.
         If Me.IsInitializing = False Then Exit Sub
@@ -30,7 +30,7 @@ Partial Friend Class DB8152Operate58
 errhandle:
         MsgBox("Float Number required ")
     End Sub
-	Private Sub txtint_factor2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub txtint_factor2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor2.TextChanged
         If Me.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
@@ -45,7 +45,7 @@ errhandle:
 errhandle:
         MsgBox("Float Number required ")
 	End Sub
-	Private Sub txtint_factor3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub txtint_factor3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor3.TextChanged
         If Me.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
@@ -60,7 +60,7 @@ errhandle:
 errhandle:
         MsgBox("Float Number required ")
     End Sub
-    Private Sub txtint_factor4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtint_factor4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor4.TextChanged
         If Me.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
@@ -75,10 +75,10 @@ errhandle:
 errhandle:
         MsgBox("Float Number required ")
     End Sub
-    Private Sub Int_Start_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Int_Start_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Int_Start_Bn.Click
         Call Start_Wait_Interrupt()
     End Sub
-    Private Sub Int_Stop_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Int_Stop_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Int_Stop_Bn.Click
         ' The cam interrupt factor is cleared before interrupt control is switched off for the
         ' selected card.
         Call B_8158_db52_set_ecam_int_factor(intChoiceCardNo, 0)
@@ -88,7 +88,7 @@ errhandle:
         Call System.Threading.Thread.Sleep(100)
 
     End Sub
-    Private Sub DBoolean5_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+    Private Sub DBoolean5_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean5.ButtonClick
         If DefInstance.IsInitializing = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
 
@@ -117,20 +117,20 @@ errhandle:
         End If
 
     End Sub
-    Private Sub DBoolean6_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+    Private Sub DBoolean6_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean6.ButtonClick
         If DefInstance.IsInitializing = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
 
         ' When DBoolean6 is off, DBoolean2 is greyed out and the buttons are not read, so
         ' DB8152_Mode keeps its last value.
         If eventArgs.state = 1 Then
-            Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.eMomentary
+            Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             ' RGB yields an OLE colour value, which FromOle converts. Blue marks an active control
             ' and grey (192,192,192) a disabled one.
             Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 128, 255))
             Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 255))
         Else
-            Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.eDisable
+            Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
             Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 192))
             Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 192))
             Exit Sub
@@ -146,20 +146,20 @@ errhandle:
         If Normal_Motion_bo = True And ECAM_Mode_bo = False Then
             DB8152_Mode(intChoiceCardNo) = 1
             Me.GroupSlave_Motion.Enabled = True
-            Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.eMomentary
+            Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
             Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 128, 255))
             Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 255))
-            Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.eDisable
+            Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
             Me.DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 192))
             Me.DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 192))
             Me.GroupECAM.Enabled = False
         ElseIf Normal_Motion_bo = False And ECAM_Mode_bo = True Then
             DB8152_Mode(intChoiceCardNo) = 0
             Me.GroupECAM.Enabled = True
-            Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.eMomentary
+            Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbControl
             Me.DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 128, 255))
             Me.DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 255))
-            Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.eDisable
+            Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
             Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 192))
             Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(RGB(192, 192, 192))
             Me.GroupSlave_Motion.Enabled = False
@@ -167,11 +167,11 @@ errhandle:
 
     End Sub
 
-	Private Sub Setup_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Setup_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Setup_Config.Click
         ' ShowDialog is modal, so this handler resumes only after the config dialog closes.
         DB8152Config58.DefInstance.ShowDialog()
 	End Sub
-	Private Sub chk_int1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub chk_int1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int1.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         ' An Indeterminate check state leaves the stored flag unchanged.
         If chk_int1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
@@ -181,7 +181,7 @@ errhandle:
         End If
 
     End Sub
-	Private Sub chk_int2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub chk_int2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int2.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If chk_int2.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int2_enable(intChoiceCardNo) = 0
@@ -190,7 +190,7 @@ errhandle:
         End If
 
     End Sub
-	Private Sub chk_int3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub chk_int3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int3.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If chk_int3.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int3_enable(intChoiceCardNo) = 0
@@ -199,7 +199,7 @@ errhandle:
         End If
 
     End Sub
-    Private Sub chk_int4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_int4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int4.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If chk_int4.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int4_enable(intChoiceCardNo) = 0
@@ -208,7 +208,7 @@ errhandle:
         End If
 
     End Sub
-    Private Sub chk_err_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_err_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_err.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         If chk_err.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_err_enable(intChoiceCardNo) = 0
@@ -217,7 +217,7 @@ errhandle:
         End If
 
     End Sub
-    Private Sub chk_pulsecontinuous58_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub chk_pulsecontinuous58_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chk_pulsecontinuous58.CheckedChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         ' This flag is a single value, not indexed by card, so it applies to every card.
         If chk_pulsecontinuous58.CheckState = System.Windows.Forms.CheckState.Unchecked Then
@@ -227,4 +227,133 @@ errhandle:
         End If
 
     End Sub
+	
+	Private Sub Set_ECAM_Tab_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_ECAM_Tab_Bn.Click
+		DB8152EcamTab58.DefInstance.ShowDialog() ' E-cam table of the selected card
+	End Sub
+	
+	Private Sub Set_Comp_data_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_Comp_data_Bn.Click
+		DB8152CompTab58.DefInstance.ShowDialog() ' comparator table of the selected card
+	End Sub
+	
+	''' <summary>
+	''' Stores the start point the SRST mode sends with B_8158_db52_set_start_position, as
+	''' Distance_TextChanged stores the distance. Non-numeric text is replaced by the stored value.
+	''' </summary>
+	Private Sub SRST_Point_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SRST_Point.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo ErrorHandler
+		If para_flag = 1 Then Exit Sub
+		If IsNumeric(SRST_Point.Text) Then
+			DB8152_SRST_Point(intChoiceCardNo) = CInt(SRST_Point.Text)
+		Else
+			SRST_Point.Text = Str(DB8152_SRST_Point(intChoiceCardNo))
+		End If
+		Exit Sub
+ErrorHandler: 
+		MsgBox("Float Number required ")
+	End Sub
+	
+	Private Sub Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Velocity.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo ErrorHandler
+		If para_flag = 1 Then Exit Sub
+		If IsNumeric(Velocity.Text) Then
+			DB8152_Velocity(intChoiceCardNo) = CInt(Velocity.Text)
+		Else
+			Velocity.Text = Str(DB8152_Velocity(intChoiceCardNo))
+		End If
+		Exit Sub
+ErrorHandler: 
+		MsgBox("Float Number required ")
+	End Sub
+	
+	''' <summary>
+	''' Int Start: turns the card's interrupt on and starts a wait for each interrupt whose box is
+	''' ticked (INT_S lamps). Int Stop turns it off again.
+	''' </summary>
+	Private Sub Start_Wait_Interrupt()
+		intTimeOut_ms = Val(Int_timeout.Text)
+		retwait_Normal1_interrupt = 1000
+		retwait_Normal2_interrupt = 1000
+		retwait_Normal3_interrupt = 1000
+		retwait_Normal4_interrupt = 1000
+		retwait_Error_interrupt = 1000
+		bolwait_Normal1_interrupt = (DB8152_int1_enable(intChoiceCardNo) = 1)
+		bolwait_Normal2_interrupt = (DB8152_int2_enable(intChoiceCardNo) = 1)
+		bolwait_Normal3_interrupt = (DB8152_int3_enable(intChoiceCardNo) = 1)
+		bolwait_Normal4_interrupt = (DB8152_int4_enable(intChoiceCardNo) = 1)
+		bolwait_Error_interrupt = (DB8152_err_enable(intChoiceCardNo) = 1)
+		B_8158_db52_int_control(intChoiceCardNo, 1)
+	End Sub
+	
+	Private Sub Thread_wait_normal1_interrupt()
+		Wait_Interrupt(bolwait_Normal1_interrupt, retwait_Normal1_interrupt)
+	End Sub
+	
+	Private Sub Thread_wait_normal2_interrupt()
+		Wait_Interrupt(bolwait_Normal2_interrupt, retwait_Normal2_interrupt)
+	End Sub
+	
+	Private Sub Thread_wait_normal3_interrupt()
+		Wait_Interrupt(bolwait_Normal3_interrupt, retwait_Normal3_interrupt)
+	End Sub
+	
+	Private Sub Thread_wait_normal4_interrupt()
+		Wait_Interrupt(bolwait_Normal4_interrupt, retwait_Normal4_interrupt)
+	End Sub
+	
+	Private Sub Thread_wait_error_interrupt()
+		Wait_Interrupt(bolwait_Error_interrupt, retwait_Error_interrupt)
+	End Sub
+	
+	''' <summary>
+	''' Runs on a wait thread until the form is gone. The DB-8152 calls give no wait for an
+	''' interrupt, so a started wait ends at the timeout: retwait 258 (timed out) lights INT_E.
+	''' </summary>
+	Private Sub Wait_Interrupt(ByRef bolwait As Boolean, ByRef retwait As Integer)
+		Do Until IsDisposed
+			If bolwait Then
+				System.Threading.Thread.Sleep(intTimeOut_ms)
+				retwait = 258
+				bolwait = False
+			End If
+			System.Threading.Thread.Sleep(100)
+		Loop
+	End Sub
+	
+	''' <summary>
+	''' Shows in the help window the card calls behind the setting named by sendbox; other names
+	''' leave the help text as it was.
+	''' </summary>
+	Private Sub frmhelp_txt(ByVal sendbox As String)
+		Select Case sendbox
+			Case "grp_SVON_logic_0"
+				txtfrmhelp = ""
+				txtfrmhelp = txtfrmhelp & "DB8152_ERC_On(intChoiceCardNo) = 0                                    " & Chr(13) & Chr(10)
+				txtfrmhelp = txtfrmhelp & " B_8158_db52_set_erc(intChoiceCardNo, DB8152_ERC_On(intChoiceCardNo))" & Chr(13) & Chr(10)
+			Case "grp_SVON_logic_1"
+				txtfrmhelp = ""
+				txtfrmhelp = txtfrmhelp & "DB8152_ERC_On(intChoiceCardNo) = 1                                    " & Chr(13) & Chr(10)
+				txtfrmhelp = txtfrmhelp & " B_8158_db52_set_erc(intChoiceCardNo, DB8152_ERC_On(intChoiceCardNo))" & Chr(13) & Chr(10)
+			Case "DBoolean3"
+				txtfrmhelp = ""
+				txtfrmhelp = txtfrmhelp & "Master run mode: B_8158_db52_stop_ecam(intChoiceCardNo, ECAM mode)" & Chr(13) & Chr(10)
+				txtfrmhelp = txtfrmhelp & "Slave run mode:  B_8158_db52_slave_stop(intChoiceCardNo)          " & Chr(13) & Chr(10)
+				txtfrmhelp = txtfrmhelp & "Otherwise:       B_8158_db52_emg_stop(intChoiceCardNo)            " & Chr(13) & Chr(10)
+			Case "Label15"
+				txtfrmhelp = " B_8158_db52_slave_v_move(intChoiceCardNo, CInt(Velocity.Text))"
+			Case "Label16"
+				txtfrmhelp = " B_8158_db52_slave_r_move(intChoiceCardNo, CInt(Distance.Text), CInt(Velocity.Text))"
+			Case "Label20"
+				txtfrmhelp = " B_8158_db52_slave_home_move(intChoiceCardNo, CInt(Velocity.Text))"
+			Case "Label21"
+				txtfrmhelp = ""
+			Case "Distance"
+				txtfrmhelp = "DB8152_Distance(intChoiceCardNo) = CInt(Distance.Text)"
+			Case "Next_Card"
+				txtfrmhelp = "intChoiceCardNo = intChoiceCardNo + 1"
+		End Select
+		frmhelpa.TextBox1.Text = txtfrmhelp
+	End Sub
 End Class
