@@ -334,7 +334,7 @@ Partial Class DB8152EcamTab54
         txtFileName.RightToLeft = System.Windows.Forms.RightToLeft.No
         txtFileName.Size = New System.Drawing.Size(112, 22)
         txtFileName.TabIndex = 617
-        txtFileName.Text = "C:\Ecamtab.txt"
+        txtFileName.Text = WinDir & "\Ecamtab.txt"
         '
         'DB8152EcamTab54
         '

@@ -292,7 +292,7 @@ Partial Friend Class DB8152EcamTab58
         txtFileName.RightToLeft = System.Windows.Forms.RightToLeft.No
         txtFileName.Size = New System.Drawing.Size(112, 22)
         txtFileName.TabIndex = 617
-        txtFileName.Text = "C:\Ecamtab.txt"
+        txtFileName.Text = WinDir & "\Ecamtab.txt"
         'DB8152EcamTab58
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 15)
         Me.ClientSize = New System.Drawing.Size(898, 664)

@@ -8,7 +8,7 @@ Partial Friend Class DB8152Operate58
     Private Sub txtint_factor1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor1.TextChanged
         ' The handler acts only while IsInitializing is True. Otherwise the typed text is not
         ' stored.
-        If Me.IsInitializing = False Then Exit Sub
+        If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
 
@@ -31,7 +31,7 @@ errhandle:
         MsgBox("Float Number required ")
     End Sub
 	Private Sub txtint_factor2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor2.TextChanged
-        If Me.IsInitializing = False Then Exit Sub
+        If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
@@ -46,7 +46,7 @@ errhandle:
         MsgBox("Float Number required ")
 	End Sub
 	Private Sub txtint_factor3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor3.TextChanged
-        If Me.IsInitializing = False Then Exit Sub
+        If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
@@ -61,7 +61,7 @@ errhandle:
         MsgBox("Float Number required ")
     End Sub
     Private Sub txtint_factor4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor4.TextChanged
-        If Me.IsInitializing = False Then Exit Sub
+        If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
