@@ -25,11 +25,11 @@ Partial Friend Class Operate44
         If para_flag = 1 Then Exit Sub
         ' Turning the mode off locks the move buttons, so no move can start without a mode.
         If e.state = 1 Then
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OpenModel
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         Else
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.CloseMode
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
             DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
             DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
             Exit Sub
@@ -78,7 +78,7 @@ Partial Friend Class Operate44
 
                 Save_Config.Enabled = True
                 Close_Renamed.Enabled = True
-                DBoolean1.ControlMode = BelbeLia.enumCtrlMode.OpenModel
+                DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 grp_Single_axis_move_repeat_mode_0.Enabled = True
@@ -97,7 +97,7 @@ Partial Friend Class Operate44
                 Next_Axis.Enabled = False
                 Save_Config.Enabled = False
                 Close_Renamed.Enabled = False
-                DBoolean1.ControlMode = BelbeLia.enumCtrlMode.CloseMode
+                DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                 DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                 grp_Single_axis_move_repeat_mode_0.Enabled = False
@@ -325,8 +325,8 @@ Partial Friend Class Operate44
                     ' a single move that has finished. It then acts as if both move buttons were
                     ' released, which re-enables the controls.
                     If mo_sts = 0 And Next_Card.Enabled = False Then
-                        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OpenModel
-                        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.OpenModel
+                        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+                        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
                         DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                         DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                         DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
@@ -385,7 +385,7 @@ goterr1:
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
 
-            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.OpenModel
+            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             grp_Single_axis_move_repeat_mode_0.Enabled = True

@@ -154,12 +154,12 @@ Partial Friend Class Operate44
         Select Case 1 - Single_axis_move_mode(intChoiceAxisNo)
             Case 0
                 DBoolean1.SetState(0, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.CONTROL_MODE
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 1
                 DBoolean1.SetState(1, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.CONTROL_MODE
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         End Select
@@ -180,8 +180,8 @@ Partial Friend Class Operate44
             Play_Key1.Text = "Forward Move"
             Single_axis_move_mode(intChoiceAxisNo) = 0
         End If
-        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.CONTROL_MODE
-        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.CONTROL_MODE
+        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
         DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
         DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
         DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
@@ -367,7 +367,7 @@ Move_Delay_err1:
     ''' A right-click opens help for the control. The handlers share the same IsInitializing gate as
     ''' the edit handlers.
     ''' </summary>
-    Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
         If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DBoolean3")

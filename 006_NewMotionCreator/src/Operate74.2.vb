@@ -45,7 +45,7 @@ Partial Friend Class Operate74
 			Close_Renamed.Enabled = True
 			
 			' DBoolean1 returns to momentary-button mode together with its normal colours.
-			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.adMomentaryButton
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			
 			' FromOle reads the value as &HBBGGRR, so &HFF8080 gives RGB(128,128,255) and &HFFC0C0
 			' gives RGB(192,192,255).

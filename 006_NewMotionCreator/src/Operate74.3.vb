@@ -135,27 +135,27 @@ Partial Class Operate74
         Select Case 4 - Single_axis_move_mode(intChoiceAxisNo)
             Case 0
                 DBoolean1.SetState(0, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ledMode
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 1
                 DBoolean1.SetState(1, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ledMode
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 2
                 DBoolean1.SetState(2, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ledMode
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 3
                 DBoolean1.SetState(3, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ledMode
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = Drawing.ColorTranslator.FromOle(&HFFC0C0)
             Case 4
                 DBoolean1.SetState(4, -1)
-                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ledMode
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 DBoolean2.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)
                 DBoolean2.TopColor = Drawing.ColorTranslator.FromOle(&HFFC0C0)
         End Select
@@ -195,8 +195,8 @@ Partial Class Operate74
         End If
 
 
-        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.ledMode
-        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.ledMode
+        DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+        DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
         DBoolean1.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)
         DBoolean1.TopColor = Drawing.ColorTranslator.FromOle(&HFFC0C0)
         DBoolean2.BackColor = Drawing.ColorTranslator.FromOle(&HFF8080)

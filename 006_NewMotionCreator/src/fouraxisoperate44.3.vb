@@ -456,7 +456,7 @@ VelDelay_Err:
         End If
 
     End Sub
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
 
         If (DefInstance.IsInitializing = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -464,7 +464,7 @@ VelDelay_Err:
         End If
 
     End Sub
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
 
         If (DefInstance.IsInitializing = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then

@@ -171,7 +171,7 @@ err_Renamed:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_3.TextChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
@@ -182,7 +182,7 @@ err_Renamed:
 		MsgBox("Float Number required ")
 	End Sub
 	
-	Private Sub T_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_4.TextChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
@@ -511,7 +511,7 @@ err_Renamed:
 		If Button = 2 Then Call frmhelp_txt("cmd_STOP_4")
 	End Sub
 	
-	Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown, Next_Card_2.MouseDown, Next_Card_3.MouseDown, Next_Card_4.MouseDown
 		If DefInstance.IsInitializing = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
