@@ -52,4 +52,18 @@ Module HSL_Motion
     Declare Function B_8102_start_tr_arc_xy Lib "8102.dll" (ByVal CardNo As Integer, ByVal dblCenterX As Double, ByVal dblCenterY As Double, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_position_rel5 As Double, ByVal srtDIR As Integer, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
     Declare Function B_8102_start_tr_move_xy Lib "8102.dll" (ByVal CardNo As Integer, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_position_rel3 As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
 
+    Declare Function B_8102_disable_soft_limit Lib "8102.dll" (ByVal AxisNo As Integer) As Integer
+    Declare Function B_8102_home_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double) As Integer
+    Declare Function B_8102_home_search Lib "8102.dll" (ByVal AxisNo As Integer, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
+    Declare Function B_8102_pulser_vmove Lib "8102.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer
+    Declare Function B_8102_select_pin23_input Lib "8102.dll" (ByVal CardNo As Integer, ByVal Selection As Integer) As Integer
+    Declare Function B_8102_select_pin57_input Lib "8102.dll" (ByVal CardNo As Integer, ByVal Selection As Integer) As Integer
+    Declare Function B_8102_set_gpio_output Lib "8102.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
+    Declare Function B_8102_start_sa_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal Pos As Double, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Declare Function B_8102_start_sr_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal Dist As Double, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Declare Function B_8102_start_ta_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal Pos As Double, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Declare Function B_8102_start_tr_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal Dist As Double, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Declare Function B_8102_sv_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double, ByVal SVacc As Double) As Integer
+    Declare Function B_8102_tv_move Lib "8102.dll" (ByVal AxisNo As Integer, ByVal svel As Double, ByVal mvel As Double, ByVal Tacc As Double) As Integer
+
 End Module

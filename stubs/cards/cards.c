@@ -287,6 +287,85 @@ EXPORT int32_t B_8102_get_gpio_output(int32_t CardNo, int32_t *Do_Data)
     return 0;
 }
 
+EXPORT int32_t B_8102_disable_soft_limit(int32_t AxisNo)
+{
+    REC(AxisNo);
+    return 0;
+}
+
+EXPORT int32_t B_8102_home_move(int32_t AxisNo, double svel, double mvel, double Tacc)
+{
+    REC(AxisNo, svel, mvel, Tacc);
+    return home(F8102, AxisNo);
+}
+
+EXPORT int32_t B_8102_home_search(int32_t AxisNo, double svel, double mvel, double Tacc, double ORGOffset)
+{
+    REC(AxisNo, svel, mvel, Tacc, ORGOffset);
+    return home(F8102, AxisNo);
+}
+
+EXPORT int32_t B_8102_pulser_vmove(int32_t AxisNo, double SpeedLimit)
+{
+    REC(AxisNo, SpeedLimit);
+    return vmove(F8102, AxisNo, 0);
+}
+
+EXPORT int32_t B_8102_select_pin23_input(int32_t CardNo, int32_t Selection)
+{
+    REC(CardNo, Selection);
+    return 0;
+}
+
+EXPORT int32_t B_8102_select_pin57_input(int32_t CardNo, int32_t Selection)
+{
+    REC(CardNo, Selection);
+    return 0;
+}
+
+EXPORT int32_t B_8102_set_gpio_output(int32_t CardNo, int32_t Do_Data)
+{
+    CD(F8102, CardNo);
+    C->gpio_out = Do_Data;
+    return 0;
+}
+
+EXPORT int32_t B_8102_start_sa_move(int32_t AxisNo, double Pos, double svel, double mvel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(AxisNo, Pos, svel, mvel, Tacc, Tdec, SVacc, SVdec);
+    return move_to(F8102, AxisNo, Pos);
+}
+
+EXPORT int32_t B_8102_start_sr_move(int32_t AxisNo, double Dist, double svel, double mvel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(AxisNo, Dist, svel, mvel, Tacc, Tdec, SVacc, SVdec);
+    return move_by(F8102, AxisNo, Dist);
+}
+
+EXPORT int32_t B_8102_start_ta_move(int32_t AxisNo, double Pos, double svel, double mvel, double Tacc, double Tdec)
+{
+    REC(AxisNo, Pos, svel, mvel, Tacc, Tdec);
+    return move_to(F8102, AxisNo, Pos);
+}
+
+EXPORT int32_t B_8102_start_tr_move(int32_t AxisNo, double Dist, double svel, double mvel, double Tacc, double Tdec)
+{
+    REC(AxisNo, Dist, svel, mvel, Tacc, Tdec);
+    return move_by(F8102, AxisNo, Dist);
+}
+
+EXPORT int32_t B_8102_sv_move(int32_t AxisNo, double svel, double mvel, double Tacc, double SVacc)
+{
+    REC(AxisNo, svel, mvel, Tacc, SVacc);
+    return vmove(F8102, AxisNo, mvel);
+}
+
+EXPORT int32_t B_8102_tv_move(int32_t AxisNo, double svel, double mvel, double Tacc)
+{
+    REC(AxisNo, svel, mvel, Tacc);
+    return vmove(F8102, AxisNo, mvel);
+}
+
 EXPORT int32_t B_8102_get_io_status(int32_t AxisNo, int32_t *IoSts)
 {
     AX(F8102, AxisNo);
