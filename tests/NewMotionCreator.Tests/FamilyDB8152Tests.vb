@@ -39,7 +39,7 @@ Public Class FamilyDB8152Tests
 
     Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         Dim open(Application.OpenForms.Count - 1) As Form
-        Application.OpenForms.CopyTo(open, 0)
+        CType(Application.OpenForms, ICollection).CopyTo(open, 0)
         For Each f As Form In open
             If f.GetType().Name.Contains("MessageBox") Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)?.GetValue(f)))
