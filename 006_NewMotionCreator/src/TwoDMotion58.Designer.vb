@@ -1,5 +1,14 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Friend Class TwoDMotion58
 	Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
+    ''' default instance, so handlers raised by InitializeComponent do not build another one.
+    ''' </summary>
+    Dim m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
 #Region "Windows Form Designer generated code "
 	Public WithEvents T_CmdX As System.Windows.Forms.TextBox
 	Public WithEvents Label18 As System.Windows.Forms.Label

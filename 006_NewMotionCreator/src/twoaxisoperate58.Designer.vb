@@ -1,5 +1,14 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class twoaxisoperate58
     Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
+    ''' default instance, so handlers raised by InitializeComponent do not build another one.
+    ''' </summary>
+    Dim m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
 
     Public WithEvents _Label25_2 As System.Windows.Forms.Label
     Public WithEvents Label35 As System.Windows.Forms.Label
