@@ -16,6 +16,7 @@ Public Class frmHelp
         Me.TextBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextBox1.Name = "TextBox1"
         Me.Controls.Add(Me.TextBox1)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Name = "frmHelp"
         Me.Text = "Help"
         Me.ClientSize = New System.Drawing.Size(1012, 110)

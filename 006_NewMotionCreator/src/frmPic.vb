@@ -15,6 +15,7 @@ Public Class frmPicBase
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.PictureBox1.Name = "PictureBox1"
         Me.Controls.Add(Me.PictureBox1)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Name = "frmPic"
         Me.Text = Model
     End Sub
