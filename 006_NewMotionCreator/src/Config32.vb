@@ -352,6 +352,8 @@ Partial Friend Class Config32
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim io_sts As Integer
 
+        ' Only the window on screen (the default instance) writes to the card.
+        If Not Me Is m_vb6FormDefInstance Then Exit Sub
         Select Case ChoiceCardType
             Case "PCI-8132"
                 If (Config32.DefInstance.IsInitializing = False) Then Exit Sub

@@ -288,6 +288,8 @@ Partial Friend Class Config34
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		Dim io_sts As Integer
+		' Only the window on screen (the default instance) writes to the card.
+		If Not Me Is m_vb6FormDefInstance Then Exit Sub
 		If (ChoiceCardType = "PCI-8134") Then
 			' Settings are applied only while this flag is True, and closing the form sets it to
 			' False.

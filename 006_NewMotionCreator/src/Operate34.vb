@@ -227,6 +227,8 @@ Partial Friend Class Operate34
     ''' lamps of the chosen axis, and starts the next repeat move when the last one is done.
     ''' </summary>
     Private Sub Timer_Renamed_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer_Renamed.Tick
+        ' Only the window on screen (the default instance) polls the card.
+        If Not Me Is m_vb6FormDefInstance Then Exit Sub
         If DefInstance.IsInitializing = False Then Exit Sub
         If bolInRWData Then Exit Sub
         Dim cmd_pos, act_pos, error_pos, Speed As Double

@@ -232,6 +232,20 @@ Partial Friend Class fouraxisoperate34
     ' Runs before InitializeComponent: an instance the default-instance getter is building is the
     ' default at once, so change events raised while the controls are set up find it.
     Private m_DefInstanceSet As Boolean = SetDefInstance()
+    ' Sized at construction (48 axes: 12 cards of 4; four slots per side), so every instance's
+    ' timer finds its arrays.
+    Private m_ArraysSized As Boolean = SizeArrays()
+    Private Function SizeArrays() As Boolean
+        ReDim PLS_outmode_340(47) : ReDim PLS_iptmode_340(47) : ReDim CNT_src_340(47) : ReDim HOME_mode_340(47) : ReDim ORG_logic_340(47) : ReDim ORG_Latch_340(47)
+        ReDim EZ_logic_340(47) : ReDim SD_logic_340(47) : ReDim SD_Enable_340(47) : ReDim INP_logic_340(47) : ReDim INP_Enable_340(47) : ReDim ALM_logic_340(47)
+        ReDim ALM_mode_340(47) : ReDim MANU_iptmode_340(47) : ReDim OP_mode_340(47) : ReDim INT_factor_340(47) : ReDim SCALING_factor_ratio_340(47) : ReDim Pos_Err_Range(47)
+        ReDim Move_Mode(47) : ReDim Repeat_Mode(47) : ReDim Curve_Mode(47) : ReDim ABSOLUTE_Move_Repeat_Mode(47) : ReDim SVON_State(47) : ReDim OM_Position1(47)
+        ReDim OM_Position2(47) : ReDim OM_Distance(47) : ReDim MP_Start_vel(47) : ReDim MP_Max_vel(47) : ReDim MP_Acceleration(47) : ReDim MP_Deceleration(47)
+        ReDim MP_S_Acceleration(47) : ReDim MP_S_Deceleration(47) : ReDim MP_Delay(47) : ReDim Motion_Status(47) : ReDim Interrupt_Status(47) : ReDim move_direction(47)
+        ReDim enc_ratio34(47)
+        ReDim in_move(3) : ReDim velcityarray(3) : ReDim intChoiceAxisNoa(3) : ReDim intSelectedIndexa(3)
+        Return True
+    End Function
     Private Function SetDefInstance() As Boolean
         If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
         Return True

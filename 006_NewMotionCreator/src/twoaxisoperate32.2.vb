@@ -12,6 +12,18 @@ Partial Friend Class twoaxisoperate32
     ' Runs before InitializeComponent: an instance the default-instance getter is building is the
     ' default at once, so change events raised while the controls are set up find it.
     Private m_DefInstanceSet As Boolean = SetDefInstance()
+    ' Sized at construction, so every instance's timer finds its arrays.
+    Private m_ArraysSized As Boolean = SizeArrays()
+    Private Function SizeArrays() As Boolean
+        ReDim PLS_outmode_320(23) : ReDim PLS_iptmode_320(23) : ReDim CNT_src_320(23) : ReDim HOME_mode_320(23) : ReDim ORG_logic_320(23) : ReDim ORG_Latch_320(23)
+        ReDim EZ_logic_320(23) : ReDim SD_logic_320(23) : ReDim SD_Enable_320(23) : ReDim INP_logic_320(23) : ReDim INP_Enable_320(23) : ReDim ALM_logic_320(23)
+        ReDim ALM_mode_320(23) : ReDim MANU_iptmode_320(23) : ReDim OP_mode_320(23) : ReDim INT_factor_320(23) : ReDim SCALING_factor_ratio_320(23) : ReDim enc_ratio32(23)
+        ReDim Pos_Err_Range(23) : ReDim Move_Mode(23) : ReDim Repeat_Mode(23) : ReDim Curve_Mode(23) : ReDim ABSOLUTE_Move_Repeat_Mode(23) : ReDim SVON_State(23)
+        ReDim OM_Position1(23) : ReDim OM_Position2(23) : ReDim OM_Distance(23) : ReDim MP_Start_vel(23) : ReDim MP_Max_vel(23) : ReDim MP_Acceleration(23)
+        ReDim MP_Deceleration(23) : ReDim MP_S_Acceleration(23) : ReDim MP_S_Deceleration(23) : ReDim MP_Delay(23) : ReDim Motion_Status(23) : ReDim Interrupt_Status(23)
+        ReDim move_direction(23) : ReDim in_move(1) : ReDim intChoiceAxisNoa(1) : ReDim intSelectedIndexa(1)
+        Return True
+    End Function
     Private Function SetDefInstance() As Boolean
         If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
         Return True
@@ -244,14 +256,6 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' The per-axis arrays hold the 24 axes of 12 cards; the per-side ones two slots.
-        ReDim PLS_outmode_320(23) : ReDim PLS_iptmode_320(23) : ReDim CNT_src_320(23) : ReDim HOME_mode_320(23) : ReDim ORG_logic_320(23) : ReDim ORG_Latch_320(23)
-        ReDim EZ_logic_320(23) : ReDim SD_logic_320(23) : ReDim SD_Enable_320(23) : ReDim INP_logic_320(23) : ReDim INP_Enable_320(23) : ReDim ALM_logic_320(23)
-        ReDim ALM_mode_320(23) : ReDim MANU_iptmode_320(23) : ReDim OP_mode_320(23) : ReDim INT_factor_320(23) : ReDim SCALING_factor_ratio_320(23) : ReDim enc_ratio32(23)
-        ReDim Pos_Err_Range(23) : ReDim Move_Mode(23) : ReDim Repeat_Mode(23) : ReDim Curve_Mode(23) : ReDim ABSOLUTE_Move_Repeat_Mode(23) : ReDim SVON_State(23)
-        ReDim OM_Position1(23) : ReDim OM_Position2(23) : ReDim OM_Distance(23) : ReDim MP_Start_vel(23) : ReDim MP_Max_vel(23) : ReDim MP_Acceleration(23)
-        ReDim MP_Deceleration(23) : ReDim MP_S_Acceleration(23) : ReDim MP_S_Deceleration(23) : ReDim MP_Delay(23) : ReDim Motion_Status(23) : ReDim Interrupt_Status(23)
-        ReDim move_direction(23) : ReDim in_move(1) : ReDim intChoiceAxisNoa(1) : ReDim intSelectedIndexa(1)
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1
         ' Each card has two axes, so axis = card * 2 + 0 or 1. With 12 cards, both sides start on
