@@ -140,6 +140,9 @@ Partial Friend Class Operate32
         For i = 0 To 4
             DBoolean1.SetState(i, IIf(Move_Mode(intChoiceAxisNo) = i, -1, 0))
         Next i
+        ' The play keys are two cells: 0 for Position1 / forward, 1 for Position2 / backward.
+        DBoolean2.SetState(0, 0)
+        DBoolean2.SetState(1, 0)
         Select Case Move_Mode(intChoiceAxisNo)
             Case ABSOLUTE_MODE
                 Play_Key1.Text = "Move to Position1"
