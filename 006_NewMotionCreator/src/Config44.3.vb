@@ -336,7 +336,7 @@ Partial Friend Class Config44
             End If
         End If
     End Sub
-    Private Sub grp_PulseLogic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_PulseLogic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PulseLogic_0.MouseDown
         If DefInstance.IsInitializing Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -344,7 +344,7 @@ Partial Friend Class Config44
             End If
         End If
     End Sub
-    Private Sub grp_PulseLogic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_PulseLogic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PulseLogic_1.MouseDown
         If DefInstance.IsInitializing Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

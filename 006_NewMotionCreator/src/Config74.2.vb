@@ -42,19 +42,19 @@ Partial Friend Class Config74
     ''' Settings are read and sent to the cards before DisplayData shows them, so the screen
     ''' reflects what was applied.
     ''' </summary>
-    Private Sub Config74_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Config74_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Load_Config74()
         DisplayData()
         ' Set only after loading and display; Close_Renamed_Click clears it again.
         DefInstance.IsInitializing = True
     End Sub
 
-    Private Sub Close_Renamed_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolConfig74a = False
         DefInstance.IsInitializing = False
         Me.Close()
     End Sub
-    Private Sub Save_Config_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         bolInRWData = True
         Call Save_Config74()
         ' MsgBox is modal, so bolInRWData stays True until the user dismisses the message.

@@ -211,7 +211,7 @@ Partial Friend Class Config74
     ''' The axis number must advance before DisplayData runs, because DisplayData reads every
     ''' setting by intChoiceAxisNo.
     ''' </summary>
-    Private Sub Next_Axis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Axis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis.Click
         NextCoiceAxisNo(CARDS_PCI_8174_Status)
         DisplayData()
         DisplayCardInfo()
@@ -221,7 +221,7 @@ Partial Friend Class Config74
     ''' <summary>
     ''' The order is the same as for the next axis: choose the next card first, then redraw.
     ''' </summary>
-    Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
         NextChoiceCardNo(CARDS_PCI_8174_Status)
         DisplayData()
         DisplayCardInfo()
@@ -291,7 +291,7 @@ Partial Friend Class Config74
 
     End Sub
 	
-    Private Sub grp_inp_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_inp_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_0.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -305,7 +305,7 @@ Partial Friend Class Config74
 
 	End Sub
 	
-    Private Sub grp_inp_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_inp_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_1.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -316,7 +316,7 @@ Partial Friend Class Config74
 
 	End Sub
 	
-    Private Sub grp_inp_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_inp_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_0.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -340,7 +340,7 @@ Partial Friend Class Config74
 
 	End Sub
 	
-    Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -354,7 +354,7 @@ Partial Friend Class Config74
 
 	End Sub
 	
-    Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -367,7 +367,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -382,7 +382,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -393,7 +393,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -404,7 +404,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -415,7 +415,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -426,7 +426,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -437,7 +437,7 @@ Partial Friend Class Config74
 		
 	End Sub
 	
-    Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -449,7 +449,7 @@ Partial Friend Class Config74
 
 	End Sub
 	
-    Private Sub grp_erc_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_erc_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_0.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -464,7 +464,7 @@ Partial Friend Class Config74
 
     End Sub
 	
-    Private Sub grp_erc_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_erc_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_1.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -476,7 +476,7 @@ Partial Friend Class Config74
 
     End Sub
 	
-    Private Sub grp_erc_mode_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_erc_mode_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_2.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If
@@ -488,7 +488,7 @@ Partial Friend Class Config74
 
     End Sub
 	
-    Private Sub grp_erc_mode_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub grp_erc_mode_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_3.CheckedChanged
         If Not DefInstance.IsInitializing Then
             Exit Sub
         End If

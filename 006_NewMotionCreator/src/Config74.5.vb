@@ -147,7 +147,7 @@ ErrorHandler:
 			Call frmhelp_txt("grp_gpio_logic_1")
 		End If
 	End Sub
-    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		Dim bits As Integer
 		' I/O status is polled only when the chosen card type is exactly "PCI-8174".
 		If ChoiceCardType = "PCI-8174" Then

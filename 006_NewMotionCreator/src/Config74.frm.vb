@@ -237,7 +237,7 @@ Err_:
         End If
     End Sub
 
-    Private Sub Config74_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Config74_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         DisplayData()
     End Sub
 
@@ -269,19 +269,19 @@ Err_:
             frmhelp_txt("grp_alm_mode_1")
         End If
     End Sub
-    Private Sub grp_inp_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_inp_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_0.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_inp_logic_0")
         End If
     End Sub
-    Private Sub grp_inp_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_inp_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_1.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_inp_logic_1")
         End If
     End Sub
-    Private Sub grp_inp_enable_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_inp_enable_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_0.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_inp_enable_0")
@@ -293,79 +293,79 @@ Err_:
             frmhelp_txt("grp_inp_enable_1")
         End If
     End Sub
-    Private Sub grp_erc_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_erc_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_logic_0.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_erc_logic_0")
         End If
     End Sub
-    Private Sub grp_erc_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_erc_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_logic_1.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_erc_logic_1")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_0.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_0")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_1.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_1")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_2.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_2")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_3.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_3")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_4.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_4")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_5_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_5_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_5.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_5")
         End If
     End Sub
-    Private Sub grp_ERC_Pulse_Width_6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_ERC_Pulse_Width_6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_Pulse_Width_6.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_ERC_Pulse_Width_6")
         End If
     End Sub
-    Private Sub grp_erc_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_erc_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_mode_0.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_erc_mode_0")
         End If
     End Sub
-    Private Sub grp_erc_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_erc_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_mode_1.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_erc_mode_1")
         End If
     End Sub
-    Private Sub grp_erc_mode_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_erc_mode_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_mode_2.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_erc_mode_2")
         End If
     End Sub
-    Private Sub grp_erc_mode_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub grp_erc_mode_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_mode_3.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("grp_erc_mode_3")
@@ -491,13 +491,13 @@ Err_:
             frmhelp_txt("grp_pcs_logic_1")
         End If
     End Sub
-    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Next_Card")
         End If
     End Sub
-    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
         If Not DefInstance.IsInitializing Then Return
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Next_Axis")

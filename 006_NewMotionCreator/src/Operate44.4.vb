@@ -6,6 +6,33 @@ Imports System.Threading
 Partial Friend Class Operate44
     Inherits System.Windows.Forms.Form
 
+    Private Declare Function B_8144_set_gpio_output Lib "8144.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
+    Private Declare Function B_8144_set_command Lib "8144.dll" (ByVal AxisNo As Integer, ByVal Cmd As Integer) As Integer
+
+    ''' <summary>
+    ''' GPIO output: lamp i of DO_B_Set is output bit i of the card, as the help text of DO_B_Set shows.
+    ''' </summary>
+    Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
+        If Not DefInstance.IsInitializing Then Exit Sub
+        If e.state <> 0 Then
+            Do_Data = Do_Data Or (2 ^ e.buttonNo)
+        Else
+            Do_Data = Do_Data And Not (2 ^ e.buttonNo)
+        End If
+        B_8144_set_gpio_output(intChoiceCardNo, Do_Data)
+    End Sub
+
+    ''' <summary>
+    ''' Set (Set/Get Command): the command position of the axis; Timer1 shows it in Get_Command_Position.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If IsNumeric(Set_Command_Position.Text) = False Then
+            MsgBox("Integer Number required ")
+            Exit Sub
+        End If
+        B_8144_set_command(intChoiceAxisNo, CInt(Set_Command_Position.Text))
+    End Sub
+
     ''' <summary>
     ''' Repeat mode: while a move button is held (in_move = 1), moves the axis by Distance, first in
     ''' the direction pressed (Thread0_plus: 1 forward, 0 backward), then back, and so on; each move

@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class Operate74
 	Inherits System.Windows.Forms.Form
 	
-	Private Sub DBoolean1_ButtonClick(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+	Private Sub DBoolean1_ButtonClick(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
         ' Ignores clicks until Load has finished.
         If Not DefInstance.IsInitializing Then Return
 		' Skips clicks while DisplayData is filling the controls.

@@ -12,7 +12,7 @@ Partial Friend Class Operate74
 	Public WithEvents grp_Single_axis_move_profile_0 As System.Windows.Forms.RadioButton
 	Public WithEvents grp_Single_axis_move_repeat_mode_1 As System.Windows.Forms.RadioButton
 	
-	Private Sub DBoolean3_ButtonClick_1(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+	Private Sub DBoolean3_ButtonClick_1(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
 		Dim state As Short = eventArgs.state
 		
 		' The handler acts only while IsInitializing is True. Close_Renamed_Click sets it False

@@ -247,7 +247,7 @@ Partial Class Operate74
     End Sub
 
 
-    Private Sub Position1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Position1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1.TextChanged
         ' Edits are stored only while DefInstance.IsInitializing is True; at any other time the
         ' text change is ignored.
         If DefInstance.IsInitializing = True Then
@@ -270,7 +270,7 @@ ErrHandler: ' User-defined error handler.
             MsgBox("Float Number required ")
         End If
     End Sub
-    Private Sub Position2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Position2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2.TextChanged
         If DefInstance.IsInitializing = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
@@ -284,7 +284,7 @@ ErrHandler: ' User-defined error handler.
             MsgBox("Float Number required ")
         End If
     End Sub
-    Private Sub Distance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Distance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance.TextChanged
         If DefInstance.IsInitializing = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub

@@ -48,14 +48,14 @@ Move_Velocity_Err:
 		
 	End Sub
 	
-	Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo) = 1
 		End If
 	End Sub
 	
-	Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' Choosing profile 0 stores 0 for this axis and disables the S_Acceleration and
 		' S_Deceleration fields.
@@ -71,7 +71,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' Choosing profile 1 stores 1 for this axis and enables the S_Acceleration and
 		' S_Deceleration fields again.
@@ -87,7 +87,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_SVON_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_0.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' Unlike the profile and repeat settings, which are only stored here, the servo-on logic
 		' is sent to the card as soon as it is chosen. The value sent is the one just stored for
@@ -98,7 +98,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub grp_SVON_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		' The card is updated at once with logic 1 for the axis in intChoiceAxisNo, so changing
 		' that index first sends the setting to a different axis.
@@ -108,7 +108,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Command_Position_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Command_Position_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		' Only the right button opens help; left clicks go on to the control's normal behaviour.
@@ -119,7 +119,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Text5_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text5_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -127,7 +127,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Text5_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text5_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -135,7 +135,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Text5_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Text5_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -215,7 +215,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_SVON_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_0.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -223,7 +223,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_SVON_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_SVON_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -247,7 +247,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+	Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		' This ActiveX event passes the button as a plain number rather than a MouseButtons value.
@@ -298,7 +298,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Position1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Position1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -306,7 +306,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Position2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Position2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -314,7 +314,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Distance_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Distance_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -330,7 +330,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -338,7 +338,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub Check1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub Check1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -346,7 +346,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -354,7 +354,7 @@ Move_Velocity_Err:
 		End If
 	End Sub
 	
-	Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

@@ -189,7 +189,7 @@ Partial Friend Class Operate74
 		End If
 	End Sub
 
-	Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_FA_Speed.TextChanged
 		' This handler carries on only while DefInstance.IsInitializing is true; in every other
 		' state it returns before reading the text.
 		If Not DefInstance.IsInitializing Then Exit Sub

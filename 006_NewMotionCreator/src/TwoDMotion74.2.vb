@@ -473,7 +473,7 @@ S_Sdec_VAL_err:
         bolInRWData = False
     End Sub
 
-    Private Sub C_Clear_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C_Clear_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C_Clear_Command.Click
         ' The command value of both the X and the Y axis is set to 0 before the plot is cleared,
         ' so the new trace starts from the zeroed position.
         Call PCI_8174.B_8174_set_command(intChoiceAxisNo1, 0)

@@ -52,7 +52,7 @@ Partial Friend Class Velocity74
             m_IsInitializing = Value
         End Set
     End Property
-    Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
         ' Does nothing until Load has set the range and title on the default instance.
         If DefInstance.IsInitializing = False Then Exit Sub
         If DefInstance.IsInitializing = False Then Exit Sub
