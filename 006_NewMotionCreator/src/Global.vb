@@ -137,6 +137,7 @@ Module [Global]
     Public TwoDMotion02a As New TwoDMotion02
     Public TwoDMotion58a As New TwoDMotion58
     Public TwoDMotion54a As New TwoDMotion54
+    Public TwoDMotion74a As New TwoDMotion74
     Public bolCallBackProc As Boolean = False
     Public frmPic32a As New frmPic32
     Public frmPic34a As New frmPic34

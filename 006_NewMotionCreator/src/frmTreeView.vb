@@ -341,6 +341,7 @@ Public Class frmTreeView
             NewNodeCardFuncNode8174 = TreeView1.SelectedNode
             TreeView1.SelectedNode = NewNodeCardFuncNode8174
             MakeItemSameRoot("1-Axes Operate", 6)
+            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Set last, so the selection left by the final MakeItem call opens nothing. Sub-windows
@@ -959,6 +960,18 @@ Public Class frmTreeView
                         Operate74a.Show()
                     End If
                     bolOperate74a = True
+                ElseIf (TreeViewCardNo = "2D-Motion") Then
+                    'TwoDMotion74
+                    If bolTwoDMotion74a Then
+                        TwoDMotion74a.Show()
+                    Else
+                        TwoDMotion74a = New TwoDMotion74()
+                        TwoDMotion74a.MdiParent = frmTreeView0.MdiParent
+                        TwoDMotion74a.Location = New Point(260, 0)
+                        TwoDMotion74a.Size = New Size(760, 650)
+                        TwoDMotion74a.Show()
+                    End If
+                    bolTwoDMotion74a = True
                 Else
                     'Pic74
                     If bolfrmPic74a Then
@@ -1163,6 +1176,10 @@ Public Class frmTreeView
         If bolTwoDMotion54a Then
             TwoDMotion54a.Close()
             bolTwoDMotion54a = False
+        End If
+        If bolTwoDMotion74a Then
+            TwoDMotion74a.Close()
+            bolTwoDMotion74a = False
         End If
         If bolfrmPic32a Then
             frmPic32a.Close()
