@@ -39,4 +39,91 @@ Partial Friend Class TwoDMotion74
     Private srtDIR As Integer = 0
     Private para_flag As Integer
     Private PPdataCount As Integer = 0
+    'Fields of the jog, move and plot handlers (TwoDMotion74.7.vb), as TwoDMotion54 declares them.
+    Public move_direction(128) As Integer
+    Private in_move As Integer
+    Private PPdataX(255) As Double
+    Private PPdataY(255) As Double
+    Private bolcenter As Boolean = False
+    Private bolcenter2 As Boolean = False
+    Private RunPPdataCount As Integer = 0
+    Private Page As Integer
+    Private XRatio As Object
+    Private YRatio As Double
+    Private StopButton As Object
+    Private RunButton As Boolean
+    Private StartX As Object
+    Private StartY As Double
+    Private HomeSel As Integer
+    Public Jog As Integer
+    Public CurPosX, CurPosY, StepSize As Double
+    Public OpMode As Integer
+    Public CmdX As Object, CmdY As Double
+    Public InterStart, JogStart As Boolean
+    Public JogType As Integer
+    Private Thread_InterThread32 As Threading.Thread = New Threading.Thread(AddressOf InterThread32)
+    Private Thread_JogThread32 As Threading.Thread = New Threading.Thread(AddressOf JogThread32)
+
+    ''' <summary>
+    ''' The 8174's line and arc moves of the card's first two axes, as TwoDMotion54 calls 8154's.
+    ''' </summary>
+    Private Declare Function B_8174_start_tr_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal DistX As Double, ByVal DistY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Private Declare Function B_8174_start_ta_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Private Declare Function B_8174_start_sr_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal DistX As Double, ByVal DistY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Private Declare Function B_8174_start_sa_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Private Declare Function B_8174_start_tr_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal OffsetCx As Double, ByVal OffsetCy As Double, ByVal OffsetEx As Double, ByVal OffsetEy As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Private Declare Function B_8174_start_ta_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal Cx As Double, ByVal Cy As Double, ByVal Ex As Double, ByVal Ey As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Private Declare Function B_8174_start_sr_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal OffsetCx As Double, ByVal OffsetCy As Double, ByVal OffsetEx As Double, ByVal OffsetEy As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Private Declare Function B_8174_start_sa_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal Cx As Double, ByVal Cy As Double, ByVal Ex As Double, ByVal Ey As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    ''' <summary>
+    ''' Sizes the per-axis and per-card arrays (TwoDMotion74.vb) before Load_Config74 fills them, as
+    ''' TwoDMotion54 declares them: 128 axes, 16 cards.
+    ''' </summary>
+    Private Sub Size_Arrays()
+        ReDim alm_logic(128)
+        ReDim alm_mode(128)
+        ReDim inp_logic(128)
+        ReDim inp_enable(128)
+        ReDim SVON_logic(128)
+        ReDim LIMIT_Logic(128)
+        ReDim org_logic(128)
+        ReDim ez_logic(128)
+        ReDim ez_count(128)
+        ReDim Home_mode(128)
+        ReDim ERC_Out(128)
+        ReDim ltc_logic(128)
+        ReDim ltc_src(128)
+        ReDim pcs_logic(128)
+        ReDim erc_logic(128)
+        ReDim ERC_Pulse_Width(128)
+        ReDim erc_mode(128)
+        ReDim sd_logic(128)
+        ReDim sd_enable(128)
+        ReDim sd_mode(128)
+        ReDim sd_latch(128)
+        ReDim PLS_outmode(128)
+        ReDim Feedback_Src(128)
+        ReDim PLS_Iptmode(128)
+        ReDim PLS_logic(128)
+        ReDim move_ratio(128)
+        ReDim int_factor(128)
+        ReDim Soft_Limit_enable(128)
+        ReDim Soft_Limit_mode(128)
+        ReDim Limit_mode(128)
+        ReDim PLUS_Limit(128)
+        ReDim NEG_Limit(128)
+        ReDim FA_Speed(128)
+        ReDim Speed_range(128)
+        ReDim Single_axis_move_profile(128)
+        ReDim Two_axis_circular_move_end_pos1(16)
+        ReDim Two_axis_circular_move_end_pos2(16)
+        ReDim Two_axis_circular_move_center_pos1(16)
+        ReDim Two_axis_circular_move_center_pos2(16)
+        ReDim Two_axis_circular_move_speed_min(16)
+        ReDim Two_axis_circular_move_speed_max(16)
+        ReDim Two_axis_circular_move_time_acc(16)
+        ReDim Two_axis_circular_move_time_dec(16)
+        ReDim Two_axis_circular_move_s_vsacc(16)
+        ReDim Two_axis_circular_move_s_vsdec(16)
+    End Sub
 End Class
