@@ -43,7 +43,47 @@ Partial Friend Class Config54
     ''' <summary>
     ''' The settings are loaded and applied to the cards before DisplayData shows them.
     ''' </summary>
-    Private Sub Config54_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Config54_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The per-axis arrays are declared without bounds (Config54.vb:111); four axes per card.
+        ReDim alm_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim alm_mode(4 * MAX_CARDS_PCI_8154)
+        ReDim inp_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim inp_enable(4 * MAX_CARDS_PCI_8154)
+        ReDim SVON_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim LIMIT_Logic(4 * MAX_CARDS_PCI_8154)
+        ReDim org_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim ez_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim ez_count(4 * MAX_CARDS_PCI_8154)
+        ReDim Home_mode(4 * MAX_CARDS_PCI_8154)
+        ReDim ERC_Out(4 * MAX_CARDS_PCI_8154)
+        ReDim ltc_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim ltc_src(4 * MAX_CARDS_PCI_8154)
+        ReDim pcs_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim erc_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim erc_mode(4 * MAX_CARDS_PCI_8154)
+        ReDim ERC_Pulse_Width(4 * MAX_CARDS_PCI_8154)
+        ReDim sd_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim sd_enable(4 * MAX_CARDS_PCI_8154)
+        ReDim sd_mode(4 * MAX_CARDS_PCI_8154)
+        ReDim sd_latch(4 * MAX_CARDS_PCI_8154)
+        ReDim PLS_outmode(4 * MAX_CARDS_PCI_8154)
+        ReDim Feedback_Src(4 * MAX_CARDS_PCI_8154)
+        ReDim PLS_Iptmode(4 * MAX_CARDS_PCI_8154)
+        ReDim PLS_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim move_ratio(4 * MAX_CARDS_PCI_8154)
+        ReDim INT_enable(4 * MAX_CARDS_PCI_8154)
+        ReDim int_factor(4 * MAX_CARDS_PCI_8154)
+        ReDim Soft_Limit_enable(4 * MAX_CARDS_PCI_8154)
+        ReDim Soft_Limit_mode(4 * MAX_CARDS_PCI_8154)
+        ReDim Soft_Limit_value_P(4 * MAX_CARDS_PCI_8154)
+        ReDim Soft_Limit_value_N(4 * MAX_CARDS_PCI_8154)
+        ReDim gpio_logic(4 * MAX_CARDS_PCI_8154)
+        ReDim Limit_mode(4 * MAX_CARDS_PCI_8154)
+        ReDim PLUS_Limit(4 * MAX_CARDS_PCI_8154)
+        ReDim NEG_Limit(4 * MAX_CARDS_PCI_8154)
+        ReDim FA_Speed(4 * MAX_CARDS_PCI_8154)
+        ReDim Speed_range(4 * MAX_CARDS_PCI_8154)
+        ReDim PIN23(4 * MAX_CARDS_PCI_8154)
         Load_Config54()
         DisplayData()
 
@@ -52,13 +92,13 @@ Partial Friend Class Config54
         DefInstance.IsInitializing = True
     End Sub
 
-    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         ' The global flag is cleared before the form closes.
         bolConfig54a = False
         DefInstance.IsInitializing = False
         Me.Close()
     End Sub
-    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         ' Stays set until the user dismisses the modal message box below, not only until the files
         ' are written.
         bolInRWData = True

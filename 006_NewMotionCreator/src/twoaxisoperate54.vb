@@ -27,6 +27,33 @@ Partial Friend Class twoaxisoperate54
 	Dim intChoiceCardNo2 As Integer
 	Dim intChoiceAxisNo2 As Integer
 	Dim para_flag As Integer
+	Dim bolInRWData As Boolean
+	Dim Thread_0 As System.Threading.Thread
+	Dim Thread_1 As System.Threading.Thread
+	Private Shared m_vb6FormDefInstance As twoaxisoperate54
+	Private Shared m_InitializingDefInstance As Boolean
+	Private m_IsInitializing As Boolean
+	Public Shared Property DefInstance() As twoaxisoperate54
+		Get
+			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+				m_InitializingDefInstance = True
+				m_vb6FormDefInstance = New twoaxisoperate54()
+				m_InitializingDefInstance = False
+			End If
+			DefInstance = m_vb6FormDefInstance
+		End Get
+		Set(ByVal Value As twoaxisoperate54)
+			m_vb6FormDefInstance = Value
+		End Set
+	End Property
+	Public Property IsInitializing() As Boolean
+		Get
+			Return m_IsInitializing
+		End Get
+		Set(ByVal Value As Boolean)
+			m_IsInitializing = Value
+		End Set
+	End Property
 
 	Public WithEvents Button1 As System.Windows.Forms.Button
 	Public WithEvents Button2 As System.Windows.Forms.Button
@@ -164,7 +191,7 @@ Private Sub DisplayData()
 
 End Sub
 
-Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
 	If Not DefInstance.IsInitializing Then
 		Exit Sub
 	End If
@@ -186,7 +213,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -229,7 +256,7 @@ ErrHandler:
     MsgBox("Float Number required ")
 End Sub
 
-Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
 	If Not DefInstance.IsInitializing Then
 		Exit Sub
 	End If
@@ -247,7 +274,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-	Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -266,7 +293,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 	If Not DefInstance.IsInitializing Then
 		Exit Sub
 	End If
@@ -284,7 +311,7 @@ ErrHandler:
 	MsgBox("Float Number required ")
 End Sub
 
-	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -309,7 +336,7 @@ End Sub
 ErrHandler: 
 		MsgBox("Float Number required ")
 	End Sub
-	Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -328,7 +355,7 @@ ErrHandler:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -347,7 +374,7 @@ ErrHandler:
 		MsgBox("Float Number required ")
 	End Sub
 
-	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
 		End If
@@ -359,7 +386,7 @@ ErrHandler:
 		End If
 
 	End Sub
-	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 
 		If Not DefInstance.IsInitializing Then
 			Exit Sub
