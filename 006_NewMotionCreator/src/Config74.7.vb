@@ -9,8 +9,6 @@ Option Explicit On
 Partial Friend Class Config74
 	Inherits System.Windows.Forms.Form
 
-	Private Declare Function B_8174_disable_soft_limit Lib "8174.dll" (ByVal AxisNo As Integer) As Integer
-
 	Private Sub Setting_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Feedback_Src_0.MouseDown, grp_Feedback_Src_1.MouseDown, grp_PLS_Iptmode_0.MouseDown, grp_PLS_Iptmode_1.MouseDown, grp_PLS_Iptmode_2.MouseDown, grp_PLS_Iptmode_3.MouseDown, grp_PLS_logic_0.MouseDown, grp_PLS_logic_1.MouseDown, grp_PLS_outmode_2.MouseDown, grp_PLS_outmode_3.MouseDown, grp_PLS_outmode_4.MouseDown, grp_PLS_outmode_5.MouseDown, grp_PLS_outmode_6.MouseDown, grp_PLS_outmode_7.MouseDown, grp_el_enable_0.MouseDown, grp_el_enable_1.MouseDown, set_Soft_Limit_mode_0.MouseDown, set_Soft_Limit_mode_1.MouseDown, set_Soft_Limit_mode_2.MouseDown, set_soft_NEG_Limit.MouseDown, set_soft_PLUS_Limit.MouseDown, txt_move_ratio.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

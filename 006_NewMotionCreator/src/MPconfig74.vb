@@ -5,10 +5,6 @@ Friend Class MPconfig74
     Private Shared m_vb6FormDefInstance As MPconfig74
     Private Shared m_InitializingDefInstance As Boolean
     Private m_IsInitializing As Boolean = False
-    ''' <summary>
-    ''' Pulser input mode of an axis (MPconfig64 sends it with B_8164_set_pulser_iptmode).
-    ''' </summary>
-    Private Declare Function B_8174_set_pulser_iptmode Lib "8174.dll" (ByVal AxisNo As Integer, ByVal InputMode As Integer, ByVal Inverse As Integer) As Integer
 
 #Region "Windows Form Designer generated code "
 	Public Sub New()
@@ -100,7 +96,6 @@ Friend Class MPconfig74
             B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
         End If
     End Sub
-
 
     Private Sub grp_Manual_Pulser_move_input_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub

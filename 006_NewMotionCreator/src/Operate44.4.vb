@@ -6,9 +6,6 @@ Imports System.Threading
 Partial Friend Class Operate44
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function B_8144_set_gpio_output Lib "8144.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
-    Private Declare Function B_8144_set_command Lib "8144.dll" (ByVal AxisNo As Integer, ByVal Cmd As Integer) As Integer
-
     ''' <summary>
     ''' GPIO output: lamp i of DO_B_Set is output bit i of the card, as the help text of DO_B_Set shows.
     ''' </summary>

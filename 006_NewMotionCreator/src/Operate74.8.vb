@@ -4,8 +4,6 @@ Option Explicit On
 Partial Friend Class Operate74
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function B_8174_set_gpio_output Lib "8174.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
-
     ''' <summary>
     ''' GPIO output: lamp i of DO_B_Set is output bit i of the card (as Operate44's DO_B_Set).
     ''' </summary>

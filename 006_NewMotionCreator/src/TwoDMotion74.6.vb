@@ -65,17 +65,6 @@ Partial Friend Class TwoDMotion74
     Private Thread_JogThread32 As Threading.Thread = New Threading.Thread(AddressOf JogThread32)
 
     ''' <summary>
-    ''' The 8174's line and arc moves of the card's first two axes, as TwoDMotion54 calls 8154's.
-    ''' </summary>
-    Private Declare Function B_8174_start_tr_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal DistX As Double, ByVal DistY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
-    Private Declare Function B_8174_start_ta_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
-    Private Declare Function B_8174_start_sr_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal DistX As Double, ByVal DistY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
-    Private Declare Function B_8174_start_sa_move_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
-    Private Declare Function B_8174_start_tr_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal OffsetCx As Double, ByVal OffsetCy As Double, ByVal OffsetEx As Double, ByVal OffsetEy As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
-    Private Declare Function B_8174_start_ta_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal Cx As Double, ByVal Cy As Double, ByVal Ex As Double, ByVal Ey As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
-    Private Declare Function B_8174_start_sr_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal OffsetCx As Double, ByVal OffsetCy As Double, ByVal OffsetEx As Double, ByVal OffsetEy As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
-    Private Declare Function B_8174_start_sa_arc_xy Lib "8174.dll" (ByVal CardNo As Integer, ByVal Cx As Double, ByVal Cy As Double, ByVal Ex As Double, ByVal Ey As Double, ByVal CW_CCW As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
-    ''' <summary>
     ''' Sizes the per-axis and per-card arrays (TwoDMotion74.vb) before Load_Config74 fills them, as
     ''' TwoDMotion54 declares them: 128 axes, 16 cards.
     ''' </summary>

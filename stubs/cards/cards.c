@@ -1550,6 +1550,23 @@ EXPORT int32_t B_8144_tv_move(int32_t AxisNo, double Single_axis_move_speed_min,
     return vmove(F8144, AxisNo, arg3);
 }
 
+/* Called by the family-44 handlers (Operate44 Set Command and DO output); not in the first list. */
+EXPORT int32_t B_8144_set_command(int32_t AxisNo, int32_t Cmd)
+{
+    REC(AxisNo, Cmd);
+    AX(F8144, AxisNo);
+    A->cmd = Cmd;
+    return 0;
+}
+
+EXPORT int32_t B_8144_set_gpio_output(int32_t CardNo, int32_t Do_Data)
+{
+    REC(CardNo, Do_Data);
+    CD(F8144, CardNo);
+    C->gpio_out = Do_Data;
+    return 0;
+}
+
 EXPORT int32_t B_8154_close(void)
 {
     REC0();
@@ -3195,4 +3212,74 @@ EXPORT int32_t B_8174_tv_move(int32_t AxisNo, double Single_axis_move_speed_min,
 {
     REC(AxisNo, Single_axis_move_speed_min, Single_axis_move_speed_max, Single_axis_move_time_acc);
     return vmove(F8174, AxisNo, Single_axis_move_speed_max);
+}
+
+/* Called by the family-74 handlers (Config74 soft limit off, MPconfig74, Operate74 DO output,
+   TwoDMotion74 line and arc moves); not in the first list. */
+EXPORT int32_t B_8174_disable_soft_limit(int32_t AxisNo)
+{
+    REC(AxisNo);
+    return 0;
+}
+
+EXPORT int32_t B_8174_set_pulser_iptmode(int32_t AxisNo, int32_t InputMode, int32_t Inverse)
+{
+    REC(AxisNo, InputMode, Inverse);
+    return 0;
+}
+
+EXPORT int32_t B_8174_set_gpio_output(int32_t CardNo, int32_t Do_Data)
+{
+    REC(CardNo, Do_Data);
+    CD(F8174, CardNo);
+    C->gpio_out = Do_Data;
+    return 0;
+}
+
+EXPORT int32_t B_8174_start_tr_move_xy(int32_t CardNo, double DistX, double DistY, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, DistX, DistY, StrVel, MaxVel, Tacc, Tdec);
+    return line_by(F8174, CardNo, 0, DistX, DistY);
+}
+
+EXPORT int32_t B_8174_start_ta_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec);
+    return line_to(F8174, CardNo, 0, PosX, PosY);
+}
+
+EXPORT int32_t B_8174_start_sr_move_xy(int32_t CardNo, double DistX, double DistY, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, DistX, DistY, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_by(F8174, CardNo, 0, DistX, DistY);
+}
+
+EXPORT int32_t B_8174_start_sa_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_to(F8174, CardNo, 0, PosX, PosY);
+}
+
+EXPORT int32_t B_8174_start_tr_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec);
+    return line_by(F8174, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8174_start_ta_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec);
+    return line_to(F8174, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8174_start_sr_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_by(F8174, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8174_start_sa_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_to(F8174, CardNo, 0, Ex, Ey);
 }
