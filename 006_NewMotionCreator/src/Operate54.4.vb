@@ -22,7 +22,7 @@ Partial Friend Class Operate54
     ''' the last stored value back into the box instead.
     ''' </summary>
     Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
 
