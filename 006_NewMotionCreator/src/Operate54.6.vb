@@ -179,7 +179,7 @@ Partial Friend Class Operate54
 		S_Deceleration.Enabled = False
 
 		' Button 1 moves forward (to Position1, +Distance), button 0 backward (Position2, -Distance).
-		If (DBoolean1.GetState(4) = 1) Then
+		If (DBoolean1.GetState(4) <> 0) Then
 			If e.buttonNo = 1 Then para_temp = Single_axis_move_position_abs1(intChoiceAxisNo) Else para_temp = Single_axis_move_position_abs2(intChoiceAxisNo)
 			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
 				Para_OK = PCI_8154.B_8154_start_ta_move(intChoiceAxisNo, para_temp, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
@@ -193,7 +193,7 @@ Partial Friend Class Operate54
 			Else
 				move_direction(intChoiceAxisNo) = -1
 			End If
-		ElseIf (DBoolean1.GetState(3) = 1) Then
+		ElseIf (DBoolean1.GetState(3) <> 0) Then
 			dist = Single_axis_move_position_rel(intChoiceAxisNo)
 			If e.buttonNo = 0 Then dist = -dist
 			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
@@ -206,7 +206,7 @@ Partial Friend Class Operate54
 			Else
 				move_direction(intChoiceAxisNo) = -1
 			End If
-		ElseIf (DBoolean1.GetState(2) = 1) Then
+		ElseIf (DBoolean1.GetState(2) <> 0) Then
 			para_temp = Single_axis_move_speed_max(intChoiceAxisNo)
 			If e.buttonNo = 0 Then para_temp = -para_temp
 			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
@@ -215,10 +215,10 @@ Partial Friend Class Operate54
 				Para_OK = B_8154_sv_move(intChoiceAxisNo, Single_axis_move_speed_min(intChoiceAxisNo), para_temp, Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo))
 			End If
 			If e.buttonNo = 1 Then move_direction(intChoiceAxisNo) = 1 Else move_direction(intChoiceAxisNo) = -1
-		ElseIf (DBoolean1.GetState(1) = 1) Then
+		ElseIf (DBoolean1.GetState(1) <> 0) Then
 			Para_OK = B_8154_pulser_vmove(intChoiceAxisNo, Single_axis_move_speed_max(intChoiceAxisNo))
 			move_direction(intChoiceAxisNo) = 0
-		ElseIf (DBoolean1.GetState(0) = 1) Then
+		ElseIf (DBoolean1.GetState(0) <> 0) Then
 			para_temp = Single_axis_move_speed_max(intChoiceAxisNo)
 			If e.buttonNo = 0 Then para_temp = -para_temp
 			If (Check1.CheckState = 0) Then
