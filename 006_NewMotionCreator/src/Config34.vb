@@ -1,6 +1,37 @@
 Partial Friend Class Config34
 	Inherits System.Windows.Forms.Form
 	'PCI-8134
+    Private Shared m_vb6FormDefInstance As Config34
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
+    Public Shared Property DefInstance() As Config34
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Config34()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As Config34)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInitializing = value
+        End Set
+    End Property
 	
 	Public PLS_outmode_340() As Byte
 	''' <summary>
@@ -223,7 +254,7 @@ Partial Friend Class Config34
 	''' Clearing IsInitializing makes Timer1_Tick exit at once, so the closed form stops writing
 	''' settings to the card.
 	''' </summary>
-	Private Sub Config34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Config34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		bolConfig34a = False
 		DefInstance.IsInitializing = False
 	End Sub
@@ -255,8 +286,10 @@ Partial Friend Class Config34
 	''' Ticks act only for a PCI-8134 card and only while IsInitializing is True. Each tick writes
 	''' all settings again, then reads and shows the status of the same axis.
 	''' </summary>
-	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		Dim io_sts As Integer
+		' Only the window on screen (the default instance) writes to the card.
+		If Not Me Is m_vb6FormDefInstance Then Exit Sub
 		If (ChoiceCardType = "PCI-8134") Then
 			' Settings are applied only while this flag is True, and closing the form sets it to
 			' False.

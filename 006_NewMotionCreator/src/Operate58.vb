@@ -20,6 +20,33 @@ Partial Friend Class Operate58
     Dim bolwait_Normal_interrupt As Boolean
     Dim retwait_Error_interrupt As Integer
     Dim retwait_Normal_interrupt As Integer
+    Private components As System.ComponentModel.IContainer
+    Private Shared m_vb6FormDefInstance As Operate58
+    Private Shared m_InitializingDefInstance As Boolean
+    Dim m_IsInitializing As Boolean = False
+    Public move_direction(128) As Integer
+
+    Public Shared Property DefInstance() As Operate58
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Operate58()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal Value As Operate58)
+            m_vb6FormDefInstance = Value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal Value As Boolean)
+            m_IsInitializing = Value
+        End Set
+    End Property
 
     Public WithEvents Show_Vel As System.Windows.Forms.TextBox
     Public WithEvents Text7 As System.Windows.Forms.TextBox
@@ -41,7 +68,7 @@ Partial Friend Class Operate58
 	''' Validates Text6 as a number; para_flag 1 suppresses this while DisplayData refills the
 	''' fields.
 	''' </summary>
-	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
 		Dim val_double As Double
         ' IsInitializing is True while the panel is open and is cleared by Close, so handlers
         ' return early once the form is closing.
@@ -68,7 +95,7 @@ ErrHandler:
 	''' <summary>
 	''' Polls the selected axis and card and refreshes every indicator on the panel.
 	''' </summary>
-	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim rets As Double
         Dim tmp_io_sts As Double
 
@@ -152,8 +179,8 @@ ErrHandler:
         If grp_Single_axis_move_repeat_mode_0.Checked = True AndAlso (B_8158_motion_done(intChoiceAxisNo) = 0 And Next_Card.Enabled = False) Then
             ' Next_Card is disabled only while a move started from this panel runs, so this resets
             ' both DBoolean2 buttons and simulates their release once a single run reports done.
-            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.CTRL_OUTPUT
-            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.CTRL_OUTPUT
+            DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 
             DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
@@ -220,7 +247,7 @@ errhandle:
         timer1go = False
 	End Sub
 	
-	Private Sub DBoolean3_ButtonClick_1(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+	Private Sub DBoolean3_ButtonClick_1(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
         If DefInstance.IsInitializing = False Then
             Exit Sub
         End If
@@ -245,7 +272,7 @@ errhandle:
             Next_Axis.Enabled = True
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
-            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.CTRL_OUTPUT
+            DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
             DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
             DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
             grp_Single_axis_move_repeat_mode_0.Enabled = True
@@ -262,7 +289,7 @@ errhandle:
         End If
 	End Sub
 	
-	Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card.Click
 		' Clears both guards so polling resumes on the new card even if a tick ended midway.
 		timer1go = False
 		DBoolean2go = False
@@ -275,7 +302,7 @@ errhandle:
 		para_flag = 0
 	End Sub
 	 
-	Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Next_Axis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis.Click
 		timer1go = False
 		DBoolean2go = False
         in_move = 0
@@ -287,14 +314,14 @@ errhandle:
 		para_flag = 0
 	End Sub
 		
-	Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
 		bolInRWData = True
 		Save_Config58()
 		MsgBox("Save to " & WinDir & "\8158.ini & 8158MC.ini")
 		bolInRWData = False
 	End Sub
 	
-	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolOperate58a = False
         ' Cleared before Close so pending handlers return without touching the card.
         DefInstance.IsInitializing = False

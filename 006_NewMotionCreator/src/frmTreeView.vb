@@ -157,6 +157,7 @@ Public Class frmTreeView
             TreeView1.SelectedNode = NewNodeCardFuncNode8132
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
+            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Four axes per card. Card 2 has Axis 8 to 11.
@@ -209,6 +210,7 @@ Public Class frmTreeView
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
             MakeItemSameRoot("2D-Motion", 6)
+            MakeItemSameRoot("XY-Interpolation", 6)
         End If
 
         If Total_CARDS_PCI_8144 <> 0 Then
@@ -342,6 +344,7 @@ Public Class frmTreeView
             NewNodeCardFuncNode8174 = TreeView1.SelectedNode
             TreeView1.SelectedNode = NewNodeCardFuncNode8174
             MakeItemSameRoot("1-Axes Operate", 6)
+            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Set last, so the selection left by the final MakeItem call opens nothing. Sub-windows
@@ -562,6 +565,18 @@ Public Class frmTreeView
                         twoaxisoperate32a.Show()
                     End If
                     boltwoaxisoperate32a = True
+                ElseIf (TreeViewCardNo = "2D-Motion") Then
+                    'TwoDMotion32
+                    If bolTwoDMotion32a Then
+                        TwoDMotion32a.Show()
+                    Else
+                        TwoDMotion32a = New TwoDMotion32()
+                        TwoDMotion32a.MdiParent = frmTreeView0.MdiParent
+                        TwoDMotion32a.Location = New Point(260, 0)
+                        TwoDMotion32a.Size = New Size(760, 650)
+                        TwoDMotion32a.Show()
+                    End If
+                    bolTwoDMotion32a = True
                 Else
                     'Pic32
                     If bolfrmPic32a Then
@@ -688,6 +703,18 @@ Public Class frmTreeView
                         TwoDMotion02a.Show()
                     End If
                     bolTwoDMotion02a = True
+                ElseIf (TreeViewCardNo = "XY-Interpolation") Then
+                    'XYInterpolation02
+                    If bolXYInterpolation02a Then
+                        XYInterpolation02a.Show()
+                    Else
+                        XYInterpolation02a = New XYInterpolation02()
+                        XYInterpolation02a.MdiParent = frmTreeView0.MdiParent
+                        XYInterpolation02a.Location = New Point(260, 0)
+                        XYInterpolation02a.Size = New Size(760, 650)
+                        XYInterpolation02a.Show()
+                    End If
+                    bolXYInterpolation02a = True
                 Else
                     'Pic02
                     If bolfrmPic02a Then
@@ -960,6 +987,18 @@ Public Class frmTreeView
                         Operate74a.Show()
                     End If
                     bolOperate74a = True
+                ElseIf (TreeViewCardNo = "2D-Motion") Then
+                    'TwoDMotion74
+                    If bolTwoDMotion74a Then
+                        TwoDMotion74a.Show()
+                    Else
+                        TwoDMotion74a = New TwoDMotion74()
+                        TwoDMotion74a.MdiParent = frmTreeView0.MdiParent
+                        TwoDMotion74a.Location = New Point(260, 0)
+                        TwoDMotion74a.Size = New Size(760, 650)
+                        TwoDMotion74a.Show()
+                    End If
+                    bolTwoDMotion74a = True
                 Else
                     'Pic74
                     If bolfrmPic74a Then
@@ -1148,6 +1187,10 @@ Public Class frmTreeView
             fouraxisoperate34a.Close()
             bolfouraxisoperate34a = False
         End If
+        If bolTwoDMotion32a Then
+            TwoDMotion32a.Close()
+            bolTwoDMotion32a = False
+        End If
         If bolfouraxisoperate44a Then
             fouraxisoperate44a.Close()
             bolfouraxisoperate44a = False
@@ -1172,6 +1215,10 @@ Public Class frmTreeView
             TwoDMotion02a.Close()
             bolTwoDMotion02a = False
         End If
+        If bolXYInterpolation02a Then
+            XYInterpolation02a.Close()
+            bolXYInterpolation02a = False
+        End If
         If bolTwoDMotion58a Then
             TwoDMotion58a.Close()
             bolTwoDMotion58a = False
@@ -1179,6 +1226,10 @@ Public Class frmTreeView
         If bolTwoDMotion54a Then
             TwoDMotion54a.Close()
             bolTwoDMotion54a = False
+        End If
+        If bolTwoDMotion74a Then
+            TwoDMotion74a.Close()
+            bolTwoDMotion74a = False
         End If
         If bolfrmPic32a Then
             frmPic32a.Close()
