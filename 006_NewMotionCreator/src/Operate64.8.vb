@@ -5,7 +5,6 @@ Partial Friend Class Operate64
     Inherits System.Windows.Forms.Form
 
     Dim ChoiceAxisNum As Integer
-    Private Declare Function B_8164_set_error_counter_check Lib "8164.dll" (ByVal AxisNo As Integer, ByVal Tolerance As Integer, ByVal On_Off As Integer) As Integer
     Dim intCards_AxisNum(16) As Integer
 
 	Sub Thread_repeat_mode_0()
@@ -351,7 +350,6 @@ next_axis:
     End Sub
 
     Private Sub Close_Error_Detect()
-        On Error Resume Next
         Call B_8164_set_error_counter_check(intChoiceAxisNo, CInt(Val(ErrorDetect.Text)), 0)
     End Sub
 

@@ -40,6 +40,7 @@ Module PCI_8164
     Declare Function B_8164_set_position Lib "8164.dll" (ByVal AxisNo As Integer, ByVal arg2 As Double) As Integer
     Declare Function B_8164_set_pulser_iptmode Lib "8164.dll" (ByVal AxisNo As Integer, ByVal arg2 As Integer, ByVal arg3 As Integer) As Integer
     Declare Function B_8164_set_sd Lib "8164.dll" (ByVal arg1 As Integer, ByVal sd_enable As Integer, ByVal sd_logic As Integer, ByVal sd_latch As Integer, ByVal sd_mode As Integer) As Integer
+    Declare Function B_8164_set_error_counter_check Lib "8164.dll" (ByVal AxisNo As Integer, ByVal Tolerance As Integer, ByVal On_Off As Integer) As Integer
     Declare Function B_8164_set_servo Lib "8164.dll" (ByVal AxisNo As Integer, ByVal SVON_logic As Integer) As Integer
     Declare Function B_8164_start_sa_arc_xy Lib "8164.dll" (ByVal CardNo As Integer, ByVal dblCenterX As Double, ByVal dblCenterY As Double, ByVal arg4 As Double, ByVal arg5 As Double, ByVal arg6 As Integer, ByVal arg7 As Double, ByVal arg8 As Double, ByVal arg9 As Double, ByVal arg10 As Double, ByVal arg11 As Double, ByVal arg12 As Double) As Integer
     Declare Function B_8164_start_sa_move Lib "8164.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_abs1 As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double, ByVal Single_axis_move_s_vsacc As Double, ByVal Single_axis_move_s_vsdec As Double) As Integer

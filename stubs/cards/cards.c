@@ -2925,6 +2925,13 @@ EXPORT int32_t B_8164_version_info(int32_t CardNo, int32_t *lhv, int32_t *lsv, i
     return 0;
 }
 
+/* Called by the family-64 handlers (Operate64 error-counter check Set/Off); not in the first list. */
+EXPORT int32_t B_8164_set_error_counter_check(int32_t AxisNo, int32_t Tolerance, int32_t On_Off)
+{
+    REC(AxisNo, Tolerance, On_Off);
+    return 0;
+}
+
 EXPORT int32_t B_8174_close(void)
 {
     REC0();
