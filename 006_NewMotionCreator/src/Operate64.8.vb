@@ -14,7 +14,6 @@ Partial Friend Class Operate64
 		
 		Do While True
 			
-			Application.DoEvents()
 			
 			If bolInRWData = True Then
 				GoTo next_axis
@@ -27,7 +26,6 @@ Partial Friend Class Operate64
 					If intSelectedIndexa = 0 Then 'CP
 						profile_type = 2
 						Do While in_move > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move = 1 And Single_axis_move_delay(intChoiceAxisNoa) > 0 Then
@@ -105,7 +103,6 @@ Partial Friend Class Operate64
 					ElseIf intSelectedIndexa = 1 Then  'PR
 						profile_type = 2
 						Do While in_move > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move = 1 And Single_axis_move_delay(intChoiceAxisNoa) > 0 Then
@@ -178,7 +175,6 @@ Partial Friend Class Operate64
 					If intSelectedIndexa = 0 Then 'CN
 						profile_type = 1
 						Do While in_move > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move = 1 And Single_axis_move_delay(intChoiceAxisNoa) > 0 Then
@@ -255,7 +251,6 @@ Partial Friend Class Operate64
 					ElseIf intSelectedIndexa = 1 Then 'PR
 						profile_type = 1
 						Do While in_move > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move = 1 And Single_axis_move_delay(intChoiceAxisNoa) > 0 Then

@@ -10,7 +10,6 @@ Partial Friend Class fouraxisoperate64
         Dim p0, p1 As Double
         Static enablereverse_buttonend As Integer
         While (1)
-            Application.DoEvents()
             If bolInRWData = False Then
                 i_buttonend = Thread2_plus
                 axis = 2
@@ -19,7 +18,6 @@ Partial Friend Class fouraxisoperate64
                         If intSelectedIndexa(axis) = 0 Then
                             enablereverse_buttonend = 2
                             While in_move(axis) > 0
-                                Application.DoEvents()
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then
@@ -94,7 +92,6 @@ Partial Friend Class fouraxisoperate64
                         ElseIf intSelectedIndexa(axis) = 1 Then
                             enablereverse_buttonend = 2
                             While in_move(axis) > 0
-                                Application.DoEvents()
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then
@@ -167,7 +164,6 @@ Partial Friend Class fouraxisoperate64
                         If intSelectedIndexa(axis) = 0 Then
                             enablereverse_buttonend = 1
                             While in_move(axis) > 0
-                                Application.DoEvents()
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then
@@ -242,7 +238,6 @@ Partial Friend Class fouraxisoperate64
                         ElseIf intSelectedIndexa(axis) = 1 Then
                             enablereverse_buttonend = 1
                             While in_move(axis) > 0
-                                Application.DoEvents()
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then

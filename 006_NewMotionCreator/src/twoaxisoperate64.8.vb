@@ -10,7 +10,6 @@ Partial Friend Class twoaxisoperate64
 		
 		Do While True
 			
-			Application.DoEvents()
 			
 			If bolInRWData = True Then
 				GoTo next_axis
@@ -24,7 +23,6 @@ Partial Friend Class twoaxisoperate64
 					If intSelectedIndexa(i) = 0 Then 'CP
 						profile_type = 2
 						Do While in_move(i) > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -102,7 +100,6 @@ Partial Friend Class twoaxisoperate64
 					ElseIf intSelectedIndexa(i) = 1 Then  'PR
 						profile_type = 2
 						Do While in_move(i) > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -175,7 +172,6 @@ Partial Friend Class twoaxisoperate64
 					If intSelectedIndexa(i) = 0 Then 'CN
 						profile_type = 1
 						Do While in_move(i) > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -252,7 +248,6 @@ Partial Friend Class twoaxisoperate64
 					ElseIf intSelectedIndexa(i) = 1 Then 'PR
 						profile_type = 1
 						Do While in_move(i) > 0
-							Application.DoEvents()
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
