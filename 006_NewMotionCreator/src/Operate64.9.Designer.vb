@@ -148,9 +148,9 @@ Partial Friend Class Operate64
         Me.Play_Key1.Text = "Move to Position1"
         Me._Frame6_1.Controls.Add(Me.Play_Key1)
         Me.Check1.Location = New System.Drawing.Point(288, 112)
-        Me.Check1.Size = New System.Drawing.Size(49, 20)
+        Me.Check1.Size = New System.Drawing.Size(110, 20)
         Me.Check1.Name = "Check1"
-        Me.Check1.Text = "ATU"
+        Me.Check1.Text = "Home Search"
         Me._Frame4_0.Controls.Add(Me.Check1)
         Me.Next_Card.Location = New System.Drawing.Point(624, 508)
         Me.Next_Card.Size = New System.Drawing.Size(112, 32)

@@ -176,6 +176,10 @@ Public Class Family64Tests
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
         Assert.False(Double.IsNaN(nmc_get("B_8164_home_move", ax, 2)))
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 0)
+        f.Check1.Checked = True                                     ' home search, ORG distance from HomeMove64
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Equal(CDbl(HomeMove64.DefInstance.Text3.Text), nmc_get("B_8164_home_search", ax, 5))
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 0)
         Mode(f, 1)
         Assert.Contains("MPconfig64", Messages)
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
@@ -227,6 +231,10 @@ Public Class Family64Tests
         Assert.True(Called("B_8164_start_tr_move", ax, 2, 2000.0))
         Click(f, "cmd_STOP_1_Click")
         Assert.False(Double.IsNaN(nmc_get("B_8164_sd_stop", ax, 2)))
+        nmc_set_io(8164, 1, 0, &H1)                   ' ALM of axis 4
+        Click(f, "Timer1_Tick")
+        Assert.NotEqual(0, CInt(f.DBoolean5.GetState(twoaxisoperate64.tagDBoolean.INP_ALM)))
+        Assert.Equal(0, CInt(f.DBoolean5.GetState(twoaxisoperate64.tagDBoolean.INP_PEL)))
     End Sub
 
     Private Shared Function intChoiceAxisNo1Of(ByVal f As Object) As Integer
