@@ -9,6 +9,8 @@ Partial Friend Class Operate58
 	''' for every card, reads the INI files and fills the panel. IsInitializing is set last.
 	''' </summary>
 	Private Sub Operate58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		' This window is the one the handlers, the curve window and IsInitializing refer to.
+		DefInstance = Me
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
 		intChoiceCardNo = MAX_CARDS_PCI_8158 - 1
 		intChoiceAxisNo = (MAX_CARDS_PCI_8158 - 1) * 8
@@ -207,7 +209,7 @@ Partial Friend Class Operate58
 			Exit Sub
 		End If
 
-		If (DBoolean1.GetState(4) = 1) Then
+		If (DBoolean1.GetState(4) <> 0) Then
 			' Absolute: forward goes to Position1, backward to Position2.
 			If (e.buttonNo = 1) Then pos = Single_axis_move_position_abs1(intChoiceAxisNo) Else pos = Single_axis_move_position_abs2(intChoiceAxisNo)
 			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
@@ -222,7 +224,7 @@ Partial Friend Class Operate58
 			Else
 				move_direction(intChoiceAxisNo) = -1
 			End If
-		ElseIf (DBoolean1.GetState(3) = 1) Then
+		ElseIf (DBoolean1.GetState(3) <> 0) Then
 			' Relative: forward moves by +Distance, backward by -Distance.
 			If (e.buttonNo = 1) Then dist = Single_axis_move_position_rel(intChoiceAxisNo) Else dist = -1 * Single_axis_move_position_rel(intChoiceAxisNo)
 			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
@@ -235,7 +237,7 @@ Partial Friend Class Operate58
 			Else
 				move_direction(intChoiceAxisNo) = -1
 			End If
-		ElseIf (DBoolean1.GetState(2) = 1) Or (DBoolean1.GetState(1) = 1) Or (DBoolean1.GetState(0) = 1) Then
+		ElseIf (DBoolean1.GetState(2) <> 0) Or (DBoolean1.GetState(1) <> 0) Or (DBoolean1.GetState(0) <> 0) Then
 			' Continuous, pulser and home moves need B_8158_tv_move / sv_move / pulser_vmove /
 			' home_move, which the card's Declare module does not provide.
 			Velocity58.DefInstance.TopMost = False

@@ -25,6 +25,14 @@ Partial Friend Class fouraxisoperate58
 	Public WithEvents Maximum_Velocity_3 As System.Windows.Forms.TextBox
 #End Region
 
+	' With no Sub New of its own, this initializer (run by the compiler-written one before
+	' InitializeComponent) makes a window that DefInstance is creating the default instance at once,
+	' so handlers raised while its controls are set up find it instead of creating another.
+	Private ReadOnly m_DefInstanceSet As Boolean = SetDefInstance(Me)
+	Private Shared Function SetDefInstance(ByVal f As fouraxisoperate58) As Boolean
+		If m_InitializingDefInstance Then m_vb6FormDefInstance = f
+		Return True
+	End Function
 	Public Shared Property DefInstance() As fouraxisoperate58
 		Get
 			' A disposed default instance is replaced by a new form. m_InitializingDefInstance is
@@ -210,6 +218,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 
 	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		DefInstance = Me
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
 		ReDim move_direction(n), alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
 		ReDim org_logic(n), ez_logic(n), ez_count(n), Home_mode(n), ERC_Out(n), ltc_logic(n), ltc_src(n), pcs_logic(n)

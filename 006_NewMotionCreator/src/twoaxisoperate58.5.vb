@@ -11,6 +11,8 @@ Partial Friend Class twoaxisoperate58
 	Dim velcityarray() As Double
 
 	Private Sub twoaxisoperate58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		' This window is the one the handlers, the curve window and IsInitializing refer to.
+		DefInstance = Me
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
 		ReDim move_direction(n), alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
 		ReDim org_logic(n), ez_logic(n), ez_count(n), Home_mode(n), ERC_Out(n), ltc_logic(n), ltc_src(n), pcs_logic(n)
