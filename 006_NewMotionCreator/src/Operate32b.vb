@@ -3,6 +3,37 @@ Option Explicit On
 
 Partial Friend Class Operate32
     Inherits System.Windows.Forms.Form
+    Private Shared m_vb6FormDefInstance As Operate32
+    Private Shared m_InitializingDefInstance As Boolean
+    Private m_IsInitializing As Boolean
+    ' Runs before InitializeComponent: an instance the default-instance getter is building is the
+    ' default at once, so change events raised while the controls are set up find it.
+    Private m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
+    Public Shared Property DefInstance() As Operate32
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New Operate32()
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As Operate32)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+    Public Property IsInitializing() As Boolean
+        Get
+            Return m_IsInitializing
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInitializing = value
+        End Set
+    End Property
 
     ''' <summary>
     ''' Per-axis settings and status. The help samples index these arrays by intChoiceAxisNo, so
@@ -50,25 +81,25 @@ Partial Friend Class Operate32
     ''' Only a right mouse button press shows help; other buttons fall through without changing the
     ''' help window.
     ''' </summary>
-    Private Sub SVON_High_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SVON_High_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SVON_High.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("SVON_High")
 
     End Sub
-    Private Sub SVON_Low_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub SVON_Low_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SVON_Low.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("SVON_Low")
 
     End Sub
-    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Next_Card")
 
     End Sub
-    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Next_Axis")
@@ -78,12 +109,12 @@ Partial Friend Class Operate32
     ''' The ActiveX event exposes the button as e.button. Option Strict Off lets it be compared
     ''' directly with MouseButtons.Right.
     ''' </summary>
-    Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent)
+    Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.button = MouseButtons.Right Then frmhelp_txt("DBoolean3")
     End Sub
-    Private Sub Int_Occur_Lab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Int_Occur_Lab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Int_Occur_Lab.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Int_Occur_Lab")

@@ -40,7 +40,7 @@ Partial Friend Class Operate64
 			m_IsInitializing = Value
 		End Set
 	End Property
-	Private Sub CMD_P_change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CMD_P_change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_P_change.Click
 		Dim Para_OK As Integer
 		'** Change target position
 
@@ -59,7 +59,7 @@ Partial Friend Class Operate64
 			CMD_Show_Vel.Text = "Show Curve"
 		End If
 	End Sub
-	Private Sub CMD_V_Change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CMD_V_Change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_V_Change.Click
 		Dim Para_OK As Integer
 
 		'** Change target velocity
@@ -82,11 +82,11 @@ Partial Friend Class Operate64
 		If para_flag = 1 Then Exit Sub
 		'** Selecet operation mode
 		If (e.state = 1) Then
-			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.SHOTMODE
+			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 		Else
-			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.SWITCHMODE
+			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
 			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Exit Sub
@@ -150,7 +150,7 @@ Partial Friend Class Operate64
 			Next_Axis.Enabled = True
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
-			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.SHOTMODE
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 			DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 			grp_Single_axis_move_repeat_mode_0.Enabled = True
@@ -172,7 +172,7 @@ Partial Friend Class Operate64
 		Next_Axis.Enabled = False
 		Save_Config.Enabled = False
 		Close_Renamed.Enabled = False
-		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.SWITCHMODE
+		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
 		DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 		DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 		grp_Single_axis_move_repeat_mode_0.Enabled = False
@@ -454,7 +454,7 @@ Partial Friend Class Operate64
 		bolOperate64a = False
 		DefInstance.IsInitializing = False
 	End Sub
-	Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Position_Bn.Click
 		Dim Para_OK As Integer
 
 
@@ -468,7 +468,7 @@ Partial Friend Class Operate64
 
 
 	End Sub
-	Private Sub Text4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Text4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text4.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim Para_OK As Integer
 		On Error GoTo ErrorHandler
@@ -483,7 +483,7 @@ ErrorHandler:
 
 	End Sub
 	' ===================================================================================
-	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim para_temp As Double
 		On Error GoTo ErrorHandler

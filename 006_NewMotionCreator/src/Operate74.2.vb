@@ -12,7 +12,7 @@ Partial Friend Class Operate74
 	Public WithEvents grp_Single_axis_move_profile_0 As System.Windows.Forms.RadioButton
 	Public WithEvents grp_Single_axis_move_repeat_mode_1 As System.Windows.Forms.RadioButton
 	
-	Private Sub DBoolean3_ButtonClick_1(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent)
+	Private Sub DBoolean3_ButtonClick_1(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
 		Dim state As Short = eventArgs.state
 		
 		' The handler acts only while IsInitializing is True. Close_Renamed_Click sets it False
@@ -45,7 +45,7 @@ Partial Friend Class Operate74
 			Close_Renamed.Enabled = True
 			
 			' DBoolean1 returns to momentary-button mode together with its normal colours.
-			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.adMomentaryButton
+			DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 			
 			' FromOle reads the value as &HBBGGRR, so &HFF8080 gives RGB(128,128,255) and &HFFC0C0
 			' gives RGB(192,192,255).

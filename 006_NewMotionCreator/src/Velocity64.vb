@@ -54,7 +54,7 @@ Partial Friend Class Velocity64
         End Set
     End Property
 
-    Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
         ' Ignored until Load has finished on the default instance.
         If DefInstance.IsInitializing = False Then Exit Sub
         AxDChart1.ClearPlots()
@@ -99,7 +99,7 @@ Partial Friend Class Velocity64
 
         ' The direction turns the shown magnitude into a signed speed. For example, "800" with
         ' direction -1 plots -800. Non-numeric text makes CDbl throw.
-        data = CDbl(Operate64.DefInstance.Show_Vel.Text) * Operate64a.move_direction(intChoiceAxisNo)         'Get data from somewhere
+        data = CDbl(Operate64a.Show_Vel.Text) * Operate64a.move_direction(intChoiceAxisNo)         'Get data from somewhere
         AxDChart1.PlotChart(data)
     End Sub
 End Class

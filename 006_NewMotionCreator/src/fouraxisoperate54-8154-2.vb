@@ -195,7 +195,7 @@ Partial Friend Class fouraxisoperate54
         Me.Close()
     End Sub
 
-    Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
         ' Edits are applied only while DefInstance.IsInitializing is True.
         If DefInstance.IsInitializing = False Then Return
         ' IsNumeric can accept text that CDbl still fails on, such as a value too large for a
@@ -208,9 +208,9 @@ Partial Friend Class fouraxisoperate54
         ' On non-numeric text the box is reset to the stored value. That raises TextChanged again,
         ' now with numeric text, so the same value is written back once.
         If IsNumeric(Distance1.Text) Then
-            Operate54a.Single_axis_move_position_rel(intChoiceAxisNo1) = CDbl(Distance1.Text)
+            Single_axis_move_position_rel(intChoiceAxisNo1) = CDbl(Distance1.Text)
         Else
-            Distance1.Text = CType(Operate54a.Single_axis_move_position_rel(intChoiceAxisNo1), String)
+            Distance1.Text = CType(Single_axis_move_position_rel(intChoiceAxisNo1), String)
         End If
         Exit Sub
 
@@ -224,9 +224,9 @@ TestErr:
         If para_flag = 1 Then Exit Sub
 
         If IsNumeric(Distance2.Text) Then
-            Operate54a.Single_axis_move_position_rel(intChoiceAxisNo2) = CDbl(Distance2.Text)
+            Single_axis_move_position_rel(intChoiceAxisNo2) = CDbl(Distance2.Text)
         Else
-            Distance2.Text = CStr(Operate54a.Single_axis_move_position_rel(intChoiceAxisNo2))
+            Distance2.Text = CStr(Single_axis_move_position_rel(intChoiceAxisNo2))
         End If
         Exit Sub
 
@@ -240,7 +240,7 @@ TestErr:
     Private Sub DChartMaxMin(ByVal DChartMax As Double)
         '选定轴为非定长运动,脉冲数正好用来表示速度，
         DChart1.ClearPlots()
-        If Operate54a.Fix_speed_flag(intChoiceAxisNo) = 0 Then 'select the speed option
+        If Fix_speed_flag(intChoiceAxisNo) = 0 Then 'select the speed option
             DChart1.YAxis.Maximum = Math.Abs(DChartMax)
             DChart1.YAxis.Minimum = -1 * Math.Abs(DChartMax)
             '如果允许负运动，则坐标系中会有负假设
@@ -265,7 +265,7 @@ TestErr:
     Private Sub btnClearPlots_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearPlots.Click
         DChart1.ClearPlots()
     End Sub
-    Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
         If DefInstance.IsInitializing = False Then Return
 
         On Error GoTo TestErr
@@ -273,11 +273,11 @@ TestErr:
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Move_Delay_1.Text) Then
             ' The box value is multiplied by 1000 before it is stored. Entering 1.5 stores 1500.
-            Operate54a.Single_axis_move_delay(intChoiceAxisNo1) = CDbl(Move_Delay_1.Text) * 1000
+            Single_axis_move_delay(intChoiceAxisNo1) = CDbl(Move_Delay_1.Text) * 1000
         Else
             ' This is the reverse of the scaling above: a stored 1500 shows as 1.5. Setting Text
             ' here raises TextChanged again with numeric text.
-            Move_Delay_1.Text = CDbl(Operate54a.Single_axis_move_delay(intChoiceAxisNo1) / 1000)
+            Move_Delay_1.Text = CDbl(Single_axis_move_delay(intChoiceAxisNo1) / 1000)
         End If
         Exit Sub
 
@@ -296,16 +296,16 @@ TestErr:
 
             ' The scaling matches Move_Delay_1: the box value times 1000 is stored, so 0.25 stores
             ' 250.
-            Operate54a.Single_axis_move_delay(intChoiceAxisNo2) = CDbl(Move_Delay_2.Text) * 1000
+            Single_axis_move_delay(intChoiceAxisNo2) = CDbl(Move_Delay_2.Text) * 1000
         Else
-            Move_Delay_2.Text = CDbl(Operate54a.Single_axis_move_delay(intChoiceAxisNo2) / 1000)
+            Move_Delay_2.Text = CDbl(Single_axis_move_delay(intChoiceAxisNo2) / 1000)
         End If
         Exit Sub
 
 TestErr:
         MsgBox("Float Number required ")
     End Sub
-    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Return
 
         ' CheckedChanged fires on the button being unchecked as well as the one being checked, so
@@ -343,7 +343,7 @@ TestErr:
             End If
         End If
     End Sub
-    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
         If DefInstance.IsInitializing = False Then Return
 
         If CType(eventSender, Object).Checked Then
@@ -383,7 +383,7 @@ TestErr:
     ''' The shared working pair intChoiceCardNo/intChoiceAxisNo is loaded from slot 1, stepped, and
     ''' checked against the other slots.
     ''' </summary>
-    Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
         If DefInstance.IsInitializing = False Then Return
 
         Dim InnerLoop1 As Integer
@@ -418,7 +418,7 @@ TestErr:
     ''' Steps slot 1 to the next axis by the same rule as Next_Card_1, skipping pairs held by slots
     ''' 2 to 4.
     ''' </summary>
-    Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
         If DefInstance.IsInitializing = False Then Return
 
         Dim InnerLoop1 As Integer
@@ -450,7 +450,7 @@ TestErr:
     ''' Right-click opens help keyed by the string passed, which is the control's own name. Other
     ''' mouse buttons do nothing.
     ''' </summary>
-    Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -459,7 +459,7 @@ TestErr:
 
         End If
     End Sub
-    Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -468,7 +468,7 @@ TestErr:
         End If
     End Sub
 
-    Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -476,7 +476,7 @@ TestErr:
             frmhelp_txt("Move_Delay_1")
         End If
     End Sub
-    Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -484,7 +484,7 @@ TestErr:
             frmhelp_txt("T_Acceleration_1")
         End If
     End Sub
-    Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -492,7 +492,7 @@ TestErr:
             frmhelp_txt("T_Deceleration_1")
         End If
     End Sub
-    Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -500,7 +500,7 @@ TestErr:
             frmhelp_txt("S_Acceleration_1")
         End If
     End Sub
-    Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -508,7 +508,7 @@ TestErr:
             frmhelp_txt("S_Deceleration_1")
         End If
     End Sub
-    Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -516,7 +516,7 @@ TestErr:
             frmhelp_txt("Distance1")
         End If
     End Sub
-    Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -524,7 +524,7 @@ TestErr:
             frmhelp_txt("Next_Card_1")
         End If
     End Sub
-    Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -532,7 +532,7 @@ TestErr:
             frmhelp_txt("Next_Axis_1")
         End If
     End Sub
-    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -540,7 +540,7 @@ TestErr:
             frmhelp_txt("Repeat_Mode_OFF_1")
         End If
     End Sub
-    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -548,7 +548,7 @@ TestErr:
             frmhelp_txt("Repeat_Mode_ON_1")
         End If
     End Sub
-    Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -556,7 +556,7 @@ TestErr:
             frmhelp_txt("Vel_T_Curve_1")
         End If
     End Sub
-    Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
         If DefInstance.IsInitializing = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

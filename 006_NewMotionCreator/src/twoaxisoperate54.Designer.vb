@@ -1,5 +1,15 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class twoaxisoperate54
 	Inherits System.Windows.Forms.Form
+	''' <summary>
+	''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
+	''' default instance, so handlers raised by InitializeComponent do not build another one.
+	''' </summary>
+	Dim m_DefInstanceSet As Boolean = SetDefInstance()
+	Private Function SetDefInstance() As Boolean
+		If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+		Return True
+	End Function
 #Region "Windows Form Designer generated code "
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.components = New System.ComponentModel.Container
@@ -2232,4 +2242,102 @@ Partial Friend Class twoaxisoperate54
 
 	End Sub
 #End Region
+	Friend WithEvents Accel_Label As System.Windows.Forms.Label
+	Friend WithEvents Close_Renamed As System.Windows.Forms.Button
+	Friend WithEvents Command_Position_1 As System.Windows.Forms.TextBox
+	Friend WithEvents Command_Position_2 As System.Windows.Forms.TextBox
+	Friend WithEvents DBoolean5 As AxBelbeLia.AxDBoolean
+	Friend WithEvents DBoolean8 As AxBelbeLia.AxDBoolean
+	Friend WithEvents DChart1 As AxDBGRAPHLib.AxDChart
+	Friend WithEvents Decel_Label As System.Windows.Forms.Label
+	Friend WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Friend WithEvents Frame10 As System.Windows.Forms.GroupBox
+	Friend WithEvents Frame11 As System.Windows.Forms.GroupBox
+	Friend WithEvents Frame12 As System.Windows.Forms.GroupBox
+	Friend WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Friend WithEvents Frame4 As System.Windows.Forms.GroupBox
+	Friend WithEvents Frame7 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents Label10 As System.Windows.Forms.Label
+	Friend WithEvents Label11 As System.Windows.Forms.Label
+	Friend WithEvents Label12 As System.Windows.Forms.Label
+	Friend WithEvents Label13 As System.Windows.Forms.Label
+	Friend WithEvents Label14 As System.Windows.Forms.Label
+	Friend WithEvents Label15 As System.Windows.Forms.Label
+	Friend WithEvents Label16 As System.Windows.Forms.Label
+	Friend WithEvents Label17 As System.Windows.Forms.Label
+	Friend WithEvents Label18 As System.Windows.Forms.Label
+	Friend WithEvents Label19 As System.Windows.Forms.Label
+	Friend WithEvents Label2 As System.Windows.Forms.Label
+	Friend WithEvents Label22 As System.Windows.Forms.Label
+	Friend WithEvents Label23 As System.Windows.Forms.Label
+	Friend WithEvents Label24 As System.Windows.Forms.Label
+	Friend WithEvents Label25 As System.Windows.Forms.Label
+	Friend WithEvents Label26 As System.Windows.Forms.Label
+	Friend WithEvents Label27 As System.Windows.Forms.Label
+	Friend WithEvents Label28 As System.Windows.Forms.Label
+	Friend WithEvents Label29 As System.Windows.Forms.Label
+	Friend WithEvents Label3 As System.Windows.Forms.Label
+	Friend WithEvents Label30 As System.Windows.Forms.Label
+	Friend WithEvents Label31 As System.Windows.Forms.Label
+	Friend WithEvents Label32 As System.Windows.Forms.Label
+	Friend WithEvents Label33 As System.Windows.Forms.Label
+	Friend WithEvents Label34 As System.Windows.Forms.Label
+	Friend WithEvents Label35 As System.Windows.Forms.Label
+	Friend WithEvents Label36 As System.Windows.Forms.Label
+	Friend WithEvents Label37 As System.Windows.Forms.Label
+	Friend WithEvents Label38 As System.Windows.Forms.Label
+	Friend WithEvents Label39 As System.Windows.Forms.Label
+	Friend WithEvents Label4 As System.Windows.Forms.Label
+	Friend WithEvents Label40 As System.Windows.Forms.Label
+	Friend WithEvents Label41 As System.Windows.Forms.Label
+	Friend WithEvents Label42 As System.Windows.Forms.Label
+	Friend WithEvents Label43 As System.Windows.Forms.Label
+	Friend WithEvents Label44 As System.Windows.Forms.Label
+	Friend WithEvents Label45 As System.Windows.Forms.Label
+	Friend WithEvents Label46 As System.Windows.Forms.Label
+	Friend WithEvents Label47 As System.Windows.Forms.Label
+	Friend WithEvents Label48 As System.Windows.Forms.Label
+	Friend WithEvents Label49 As System.Windows.Forms.Label
+	Friend WithEvents Label5 As System.Windows.Forms.Label
+	Friend WithEvents Label50 As System.Windows.Forms.Label
+	Friend WithEvents Label51 As System.Windows.Forms.Label
+	Friend WithEvents Label54 As System.Windows.Forms.Label
+	Friend WithEvents Label6 As System.Windows.Forms.Label
+	Friend WithEvents Label7 As System.Windows.Forms.Label
+	Friend WithEvents Label8 As System.Windows.Forms.Label
+	Friend WithEvents Label9 As System.Windows.Forms.Label
+	Friend WithEvents Line1 As System.Windows.Forms.Label
+	Friend WithEvents Line2 As System.Windows.Forms.Label
+	Friend WithEvents Next_Axis_1 As System.Windows.Forms.Button
+	Friend WithEvents Next_Axis_2 As System.Windows.Forms.Button
+	Friend WithEvents Next_Card_1 As System.Windows.Forms.Button
+	Friend WithEvents Next_Card_2 As System.Windows.Forms.Button
+	Friend WithEvents Save_Config As System.Windows.Forms.Button
+	Friend WithEvents Show_Vel_1 As System.Windows.Forms.TextBox
+	Friend WithEvents Show_Vel_2 As System.Windows.Forms.TextBox
+	Friend WithEvents Timer1 As System.Windows.Forms.Timer
+	Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+	Friend WithEvents _Frame5_0 As System.Windows.Forms.GroupBox
+	Friend WithEvents _Frame5_1 As System.Windows.Forms.GroupBox
+	Friend WithEvents _Label25_0 As System.Windows.Forms.Label
+	Friend WithEvents _Label25_2 As System.Windows.Forms.Label
+	Friend WithEvents btnClearPlots As System.Windows.Forms.Button
+	Friend WithEvents cbo_Operation_Mode_1 As System.Windows.Forms.ComboBox
+	Friend WithEvents cbo_Operation_Mode_2 As System.Windows.Forms.ComboBox
+	Friend WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
+	Friend WithEvents cmd_GO_DOWN_2 As System.Windows.Forms.Button
+	Friend WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
+	Friend WithEvents cmd_GO_UP_2 As System.Windows.Forms.Button
+	Friend WithEvents cmd_STOP_1 As System.Windows.Forms.Button
+	Friend WithEvents cmd_STOP_2 As System.Windows.Forms.Button
+	Private components As System.ComponentModel.IContainer
+	Friend WithEvents txtMostat1 As System.Windows.Forms.TextBox
+	Friend WithEvents txtMostat2 As System.Windows.Forms.TextBox
 End Class
