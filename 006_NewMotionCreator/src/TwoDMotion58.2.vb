@@ -14,14 +14,6 @@ Partial Class TwoDMotion58
     Private Shared m_InitializingDefInstance As Boolean
     Private m_IsInitializing As Boolean = False
 
-    ' With no Sub New of its own, this initializer (run by the compiler-written one before
-    ' InitializeComponent) makes a window that DefInstance is creating the default instance at once,
-    ' so handlers raised while its controls are set up find it instead of creating another.
-    Private ReadOnly m_DefInstanceSet As Boolean = SetDefInstance(Me)
-    Private Shared Function SetDefInstance(ByVal f As TwoDMotion58) As Boolean
-        If m_InitializingDefInstance Then m_vb6FormDefInstance = f
-        Return True
-    End Function
     Public Shared Property DefInstance() As TwoDMotion58
         Get
             If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then

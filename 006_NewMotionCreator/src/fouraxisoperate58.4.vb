@@ -25,14 +25,6 @@ Partial Friend Class fouraxisoperate58
 	Public WithEvents Maximum_Velocity_3 As System.Windows.Forms.TextBox
 #End Region
 
-	' With no Sub New of its own, this initializer (run by the compiler-written one before
-	' InitializeComponent) makes a window that DefInstance is creating the default instance at once,
-	' so handlers raised while its controls are set up find it instead of creating another.
-	Private ReadOnly m_DefInstanceSet As Boolean = SetDefInstance(Me)
-	Private Shared Function SetDefInstance(ByVal f As fouraxisoperate58) As Boolean
-		If m_InitializingDefInstance Then m_vb6FormDefInstance = f
-		Return True
-	End Function
 	Public Shared Property DefInstance() As fouraxisoperate58
 		Get
 			' A disposed default instance is replaced by a new form. m_InitializingDefInstance is
