@@ -1,159 +1,232 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.InteropServices
+Imports AxBelbeLia
 
-' PCI-8158 (family 58) screens, each created as the tree creates it, on card 1 of two 8-axis
-' cards (axes 8..15), acted on through their controls and handlers; checked against what the card
-' stand-in received (nmc_get) and what the INI files hold.
-Public Module Family58Card
-    <DllImport("libcards.so", CallingConvention:=CallingConvention.Cdecl)>
-    Public Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-    End Function
-
-    Private ready As Boolean
-
-    ' Two PCI-8158 cards, card 1 selected, INI files in a temp folder of this family.
-    Public Sub Setup58(Optional ByVal axis As Integer = 8)
-        If Not ready Then
-            Dim dir As String = Path.Combine(Path.GetTempPath(), "nmc-f58-" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(dir)
-            Environment.SetEnvironmentVariable("NMC_SYSDIR", dir)
-            Environment.SetEnvironmentVariable("NMC_CARDS_8158", "2")
-            [Global].WinDir = dir
-            ready = True
-        End If
-        [Global].MAX_CARDS_PCI_8158 = 2
-        [Global].CARDS_PCI_8158_Status(0) = True
-        [Global].CARDS_PCI_8158_Status(1) = True
-        [Global].ChoiceCardType = "PCI-8158"
-        [Global].intMaxChoiceCard = 2
-        [Global].intMaxChoiceAxis = 8
-        [Global].intChoiceCardNo = axis \ 8
-        [Global].intChoiceAxisNo = axis
-    End Sub
-
-    Public Function Ini(ByVal file As String) As String
-        Return System.IO.File.ReadAllText(Path.Combine([Global].WinDir, file))
-    End Function
-
-    ' Calls a screen's own (private) event handler, as its control would.
-    Public Sub Raise(ByVal form As Object, ByVal handler As String, ByVal sender As Object, ByVal e As Object)
-        form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {sender, e})
-    End Sub
-
-    Public Function Press(ByVal button As Integer) As AxBelbeLia._DDBooleanEvents_ButtonClickEvent
-        Return New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(CShort(button), 1)
-    End Function
-End Module
-
+' Family 58: the PCI-8158 screens (8 axes per card), opened as the tree opens them on the second of
+' two cards (axes 8..15) and driven through their own controls and handlers; the card stand-in
+' (libcards.so) tells what reached the card.
 Public Class Family58Tests
-    ' Job 1: a setting reaches the card, Save writes 8158.ini, a new screen shows it again.
-    <Fact>
-    Public Sub Config58_setting_reaches_card_and_is_saved_and_reloaded()
-        Setup58(9)
-        Dim f As New Config58()
+    Implements IDisposable
+
+    Private Shared ReadOnly SysDir As String = StartCards()
+
+    <DllImport("libcards.so", CharSet:=CharSet.Ansi)>
+    Private Shared Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
+    End Function
+
+    <DllImport("libcards.so")>
+    Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
+    End Function
+
+    ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8158 cards.
+    Private Shared Function StartCards() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "nmc58" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Directory.CreateDirectory(d)
+        File.WriteAllText(Path.Combine(d, "8158.DLL"), "")
+        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
+        Environment.SetEnvironmentVariable("NMC_CARDS_8158", "2")
+        WinDir = d
+        B_8158_initial(Total_CARDS_PCI_8158, 0)
+        Total_CARDS_PCI_8158 = CARDS_Status(Total_CARDS_PCI_8158, MAX_CARDS_PCI_8158, CARDS_PCI_8158_Status)
+        Return d
+    End Function
+
+    Private ReadOnly Opened As New List(Of Form)
+    Private ReadOnly Messages As New List(Of String)
+    Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
+
+    Public Sub New()
+        Assert.Equal(SysDir, WinDir)
+        ' What the tree sets for axis 0 of PCI-8158 card 1.
+        ChoiceCardType = "PCI-8158"
+        intMaxChoiceCard = MAX_CARDS_PCI_8158
+        intMaxChoiceAxis = 8
+        intChoiceCardNo = 1
+        intChoiceAxisNo = 8
+        ' MsgBox is modal: the test closes each message box it raises and keeps its text.
+        AddHandler MsgCloser.Tick, AddressOf CloseMessageBoxes
+        MsgCloser.Start()
+    End Sub
+
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.GetType().Name.Contains("MessageBox") Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)))
+                f.Close()
+            ElseIf f.Modal Then
+                Messages.Add(f.GetType().Name)
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MsgCloser.Stop()
+        For Each f As Form In Opened
+            f.Close()
+        Next
+    End Sub
+
+    Private Function Opens(Of T As Form)(ByVal f As T) As T
+        Opened.Add(f)
         f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ' A click on cell i of a DBoolean (a set of alternatives): the others go off, the state is set
+    ' and its ButtonClick handler runs.
+    Private Shared Sub Press(ByVal form As Object, ByVal box As AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)
+        If state = 1 Then
+            For i As Short = 0 To 4
+                box.SetState(i, 0)
+            Next
+        End If
+        box.SetState(cell, state)
+        Raise(form, handler, box, New _DDBooleanEvents_ButtonClickEvent(cell, state))
+    End Sub
+
+    ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
+    Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
+        Dim until As Date = Now.AddSeconds(3)
+        Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return nmc_get(entry, key, argno)
+    End Function
+
+    Private Shared Function Position(ByVal axis As Integer) As Double
+        Dim p As Double
+        B_8158_get_position(axis, p)
+        Return p
+    End Function
+
+    Private Shared Function Ini(ByVal file As String, ByVal section As String, ByVal key As String) As String
+        Dim buf As String = New String(Chr(0), 255)
+        GetPrivateProfileString(section, key, "", buf, 256, WinDir & "\" & file)
+        Return Left(buf, InStr(buf, Chr(0)) - 1)
+    End Function
+
+    ' The tree's 1-Axes node; the screen starts on the first axis of the last card (8) and Next Axis
+    ' steps on to the axis the test uses.
+    Private Function OpenOperate(Optional ByVal axis As Integer = 8) As Operate58
+        Operate58a = Opens(New Operate58())
+        bolOperate58a = True
+        While intChoiceAxisNo <> axis
+            Raise(Operate58a, "Next_Axis_Click", Operate58a, EventArgs.Empty)
+        End While
+        Return Operate58a
+    End Function
+
+    ' Job 1: a setting reaches the card, Save writes 8158.ini / 8158MC.ini, a reopened screen shows it.
+    <Fact>
+    Public Sub Config58_SettingReachesCard_SaveAndReload()
+        intChoiceAxisNo = 13
+        Dim f = Opens(New Config58())
         f.grp_alm_logic_1.Checked = True
-        Assert.Equal(1.0, nmc_get("B_8158_set_alm", 9, 2))
-        f.Save_Config58()
-        Assert.Contains("[Axis9]", Ini("8158.ini"))
+        f.set_soft_PLUS_Limit.Text = "5000"
+        Assert.Equal(1.0, nmc_get("B_8158_set_alm", 13, 2))
+        Assert.Equal(5000.0, nmc_get("B_8158_set_soft_limit", 13, 2))
+        Raise(f, "Save_Config_Click", f, EventArgs.Empty)
+        Assert.Equal("1", Ini("8158.ini", "Axis13", "ALM_logic"))
+        Assert.Equal("5000", Ini("8158.ini", "Axis13", "PLUS_Limit"))
         f.Close()
-        Dim g As New Config58()
-        g.Show()
+        Dim g = Opens(New Config58())
         Assert.True(g.grp_alm_logic_1.Checked)
-        g.Close()
     End Sub
 
+    ' Job 1: Next Axis runs through the card's eight axes, Next Card moves on; the io lamps follow
+    ' the io bits set in the stand-in.
     <Fact>
-    Public Sub Config58_next_axis_steps_through_the_eight_axes_of_the_card()
-        Setup58(15)
-        Dim f As New Config58()
-        f.Show()
-        f.Next_Axis.PerformClick()
-        Assert.Equal(0, [Global].intChoiceAxisNo)
-        f.Next_Card.PerformClick()
-        Assert.Equal(8, [Global].intChoiceAxisNo)
-        f.Close()
+    Public Sub Config58_NextAxisNextCardAndIoLamps()
+        intChoiceAxisNo = 15
+        Dim f = Opens(New Config58())
+        Raise(f, "Next_Axis_Click", f, EventArgs.Empty)
+        Assert.Equal(0, intChoiceAxisNo)
+        Raise(f, "Next_Card_Click", f, EventArgs.Empty)
+        Assert.Equal(8, intChoiceAxisNo)
+        nmc_set_io(8158, 1, 0, &H5)
+        Raise(f, "Timer1_Tick", f, EventArgs.Empty)
+        Assert.NotEqual(0, CInt(f.DBoolean4.GetState(14)))
+        Assert.Equal(0, CInt(f.DBoolean4.GetState(13)))
     End Sub
 
-    ' The move ratio box refuses text that is no number and puts the stored ratio back.
+    ' The move ratio takes no text that is not a number: the stored ratio comes back.
     <Fact>
-    Public Sub Config58_non_numeric_move_ratio_is_refused()
-        Setup58(10)
-        Dim f As New Config58()
-        f.Show()
+    Public Sub Config58_NonNumericMoveRatioIsRefused()
+        intChoiceAxisNo = 10
+        Dim f = Opens(New Config58())
         f.txt_move_ratio.Text = "2"
         f.txt_move_ratio.Text = "abc"
         Assert.Equal("2", f.txt_move_ratio.Text)
         Assert.Equal(2.0, nmc_get("B_8158_set_move_ratio", 10, 2))
-        f.Close()
     End Sub
 
-    ' Job 2: relative move in the T profile, then the S profile, on axis 12.
+    ' Job 2: relative moves forward in the T profile and backward in the S profile, on axis 12.
     <Fact>
-    Public Sub Operate58_relative_moves_in_T_and_S_profile()
-        Setup58(8)
-        Dim f As New Operate58()
-        [Global].Operate58a = f
-        f.Show()
-        [Global].intChoiceAxisNo = 12
+    Public Sub Operate58_RelativeMovesInTAndSProfile()
+        Dim f = OpenOperate(12)
         f.Distance.Text = "250"
-        f.DBoolean1.SetState(3, True)
-        Raise(f, "DBoolean1_ButtonClick", f.DBoolean1, Press(3))
-        Raise(f, "DBoolean2_ButtonClick", f.DBoolean2, Press(1))
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 3, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
         Assert.Equal(250.0, nmc_get("B_8158_start_tr_move", 12, 2))
-        Raise(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 0))
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 0)
         f.grp_Single_axis_move_profile_1.Checked = True
-        Raise(f, "DBoolean2_ButtonClick", f.DBoolean2, Press(0))
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 1)
         Assert.Equal(-250.0, nmc_get("B_8158_start_sr_move", 12, 2))
-        f.Close()
+        Assert.Equal(0.0, Position(12))
     End Sub
 
+    ' Job 2: absolute move to Position1, set position, stop.
     <Fact>
-    Public Sub Operate58_absolute_move_then_set_position()
-        Setup58(13)
-        Dim f As New Operate58()
-        [Global].Operate58a = f
-        f.Show()
+    Public Sub Operate58_AbsoluteMoveSetPositionAndStop()
+        Dim f = OpenOperate(14)
         f.Position1.Text = "700"
-        f.DBoolean1.SetState(4, True)
-        Raise(f, "DBoolean1_ButtonClick", f.DBoolean1, Press(4))
-        Raise(f, "DBoolean2_ButtonClick", f.DBoolean2, Press(1))
-        Dim pos As Double
-        PCI_8158.B_8158_get_position(13, pos)
-        Assert.Equal(700.0, pos)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 4, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Equal(700.0, Position(14))
         f.Text6.Text = "42"
         f.Set_Position_Bn.PerformClick()
-        PCI_8158.B_8158_get_position(13, pos)
-        Assert.Equal(42.0, pos)
-        f.Close()
+        Assert.Equal(42.0, Position(14))
+        Press(f, f.DBoolean3, "DBoolean3_ButtonClick_1", 0, 1)
+        Assert.Equal(0.1, nmc_get("B_8158_sd_stop", 14, 2))
+        Assert.True(f.Next_Card.Enabled)
     End Sub
 
-    ' Operate58 saves the relative distance under the key its Load reads back.
+    ' A start before an operation mode is chosen is refused with the screen's message.
     <Fact>
-    Public Sub Operate58_saved_distance_is_read_back()
-        Setup58(14)
-        Dim f As New Operate58()
-        [Global].Operate58a = f
-        f.Show()
+    Public Sub Operate58_StartWithoutModeIsRefused()
+        Dim f = OpenOperate(15)
+        For i As Short = 0 To 4
+            f.DBoolean1.SetState(i, 0)
+        Next
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Contains("Press 'Operation Mode' Button First", Messages)
+        Assert.True(Double.IsNaN(nmc_get("B_8158_start_ta_move", 15, 2)))
+    End Sub
+
+    ' Operate58 saves the distance under the key its Load reads back; a reopened screen shows it.
+    <Fact>
+    Public Sub Operate58_SavedDistanceIsReadBack()
+        Dim f = OpenOperate(11)
         f.Distance.Text = "321"
-        f.Save_Config58()
+        Raise(f, "Save_Config_Click", f, EventArgs.Empty)
+        Assert.Equal("321", Ini("8158MC.ini", "Axis11", "Single_axis_move_position_rel").Trim())
         f.Close()
-        Assert.Contains("Single_axis_move_position_rel=321", Ini("8158MC.ini").Replace(" ", ""))
-        Dim g As New Operate58()
-        [Global].Operate58a = g
-        [Global].intChoiceAxisNo = 14
-        g.Show()
+        Dim g = OpenOperate(11)
         Assert.Equal("321", g.Distance.Text.Trim())
-        g.Close()
     End Sub
 
+    ' Job 2: the speed profile and velocity windows open and close from their buttons.
     <Fact>
-    Public Sub Operate58_speed_profile_and_velocity_windows_open_and_close()
-        Setup58(8)
-        Dim f As New Operate58()
-        [Global].Operate58a = f
-        f.Show()
+    Public Sub Operate58_SpeedProfileAndVelocityWindows()
+        Dim f = OpenOperate()
         f.CMD_Speed_Profile.Enabled = True
         f.CMD_Speed_Profile.PerformClick()
         Assert.True(SpeedProfile58b.DefInstance.Visible)
@@ -163,52 +236,53 @@ Public Class Family58Tests
         Assert.True(Velocity58.DefInstance.Visible)
         f.CMD_Show_Vel.PerformClick()
         Assert.Equal("Show Curve", f.CMD_Show_Vel.Text)
-        f.Close()
     End Sub
 
-    ' Job 3: the two-axis screen moves its first axis by the relative distance.
+    ' Job 2: the home and pulser modes open their setup dialogs.
     <Fact>
-    Public Sub twoaxisoperate58_go_moves_the_axis_by_its_distance()
-        Setup58(8)
-        Dim f As New twoaxisoperate58()
-        f.Show()
+    Public Sub Operate58_HomeAndPulserModesOpenTheirDialogs()
+        Dim f = OpenOperate()
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 1, 1)
+        Assert.Contains("HomeMove58", Messages)
+        Assert.Contains("MPconfig58", Messages)
+    End Sub
+
+    ' Job 3: the two-axis screen moves its first axis (8) by its distance.
+    <Fact>
+    Public Sub TwoAxis58_GoMovesTheAxisByItsDistance()
+        Dim f = Opens(New twoaxisoperate58())
+        Dim before As Double = Position(8)
         f.Distance1.Text = "400"
         f.cmd_GO_UP_1.PerformClick()
         Assert.Equal(400.0, nmc_get("B_8158_start_tr_move", 8, 2))
-        f.Close()
+        Assert.Equal(before + 400.0, Position(8))
     End Sub
 
+    ' Job 3: in repeat mode the second axis (9) runs forward, then back (-50), until STOP.
     <Fact>
-    Public Sub twoaxisoperate58_repeat_mode_runs_until_stop()
-        Setup58(8)
-        Dim f As New twoaxisoperate58()
-        f.Show()
+    Public Sub TwoAxis58_RepeatModeRunsUntilStop()
+        Dim f = Opens(New twoaxisoperate58())
         f.Distance2.Text = "50"
         f.Move_Delay_2.Text = "0"
         f.Repeat_Mode_ON_2.Checked = True
         f.cmd_GO_UP_2.PerformClick()
-        Dim t0 As DateTime = DateTime.Now
-        While Double.IsNaN(nmc_get("B_8158_start_tr_move", 9, 2)) AndAlso (DateTime.Now - t0).TotalSeconds < 5
+        Dim until As Date = Now.AddSeconds(3)
+        Do While nmc_get("B_8158_start_tr_move", 9, 2) <> -50.0 And Now < until
             Application.DoEvents()
-        End While
-        Assert.False(Double.IsNaN(nmc_get("B_8158_start_tr_move", 9, 2)))
+        Loop
+        Assert.Equal(-50.0, nmc_get("B_8158_start_tr_move", 9, 2))
         f.cmd_STOP_2.PerformClick()
         Assert.True(f.cmd_GO_UP_2.Enabled)
-        f.Close()
     End Sub
 
-    ' Job 3: the four-axis screen's fourth axis (axis 11) reaches its absolute target.
+    ' Job 3: the four-axis screen's fourth axis (11) reaches its absolute target.
     <Fact>
-    Public Sub fouraxisoperate58_fourth_axis_reaches_its_target()
-        Setup58(8)
-        Dim f As New fouraxisoperate58()
-        f.Show()
+    Public Sub FourAxis58_FourthAxisReachesItsTarget()
+        Dim f = Opens(New fouraxisoperate58())
         f.cbo_Operation_Mode_4.SelectedIndex = 0
         f.Position4_1.Text = "900"
         f.cmd_GO_UP_4.PerformClick()
-        Dim pos As Double
-        PCI_8158.B_8158_get_position(11, pos)
-        Assert.Equal(900.0, pos)
-        f.Close()
+        Assert.Equal(900.0, Position(11))
     End Sub
 End Class
