@@ -285,4 +285,17 @@ Public Class Family58Tests
         f.cmd_GO_UP_4.PerformClick()
         Assert.Equal(900.0, Position(11))
     End Sub
+
+    ' Job 4: an incremental jog on X (axis 8) moves it by the step; the timer shows the position.
+    <Fact>
+    Public Sub TwoD58_IncrementalJogMovesXAndTimerShowsIt()
+        Dim f = Opens(New TwoDMotion58())
+        f.B_IJog.Checked = True
+        f.T_Step.Text = "30"
+        Dim before As Double = Position(8)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.C_XF, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        Assert.Equal(30.0, nmc_get("B_8158_start_tr_move", 8, 2))
+        Raise(f, "Timer1_Tick", f, EventArgs.Empty)
+        Assert.Equal(before + 30.0, CDbl(f.T_CurX.Text))
+    End Sub
 End Class

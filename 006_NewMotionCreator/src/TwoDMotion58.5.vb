@@ -1,0 +1,267 @@
+Option Strict Off
+Option Explicit On
+Partial Friend Class TwoDMotion58
+	Inherits System.Windows.Forms.Form
+
+	' The 2D-motion screen's start, timer, XY plot and incremental jog, as TwoDMotion54 has them, with
+	' the PCI-8158 calls its card provides.
+	Private StepSize As Double = 50
+	Private JogType As Integer = 2
+
+	Private Sub TwoDMotion58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
+		DefInstance = Me
+		intChoiceCardNo1 = MAX_CARDS_PCI_8158 - 1
+		intChoiceAxisNo1 = (MAX_CARDS_PCI_8158 - 1) * 8
+		intChoiceCardNo2 = MAX_CARDS_PCI_8158 - 1
+		intChoiceAxisNo2 = (MAX_CARDS_PCI_8158 - 1) * 8 + 1
+		ReDim alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
+		ReDim org_logic(n), ez_logic(n), ez_count(n), Home_mode(n), ERC_Out(n), ltc_logic(n)
+		ReDim ltc_src(n), pcs_logic(n), erc_logic(n), ERC_Pulse_Width(n), erc_mode(n), sd_logic(n)
+		ReDim sd_enable(n), sd_mode(n), sd_latch(n), PLS_outmode(n), Feedback_Src(n), PLS_Iptmode(n)
+		ReDim PLS_logic(n), move_ratio(n), INT_enable(n), int_factor(n), Soft_Limit_enable(n), Soft_Limit_mode(n)
+		ReDim Limit_mode(n), PLUS_Limit(n), NEG_Limit(n), FA_Speed(n), Speed_range(n), Single_axis_move_profile(n)
+		ReDim Two_axis_circular_move_end_pos1(n), Two_axis_circular_move_end_pos2(n), Two_axis_circular_move_center_pos1(n), Two_axis_circular_move_center_pos2(n), Two_axis_circular_move_speed_min(n), Two_axis_circular_move_speed_max(n)
+		ReDim Two_axis_circular_move_time_acc(n), Two_axis_circular_move_time_dec(n), Two_axis_circular_move_s_vsacc(n), Two_axis_circular_move_s_vsdec(n)
+		Load_Config58()
+		para_flag = 1
+		DisplayData()
+		para_flag = 0
+		If B_IJog.Checked Then JogType = 1
+		DefInstance.IsInitializing = True
+	End Sub
+
+	Private Sub TwoDMotion58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
+		B_8158_sd_stop(intChoiceAxisNo1, 0.1)
+		B_8158_sd_stop(intChoiceAxisNo2, 0.1)
+		bolTwoDMotion58a = False
+		DefInstance.IsInitializing = False
+	End Sub
+
+	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
+		bolTwoDMotion58a = False
+		DefInstance.IsInitializing = False
+		Me.Close()
+	End Sub
+
+	''' <summary>
+	''' Shows command, position, speed and motion status of the X and Y axes; on the Motion Graph
+	''' page each position (in thousands) is added to the XY plot.
+	''' </summary>
+	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+		Dim CmdX, CmdY As Integer
+		Dim CurPosX, CurPosY, speed As Double
+		If ChoiceCardType <> "PCI-8158" Then Exit Sub
+		If DefInstance.IsInitializing = False Then Exit Sub
+		If bolInRWData = True Then Exit Sub
+		B_8158_get_command(intChoiceAxisNo1, CmdX)
+		B_8158_get_command(intChoiceAxisNo2, CmdY)
+		T_CmdX.Text = Str(CmdX)
+		T_CmdY.Text = Str(CmdY)
+		B_8158_get_position(intChoiceAxisNo1, CurPosX)
+		B_8158_get_position(intChoiceAxisNo2, CurPosY)
+		T_CurX.Text = Str(CurPosX)
+		T_CurY.Text = Str(CurPosY)
+		B_8158_get_current_speed(intChoiceAxisNo1, speed)
+		Speed_X.Text = CStr(speed)
+		B_8158_get_current_speed(intChoiceAxisNo2, speed)
+		Speed_Y.Text = CStr(speed)
+		io_sts = B_8158_motion_done(intChoiceAxisNo1)
+		txtMostat1.Text = Check_io_sts(io_sts)
+		io_sts = B_8158_motion_done(intChoiceAxisNo2)
+		txtMostat2.Text = Check_io_sts(io_sts)
+		If SSTab1.SelectedIndex = 1 Then
+			PPdataCount = PPdataCount + 1
+			Scope.AppendXY(CurPosX / 1000, CurPosY / 1000, 0)
+		End If
+	End Sub
+
+	Private Sub C_Clear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles C_Clear.Click
+		B_8158_set_position(intChoiceAxisNo1, 0)
+		B_8158_set_position(intChoiceAxisNo2, 0)
+		PPdataCount = 0
+		Scope.ClearPlots()
+	End Sub
+
+	Private Sub B_IJog_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles B_IJog.CheckedChanged
+		If eventSender.Checked Then
+			JogType = 1
+			T_Step.Enabled = True
+		End If
+	End Sub
+
+	Private Sub B_CJog_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles B_CJog.CheckedChanged
+		If eventSender.Checked Then
+			JogType = 2
+			T_Step.Enabled = False
+		End If
+	End Sub
+
+	Private Sub T_Step_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Step.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If IsNumeric(T_Step.Text) = True Then
+			StepSize = CDbl(T_Step.Text)
+		Else
+			T_Step.Text = CStr(StepSize)
+		End If
+	End Sub
+
+	' An incremental jog moves the axis by the step size at the jog speeds.
+	Private Sub JogStep(ByVal axis As Integer, ByVal sign As Integer)
+		If JogType <> 1 Then Exit Sub
+		If Not (IsNumeric(T_JogSVel.Text) And IsNumeric(T_JogMVel.Text) And IsNumeric(T_JogTacc.Text)) Then
+			MsgBox("Float Number required ")
+			Exit Sub
+		End If
+		If B_8158_motion_done(axis) <> 0 Then Exit Sub
+		B_8158_start_tr_move(axis, sign * StepSize, CDbl(T_JogSVel.Text), CDbl(T_JogMVel.Text), CDbl(T_JogTacc.Text), CDbl(T_JogTacc.Text))
+	End Sub
+
+	Private Sub C_XF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XF.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_XF")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo1, 1)
+		End If
+	End Sub
+
+	Private Sub C_XB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XB.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_XB")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo1, -1)
+		End If
+	End Sub
+
+	Private Sub C_YF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YF.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_YF")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo2, 1)
+		End If
+	End Sub
+
+	Private Sub C_YB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YB.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_YB")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo2, -1)
+		End If
+	End Sub
+
+	Private Sub Close_Renamed_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Close_Renamed.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("Close_Renamed")
+		End If
+	End Sub
+
+	Private Sub C_Clear_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_Clear.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_Clear")
+		End If
+	End Sub
+
+	Private Sub C_Clear_Command_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_Clear_Command.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_Clear_Command")
+		End If
+	End Sub
+
+	Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("Next_Card")
+		End If
+	End Sub
+
+	Private Sub Save_Config_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Save_Config.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("Save_Config")
+		End If
+	End Sub
+
+	Private Sub T_CmdX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CmdX.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("T_CmdX")
+		End If
+	End Sub
+
+	Private Sub T_CurX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CurX.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("T_CurX")
+		End If
+	End Sub
+
+	Private Sub T_CurY_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CurY.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("T_CurY")
+		End If
+	End Sub
+
+	Private Sub T_JogMVel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogMVel.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("T_JogMVel")
+		End If
+	End Sub
+
+	Private Sub T_JogSVel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogSVel.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("T_JogSVel")
+		End If
+	End Sub
+
+	Private Sub T_JogTacc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogTacc.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("T_JogTacc")
+		End If
+	End Sub
+
+	Private Sub btnClearPlots_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnClearPlots.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("btnClearPlots")
+		End If
+	End Sub
+
+	Private Sub B_CJog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles B_CJog.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("B_CJog")
+		End If
+	End Sub
+
+	Private Sub B_IJog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles B_IJog.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("B_IJog")
+		End If
+	End Sub
+
+	Private Sub Home_Forward_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Home_Forward.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("Home_Forward")
+		End If
+	End Sub
+
+	Private Sub Home_Backward_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Home_Backward.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("Home_Backward")
+		End If
+	End Sub
+End Class
