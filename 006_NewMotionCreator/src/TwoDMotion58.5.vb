@@ -28,6 +28,7 @@ Partial Friend Class TwoDMotion58
 		DisplayData()
 		para_flag = 0
 		If B_IJog.Checked Then JogType = 1
+		ScopeRange()
 		DefInstance.IsInitializing = True
 	End Sub
 
@@ -263,5 +264,47 @@ Partial Friend Class TwoDMotion58
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Home_Backward")
 		End If
+	End Sub
+	' The XY plot's range: SX/SY set the span, SXO/SYO where the origin lies in it.
+	Private Sub ScopeRange()
+		Dim XRatio, YRatio As Double
+		XRatio = (SXO.Maximum - SXO.LargeChange + 1 - SXO.Value) / (SXO.Maximum - SXO.LargeChange + 1)
+		YRatio = (SYO.Maximum - SYO.LargeChange + 1 - SYO.Value) / (SYO.Maximum - SYO.LargeChange + 1)
+		Scope.XAxis.Maximum = (2 * SX.Value) * XRatio
+		Scope.XAxis.Minimum = (-2 * SX.Value) * (1 - XRatio)
+		Scope.YAxis.Maximum = (2 * SY.Value) * YRatio
+		Scope.YAxis.Minimum = (-2 * SY.Value) * (1 - YRatio)
+	End Sub
+
+	' Center: the origin back to the middle of the plot, which starts again.
+	Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
+		SXO.Value = (SXO.Maximum - SXO.LargeChange + 1 + SXO.Minimum) \ 2
+		SYO.Value = (SYO.Maximum - SYO.LargeChange + 1 + SYO.Minimum) \ 2
+		ScopeRange()
+		Scope.ClearPlots()
+	End Sub
+
+	Private Sub SX_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles SX.Scroll
+		If Lock1.Checked Then SY.Value = eventArgs.NewValue
+		SX.Value = eventArgs.NewValue
+		ScopeRange()
+	End Sub
+
+	Private Sub SY_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles SY.Scroll
+		If Lock1.Checked Then SX.Value = eventArgs.NewValue
+		SY.Value = eventArgs.NewValue
+		ScopeRange()
+	End Sub
+
+	Private Sub SXO_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles SXO.Scroll
+		If Lock2.Checked Then SYO.Value = eventArgs.NewValue
+		SXO.Value = eventArgs.NewValue
+		ScopeRange()
+	End Sub
+
+	Private Sub SYO_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles SYO.Scroll
+		If Lock2.Checked Then SXO.Value = eventArgs.NewValue
+		SYO.Value = eventArgs.NewValue
+		ScopeRange()
 	End Sub
 End Class
