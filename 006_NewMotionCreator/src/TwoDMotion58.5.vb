@@ -307,4 +307,51 @@ Partial Friend Class TwoDMotion58
 		SYO.Value = eventArgs.NewValue
 		ScopeRange()
 	End Sub
+	Private Sub T_SVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_SVel.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo L0
+		If para_flag = 1 Then Exit Sub
+		If IsNumeric(T_SVel.Text) = True Then
+			Two_axis_circular_move_speed_min(intChoiceCardNo1) = CDbl(T_SVel.Text)
+		Else
+			T_SVel.Text = CStr(Two_axis_circular_move_speed_min(intChoiceCardNo1))
+		End If
+		Exit Sub
+L0:
+		MsgBox("Float Number required ")
+	End Sub
+
+	Private Sub T_MVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_MVel.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo L0
+		If para_flag = 1 Then Exit Sub
+		If IsNumeric(T_MVel.Text) = True Then
+			Two_axis_circular_move_speed_max(intChoiceCardNo1) = CDbl(T_MVel.Text)
+		Else
+			T_MVel.Text = CStr(Two_axis_circular_move_speed_max(intChoiceCardNo1))
+		End If
+		Exit Sub
+L0:
+		MsgBox("Float Number required ")
+	End Sub
+
+	Private Sub T_Tacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tacc.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo L0
+		If para_flag = 1 Then Exit Sub
+		If IsNumeric(T_Tacc.Text) = True Then
+			Two_axis_circular_move_time_acc(intChoiceCardNo1) = CDbl(T_Tacc.Text)
+		Else
+			T_Tacc.Text = CStr(Two_axis_circular_move_time_acc(intChoiceCardNo1))
+		End If
+		Exit Sub
+L0:
+		MsgBox("Float Number required ")
+	End Sub
+
+	' The Stop key stops both axes.
+	Private Sub DBoolean2_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean2.MouseDownEvent
+		B_8158_sd_stop(intChoiceAxisNo1, Two_axis_circular_move_time_dec(intChoiceCardNo1))
+		B_8158_sd_stop(intChoiceAxisNo2, Two_axis_circular_move_time_dec(intChoiceCardNo1))
+	End Sub
 End Class
