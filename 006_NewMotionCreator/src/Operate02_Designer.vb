@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Operate02
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
@@ -38,6 +37,24 @@ Partial Class Operate02
     Friend WithEvents Operate_Axis_Label As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Private components As System.ComponentModel.IContainer
+    ' As Config02's: the default instance is set before the controls are built, so a handler that
+    ' reads DefInstance while InitializeComponent runs finds it instead of building another form.
+    Public Sub New()
+        MyBase.New()
+        If m_vb6FormDefInstance Is Nothing Then
+            If m_InitializingDefInstance Then
+                m_vb6FormDefInstance = Me
+            Else
+                Try
+                    If System.Reflection.Assembly.GetExecutingAssembly.EntryPoint.DeclaringType Is Me.GetType Then
+                        m_vb6FormDefInstance = Me
+                    End If
+                Catch
+                End Try
+            End If
+        End If
+        InitializeComponent()
+    End Sub
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.Show_Vel = New System.Windows.Forms.TextBox()

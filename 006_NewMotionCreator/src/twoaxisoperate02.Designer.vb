@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class twoaxisoperate02
     Inherits System.Windows.Forms.Form
 #Region "Windows 窗體設計工具產生的程式碼 "
@@ -126,6 +125,24 @@ Partial Friend Class twoaxisoperate02
             m_IsInitializing = Value
         End Set
     End Property
+    ' As Config02's: the default instance is set before the controls are built, so a handler that
+    ' reads DefInstance while InitializeComponent runs finds it instead of building another form.
+    Public Sub New()
+        MyBase.New()
+        If m_vb6FormDefInstance Is Nothing Then
+            If m_InitializingDefInstance Then
+                m_vb6FormDefInstance = Me
+            Else
+                Try
+                    If System.Reflection.Assembly.GetExecutingAssembly.EntryPoint.DeclaringType Is Me.GetType Then
+                        m_vb6FormDefInstance = Me
+                    End If
+                Catch
+                End Try
+            End If
+        End If
+        InitializeComponent()
+    End Sub
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(twoaxisoperate02))
