@@ -231,7 +231,7 @@ Partial Friend Class Operate58
 					lreturn = WritePrivateProfileString(strAxisID_Selected, "Single_axis_move_position_abs2", str, DesFile)
 
 					str = CStr(Single_axis_move_position_rel(intAxisNo))
-					lreturn = WritePrivateProfileString(strAxisID_Selected, " Single_axis_move_position_rel", str, DesFile)
+					lreturn = WritePrivateProfileString(strAxisID_Selected, "Single_axis_move_position_rel", str, DesFile)
 
 					str = CStr(Single_axis_move_speed_min(intAxisNo))
 					lreturn = WritePrivateProfileString(strAxisID_Selected, "Single_axis_move_speed_min", str, DesFile)
@@ -302,27 +302,27 @@ Partial Friend Class Operate58
 		Select Case 4 - Single_axis_move_mode(intChoiceAxisNo)
 			Case 0
 				Me.DBoolean1.SetState(0, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 1
 				Me.DBoolean1.SetState(1, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 2
 				Me.DBoolean1.SetState(2, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 3
 				Me.DBoolean1.SetState(3, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 			Case 4
 				Me.DBoolean1.SetState(4, True)
-				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
+				Me.DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
 				Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 				Me.DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 
@@ -366,8 +366,8 @@ Partial Friend Class Operate58
 			CMD_Speed_Profile.Enabled = True
 		End If
 		' Whatever branch ran, both controls end up in OffControl with the same colours.
-		DBoolean2.ControlMode = BelbeLia.enumCtrlMode.OffControl
-		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.OffControl
+		DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
+		DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
 		Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
 		Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFFC0C0))
 		Me.DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(&HFF8080))
@@ -425,7 +425,7 @@ Partial Friend Class Operate58
 	''' Copies the box into the array slot for intChoiceAxisNo. The handlers below follow the same
 	''' rules for their own field.
 	''' </summary>
-	Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
 		' The handler does its work only while IsInitializing is True; at any other time typing
 		' leaves the array unchanged.
 		If Not Me.IsInitializing Then Exit Sub
@@ -449,7 +449,7 @@ EventExitSub:
 
 	End Sub
 
-	Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -465,7 +465,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -498,7 +498,7 @@ EventExitSub:
 
 	End Sub
 
-	Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -514,7 +514,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -530,7 +530,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -546,7 +546,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
@@ -562,7 +562,7 @@ ErrHandler:
 EventExitSub: 
 	End Sub
 
-	Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
 		If Not Me.IsInitializing Then Exit Sub
 		On Error GoTo ErrHandler
 
