@@ -18,16 +18,11 @@ Public Class Family02Tests
     Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
     End Function
 
-    ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8102 cards.
+    ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc02" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8102.DLL"), "")
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
-        Environment.SetEnvironmentVariable("NMC_CARDS_8102", "2")
-        WinDir = d
-        B_8102_initial(Total_CARDS_PCI_8102, 0)
-        Total_CARDS_PCI_8102 = CARDS_Status(Total_CARDS_PCI_8102, MAX_CARDS_PCI_8102, CARDS_PCI_8102_Status)
         Return d
     End Function
 
@@ -35,8 +30,13 @@ Public Class Family02Tests
     Private ReadOnly Messages As New List(Of String)
     Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
 
+    ' Before each test, as MotionCreatorPro_Load does: two PCI-8102 cards detected (the shared
+    ' program start of the other tests has none).
     Public Sub New()
-        Assert.Equal(SysDir, WinDir)
+        Environment.SetEnvironmentVariable("NMC_CARDS_8102", "2")
+        WinDir = SysDir
+        B_8102_initial(Total_CARDS_PCI_8102, 0)
+        Total_CARDS_PCI_8102 = CARDS_Status(Total_CARDS_PCI_8102, MAX_CARDS_PCI_8102, CARDS_PCI_8102_Status)
         ' What RenewChoiceCardAxis sets for a PCI-8102 node.
         ChoiceCardType = "PCI-8102"
         intMaxChoiceCard = MAX_CARDS_PCI_8102
