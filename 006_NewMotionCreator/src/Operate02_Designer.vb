@@ -1,14 +1,5 @@
 Partial Class Operate02
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
-    ''' default instance, so handlers raised by InitializeComponent do not build another one.
-    ''' </summary>
-    Dim m_DefInstanceSet As Boolean = SetDefInstance()
-    Private Function SetDefInstance() As Boolean
-        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
-        Return True
-    End Function
 #Region "Windows Form Designer generated code "
     Public WithEvents grp_Single_axis_move_repeat_mode As System.Windows.Forms.GroupBox
     Public WithEvents grp_Single_axis_move_profile As System.Windows.Forms.GroupBox

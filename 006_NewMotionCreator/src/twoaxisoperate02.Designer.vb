@@ -1,14 +1,5 @@
 Partial Friend Class twoaxisoperate02
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
-    ''' default instance, so handlers raised by InitializeComponent do not build another one.
-    ''' </summary>
-    Dim m_DefInstanceSet As Boolean = SetDefInstance()
-    Private Function SetDefInstance() As Boolean
-        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
-        Return True
-    End Function
 #Region "Windows 窗體設計工具產生的程式碼 "
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
