@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports AxBelbeLia
 
 ' Family 02: the PCI-8102 screens, opened as the tree opens them and driven through their own
 ' controls and handlers; the card stand-in (libcards.so) tells what reached the card.
@@ -20,6 +16,7 @@ Public Class Family02Tests
 
     ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc02" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8102.DLL"), "")

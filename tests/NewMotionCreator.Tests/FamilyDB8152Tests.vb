@@ -11,6 +11,7 @@ Public Class FamilyDB8152Tests
 
     ' As MotionCreatorPro_Load does: system dir with the marker files, two cards of each family.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "nmcdb" & Guid.NewGuid().ToString("N").Substring(0, 8))
         System.IO.Directory.CreateDirectory(d)
         System.IO.File.WriteAllText(System.IO.Path.Combine(d, "8154.DLL"), "")
