@@ -19,16 +19,12 @@ Public Class Family58Tests
     Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
     End Function
 
-    ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8158 cards.
+    ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc58" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8158.DLL"), "")
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
-        Environment.SetEnvironmentVariable("NMC_CARDS_8158", "2")
-        WinDir = d
-        B_8158_initial(Total_CARDS_PCI_8158, 0)
-        Total_CARDS_PCI_8158 = CARDS_Status(Total_CARDS_PCI_8158, MAX_CARDS_PCI_8158, CARDS_PCI_8158_Status)
         Return d
     End Function
 
@@ -36,8 +32,12 @@ Public Class Family58Tests
     Private ReadOnly Messages As New List(Of String)
     Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
 
+    ' Before each test, as MotionCreatorPro_Load does: two PCI-8158 cards detected.
     Public Sub New()
-        Assert.Equal(SysDir, WinDir)
+        Environment.SetEnvironmentVariable("NMC_CARDS_8158", "2")
+        WinDir = SysDir
+        B_8158_initial(Total_CARDS_PCI_8158, 0)
+        Total_CARDS_PCI_8158 = CARDS_Status(Total_CARDS_PCI_8158, MAX_CARDS_PCI_8158, CARDS_PCI_8158_Status)
         ' What the tree sets for axis 0 of PCI-8158 card 1.
         ChoiceCardType = "PCI-8158"
         intMaxChoiceCard = MAX_CARDS_PCI_8158
