@@ -267,11 +267,13 @@ Public Class Family58Tests
         f.Move_Delay_2.Text = "0"
         f.Repeat_Mode_ON_2.Checked = True
         f.cmd_GO_UP_2.PerformClick()
+        Dim back As Boolean = False
         Dim until As Date = Now.AddSeconds(3)
-        Do While nmc_get("B_8158_start_tr_move", 9, 2) <> -50.0 And Now < until
+        Do Until back Or Now > until
             Application.DoEvents()
+            back = (nmc_get("B_8158_start_tr_move", 9, 2) = -50.0)
         Loop
-        Assert.Equal(-50.0, nmc_get("B_8158_start_tr_move", 9, 2))
+        Assert.True(back)
         f.cmd_STOP_2.PerformClick()
         Assert.True(f.cmd_GO_UP_2.Enabled)
     End Sub
