@@ -166,7 +166,7 @@ Partial Friend Class TwoDMotion54
     ''' second pass sees a number and stores the same value.
     ''' </summary>
     Private Sub Distance1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -187,7 +187,7 @@ keydata_err:
     ''' Next_Card sets both card numbers equal, so both fields land in the same card slot.
     ''' </summary>
     Private Sub Distance2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -207,7 +207,7 @@ keydata_err:
     ''' end-point fields.
     ''' </summary>
     Private Sub Pos_Center_X_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pos_Center_X.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -227,7 +227,7 @@ keydata_err:
     ''' end-point fields.
     ''' </summary>
     Private Sub Pos_Center_Y_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pos_Center_Y.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -246,7 +246,7 @@ keydata_err:
     ''' The deceleration time is stored under the X card number.
     ''' </summary>
     Private Sub T_Tdec_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Tdec.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -266,7 +266,7 @@ keydata_err:
     ''' disabled while the T-curve is selected.
     ''' </summary>
     Private Sub S_Sacc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Sacc.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -285,7 +285,7 @@ keydata_err:
     ''' The S-curve deceleration shape follows the same rules as S_Sacc.
     ''' </summary>
     Private Sub S_Sdec_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Sdec.TextChanged
-        If Not Me.IsInitializing Then Exit Sub
+        If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub

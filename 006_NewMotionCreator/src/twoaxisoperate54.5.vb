@@ -294,6 +294,17 @@ Partial Friend Class twoaxisoperate54
 		PCI_8154.B_8154_set_command(intChoiceAxisNo2, 0)
 	End Sub
 
+	Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
+		' As Repeat_Mode_OFF_2_CheckedChanged, for panel 1.
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If sender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo1) = 0
+	End Sub
+
+	Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If sender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
+	End Sub
+
 	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
 		If Not DefInstance.IsInitializing Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
 		SVON_logic(intChoiceAxisNo1) = 0
