@@ -104,7 +104,7 @@ Friend Class Velocity54
 		End If
 		' CDbl throws on empty or non-numeric text. move_direction sets the sign of the plotted
 		' point.
-		data = CDbl(Operate54.DefInstance.Show_Vel.Text) * Operate54a.move_direction(intChoiceAxisNo)
+		data = CDbl(Operate54a.Show_Vel.Text) * Operate54a.move_direction(intChoiceAxisNo)
 		AxDChart1.PlotChart(data)
 	End Sub
 End Class
