@@ -9,8 +9,6 @@ Option Explicit On
 Partial Friend Class Config54
 	Inherits System.Windows.Forms.Form
 
-	Private Declare Function B_8154_disable_soft_limit Lib "8154.dll" (ByVal AxisNo As Integer) As Integer
-
 	Private Sub grp_EZ_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_EZ_logic_0.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

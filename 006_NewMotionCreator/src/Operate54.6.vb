@@ -8,10 +8,12 @@ Option Explicit On
 Partial Friend Class Operate54
 	Inherits System.Windows.Forms.Form
 
-	' Card functions the move buttons need that the family's Declare module does not list.
-	Private Declare Function B_8154_tv_move Lib "8154.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
-	Private Declare Function B_8154_home_search Lib "8154.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
-	Private Declare Function B_8154_pulser_vmove Lib "8154.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer
+	''' <summary>
+	''' The repeat run Thread_0 drives (as Operate64's Thread_repeat_mode_0): its axis, mode (0
+	''' absolute, 1 relative) and first direction (move button 1 forward, 0 backward).
+	''' </summary>
+	Private Thread_0 As System.Threading.Thread
+	Private repeat_axis, repeat_mode_sel, repeat_plus As Integer
 
 	Private Sub Operate54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		'** Define intChoiceAxisNo as the first axis of the last card
@@ -74,6 +76,9 @@ Partial Friend Class Operate54
 		para_flag = 1
 		Call DisplayData()
 		para_flag = 0
+		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+		Thread_0.IsBackground = True
+		Thread_0.Start()
 		' Set last, so the handlers ignore the events raised while the form is filled in.
 		DefInstance.IsInitializing = True
 	End Sub
@@ -179,6 +184,15 @@ Partial Friend Class Operate54
 		S_Deceleration.Enabled = False
 
 		' Button 1 moves forward (to Position1, +Distance), button 0 backward (Position2, -Distance).
+		If ((DBoolean1.GetState(4) <> 0) Or (DBoolean1.GetState(3) <> 0)) And Single_axis_move_repeat_mode(intChoiceAxisNo) <> 0 Then
+			' Repeat mode starts no move here: Thread_0 runs the moves until Stop.
+			repeat_axis = intChoiceAxisNo
+			If DBoolean1.GetState(4) <> 0 Then repeat_mode_sel = 0 Else repeat_mode_sel = 1
+			repeat_plus = e.buttonNo
+			in_move = 1
+			DBoolean2go = False
+			Exit Sub
+		End If
 		If (DBoolean1.GetState(4) <> 0) Then
 			If e.buttonNo = 1 Then para_temp = Single_axis_move_position_abs1(intChoiceAxisNo) Else para_temp = Single_axis_move_position_abs2(intChoiceAxisNo)
 			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
@@ -239,8 +253,56 @@ Partial Friend Class Operate54
 			DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
 			Exit Sub
 		End If
-		If Single_axis_move_repeat_mode(intChoiceAxisNo) <> 0 Then in_move = 1
 		DBoolean2go = False
+	End Sub
+
+	''' <summary>
+	''' The repeat loop: while in_move is 1 it waits for the axis to stop, waits the move delay and
+	''' starts the next move the other way (Position1 / +Distance, then Position2 / -Distance). It
+	''' touches no control; Operate54_Closed ends it.
+	''' </summary>
+	Private Sub Thread_repeat_mode_0()
+		Dim cw As Integer
+		Dim target, cur_pos As Double
+		Do
+			If Not bolInRWData And in_move = 1 Then
+				cw = repeat_plus
+				Do While in_move = 1
+					If PCI_8154.B_8154_motion_done(repeat_axis) = 0 Then
+						If Single_axis_move_delay(repeat_axis) > 0 Then System.Threading.Thread.Sleep(CInt(Single_axis_move_delay(repeat_axis)))
+						If in_move <> 1 Then Exit Do
+						If repeat_mode_sel = 0 Then
+							If cw = 1 Then target = Single_axis_move_position_abs1(repeat_axis) Else target = Single_axis_move_position_abs2(repeat_axis)
+							If Single_axis_move_profile(repeat_axis) = 0 Then
+								PCI_8154.B_8154_start_ta_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis))
+							Else
+								PCI_8154.B_8154_start_sa_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis), Single_axis_move_s_vsacc(repeat_axis), Single_axis_move_s_vsdec(repeat_axis))
+							End If
+							PCI_8154.B_8154_get_target_pos(repeat_axis, target)
+							PCI_8154.B_8154_get_position(repeat_axis, cur_pos)
+							If target > cur_pos Then move_direction(repeat_axis) = 1 Else move_direction(repeat_axis) = -1
+						Else
+							target = Single_axis_move_position_rel(repeat_axis)
+							If cw <> 1 Then target = -target
+							If Single_axis_move_profile(repeat_axis) = 0 Then
+								PCI_8154.B_8154_start_tr_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis))
+							Else
+								PCI_8154.B_8154_start_sr_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis), Single_axis_move_s_vsacc(repeat_axis), Single_axis_move_s_vsdec(repeat_axis))
+							End If
+							If target > 0 Then move_direction(repeat_axis) = 1 Else move_direction(repeat_axis) = -1
+						End If
+						cw = 1 - cw
+					End If
+					System.Threading.Thread.Sleep(10)
+				Loop
+			End If
+			System.Threading.Thread.Sleep(100)
+		Loop
+	End Sub
+
+	Private Sub Operate54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
+		in_move = 0
+		If Thread_0 IsNot Nothing Then Thread_0.Abort()
 	End Sub
 
 	Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Show_Vel.Click

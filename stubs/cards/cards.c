@@ -2096,6 +2096,32 @@ EXPORT int32_t B_8154_sv_move(int32_t AxisNo, double Jog_speed, double Jog_ori_s
     return vmove(F8154, AxisNo, Jog_ori_speed);
 }
 
+/* Called by the family-54 handlers (Operate54 continuous T-curve, home search and pulser moves;
+   Config54 soft limit off); not in the first list. */
+EXPORT int32_t B_8154_tv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc);
+    return vmove(F8154, AxisNo, MaxVel);
+}
+
+EXPORT int32_t B_8154_home_search(int32_t AxisNo, double StrVel, double MaxVel, double Tacc, double ORGOffset)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc, ORGOffset);
+    return home(F8154, AxisNo);
+}
+
+EXPORT int32_t B_8154_pulser_vmove(int32_t AxisNo, double SpeedLimit)
+{
+    REC(AxisNo, SpeedLimit);
+    return vmove(F8154, AxisNo, 0);
+}
+
+EXPORT int32_t B_8154_disable_soft_limit(int32_t AxisNo)
+{
+    REC(AxisNo);
+    return 0;
+}
+
 EXPORT int32_t B_8158_close(void)
 {
     REC0();

@@ -154,6 +154,7 @@ Public Class Family54Tests
         Dim f = Operate54a
         Dim ax As Integer = intChoiceAxisNo
         Assert.Equal((MAX_CARDS_PCI_8154 - 1) * 4, ax)
+        f.grp_Single_axis_move_repeat_mode_0.Checked = True          ' single moves
         Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 4, 1)          ' absolute
         f.Position1.Text = "1200"
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)          ' move to Position1
@@ -169,12 +170,33 @@ Public Class Family54Tests
         Assert.Equal(-300.0, nmc_get("B_8154_start_sr_move", ax, 2))
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 0)
         f.DBoolean1.SetState(3, 0)
-        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)          ' continuous, S profile
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)          ' continuous, T profile
+        f.grp_Single_axis_move_profile_0.Checked = True
         f.Maximum_Velocity.Text = "4000"
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
-        Assert.Equal(4000.0, nmc_get("B_8154_sv_move", ax, 3))
+        Assert.Equal(4000.0, nmc_get("B_8154_tv_move", ax, 3))
         Press(f, f.DBoolean3, "DBoolean3_ButtonClick", 0, 1)          ' stop
         Assert.False(Double.IsNaN(nmc_get("B_8154_sd_stop", ax, 2)))
+    End Sub
+
+    ' Job 2: repeat mode moves the axis back and forth until Stop; Close ends the repeat thread.
+    <Fact>
+    Public Sub Operate54_RepeatUntilStop()
+        Operate54a = Opens(New Operate54())
+        Dim f = Operate54a
+        Dim ax As Integer = intChoiceAxisNo
+        f.DBoolean1.SetState(4, 0)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 3, 1)          ' relative
+        f.Distance.Text = "150"
+        f.grp_Single_axis_move_repeat_mode_1.Checked = True
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Equal(150.0, Called("B_8154_start_tr_move", ax, 2, 150.0))
+        Assert.Equal(-150.0, Called("B_8154_start_tr_move", ax, 2, -150.0))
+        Press(f, f.DBoolean3, "DBoolean3_ButtonClick", 0, 1)          ' stop
+        Assert.True(f.Next_Card.Enabled)
+        Dim t As Threading.Thread = Field(f, "Thread_0")
+        f.Close()
+        Assert.True(t.Join(3000))
     End Sub
 
     ' Job 2: set position; the speed profile and velocity chart windows open and close.
@@ -203,6 +225,7 @@ Public Class Family54Tests
     Public Sub Operate54_NonNumericPositionRefused()
         Operate54a = Opens(New Operate54())
         Dim f = Operate54a
+        f.grp_Single_axis_move_repeat_mode_0.Checked = True
         f.Position1.Text = "800"
         f.Position1.Text = "abc"
         Assert.Equal(800, CInt(f.Position1.Text))
