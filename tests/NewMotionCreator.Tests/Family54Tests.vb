@@ -255,10 +255,10 @@ Public Class Family54Tests
     <Fact>
     Public Sub HomeAndPulserDialogsApplyMode()
         Operate54a = Opens(New Operate54())
-        Dim h = Opens(New HomeMove54())
+        Dim h = Opens(HomeMove54.DefInstance)
         Press(h, h.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
         Assert.Equal(10.0, nmc_get("B_8154_set_home_config", intChoiceAxisNo, 2))    ' button 2 is mode 12 - 2
-        Dim p = Opens(New MPconfig54())
+        Dim p = Opens(MPconfig54.DefInstance)
         p.grp_Manual_Pulser_move_input_mode_2.Checked = True
         Assert.Equal(2.0, nmc_get("B_8154_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
