@@ -137,13 +137,13 @@ Partial Friend Class Operate64
         Me.CMD_V_Change.Name = "CMD_V_Change"
         Me.CMD_V_Change.Text = "V Change"
         Me.Frame8.Controls.Add(Me.CMD_V_Change)
-        Me.Play_Key2.Location = New System.Drawing.Point(24, 78)
-        Me.Play_Key2.Size = New System.Drawing.Size(88, 19)
+        Me.Play_Key2.Location = New System.Drawing.Point(112, 78)
+        Me.Play_Key2.Size = New System.Drawing.Size(97, 20)
         Me.Play_Key2.Name = "Play_Key2"
         Me.Play_Key2.Text = "Move to Position2"
         Me._Frame6_1.Controls.Add(Me.Play_Key2)
-        Me.Play_Key1.Location = New System.Drawing.Point(116, 78)
-        Me.Play_Key1.Size = New System.Drawing.Size(88, 19)
+        Me.Play_Key1.Location = New System.Drawing.Point(16, 78)
+        Me.Play_Key1.Size = New System.Drawing.Size(97, 19)
         Me.Play_Key1.Name = "Play_Key1"
         Me.Play_Key1.Text = "Move to Position1"
         Me._Frame6_1.Controls.Add(Me.Play_Key1)
@@ -195,27 +195,27 @@ Partial Friend Class Operate64
         Me.Set_Position_Bn.Name = "Set_Position_Bn"
         Me.Set_Position_Bn.Text = "Set Position"
         Me.Frame3.Controls.Add(Me.Set_Position_Bn)
-        Me._Label2_0.Location = New System.Drawing.Point(30, 21)
+        Me._Label2_0.Location = New System.Drawing.Point(272, 21)
         Me._Label2_0.Size = New System.Drawing.Size(41, 38)
         Me._Label2_0.Name = "_Label2_0"
         Me._Label2_0.Text = "Home Mode"
         Me._Frame4_0.Controls.Add(Me._Label2_0)
-        Me.Label21.Location = New System.Drawing.Point(86, 21)
-        Me.Label21.Size = New System.Drawing.Size(60, 38)
+        Me.Label21.Location = New System.Drawing.Point(200, 21)
+        Me.Label21.Size = New System.Drawing.Size(68, 38)
         Me.Label21.Name = "Label21"
         Me.Label21.Text = "Manual Pulser Move"
         Me._Frame4_0.Controls.Add(Me.Label21)
-        Me.Label20.Location = New System.Drawing.Point(150, 21)
-        Me.Label20.Size = New System.Drawing.Size(40, 38)
+        Me.Label20.Location = New System.Drawing.Point(160, 21)
+        Me.Label20.Size = New System.Drawing.Size(33, 38)
         Me.Label20.Name = "Label20"
         Me.Label20.Text = "Cont. Move"
         Me._Frame4_0.Controls.Add(Me.Label20)
-        Me.Label16.Location = New System.Drawing.Point(206, 21)
+        Me.Label16.Location = New System.Drawing.Point(88, 21)
         Me.Label16.Size = New System.Drawing.Size(49, 38)
         Me.Label16.Name = "Label16"
         Me.Label16.Text = "Relative Mode"
         Me._Frame4_0.Controls.Add(Me.Label16)
-        Me.Label15.Location = New System.Drawing.Point(266, 21)
+        Me.Label15.Location = New System.Drawing.Point(32, 21)
         Me.Label15.Size = New System.Drawing.Size(49, 38)
         Me.Label15.Name = "Label15"
         Me.Label15.Text = "Absolute Mode"
