@@ -111,7 +111,7 @@ Partial Class HomeMove58
 		Me._Label1_0.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me._Label1_0.Size = New System.Drawing.Size(480, 18)
 		Me._Label1_0.TabIndex = 8
-		Me._Label1_0.Text = "12     11      10      9       8        7       6       5        4       3       2       1       0"
+		Me._Label1_0.Text = "0       1       2       3       4        5       6       7        8       9      10     11      12"
 		Me._Label1_0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		'
 		'grp_ERC_output
