@@ -1122,7 +1122,7 @@ Partial Class Operate58
         Me.Play_Key2.Cursor = System.Windows.Forms.Cursors.Default
         Me.Play_Key2.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.World, CType(0, Byte))
         Me.Play_Key2.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.Play_Key2.Location = New System.Drawing.Point(16, 78)
+        Me.Play_Key2.Location = New System.Drawing.Point(112, 78)
         Me.Play_Key2.Name = "Play_Key2"
         Me.Play_Key2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Play_Key2.Size = New System.Drawing.Size(97, 20)
@@ -1136,7 +1136,7 @@ Partial Class Operate58
         Me.Play_Key1.Cursor = System.Windows.Forms.Cursors.Default
         Me.Play_Key1.Font = New System.Drawing.Font("Times New Roman", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.World, CType(0, Byte))
         Me.Play_Key1.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.Play_Key1.Location = New System.Drawing.Point(112, 78)
+        Me.Play_Key1.Location = New System.Drawing.Point(16, 78)
         Me.Play_Key1.Name = "Play_Key1"
         Me.Play_Key1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Play_Key1.Size = New System.Drawing.Size(97, 19)
@@ -1386,7 +1386,7 @@ Partial Class Operate58
         Me._Label2_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label2_0.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.World, CType(0, Byte))
         Me._Label2_0.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me._Label2_0.Location = New System.Drawing.Point(36, 21)
+        Me._Label2_0.Location = New System.Drawing.Point(272, 21)
         Me._Label2_0.Name = "_Label2_0"
         Me._Label2_0.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._Label2_0.Size = New System.Drawing.Size(41, 38)
@@ -1400,7 +1400,7 @@ Partial Class Operate58
         Me.Label21.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label21.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.World, CType(0, Byte))
         Me.Label21.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label21.Location = New System.Drawing.Point(78, 21)
+        Me.Label21.Location = New System.Drawing.Point(200, 21)
         Me.Label21.Name = "Label21"
         Me.Label21.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label21.Size = New System.Drawing.Size(68, 38)
@@ -1467,7 +1467,7 @@ Partial Class Operate58
         Me.Label16.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label16.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.World, CType(0, Byte))
         Me.Label16.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Label16.Location = New System.Drawing.Point(210, 21)
+        Me.Label16.Location = New System.Drawing.Point(88, 21)
         Me.Label16.Name = "Label16"
         Me.Label16.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label16.Size = New System.Drawing.Size(49, 38)
@@ -1481,7 +1481,7 @@ Partial Class Operate58
         Me.Label15.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label15.Font = New System.Drawing.Font("Times New Roman", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.World, CType(0, Byte))
         Me.Label15.ForeColor = System.Drawing.Color.Red
-        Me.Label15.Location = New System.Drawing.Point(268, 21)
+        Me.Label15.Location = New System.Drawing.Point(32, 21)
         Me.Label15.Name = "Label15"
         Me.Label15.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label15.Size = New System.Drawing.Size(49, 38)
