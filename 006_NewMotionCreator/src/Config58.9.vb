@@ -206,6 +206,7 @@ Partial Friend Class Config58
 		If sender.Checked Then
 			Soft_Limit_enable(intChoiceAxisNo) = 0
 			grp_set_Soft_Limit_mode.Enabled = False
+			PCI_8158.B_8158_disable_soft_limit(intChoiceAxisNo)
 		End If
 	End Sub
 	Private Sub grp_el_enable_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_el_enable_1.CheckedChanged

@@ -153,6 +153,7 @@ Partial Friend Class Operate58
 	Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
 		If Not DefInstance.IsInitializing Then Exit Sub
 		Dim para_temp, target_old, pos, dist As Double
+		Dim dir As Integer
 		If (DBoolean2go = True) Then Exit Sub
 		DBoolean2go = True
 		If (e.buttonNo > 1) Then
@@ -237,14 +238,32 @@ Partial Friend Class Operate58
 			Else
 				move_direction(intChoiceAxisNo) = -1
 			End If
-		ElseIf (DBoolean1.GetState(2) <> 0) Or (DBoolean1.GetState(1) <> 0) Or (DBoolean1.GetState(0) <> 0) Then
-			' Continuous, pulser and home moves need B_8158_tv_move / sv_move / pulser_vmove /
-			' home_move, which the card's Declare module does not provide.
-			Velocity58.DefInstance.TopMost = False
-			MsgBox("This operation mode is not available")
-			Velocity58.DefInstance.TopMost = True
-			DBoolean2.SetState(0, 0)
-			DBoolean2.SetState(1, 0)
+		ElseIf (DBoolean1.GetState(2) <> 0) Then
+			' Continuous: forward at the set speeds, backward with both speeds negated.
+			If (e.buttonNo = 1) Then dir = 1 Else dir = -1
+			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
+				B_8158_tv_move(intChoiceAxisNo, dir * Single_axis_move_speed_min(intChoiceAxisNo), dir * Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo))
+			Else
+				B_8158_sv_move(intChoiceAxisNo, dir * Single_axis_move_speed_min(intChoiceAxisNo), dir * Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo))
+			End If
+			move_direction(intChoiceAxisNo) = dir
+		ElseIf (DBoolean1.GetState(1) <> 0) Then
+			B_8158_pulser_vmove(intChoiceAxisNo, Single_axis_move_speed_max(intChoiceAxisNo))
+			move_direction(intChoiceAxisNo) = 0
+		ElseIf (DBoolean1.GetState(0) <> 0) Then
+			' Home: home_move, or with AT checked a home search (forward positive, backward negative
+			' speed) with the ORG offset of the home setup.
+			If (Check1.CheckState = 0) Then
+				B_8158_home_move(intChoiceAxisNo, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo))
+			Else
+				If (e.buttonNo = 1) Then dir = 1 Else dir = -1
+				B_8158_home_search(intChoiceAxisNo, Single_axis_move_speed_min(intChoiceAxisNo), dir * System.Math.Abs(Single_axis_move_speed_max(intChoiceAxisNo)), Single_axis_move_time_acc(intChoiceAxisNo), CDbl(HomeMove58.DefInstance.Text3.Text))
+			End If
+			If (Single_axis_move_speed_max(intChoiceAxisNo) > 0) Then
+				move_direction(intChoiceAxisNo) = 1
+			Else
+				move_direction(intChoiceAxisNo) = -1
+			End If
 		Else
 			Velocity58.DefInstance.TopMost = False
 			MsgBox("Press 'Operation Mode' Button First")

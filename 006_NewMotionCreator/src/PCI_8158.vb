@@ -210,5 +210,13 @@ Module PCI_8158
     Declare Function B_8158_start_sr_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double, ByVal Single_axis_move_s_vsacc As Double, ByVal Single_axis_move_s_vsdec As Double) As Integer
     Declare Function B_8158_start_ta_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_abs1 As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
     Declare Function B_8158_start_tr_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
+    ' Called by the family-58 handlers (Operate58 continuous, home and pulser moves; Config58 soft
+    ' limit off); not in the first list.
+    Declare Function B_8158_tv_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
+    Declare Function B_8158_sv_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal SVacc As Double) As Integer
+    Declare Function B_8158_home_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
+    Declare Function B_8158_home_search Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
+    Declare Function B_8158_pulser_vmove Lib "8158.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer
+    Declare Function B_8158_disable_soft_limit Lib "8158.dll" (ByVal AxisNo As Integer) As Integer
 
 End Module

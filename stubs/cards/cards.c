@@ -2606,6 +2606,44 @@ EXPORT int32_t B_8158_start_tr_move(int32_t AxisNo, double Single_axis_move_posi
     return move_by(F8158, AxisNo, Single_axis_move_position_rel);
 }
 
+/* Called by the family-58 handlers (Operate58 continuous, home and pulser moves; Config58 soft
+   limit off); not in the first list. */
+EXPORT int32_t B_8158_tv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc);
+    return vmove(F8158, AxisNo, MaxVel);
+}
+
+EXPORT int32_t B_8158_sv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc, double SVacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc, SVacc);
+    return vmove(F8158, AxisNo, MaxVel);
+}
+
+EXPORT int32_t B_8158_home_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc);
+    return home(F8158, AxisNo);
+}
+
+EXPORT int32_t B_8158_home_search(int32_t AxisNo, double StrVel, double MaxVel, double Tacc, double ORGOffset)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc, ORGOffset);
+    return home(F8158, AxisNo);
+}
+
+EXPORT int32_t B_8158_pulser_vmove(int32_t AxisNo, double SpeedLimit)
+{
+    REC(AxisNo, SpeedLimit);
+    return vmove(F8158, AxisNo, 0);
+}
+
+EXPORT int32_t B_8158_disable_soft_limit(int32_t AxisNo)
+{
+    REC(AxisNo);
+    return 0;
+}
+
 EXPORT int32_t B_8164_close(void)
 {
     REC0();

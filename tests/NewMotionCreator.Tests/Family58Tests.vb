@@ -199,6 +199,24 @@ Public Class Family58Tests
         Assert.True(f.Next_Card.Enabled)
     End Sub
 
+    ' Job 2: a continuous move runs at its speed until Stop; a home move ends at 0.
+    <Fact>
+    Public Sub Operate58_ContinuousMoveUntilStopAndHome()
+        Dim f = OpenOperate(10)
+        f.Maximum_Velocity.Text = "3000"
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 1)
+        Assert.Equal(-3000.0, nmc_get("B_8158_tv_move", 10, 3))
+        Assert.NotEqual(0, B_8158_motion_done(10))
+        Press(f, f.DBoolean3, "DBoolean3_ButtonClick_1", 0, 1)
+        Assert.Equal(0, B_8158_motion_done(10))
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 0)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Equal(3000.0, nmc_get("B_8158_home_move", 10, 3))
+        Assert.Equal(0.0, Position(10))
+    End Sub
+
     ' A start before an operation mode is chosen is refused with the screen's message.
     <Fact>
     Public Sub Operate58_StartWithoutModeIsRefused()
