@@ -218,5 +218,14 @@ Module PCI_8158
     Declare Function B_8158_home_search Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
     Declare Function B_8158_pulser_vmove Lib "8158.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer
     Declare Function B_8158_disable_soft_limit Lib "8158.dll" (ByVal AxisNo As Integer) As Integer
+    ' Called by TwoDMotion58 (line and arc moves of the card's first two axes); not in the first list.
+    Declare Function B_8158_start_ta_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Declare Function B_8158_start_tr_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal DisX As Double, ByVal DisY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Declare Function B_8158_start_sa_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Declare Function B_8158_start_sr_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal DisX As Double, ByVal DisY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Declare Function B_8158_start_ta_arc_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal Cx As Double, ByVal Cy As Double, ByVal Ex As Double, ByVal Ey As Double, ByVal DIR As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Declare Function B_8158_start_tr_arc_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal OffsetCx As Double, ByVal OffsetCy As Double, ByVal OffsetEx As Double, ByVal OffsetEy As Double, ByVal DIR As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
+    Declare Function B_8158_start_sa_arc_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal Cx As Double, ByVal Cy As Double, ByVal Ex As Double, ByVal Ey As Double, ByVal DIR As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
+    Declare Function B_8158_start_sr_arc_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal OffsetCx As Double, ByVal OffsetCy As Double, ByVal OffsetEx As Double, ByVal OffsetEy As Double, ByVal DIR As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer
 
 End Module

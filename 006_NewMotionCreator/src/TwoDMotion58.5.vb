@@ -7,6 +7,8 @@ Partial Friend Class TwoDMotion58
 	' the PCI-8158 calls its card provides.
 	Private StepSize As Double = 50
 	Private JogType As Integer = 2
+	Private OpMode As Integer = 2
+	Private HomeSel As Integer = 0
 
 	Private Sub TwoDMotion58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
@@ -28,6 +30,8 @@ Partial Friend Class TwoDMotion58
 		DisplayData()
 		para_flag = 0
 		If B_IJog.Checked Then JogType = 1
+		cbo_Operation_Mode.SelectedIndex = 1
+		If O_Mode0.Checked Then OpMode = 0 Else If O_Mode1.Checked Then OpMode = 1
 		ScopeRange()
 		DefInstance.IsInitializing = True
 	End Sub
@@ -107,15 +111,20 @@ Partial Friend Class TwoDMotion58
 		End If
 	End Sub
 
-	' An incremental jog moves the axis by the step size at the jog speeds.
+	' An incremental jog moves the axis by the step size at the jog speeds; a continuous jog runs
+	' while the key is held (its MouseUp stops the axis).
 	Private Sub JogStep(ByVal axis As Integer, ByVal sign As Integer)
-		If JogType <> 1 Then Exit Sub
+		If OpMode <> 2 Then Exit Sub
 		If Not (IsNumeric(T_JogSVel.Text) And IsNumeric(T_JogMVel.Text) And IsNumeric(T_JogTacc.Text)) Then
 			MsgBox("Float Number required ")
 			Exit Sub
 		End If
 		If B_8158_motion_done(axis) <> 0 Then Exit Sub
-		B_8158_start_tr_move(axis, sign * StepSize, CDbl(T_JogSVel.Text), CDbl(T_JogMVel.Text), CDbl(T_JogTacc.Text), CDbl(T_JogTacc.Text))
+		If JogType = 1 Then
+			B_8158_start_tr_move(axis, sign * StepSize, CDbl(T_JogSVel.Text), CDbl(T_JogMVel.Text), CDbl(T_JogTacc.Text), CDbl(T_JogTacc.Text))
+		Else
+			B_8158_sv_move(axis, sign * CDbl(T_JogSVel.Text), sign * CDbl(T_JogMVel.Text), CDbl(T_JogTacc.Text), CDbl(T_JogTacc.Text))
+		End If
 	End Sub
 
 	Private Sub C_XF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XF.MouseDown
@@ -353,5 +362,110 @@ L0:
 	Private Sub DBoolean2_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean2.MouseDownEvent
 		B_8158_sd_stop(intChoiceAxisNo1, Two_axis_circular_move_time_dec(intChoiceCardNo1))
 		B_8158_sd_stop(intChoiceAxisNo2, Two_axis_circular_move_time_dec(intChoiceCardNo1))
+	End Sub
+	Private Sub JogEnd(ByVal axis As Integer)
+		If JogType = 2 Then B_8158_sd_stop(axis, 0.1)
+	End Sub
+
+	Private Sub C_XF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XF.MouseUp
+		JogEnd(intChoiceAxisNo1)
+	End Sub
+
+	Private Sub C_XB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XB.MouseUp
+		JogEnd(intChoiceAxisNo1)
+	End Sub
+
+	Private Sub C_YF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YF.MouseUp
+		JogEnd(intChoiceAxisNo2)
+	End Sub
+
+	Private Sub C_YB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YB.MouseUp
+		JogEnd(intChoiceAxisNo2)
+	End Sub
+
+	' Mode: 0 linear, 1 circular, 2 jog; each enables the settings it uses.
+	Private Sub O_Mode0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_Mode0.CheckedChanged
+		If eventSender.Checked Then SetMode(0)
+	End Sub
+
+	Private Sub O_Mode1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_Mode1.CheckedChanged
+		If eventSender.Checked Then SetMode(1)
+	End Sub
+
+	Private Sub O_Mode2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_Mode2.CheckedChanged
+		If eventSender.Checked Then SetMode(2)
+	End Sub
+
+	Private Sub SetMode(ByVal mode As Integer)
+		OpMode = mode
+		Frm_Home.Enabled = (mode < 2)
+		Frm_Jog_Command.Enabled = (mode = 2)
+		Frm_Jog_Type.Enabled = (mode = 2)
+		Frm_Jog_Setting.Enabled = (mode = 2)
+		Frm_Vel_Profile.Enabled = (mode < 2)
+		Frm_Operation_Mode.Enabled = (mode < 2)
+		Frm_Interpolation_Parameters.Enabled = (mode < 2)
+		Frm_Distance.Enabled = (mode < 2)
+		Frm_DIR.Enabled = (mode = 1)
+		Frm_Pos_Dist.Enabled = (mode = 1)
+	End Sub
+
+	Private Sub O_HX_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HX.CheckedChanged
+		If eventSender.Checked Then HomeSel = 0
+	End Sub
+
+	Private Sub O_HY_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HY.CheckedChanged
+		If eventSender.Checked Then HomeSel = 1
+	End Sub
+
+	' Home of the X or Y axis, forward or backward, at the interpolation speeds.
+	Private Sub Home_Forward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Forward.Click
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If B_8158_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
+			B_8158_home_move(intChoiceAxisNo1 + HomeSel, System.Math.Abs(Two_axis_circular_move_speed_min(intChoiceCardNo1)), System.Math.Abs(Two_axis_circular_move_speed_max(intChoiceCardNo1)), Two_axis_circular_move_time_acc(intChoiceCardNo1))
+		End If
+	End Sub
+
+	Private Sub Home_Backward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Backward.Click
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If B_8158_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
+			B_8158_home_move(intChoiceAxisNo1 + HomeSel, -System.Math.Abs(Two_axis_circular_move_speed_min(intChoiceCardNo1)), -System.Math.Abs(Two_axis_circular_move_speed_max(intChoiceCardNo1)), Two_axis_circular_move_time_acc(intChoiceCardNo1))
+		End If
+	End Sub
+
+	' Run: the line (mode 0) or arc (mode 1) of the X and Y axes, absolute or relative, T or S curve.
+	Private Sub DBoolean1_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean1.MouseDownEvent
+		Dim c As Integer = intChoiceCardNo1
+		If Not DefInstance.IsInitializing Or OpMode = 2 Then Exit Sub
+		If B_8158_motion_done(intChoiceAxisNo1) <> 0 Or B_8158_motion_done(intChoiceAxisNo2) <> 0 Then Exit Sub
+		If OpMode = 0 Then
+			If Single_axis_move_profile(intChoiceAxisNo1) = 0 Then
+				If cbo_Operation_Mode.SelectedIndex = 0 Then
+					B_8158_start_ta_move_xy(c, Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c))
+				Else
+					B_8158_start_tr_move_xy(c, Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c))
+				End If
+			Else
+				If cbo_Operation_Mode.SelectedIndex = 0 Then
+					B_8158_start_sa_move_xy(c, Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c), Two_axis_circular_move_s_vsacc(c), Two_axis_circular_move_s_vsdec(c))
+				Else
+					B_8158_start_sr_move_xy(c, Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c), Two_axis_circular_move_s_vsacc(c), Two_axis_circular_move_s_vsdec(c))
+				End If
+			End If
+		Else
+			If Single_axis_move_profile(intChoiceAxisNo1) = 0 Then
+				If cbo_Operation_Mode.SelectedIndex = 0 Then
+					B_8158_start_ta_arc_xy(c, Two_axis_circular_move_center_pos1(c), Two_axis_circular_move_center_pos2(intChoiceCardNo2), Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), srtDIR, Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c))
+				Else
+					B_8158_start_tr_arc_xy(c, Two_axis_circular_move_center_pos1(c), Two_axis_circular_move_center_pos2(intChoiceCardNo2), Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), srtDIR, Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c))
+				End If
+			Else
+				If cbo_Operation_Mode.SelectedIndex = 0 Then
+					B_8158_start_sa_arc_xy(c, Two_axis_circular_move_center_pos1(c), Two_axis_circular_move_center_pos2(intChoiceCardNo2), Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), srtDIR, Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c), Two_axis_circular_move_s_vsacc(c), Two_axis_circular_move_s_vsdec(c))
+				Else
+					B_8158_start_sr_arc_xy(c, Two_axis_circular_move_center_pos1(c), Two_axis_circular_move_center_pos2(intChoiceCardNo2), Two_axis_circular_move_end_pos1(c), Two_axis_circular_move_end_pos2(intChoiceCardNo2), srtDIR, Two_axis_circular_move_speed_min(c), Two_axis_circular_move_speed_max(c), Two_axis_circular_move_time_acc(c), Two_axis_circular_move_time_dec(c), Two_axis_circular_move_s_vsacc(c), Two_axis_circular_move_s_vsdec(c))
+				End If
+			End If
+		End If
 	End Sub
 End Class

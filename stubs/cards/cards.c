@@ -2644,6 +2644,55 @@ EXPORT int32_t B_8158_disable_soft_limit(int32_t AxisNo)
     return 0;
 }
 
+/* Called by TwoDMotion58 (line and arc moves of the card's first two axes); not in the first list. */
+EXPORT int32_t B_8158_start_ta_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec);
+    return line_to(F8158, CardNo, 0, PosX, PosY);
+}
+
+EXPORT int32_t B_8158_start_tr_move_xy(int32_t CardNo, double DisX, double DisY, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, DisX, DisY, StrVel, MaxVel, Tacc, Tdec);
+    return line_by(F8158, CardNo, 0, DisX, DisY);
+}
+
+EXPORT int32_t B_8158_start_sa_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_to(F8158, CardNo, 0, PosX, PosY);
+}
+
+EXPORT int32_t B_8158_start_sr_move_xy(int32_t CardNo, double DisX, double DisY, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, DisX, DisY, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_by(F8158, CardNo, 0, DisX, DisY);
+}
+
+EXPORT int32_t B_8158_start_ta_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec);
+    return line_to(F8158, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8158_start_tr_arc_xy(int32_t CardNo, double OffsetCx, double OffsetCy, double OffsetEx, double OffsetEy, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, OffsetCx, OffsetCy, OffsetEx, OffsetEy, Dir, StrVel, MaxVel, Tacc, Tdec);
+    return line_by(F8158, CardNo, 0, OffsetEx, OffsetEy);
+}
+
+EXPORT int32_t B_8158_start_sa_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_to(F8158, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8158_start_sr_arc_xy(int32_t CardNo, double OffsetCx, double OffsetCy, double OffsetEx, double OffsetEy, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, OffsetCx, OffsetCy, OffsetEx, OffsetEy, Dir, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_by(F8158, CardNo, 0, OffsetEx, OffsetEy);
+}
+
 EXPORT int32_t B_8164_close(void)
 {
     REC0();

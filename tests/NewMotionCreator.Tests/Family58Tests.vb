@@ -318,4 +318,20 @@ Public Class Family58Tests
         Raise(f, "Timer1_Tick", f, EventArgs.Empty)
         Assert.Equal(before + 30.0, CDbl(f.T_CurX.Text))
     End Sub
+
+    ' Job 4: a relative line of X and Y (axes 8, 9) by the set distances, then home of X.
+    <Fact>
+    Public Sub TwoD58_LineMoveAndHome()
+        Dim f = Opens(New TwoDMotion58())
+        f.O_Mode0.Checked = True
+        f.Distance1.Text = "300"
+        f.Distance2.Text = "400"
+        Dim x As Double = Position(8), y As Double = Position(9)
+        Raise(f, "DBoolean1_MouseDownEvent", f.DBoolean1, New _DDBooleanEvents_MouseDownEvent(1, 0, 0, 0))
+        Assert.Equal(300.0, nmc_get("B_8158_start_tr_move_xy", 1, 2))
+        Assert.Equal(x + 300.0, Position(8))
+        Assert.Equal(y + 400.0, Position(9))
+        f.Home_Forward.PerformClick()
+        Assert.Equal(0.0, Position(8))
+    End Sub
 End Class
