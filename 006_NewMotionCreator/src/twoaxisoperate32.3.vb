@@ -305,7 +305,7 @@ Partial Friend Class twoaxisoperate32
     ''' command positions, and the end of non-repeat moves. It does nothing unless the card type is
     ''' "PCI-8132", DefInstance.IsInitializing is True and bolInRWData is False.
     ''' </summary>
-    Private Sub Timer1_Tick(eventSender As Object, eventArgs As EventArgs)
+    Private Sub Timer1_Tick(eventSender As Object, eventArgs As EventArgs) Handles Timer1.Tick
         Dim DIO_DATA As Integer
         Dim DIO_DATA2 As Integer
         Dim current_position2 As Integer
@@ -458,7 +458,7 @@ Partial Friend Class twoaxisoperate32
     ''' Stores an edited start velocity for the first axis. It acts only while
     ''' DefInstance.IsInitializing is True and para_flag is not 1.
     ''' </summary>
-    Private Sub Start_Velocity_1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Start_Velocity_1_TextChanged(sender As Object, e As EventArgs) Handles Start_Velocity_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
@@ -479,7 +479,7 @@ Partial Friend Class twoaxisoperate32
     ''' <summary>
     ''' Stores an edited maximum velocity for the first axis, then rescales the chart.
     ''' </summary>
-    Private Sub Maximum_Velocity_1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Maximum_Velocity_1_TextChanged(sender As Object, e As EventArgs) Handles Maximum_Velocity_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo err
@@ -519,7 +519,7 @@ Partial Friend Class twoaxisoperate32
     ''' Stores an edited T deceleration. Whether it equals the acceleration decides which start call
     ''' stratmove uses.
     ''' </summary>
-    Private Sub T_Deceleration_1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub T_Deceleration_1_TextChanged(sender As Object, e As EventArgs) Handles T_Deceleration_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo err
@@ -538,7 +538,7 @@ Partial Friend Class twoaxisoperate32
     ''' Stores an edited T acceleration. The value is kept as typed, sign included; stratmove
     ''' applies Math.Abs in most of its calls.
     ''' </summary>
-    Private Sub T_Acceleration_1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub T_Acceleration_1_TextChanged(sender As Object, e As EventArgs) Handles T_Acceleration_1.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo err
@@ -557,7 +557,7 @@ Partial Friend Class twoaxisoperate32
     ''' Stores an edited start velocity for the second axis, under the same guards as the first
     ''' axis.
     ''' </summary>
-    Private Sub Start_Velocity_2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Start_Velocity_2_TextChanged(sender As Object, e As EventArgs) Handles Start_Velocity_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo err
@@ -576,7 +576,7 @@ Partial Friend Class twoaxisoperate32
     ''' Stores an edited maximum velocity for the second axis, then applies the same larger-of-two
     ''' chart rescale.
     ''' </summary>
-    Private Sub Maximum_Velocity_2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Maximum_Velocity_2_TextChanged(sender As Object, e As EventArgs) Handles Maximum_Velocity_2.TextChanged
         If DefInstance.IsInitializing = False Then Exit Sub
 
         On Error GoTo err
