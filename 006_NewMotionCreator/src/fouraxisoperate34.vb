@@ -209,10 +209,10 @@ Partial Friend Class fouraxisoperate34
     ''' Otherwise Windows Forms throws InvalidOperationException when cross-thread checks are on, as
     ''' they are by default under the debugger.
     ''' </summary>
-    Private Thread_0 As System.Threading.Thread
-    Private Thread_1 As System.Threading.Thread
-    Private Thread_2 As System.Threading.Thread
-    Private Thread_3 As System.Threading.Thread
+    Private Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+    Private Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
+    Private Thread_2 As New System.Threading.Thread(AddressOf Thread_repeat_mode_2)
+    Private Thread_3 As New System.Threading.Thread(AddressOf Thread_repeat_mode_3)
     Private switch1 As Boolean
     Private switch2 As Boolean
     Private switch3 As Boolean
