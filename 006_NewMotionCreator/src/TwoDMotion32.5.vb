@@ -70,7 +70,7 @@ Partial Friend Class TwoDMotion32
 	End Function
 
 	''' <summary>
-	''' Reads the pair's positions and, when they have moved, adds the point to the traced path
+	''' Reads and shows the pair's positions and, when they have moved, adds the point to the traced path
 	''' (PI holds x0, y0, x1, y1, ... and k the number of points) and redraws it on the XY plot.
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -79,6 +79,8 @@ Partial Friend Class TwoDMotion32
 		Dim axis_id As Integer = 4 * cardNo + 2 * Pair
 		Call Pci_8134.get_position(axis_id, CurPosX)
 		Call Pci_8134.get_position(axis_id + 1, CurPosY)
+		T_CurX.Text = Str(CurPosX)
+		T_CurY.Text = Str(CurPosY)
 		If k = 0 OrElse PI(2 * k - 2) <> CInt(CurPosX) OrElse PI(2 * k - 1) <> CInt(CurPosY) Then
 			ReDim Preserve PI(2 * k + 1)
 			PI(2 * k) = CInt(CurPosX)

@@ -102,7 +102,12 @@ Partial Friend Class TwoDMotion32
     Public JogStart As Boolean
     Public JogType As Integer
     Public MaxSpeedLimit As Double
-    Dim g As Graphics
+    ' A fresh Graphics for each use: PixelsToTwipsX/Y dispose the one they are given.
+    ReadOnly Property g As Graphics
+        Get
+            Return Me.CreateGraphics()
+        End Get
+    End Property
     Dim m_IsInitializing As Boolean = False
 
     Public Sub New()
