@@ -147,4 +147,25 @@ Partial Friend Class TwoDMotion32
 			End If
 		End If
 	End Sub
+	' Keys jog as the jog buttons do, as on the other families' 2D screens: E, Q, Z, C the
+	' diagonals (codes 1 to 4), D, W, A, X for X+, Y+, X-, Y- (5 to 8). Releasing the key stops.
+	Private Sub JogWindow_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+		If OpMode <> 2 Or Jog <> 0 Then Exit Sub
+		Select Case eventArgs.KeyCode
+			Case System.Windows.Forms.Keys.E : Jog = 1
+			Case System.Windows.Forms.Keys.Q : Jog = 2
+			Case System.Windows.Forms.Keys.Z : Jog = 3
+			Case System.Windows.Forms.Keys.C : Jog = 4
+			Case System.Windows.Forms.Keys.D : Jog = 5
+			Case System.Windows.Forms.Keys.W : Jog = 6
+			Case System.Windows.Forms.Keys.A : Jog = 7
+			Case System.Windows.Forms.Keys.X : Jog = 8
+			Case Else : Exit Sub
+		End Select
+		hJogThread = CreateThread(0, 0, AddressOf JogThread32, 0, 0, hThreadID)
+	End Sub
+
+	Private Sub JogWindow_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+		Jog = 0
+	End Sub
 End Class
