@@ -1,5 +1,14 @@
-Partial Friend Class TwoDMotion58
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Friend Class TwoDMotion58
 	Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
+    ''' default instance, so handlers raised by InitializeComponent do not build another one.
+    ''' </summary>
+    Dim m_DefInstanceSet As Boolean = SetDefInstance()
+    Private Function SetDefInstance() As Boolean
+        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        Return True
+    End Function
 #Region "Windows Form Designer generated code "
 	Public WithEvents T_CmdX As System.Windows.Forms.TextBox
 	Public WithEvents Label18 As System.Windows.Forms.Label
@@ -47,4 +56,13 @@ Partial Friend Class TwoDMotion58
     Public WithEvents Next_Card As System.Windows.Forms.Button
     Public WithEvents Save_Config As System.Windows.Forms.Button
 #End Region 
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents O_HX As System.Windows.Forms.RadioButton
+    Friend WithEvents O_HY As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode0 As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode1 As System.Windows.Forms.RadioButton
+    Friend WithEvents O_Mode2 As System.Windows.Forms.RadioButton
+    Friend WithEvents T_CmdY As System.Windows.Forms.TextBox
+    Friend WithEvents T_Step As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

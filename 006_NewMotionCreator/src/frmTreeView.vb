@@ -210,6 +210,7 @@ Public Class frmTreeView
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
             MakeItemSameRoot("2D-Motion", 6)
+            MakeItemSameRoot("XY-Interpolation", 6)
         End If
 
         If Total_CARDS_PCI_8144 <> 0 Then
@@ -319,6 +320,7 @@ Public Class frmTreeView
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
             MakeItemSameRoot("4-Axes Operate", 6)
+            MakeItemSameRoot("XY-Interpolation", 6)
         End If
 
         If Total_CARDS_PCI_8174 <> 0 Then
@@ -342,6 +344,7 @@ Public Class frmTreeView
             NewNodeCardFuncNode8174 = TreeView1.SelectedNode
             TreeView1.SelectedNode = NewNodeCardFuncNode8174
             MakeItemSameRoot("1-Axes Operate", 6)
+            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Set last, so the selection left by the final MakeItem call opens nothing. Sub-windows
@@ -700,6 +703,18 @@ Public Class frmTreeView
                         TwoDMotion02a.Show()
                     End If
                     bolTwoDMotion02a = True
+                ElseIf (TreeViewCardNo = "XY-Interpolation") Then
+                    'XYInterpolation02
+                    If bolXYInterpolation02a Then
+                        XYInterpolation02a.Show()
+                    Else
+                        XYInterpolation02a = New XYInterpolation02()
+                        XYInterpolation02a.MdiParent = frmTreeView0.MdiParent
+                        XYInterpolation02a.Location = New Point(260, 0)
+                        XYInterpolation02a.Size = New Size(760, 650)
+                        XYInterpolation02a.Show()
+                    End If
+                    bolXYInterpolation02a = True
                 Else
                     'Pic02
                     If bolfrmPic02a Then
@@ -972,6 +987,18 @@ Public Class frmTreeView
                         Operate74a.Show()
                     End If
                     bolOperate74a = True
+                ElseIf (TreeViewCardNo = "2D-Motion") Then
+                    'TwoDMotion74
+                    If bolTwoDMotion74a Then
+                        TwoDMotion74a.Show()
+                    Else
+                        TwoDMotion74a = New TwoDMotion74()
+                        TwoDMotion74a.MdiParent = frmTreeView0.MdiParent
+                        TwoDMotion74a.Location = New Point(260, 0)
+                        TwoDMotion74a.Size = New Size(760, 650)
+                        TwoDMotion74a.Show()
+                    End If
+                    bolTwoDMotion74a = True
                 Else
                     'Pic74
                     If bolfrmPic74a Then
@@ -1035,6 +1062,17 @@ Public Class frmTreeView
                         fouraxisoperate64a.Show()
                     End If
                     bolfouraxisoperate64a = True
+                ElseIf (TreeViewCardNo = "XY-Interpolation") Then
+                    If bolXYInterpolation64a Then
+                        XYInterpolation64a.Show()
+                    Else
+                        XYInterpolation64a = New XYInterpolation64()
+                        XYInterpolation64a.MdiParent = frmTreeView0.MdiParent
+                        XYInterpolation64a.Location = New Point(260, 0)
+                        XYInterpolation64a.Size = New Size(760, 650)
+                        XYInterpolation64a.Show()
+                    End If
+                    bolXYInterpolation64a = True
                 Else
                     'Pic64
                     If bolfrmPic64a Then
@@ -1169,9 +1207,17 @@ Public Class frmTreeView
             fouraxisoperate64a.Close()
             bolfouraxisoperate64a = False
         End If
+        If bolXYInterpolation64a Then
+            XYInterpolation64a.Close()
+            bolXYInterpolation64a = False
+        End If
         If bolTwoDMotion02a Then
             TwoDMotion02a.Close()
             bolTwoDMotion02a = False
+        End If
+        If bolXYInterpolation02a Then
+            XYInterpolation02a.Close()
+            bolXYInterpolation02a = False
         End If
         If bolTwoDMotion58a Then
             TwoDMotion58a.Close()
@@ -1180,6 +1226,10 @@ Public Class frmTreeView
         If bolTwoDMotion54a Then
             TwoDMotion54a.Close()
             bolTwoDMotion54a = False
+        End If
+        If bolTwoDMotion74a Then
+            TwoDMotion74a.Close()
+            bolTwoDMotion74a = False
         End If
         If bolfrmPic32a Then
             frmPic32a.Close()

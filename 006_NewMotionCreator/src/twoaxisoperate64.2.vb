@@ -8,18 +8,18 @@ Partial Friend Class twoaxisoperate64
     ''' The Public per-axis arrays are indexed by global axis number. move_direction holds 1 for
     ''' positive travel and -1 for negative.
     ''' </summary>
-    Public move_direction() As Integer '=0 af go +
-    Public Single_axis_move_profile() As Integer   '=0 T  =1 S
-    Public Single_axis_move_repeat_mode() As Integer    ' =0 singel mode =1 repeat
-    Public Single_axis_move_position_abs1() As Double
-    Public Single_axis_move_position_abs2() As Double
-    Public Single_axis_move_position_rel() As Double
-    Public Single_axis_move_speed_min() As Double
-    Public Single_axis_move_speed_max() As Double
-    Public Single_axis_move_time_acc() As Double
-    Public Single_axis_move_time_dec() As Double
-    Public Single_axis_move_s_vsacc() As Double
-    Public Single_axis_move_s_vsdec() As Double  'S-Curve 不对止距离
+    Public move_direction(48) As Integer '=0 af go +
+    Public Single_axis_move_profile(48) As Integer   '=0 T  =1 S
+    Public Single_axis_move_repeat_mode(48) As Integer    ' =0 singel mode =1 repeat
+    Public Single_axis_move_position_abs1(48) As Double
+    Public Single_axis_move_position_abs2(48) As Double
+    Public Single_axis_move_position_rel(48) As Double
+    Public Single_axis_move_speed_min(48) As Double
+    Public Single_axis_move_speed_max(48) As Double
+    Public Single_axis_move_time_acc(48) As Double
+    Public Single_axis_move_time_dec(48) As Double
+    Public Single_axis_move_s_vsacc(48) As Double
+    Public Single_axis_move_s_vsdec(48) As Double  'S-Curve 不对止距离
     Private intChoiceCardNo1 As Integer
     Private intChoiceAxisNo1 As Integer
     Private intChoiceCardNo2 As Integer
@@ -38,9 +38,9 @@ Partial Friend Class twoaxisoperate64
     ''' <summary>
     ''' in_move, intChoiceAxisNoa and intSelectedIndexa are indexed by panel, 0 or 1.
     ''' </summary>
-    Private in_move() As Integer   '是否在做循环运动
-    Private intChoiceAxisNoa() As Integer
-    Private intSelectedIndexa() As Integer
+    Private in_move(1) As Integer   '是否在做循环运动
+    Private intChoiceAxisNoa(1) As Integer
+    Private intSelectedIndexa(1) As Integer
     Private m_IsInitializing As Boolean
     Public WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
@@ -82,7 +82,7 @@ Partial Friend Class twoaxisoperate64
             m_IsInitializing = Value
         End Set
     End Property
-    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_UP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_UP_1.Click
 
         ' Panel 1's card, axis and parameter controls, the operation mode, save and close stay
         ' disabled until STOP 1 re-enables them.
@@ -96,7 +96,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(0, 1)
     End Sub
-    Private Sub Next_Axis_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub Next_Axis_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Axis_2.Click
         ' This is ignored until Load has finished and set IsInitializing to True.
         If DefInstance.IsInitializing = False Then Exit Sub
 
@@ -118,7 +118,7 @@ Partial Friend Class twoaxisoperate64
         para_flag = 0
 
     End Sub
-    Private Sub cmd_STOP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_STOP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_STOP_1.Click
 
         ' The repeat flags are cleared before the stop command, which withdraws the repeat request
         ' and lets stratmove accept this panel again.
@@ -142,7 +142,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = True
 
     End Sub
-    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_DOWN_1.Click
 
         ' The same lockout applies as for GO UP. Only STOP 1 lifts it.
         Next_Card_1.Enabled = False
@@ -155,7 +155,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(0, 0)
     End Sub
-    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_DOWN_2.Click
 
         ' Panel 2's controls stay disabled until STOP 2 re-enables them.
         Next_Card_2.Enabled = False
@@ -168,7 +168,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(1, 0)
     End Sub
-    Private Sub cmd_STOP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_STOP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_STOP_2.Click
 
         in_move(1) = 0
         Thread1_go = 0
@@ -187,7 +187,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = True
 
     End Sub
-    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub cmd_GO_UP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_UP_2.Click
 
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
@@ -199,7 +199,7 @@ Partial Friend Class twoaxisoperate64
         Close_Renamed.Enabled = False
         Me.stratmove(1, 1)
     End Sub
-    Private Sub Next_Card_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub Next_Card_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Card_2.Click
         If DefInstance.IsInitializing = False Then Exit Sub
 
         para_flag = 1
@@ -218,7 +218,7 @@ Partial Friend Class twoaxisoperate64
         DisplayData()
         para_flag = 0
     End Sub
-    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub frmtwoaxesoperate_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
 
         cbo_Operation_Mode_1.SelectedIndex = 1
         cbo_Operation_Mode_2.SelectedIndex = 1
