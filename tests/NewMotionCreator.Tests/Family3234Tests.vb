@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Reflection
 
 ''' <summary>
 ''' PCI-8132 and PCI-8134 screens (family 32/34), driven through their own handlers against the
@@ -12,19 +11,20 @@ Public Class Family3234Tests
 
     Private Shared ReadOnly SysDir As String = Init()
 
+    ' The program started as the other test classes start it, then a system dir of this class's own.
     Private Shared Function Init() As String
-        Dim d As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "nmc3234-" & Process.GetCurrentProcess().Id)
+        ProgramStart.Started()
+        Dim d As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "nmc3234" & Guid.NewGuid().ToString("N").Substring(0, 8))
         System.IO.Directory.CreateDirectory(d)
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
-        Environment.SetEnvironmentVariable("NMC_CARDS_8132", "2")
-        Environment.SetEnvironmentVariable("NMC_CARDS_8134", "2")
         Return d
     End Function
 
     ' Selects a card and axis as the tree does before it opens a screen.
     Private Shared Sub Choose(ByVal type As String, ByVal axesPerCard As Integer, ByVal card As Integer, ByVal axis As Integer)
-        Dim s As String = SysDir
-        WinDir = s
+        ' Two cards of each family in the stand-in, as the start command's setting would give.
+        Environment.SetEnvironmentVariable("NMC_CARDS_8132", "2")
+        Environment.SetEnvironmentVariable("NMC_CARDS_8134", "2")
+        WinDir = SysDir
         ChoiceCardType = type
         intMaxChoiceAxis = axesPerCard
         intMaxChoiceCard = 2
