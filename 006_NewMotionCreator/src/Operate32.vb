@@ -3,12 +3,6 @@ Option Explicit On
 Partial Friend Class Operate32
     Inherits System.Windows.Forms.Form
 
-    ' Card calls this screen needs beyond the family's Declare module.
-    Private Declare Function B_8132_v_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal str_vel As Double, ByVal max_vel As Double, ByVal Tacc As Double) As Integer
-    Private Declare Function B_8132_home_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal str_vel As Double, ByVal max_vel As Double, ByVal Tacc As Double) As Integer
-    Private Declare Function B_8132_manu_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal max_vel As Double) As Integer
-    Private Declare Function B_8132_fix_max_speed Lib "8132.dll" (ByVal AxisNo As Integer, ByVal max_vel As Double) As Integer
-    Private Declare Function B_8132_unfix_speed_range Lib "8132.dll" (ByVal AxisNo As Integer, ByVal arg2 As Integer) As Integer
     Public move_direction() As Integer
     Dim para_flag As Integer
     Dim bolInRWData As Boolean

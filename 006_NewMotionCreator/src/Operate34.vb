@@ -3,8 +3,6 @@ Option Explicit On
 Partial Friend Class Operate34
     Inherits System.Windows.Forms.Form
 
-    ' Card calls this screen needs beyond the family's Declare module.
-
     Public move_direction() As Integer
     Dim para_flag As Integer
     Dim bolInRWData As Boolean

@@ -43,4 +43,11 @@ Module Pci_8132
     Declare Function B_8132_v_stop Lib "8132.dll" (ByVal AxisNo As Integer, ByVal arg2 As Double) As Integer
     Declare Function B_8132_version_info Lib "8132.dll" (ByVal CardNo As Integer, ByRef lhv As Integer, ByRef lsv As Integer, ByRef ldv As Integer) As Integer
 
+    ' Called by Operate32 (continuous, pulser and home moves, fix / unfix speed).
+    Declare Function B_8132_v_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal str_vel As Double, ByVal max_vel As Double, ByVal Tacc As Double) As Integer
+    Declare Function B_8132_home_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal str_vel As Double, ByVal max_vel As Double, ByVal Tacc As Double) As Integer
+    Declare Function B_8132_manu_move Lib "8132.dll" (ByVal AxisNo As Integer, ByVal max_vel As Double) As Integer
+    Declare Function B_8132_fix_max_speed Lib "8132.dll" (ByVal AxisNo As Integer, ByVal max_vel As Double) As Integer
+    Declare Function B_8132_unfix_speed_range Lib "8132.dll" (ByVal AxisNo As Integer, ByVal arg2 As Integer) As Integer
+
 End Module

@@ -861,6 +861,38 @@ EXPORT int32_t B_8132_version_info(int32_t CardNo, int32_t *lhv, int32_t *lsv, i
     return 0;
 }
 
+/* Called by the family-32 handlers (Operate32 continuous, pulser and home moves, fix / unfix
+   speed); not in the first list. */
+EXPORT int32_t B_8132_v_move(int32_t AxisNo, double str_vel, double max_vel, double Tacc)
+{
+    REC(AxisNo, str_vel, max_vel, Tacc);
+    return vmove(F8132, AxisNo, max_vel);
+}
+
+EXPORT int32_t B_8132_home_move(int32_t AxisNo, double str_vel, double max_vel, double Tacc)
+{
+    REC(AxisNo, str_vel, max_vel, Tacc);
+    return home(F8132, AxisNo);
+}
+
+EXPORT int32_t B_8132_manu_move(int32_t AxisNo, double max_vel)
+{
+    REC(AxisNo, max_vel);
+    return vmove(F8132, AxisNo, 0);
+}
+
+EXPORT int32_t B_8132_fix_max_speed(int32_t AxisNo, double max_vel)
+{
+    REC(AxisNo, max_vel);
+    return 0;
+}
+
+EXPORT int32_t B_8132_unfix_speed_range(int32_t AxisNo, int32_t arg2)
+{
+    REC(AxisNo, arg2);
+    return 0;
+}
+
 EXPORT int32_t version_info(int32_t CardNo, int32_t *HardwareInfo, int64_t *SoftwareInfo, int64_t *DriverInfo)
 {
     CD(F8134, CardNo);

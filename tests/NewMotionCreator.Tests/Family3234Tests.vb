@@ -146,6 +146,9 @@ Public Class Family3234Tests
         f.Set_Position_1.Text = "50"
         f.Set_Position_Bn.PerformClick()
         Assert.Equal(50.0, nmc_get("B_8132_set_position", 1, 2))
+        f.WMaxSpeed.Text = "4000"
+        f.FixSpeed.PerformClick()
+        Assert.Equal(4000.0, nmc_get("B_8132_fix_max_speed", 1, 2))
         f.Close()
     End Sub
 
