@@ -137,6 +137,8 @@ Partial Friend Class Operate32
         ' The play keys are two cells: 0 for Position1 / forward, 1 for Position2 / backward.
         DBoolean2.SetState(0, 0)
         DBoolean2.SetState(1, 0)
+        ' The speed profile is for the point-to-point moves (absolute, relative).
+        CMD_Speed_Profile.Enabled = (Move_Mode(intChoiceAxisNo) <= RELATIVE_MODE)
         Select Case Move_Mode(intChoiceAxisNo)
             Case ABSOLUTE_MODE
                 Play_Key1.Text = "Move to Position1"
@@ -344,6 +346,17 @@ error01:
     Private Sub UnFixSpeed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles UnFixSpeed.Click
         If IsInitializing = False Then Exit Sub
         B_8132_unfix_speed_range(intChoiceAxisNo, 0)
+    End Sub
+
+    ' The speed profile window, shown and closed as the button's help text says.
+    Private Sub CMD_Speed_Profile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Speed_Profile.Click
+        If CMD_Speed_Profile.Text = "Show Speed_Profile" Then
+            SpeedProfile32b.DefInstance.Show()
+            CMD_Speed_Profile.Text = "Close Speed_Profile"
+        Else
+            SpeedProfile32b.DefInstance.Close()
+            CMD_Speed_Profile.Text = "Show Speed_Profile"
+        End If
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
