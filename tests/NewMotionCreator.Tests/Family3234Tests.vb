@@ -6,6 +6,7 @@ Option Explicit On
 ''' card stand-in, with two cards of each family and a system folder of their own.
 ''' </summary>
 Public Class Family3234Tests
+    Implements IDisposable
     Private Declare Function nmc_get Lib "libcards.so" (ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
     Private Declare Function nmc_set_io Lib "libcards.so" (ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
 
@@ -18,6 +19,14 @@ Public Class Family3234Tests
         System.IO.Directory.CreateDirectory(d)
         Return d
     End Function
+
+    ' The program's choice and system dir are given back after each test, for the other classes.
+    Private ReadOnly Kept() As Object = {WinDir, ChoiceCardType, intMaxChoiceAxis, intMaxChoiceCard, intChoiceCardNo, intChoiceAxisNo}
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WinDir = Kept(0) : ChoiceCardType = Kept(1) : intMaxChoiceAxis = Kept(2)
+        intMaxChoiceCard = Kept(3) : intChoiceCardNo = Kept(4) : intChoiceAxisNo = Kept(5)
+    End Sub
 
     ' Selects a card and axis as the tree does before it opens a screen.
     Private Shared Sub Choose(ByVal type As String, ByVal axesPerCard As Integer, ByVal card As Integer, ByVal axis As Integer)
@@ -245,6 +254,23 @@ Public Class Family3234Tests
         Pump(500)
         Pci_8132.B_8132_get_position(2, p2)
         Assert.Equal(p1, p2)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FourAxisOperate34_AxisReachesTarget()
+        Choose("PCI-8134", 4, 1, 4)
+        fouraxisoperate34a = New fouraxisoperate34()
+        Dim f As fouraxisoperate34 = fouraxisoperate34a
+        f.Show()
+        f.Maximum_Velocity_1.Text = "1000"
+        f.Distance1.Text = "300"
+        Dim p0, p As Double
+        Pci_8134.get_position(4, p0)
+        f.cmd_GO_UP_1.PerformClick()
+        Assert.Equal(300.0, nmc_get("start_r_move", 4, 2))
+        Pci_8134.get_position(4, p)
+        Assert.Equal(p0 + 300.0, p)
         f.Close()
     End Sub
 
