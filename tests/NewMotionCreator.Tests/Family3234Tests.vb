@@ -291,6 +291,16 @@ Public Class Family3234Tests
         Assert.Equal(400.0, y)
         Run(f, "Timer1_Tick", Tick())
         Assert.Equal(" 300", f.T_CurX.Text)
+        ' A step jog X+ and a home of X.
+        f.O_Mode2.Checked = True
+        f.B_IJog.Checked = True
+        f.Jog = 5
+        f.JogThread32(0)
+        Assert.Equal(f.StepSize, nmc_get("start_r_move", 2, 2))
+        f.O_HX.Checked = True
+        f.Command1.PerformClick()
+        Pci_8134.get_position(2, x)
+        Assert.Equal(0.0, x)
         f.Close()
     End Sub
 End Class
