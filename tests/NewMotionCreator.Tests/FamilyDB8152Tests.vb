@@ -204,8 +204,7 @@ Public Class FamilyDB8152Tests
         t.Set_Slave_axis.Text = "4444"
         t.Button1.PerformClick()
         Dim n = DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo)
-        Dim file = System.IO.Path.Combine(SysDir, "Ecamtab.txt")
-        Assert.Equal(file, t.txtFileName.Text)
+        Assert.Equal(SysDir & "\Ecamtab.txt", t.txtFileName.Text)
         t.Btn_Save_files.PerformClick()
         DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) = 1
         t.Btn_Load_files.PerformClick()
