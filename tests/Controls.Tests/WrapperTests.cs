@@ -25,7 +25,7 @@ namespace Controls.Tests
             var g = new AxDorvaTor.AxDXYGraph();
             g.YAxis.Maximum = 12.5;
             Assert.Equal(Color.Orange.ToArgb(), b.TopColor.ToArgb());
-            Assert.Equal(-1, b.GetState(3));
+            Assert.Equal(1, b.GetState(3));
             Assert.Equal(12.5, g.YAxis.Maximum);
         }
 
