@@ -140,6 +140,9 @@ Partial Friend Class Operate32
         For i = 0 To 4
             DBoolean1.SetState(i, IIf(Move_Mode(intChoiceAxisNo) = i, -1, 0))
         Next i
+        ' The play keys are two cells: 0 for Position1 / forward, 1 for Position2 / backward.
+        DBoolean2.SetState(0, 0)
+        DBoolean2.SetState(1, 0)
         Select Case Move_Mode(intChoiceAxisNo)
             Case ABSOLUTE_MODE
                 Play_Key1.Text = "Move to Position1"
@@ -231,6 +234,8 @@ Partial Friend Class Operate32
     ''' lamps of the chosen axis, and starts the next repeat move when the last one is done.
     ''' </summary>
     Private Sub Timer_Renamed_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer_Renamed.Tick
+        ' Only the window on screen (the default instance) polls the card.
+        If Not Me Is m_vb6FormDefInstance Then Exit Sub
         If DefInstance.IsInitializing = False Then Exit Sub
         If bolInRWData Then Exit Sub
         Dim cmd_pos, act_pos, error_pos, Speed As Double
