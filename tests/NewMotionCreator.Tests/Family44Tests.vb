@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports AxBelbeLia
-
 ' Family 44: the PCI-8144 screens, opened as the tree opens them and driven through their own
 ' controls and handlers; the card stand-in (libcards.so) tells what reached the card.
 Public Class Family44Tests
@@ -18,16 +13,12 @@ Public Class Family44Tests
     Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
     End Function
 
-    ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8144 cards.
+    ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc44" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8144.DLL"), "")
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
-        Environment.SetEnvironmentVariable("NMC_CARDS_8144", "2")
-        WinDir = d
-        B_8144_initial(Total_CARDS_PCI_8144, 0)
-        Total_CARDS_PCI_8144 = CARDS_Status(Total_CARDS_PCI_8144, MAX_CARDS_PCI_8144, CARDS_PCI_8144_Status)
         Return d
     End Function
 
@@ -35,9 +26,12 @@ Public Class Family44Tests
     Private ReadOnly Messages As New List(Of String)
     Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
 
+    ' Before each test, as MotionCreatorPro_Load does: two PCI-8144 cards detected.
     Public Sub New()
+        Environment.SetEnvironmentVariable("NMC_CARDS_8144", "2")
         WinDir = SysDir
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", SysDir)
+        B_8144_initial(Total_CARDS_PCI_8144, 0)
+        Total_CARDS_PCI_8144 = CARDS_Status(Total_CARDS_PCI_8144, MAX_CARDS_PCI_8144, CARDS_PCI_8144_Status)
         ' What RenewChoiceCardAxis sets for an axis node of the second PCI-8144 card.
         ChoiceCardType = "PCI-8144"
         intMaxChoiceCard = MAX_CARDS_PCI_8144
@@ -138,11 +132,13 @@ Public Class Family44Tests
         Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 1, 1)          ' relative
         f.Distance.Text = "500"
         f.Maximum_Velocity.Text = "3000"
+        Tick(f)
+        Dim before As Integer = CInt(f.Get_Command_Position.Text)
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)          ' forward, T profile
         Assert.Equal(500.0, nmc_get("B_8144_start_tr_move", 4, 2))
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 0)
         Tick(f)
-        Assert.Equal(500, CInt(f.Get_Command_Position.Text))
+        Assert.Equal(before + 500, CInt(f.Get_Command_Position.Text))
         f.grp_Single_axis_move_profile_1.Checked = True
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 1)          ' backward, S profile
         Assert.Equal(-500.0, nmc_get("B_8144_start_sr_move", 4, 2))

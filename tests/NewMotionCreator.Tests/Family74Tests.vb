@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports AxBelbeLia
-
 ' Family 74: the PCI-8174 screens, opened as the tree opens them and driven through their own
 ' controls and handlers; the card stand-in (libcards.so) tells what reached the card.
 Public Class Family74Tests
@@ -18,25 +13,24 @@ Public Class Family74Tests
     Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
     End Function
 
-    ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8174 cards.
+    ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc74" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8174.DLL"), "")
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
-        Environment.SetEnvironmentVariable("NMC_CARDS_8174", "2")
-        WinDir = d
-        B_8174_initial(Total_CARDS_PCI_8174, 0, 0)
-        Total_CARDS_PCI_8174 = CARDS_Status(Total_CARDS_PCI_8174, MAX_CARDS_PCI_8174, CARDS_PCI_8174_Status)
         Return d
     End Function
 
     Private ReadOnly Opened As New List(Of Form)
     Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
 
+    ' Before each test, as MotionCreatorPro_Load does: two PCI-8174 cards detected.
     Public Sub New()
+        Environment.SetEnvironmentVariable("NMC_CARDS_8174", "2")
         WinDir = SysDir
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", SysDir)
+        B_8174_initial(Total_CARDS_PCI_8174, 0, 0)
+        Total_CARDS_PCI_8174 = CARDS_Status(Total_CARDS_PCI_8174, MAX_CARDS_PCI_8174, CARDS_PCI_8174_Status)
         ' What RenewChoiceCardAxis sets for an axis node of the second PCI-8174 card.
         ChoiceCardType = "PCI-8174"
         intMaxChoiceCard = MAX_CARDS_PCI_8174
@@ -221,6 +215,20 @@ Public Class Family74Tests
         Raise(f, "C_XF_MouseDown", f.C_XF, LeftClick)               ' continuous jog X+
         Assert.False(Double.IsNaN(Called("B_8174_sv_move", ax1, 2)))
         Raise(f, "C_XF_MouseUp", f.C_XF, LeftClick)
+        Raise(f, "C_Clear_Click", f, EventArgs.Empty)                ' positions to 0
+        f.B_IJog.Checked = True                                      ' incremental jog X+ by 50
+        f.T_Step.Text = "50"
+        f.SSTab1.SelectedIndex = 1
+        Raise(f, "C_XF_MouseDown", f.C_XF, LeftClick)
+        Dim until As Date = Now.AddSeconds(3)
+        Do While nmc_get("B_8174_start_tr_move", ax1, 2) <> 50.0 And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Assert.Equal(50.0, nmc_get("B_8174_start_tr_move", ax1, 2))
+        Raise(f, "C_XF_MouseUp", f.C_XF, LeftClick)
+        Tick(f)
+        Assert.NotEqual(0, PlottedPoints(f.Scope))                   ' the XY plot shows the path
         f.O_Mode0.Checked = True                                     ' line
         f.cbo_Operation_Mode.SelectedIndex = 1
         f.Distance1.Text = "2000"
@@ -233,9 +241,6 @@ Public Class Family74Tests
         Raise(f, "DBoolean1_MouseDownEvent", f.DBoolean1, New _DDBooleanEvents_MouseDownEvent(1, 0, 0, 0))
         Assert.Equal(500.0, Called("B_8174_start_tr_arc_xy", card, 2))
         Raise(f, "DBoolean1_MouseUpEvent", f.DBoolean1, New _DDBooleanEvents_MouseUpEvent(1, 0, 0, 0))
-        f.SSTab1.SelectedIndex = 1
-        Tick(f)
-        Assert.NotEqual(0, PlottedPoints(f.Scope))
         f.O_Mode2.Checked = True
         f.O_Mode0.Checked = True
         Raise(f, "Home_Forward_Click", f, EventArgs.Empty)
