@@ -70,7 +70,7 @@ Partial Friend Class TwoDMotion32
 	End Function
 
 	''' <summary>
-	''' Reads the pair's positions and, when they have moved, adds the point to the traced path
+	''' Reads and shows the pair's positions and, when they have moved, adds the point to the traced path
 	''' (PI holds x0, y0, x1, y1, ... and k the number of points) and redraws it on the XY plot.
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -79,6 +79,8 @@ Partial Friend Class TwoDMotion32
 		Dim axis_id As Integer = 4 * cardNo + 2 * Pair
 		Call Pci_8134.get_position(axis_id, CurPosX)
 		Call Pci_8134.get_position(axis_id + 1, CurPosY)
+		T_CurX.Text = Str(CurPosX)
+		T_CurY.Text = Str(CurPosY)
 		If k = 0 OrElse PI(2 * k - 2) <> CInt(CurPosX) OrElse PI(2 * k - 1) <> CInt(CurPosY) Then
 			ReDim Preserve PI(2 * k + 1)
 			PI(2 * k) = CInt(CurPosX)
@@ -144,5 +146,26 @@ Partial Friend Class TwoDMotion32
 				hJogThread = CreateThread(0, 0, AddressOf JogThread32, 0, 0, hThreadID)
 			End If
 		End If
+	End Sub
+	' Keys jog as the jog buttons do, as on the other families' 2D screens: E, Q, Z, C the
+	' diagonals (codes 1 to 4), D, W, A, X for X+, Y+, X-, Y- (5 to 8). Releasing the key stops.
+	Private Sub JogWindow_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+		If OpMode <> 2 Or Jog <> 0 Then Exit Sub
+		Select Case eventArgs.KeyCode
+			Case System.Windows.Forms.Keys.E : Jog = 1
+			Case System.Windows.Forms.Keys.Q : Jog = 2
+			Case System.Windows.Forms.Keys.Z : Jog = 3
+			Case System.Windows.Forms.Keys.C : Jog = 4
+			Case System.Windows.Forms.Keys.D : Jog = 5
+			Case System.Windows.Forms.Keys.W : Jog = 6
+			Case System.Windows.Forms.Keys.A : Jog = 7
+			Case System.Windows.Forms.Keys.X : Jog = 8
+			Case Else : Exit Sub
+		End Select
+		hJogThread = CreateThread(0, 0, AddressOf JogThread32, 0, 0, hThreadID)
+	End Sub
+
+	Private Sub JogWindow_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+		Jog = 0
 	End Sub
 End Class
