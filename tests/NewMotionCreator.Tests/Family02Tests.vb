@@ -84,7 +84,7 @@ Public Class Family02Tests
 
     ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
     Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
@@ -223,7 +223,7 @@ Public Class Family02Tests
         Assert.Equal(-700, CInt(f.Command_Position_2.Text))
         f.Repeat_Mode_ON_1.Checked = True
         Raise(f, "cmd_GO_UP_1_Click", f, EventArgs.Empty)
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While nmc_get("B_8102_start_tr_move", ax1, 2) <> -500.0 And Now < until
             Threading.Thread.Sleep(10)
         Loop

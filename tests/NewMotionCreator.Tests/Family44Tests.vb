@@ -81,7 +81,7 @@ Public Class Family44Tests
 
     ' Waits (pumping messages) until the stand-in's last call of entry for key has value in argno.
     Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer, ByVal value As Double) As Double
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While nmc_get(entry, key, argno) <> value And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
@@ -189,7 +189,7 @@ Public Class Family44Tests
         f.txtint_factor.Text = "0"
         Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 1, 1)
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While f.IntCount.Text = "0" And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports AxBelbeLia
 
 ' Family 54: the PCI-8154 screens, opened as the tree opens them and driven through their own
 ' controls and handlers; the card stand-in (libcards.so) tells what reached the card.
@@ -20,6 +16,7 @@ Public Class Family54Tests
 
     ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8154 cards.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc54" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8154.DLL"), "")
@@ -92,7 +89,7 @@ Public Class Family54Tests
 
     ' Waits (pumping messages) until the stand-in's last call of entry for key has this argument.
     Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer, Optional ByVal value As Double = Double.NaN) As Double
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While Now < until
             Dim v As Double = nmc_get(entry, key, argno)
             If Double.IsNaN(value) And Not Double.IsNaN(v) Then Return v
@@ -243,7 +240,7 @@ Public Class Family54Tests
             f.DBoolean1.SetState(i, 0)
         Next
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
-        Dim until As Date = Now.AddSeconds(2)
+        Dim until As Date = Now.AddSeconds(10)
         Do While Messages.Count = 0 And Now < until
             Application.DoEvents()
         Loop

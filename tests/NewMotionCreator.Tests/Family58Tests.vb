@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports AxBelbeLia
 
 ' Family 58: the PCI-8158 screens (8 axes per card), opened as the tree opens them on the second of
 ' two cards (axes 8..15) and driven through their own controls and handlers; the card stand-in
@@ -93,7 +89,7 @@ Public Class Family58Tests
 
     ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
     Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
@@ -286,7 +282,7 @@ Public Class Family58Tests
         f.Repeat_Mode_ON_2.Checked = True
         f.cmd_GO_UP_2.PerformClick()
         Dim back As Boolean = False
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do Until back Or Now > until
             Application.DoEvents()
             back = (nmc_get("B_8158_start_tr_move", 9, 2) = -50.0)

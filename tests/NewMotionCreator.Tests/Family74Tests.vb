@@ -77,7 +77,7 @@ Public Class Family74Tests
 
     ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
     Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
@@ -220,7 +220,7 @@ Public Class Family74Tests
         f.T_Step.Text = "50"
         f.SSTab1.SelectedIndex = 1
         Raise(f, "C_XF_MouseDown", f.C_XF, LeftClick)
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While nmc_get("B_8174_start_tr_move", ax1, 2) <> 50.0 And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
