@@ -1,15 +1,5 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Operate02
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
-    ''' default instance, so handlers raised by InitializeComponent do not build another one.
-    ''' </summary>
-    Dim m_DefInstanceSet As Boolean = SetDefInstance()
-    Private Function SetDefInstance() As Boolean
-        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
-        Return True
-    End Function
 #Region "Windows Form Designer generated code "
     Public WithEvents grp_Single_axis_move_repeat_mode As System.Windows.Forms.GroupBox
     Public WithEvents grp_Single_axis_move_profile As System.Windows.Forms.GroupBox
@@ -47,6 +37,24 @@ Partial Class Operate02
     Friend WithEvents Operate_Axis_Label As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Private components As System.ComponentModel.IContainer
+    ' As Config02's: the default instance is set before the controls are built, so a handler that
+    ' reads DefInstance while InitializeComponent runs finds it instead of building another form.
+    Public Sub New()
+        MyBase.New()
+        If m_vb6FormDefInstance Is Nothing Then
+            If m_InitializingDefInstance Then
+                m_vb6FormDefInstance = Me
+            Else
+                Try
+                    If System.Reflection.Assembly.GetExecutingAssembly.EntryPoint.DeclaringType Is Me.GetType Then
+                        m_vb6FormDefInstance = Me
+                    End If
+                Catch
+                End Try
+            End If
+        End If
+        InitializeComponent()
+    End Sub
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.Show_Vel = New System.Windows.Forms.TextBox()

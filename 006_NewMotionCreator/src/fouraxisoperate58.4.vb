@@ -210,6 +210,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 
 	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		DefInstance = Me
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
 		ReDim move_direction(n), alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
 		ReDim org_logic(n), ez_logic(n), ez_count(n), Home_mode(n), ERC_Out(n), ltc_logic(n), ltc_src(n), pcs_logic(n)

@@ -1,15 +1,5 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class twoaxisoperate02
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' Runs before InitializeComponent: while DefInstance builds this form, the form is already the
-    ''' default instance, so handlers raised by InitializeComponent do not build another one.
-    ''' </summary>
-    Dim m_DefInstanceSet As Boolean = SetDefInstance()
-    Private Function SetDefInstance() As Boolean
-        If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
-        Return True
-    End Function
 #Region "Windows 窗體設計工具產生的程式碼 "
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
@@ -135,6 +125,24 @@ Partial Friend Class twoaxisoperate02
             m_IsInitializing = Value
         End Set
     End Property
+    ' As Config02's: the default instance is set before the controls are built, so a handler that
+    ' reads DefInstance while InitializeComponent runs finds it instead of building another form.
+    Public Sub New()
+        MyBase.New()
+        If m_vb6FormDefInstance Is Nothing Then
+            If m_InitializingDefInstance Then
+                m_vb6FormDefInstance = Me
+            Else
+                Try
+                    If System.Reflection.Assembly.GetExecutingAssembly.EntryPoint.DeclaringType Is Me.GetType Then
+                        m_vb6FormDefInstance = Me
+                    End If
+                Catch
+                End Try
+            End If
+        End If
+        InitializeComponent()
+    End Sub
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(twoaxisoperate02))

@@ -861,6 +861,38 @@ EXPORT int32_t B_8132_version_info(int32_t CardNo, int32_t *lhv, int32_t *lsv, i
     return 0;
 }
 
+/* Called by the family-32 handlers (Operate32 continuous, pulser and home moves, fix / unfix
+   speed); not in the first list. */
+EXPORT int32_t B_8132_v_move(int32_t AxisNo, double str_vel, double max_vel, double Tacc)
+{
+    REC(AxisNo, str_vel, max_vel, Tacc);
+    return vmove(F8132, AxisNo, max_vel);
+}
+
+EXPORT int32_t B_8132_home_move(int32_t AxisNo, double str_vel, double max_vel, double Tacc)
+{
+    REC(AxisNo, str_vel, max_vel, Tacc);
+    return home(F8132, AxisNo);
+}
+
+EXPORT int32_t B_8132_manu_move(int32_t AxisNo, double max_vel)
+{
+    REC(AxisNo, max_vel);
+    return vmove(F8132, AxisNo, 0);
+}
+
+EXPORT int32_t B_8132_fix_max_speed(int32_t AxisNo, double max_vel)
+{
+    REC(AxisNo, max_vel);
+    return 0;
+}
+
+EXPORT int32_t B_8132_unfix_speed_range(int32_t AxisNo, int32_t arg2)
+{
+    REC(AxisNo, arg2);
+    return 0;
+}
+
 EXPORT int32_t version_info(int32_t CardNo, int32_t *HardwareInfo, int64_t *SoftwareInfo, int64_t *DriverInfo)
 {
     CD(F8134, CardNo);
@@ -2096,6 +2128,32 @@ EXPORT int32_t B_8154_sv_move(int32_t AxisNo, double Jog_speed, double Jog_ori_s
     return vmove(F8154, AxisNo, Jog_ori_speed);
 }
 
+/* Called by the family-54 handlers (Operate54 continuous T-curve, home search and pulser moves;
+   Config54 soft limit off); not in the first list. */
+EXPORT int32_t B_8154_tv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc);
+    return vmove(F8154, AxisNo, MaxVel);
+}
+
+EXPORT int32_t B_8154_home_search(int32_t AxisNo, double StrVel, double MaxVel, double Tacc, double ORGOffset)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc, ORGOffset);
+    return home(F8154, AxisNo);
+}
+
+EXPORT int32_t B_8154_pulser_vmove(int32_t AxisNo, double SpeedLimit)
+{
+    REC(AxisNo, SpeedLimit);
+    return vmove(F8154, AxisNo, 0);
+}
+
+EXPORT int32_t B_8154_disable_soft_limit(int32_t AxisNo)
+{
+    REC(AxisNo);
+    return 0;
+}
+
 EXPORT int32_t B_8158_close(void)
 {
     REC0();
@@ -2578,6 +2636,93 @@ EXPORT int32_t B_8158_start_tr_move(int32_t AxisNo, double Single_axis_move_posi
 {
     REC(AxisNo, Single_axis_move_position_rel, Single_axis_move_speed_min, Single_axis_move_speed_max, Single_axis_move_time_acc, Single_axis_move_time_dec);
     return move_by(F8158, AxisNo, Single_axis_move_position_rel);
+}
+
+/* Called by the family-58 handlers (Operate58 continuous, home and pulser moves; Config58 soft
+   limit off); not in the first list. */
+EXPORT int32_t B_8158_tv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc);
+    return vmove(F8158, AxisNo, MaxVel);
+}
+
+EXPORT int32_t B_8158_sv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc, double SVacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc, SVacc);
+    return vmove(F8158, AxisNo, MaxVel);
+}
+
+EXPORT int32_t B_8158_home_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc);
+    return home(F8158, AxisNo);
+}
+
+EXPORT int32_t B_8158_home_search(int32_t AxisNo, double StrVel, double MaxVel, double Tacc, double ORGOffset)
+{
+    REC(AxisNo, StrVel, MaxVel, Tacc, ORGOffset);
+    return home(F8158, AxisNo);
+}
+
+EXPORT int32_t B_8158_pulser_vmove(int32_t AxisNo, double SpeedLimit)
+{
+    REC(AxisNo, SpeedLimit);
+    return vmove(F8158, AxisNo, 0);
+}
+
+EXPORT int32_t B_8158_disable_soft_limit(int32_t AxisNo)
+{
+    REC(AxisNo);
+    return 0;
+}
+
+/* Called by TwoDMotion58 (line and arc moves of the card's first two axes); not in the first list. */
+EXPORT int32_t B_8158_start_ta_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec);
+    return line_to(F8158, CardNo, 0, PosX, PosY);
+}
+
+EXPORT int32_t B_8158_start_tr_move_xy(int32_t CardNo, double DisX, double DisY, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, DisX, DisY, StrVel, MaxVel, Tacc, Tdec);
+    return line_by(F8158, CardNo, 0, DisX, DisY);
+}
+
+EXPORT int32_t B_8158_start_sa_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_to(F8158, CardNo, 0, PosX, PosY);
+}
+
+EXPORT int32_t B_8158_start_sr_move_xy(int32_t CardNo, double DisX, double DisY, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, DisX, DisY, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_by(F8158, CardNo, 0, DisX, DisY);
+}
+
+EXPORT int32_t B_8158_start_ta_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec);
+    return line_to(F8158, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8158_start_tr_arc_xy(int32_t CardNo, double OffsetCx, double OffsetCy, double OffsetEx, double OffsetEy, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec)
+{
+    REC(CardNo, OffsetCx, OffsetCy, OffsetEx, OffsetEy, Dir, StrVel, MaxVel, Tacc, Tdec);
+    return line_by(F8158, CardNo, 0, OffsetEx, OffsetEy);
+}
+
+EXPORT int32_t B_8158_start_sa_arc_xy(int32_t CardNo, double Cx, double Cy, double Ex, double Ey, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, Cx, Cy, Ex, Ey, Dir, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_to(F8158, CardNo, 0, Ex, Ey);
+}
+
+EXPORT int32_t B_8158_start_sr_arc_xy(int32_t CardNo, double OffsetCx, double OffsetCy, double OffsetEx, double OffsetEy, int32_t Dir, double StrVel, double MaxVel, double Tacc, double Tdec, double SVacc, double SVdec)
+{
+    REC(CardNo, OffsetCx, OffsetCy, OffsetEx, OffsetEy, Dir, StrVel, MaxVel, Tacc, Tdec, SVacc, SVdec);
+    return line_by(F8158, CardNo, 0, OffsetEx, OffsetEy);
 }
 
 EXPORT int32_t B_8164_close(void)

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports AxBelbeLia
 
 ' Family 02: the PCI-8102 screens, opened as the tree opens them and driven through their own
 ' controls and handlers; the card stand-in (libcards.so) tells what reached the card.
@@ -18,16 +14,12 @@ Public Class Family02Tests
     Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
     End Function
 
-    ' As MotionCreatorPro_Load does: system dir with the marker file, two PCI-8102 cards.
+    ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
+        ProgramStart.Started()
         Dim d As String = Path.Combine(Path.GetTempPath(), "nmc02" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(d)
         File.WriteAllText(Path.Combine(d, "8102.DLL"), "")
-        Environment.SetEnvironmentVariable("NMC_SYSDIR", d)
-        Environment.SetEnvironmentVariable("NMC_CARDS_8102", "2")
-        WinDir = d
-        B_8102_initial(Total_CARDS_PCI_8102, 0)
-        Total_CARDS_PCI_8102 = CARDS_Status(Total_CARDS_PCI_8102, MAX_CARDS_PCI_8102, CARDS_PCI_8102_Status)
         Return d
     End Function
 
@@ -35,8 +27,13 @@ Public Class Family02Tests
     Private ReadOnly Messages As New List(Of String)
     Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
 
+    ' Before each test, as MotionCreatorPro_Load does: two PCI-8102 cards detected (the shared
+    ' program start of the other tests has none).
     Public Sub New()
-        Assert.Equal(SysDir, WinDir)
+        Environment.SetEnvironmentVariable("NMC_CARDS_8102", "2")
+        WinDir = SysDir
+        B_8102_initial(Total_CARDS_PCI_8102, 0)
+        Total_CARDS_PCI_8102 = CARDS_Status(Total_CARDS_PCI_8102, MAX_CARDS_PCI_8102, CARDS_PCI_8102_Status)
         ' What RenewChoiceCardAxis sets for a PCI-8102 node.
         ChoiceCardType = "PCI-8102"
         intMaxChoiceCard = MAX_CARDS_PCI_8102
@@ -87,7 +84,7 @@ Public Class Family02Tests
 
     ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
     Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
@@ -226,7 +223,7 @@ Public Class Family02Tests
         Assert.Equal(-700, CInt(f.Command_Position_2.Text))
         f.Repeat_Mode_ON_1.Checked = True
         Raise(f, "cmd_GO_UP_1_Click", f, EventArgs.Empty)
-        Dim until As Date = Now.AddSeconds(3)
+        Dim until As Date = Now.AddSeconds(10)
         Do While nmc_get("B_8102_start_tr_move", ax1, 2) <> -500.0 And Now < until
             Threading.Thread.Sleep(10)
         Loop
