@@ -179,22 +179,22 @@
         Me.DBoolean4.Size = New System.Drawing.Size(25, 360)
         Me.DBoolean4.Name = "DBoolean4"
         Me.Frame9.Controls.Add(Me.DBoolean4)
-        Me._Label1_0.Location = New System.Drawing.Point(44, 357)
+        Me._Label1_0.Location = New System.Drawing.Point(44, 33)
         Me._Label1_0.Size = New System.Drawing.Size(47, 20)
         Me._Label1_0.Name = "_Label1_0"
         Me._Label1_0.Text = "SD"
         Me.Frame9.Controls.Add(Me._Label1_0)
-        Me._Label1_1.Location = New System.Drawing.Point(44, 321)
+        Me._Label1_1.Location = New System.Drawing.Point(44, 69)
         Me._Label1_1.Size = New System.Drawing.Size(47, 20)
         Me._Label1_1.Name = "_Label1_1"
         Me._Label1_1.Text = "PEL"
         Me.Frame9.Controls.Add(Me._Label1_1)
-        Me._Label1_2.Location = New System.Drawing.Point(44, 285)
+        Me._Label1_2.Location = New System.Drawing.Point(44, 105)
         Me._Label1_2.Size = New System.Drawing.Size(47, 20)
         Me._Label1_2.Name = "_Label1_2"
         Me._Label1_2.Text = "MEL"
         Me.Frame9.Controls.Add(Me._Label1_2)
-        Me._Label1_3.Location = New System.Drawing.Point(44, 249)
+        Me._Label1_3.Location = New System.Drawing.Point(44, 141)
         Me._Label1_3.Size = New System.Drawing.Size(47, 20)
         Me._Label1_3.Name = "_Label1_3"
         Me._Label1_3.Text = "ALM"

@@ -447,7 +447,7 @@ Partial Friend Class Operate64
         Me.Label24.Name = "Label24"
         Me.Label24.Text = "Start Velocity(pps) :"
         Me.Frame8.Controls.Add(Me.Label24)
-        Me._Label1_9.Location = New System.Drawing.Point(44, 385)
+        Me._Label1_9.Location = New System.Drawing.Point(44, 34)
         Me._Label1_9.Size = New System.Drawing.Size(52, 18)
         Me._Label1_9.Name = "_Label1_9"
         Me._Label1_9.Text = "ALM"
@@ -457,22 +457,22 @@ Partial Friend Class Operate64
         Me.Frame12.Name = "Frame12"
         Me.Frame12.Text = "Velocity"
         Me.Controls.Add(Me.Frame12)
-        Me._Label1_8.Location = New System.Drawing.Point(44, 346)
+        Me._Label1_8.Location = New System.Drawing.Point(44, 73)
         Me._Label1_8.Size = New System.Drawing.Size(52, 18)
         Me._Label1_8.Name = "_Label1_8"
         Me._Label1_8.Text = "+EL"
         Me.Frame9.Controls.Add(Me._Label1_8)
-        Me._Label1_7.Location = New System.Drawing.Point(44, 307)
+        Me._Label1_7.Location = New System.Drawing.Point(44, 112)
         Me._Label1_7.Size = New System.Drawing.Size(52, 18)
         Me._Label1_7.Name = "_Label1_7"
         Me._Label1_7.Text = "-EL"
         Me.Frame9.Controls.Add(Me._Label1_7)
-        Me._Label1_6.Location = New System.Drawing.Point(44, 268)
+        Me._Label1_6.Location = New System.Drawing.Point(44, 151)
         Me._Label1_6.Size = New System.Drawing.Size(52, 18)
         Me._Label1_6.Name = "_Label1_6"
         Me._Label1_6.Text = "EMG"
         Me.Frame9.Controls.Add(Me._Label1_6)
-        Me._Label1_5.Location = New System.Drawing.Point(44, 229)
+        Me._Label1_5.Location = New System.Drawing.Point(44, 190)
         Me._Label1_5.Size = New System.Drawing.Size(52, 18)
         Me._Label1_5.Name = "_Label1_5"
         Me._Label1_5.Text = "ORG"
@@ -482,27 +482,27 @@ Partial Friend Class Operate64
         Me.Frame1.Name = "Frame1"
         Me.Frame1.Text = "Speed Range"
         Me._Frame4_0.Controls.Add(Me.Frame1)
-        Me._Label1_4.Location = New System.Drawing.Point(44, 190)
+        Me._Label1_4.Location = New System.Drawing.Point(44, 229)
         Me._Label1_4.Size = New System.Drawing.Size(52, 18)
         Me._Label1_4.Name = "_Label1_4"
         Me._Label1_4.Text = "SD"
         Me.Frame9.Controls.Add(Me._Label1_4)
-        Me._Label1_3.Location = New System.Drawing.Point(44, 151)
+        Me._Label1_3.Location = New System.Drawing.Point(44, 268)
         Me._Label1_3.Size = New System.Drawing.Size(52, 18)
         Me._Label1_3.Name = "_Label1_3"
         Me._Label1_3.Text = "INP"
         Me.Frame9.Controls.Add(Me._Label1_3)
-        Me._Label1_2.Location = New System.Drawing.Point(44, 112)
+        Me._Label1_2.Location = New System.Drawing.Point(44, 307)
         Me._Label1_2.Size = New System.Drawing.Size(52, 18)
         Me._Label1_2.Name = "_Label1_2"
         Me._Label1_2.Text = "ERC"
         Me.Frame9.Controls.Add(Me._Label1_2)
-        Me._Label1_1.Location = New System.Drawing.Point(44, 73)
+        Me._Label1_1.Location = New System.Drawing.Point(44, 346)
         Me._Label1_1.Size = New System.Drawing.Size(52, 18)
         Me._Label1_1.Name = "_Label1_1"
         Me._Label1_1.Text = "RDY"
         Me.Frame9.Controls.Add(Me._Label1_1)
-        Me._Label1_0.Location = New System.Drawing.Point(44, 34)
+        Me._Label1_0.Location = New System.Drawing.Point(44, 385)
         Me._Label1_0.Size = New System.Drawing.Size(52, 18)
         Me._Label1_0.Name = "_Label1_0"
         Me._Label1_0.Text = "RES"
