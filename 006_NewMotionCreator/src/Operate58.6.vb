@@ -273,4 +273,17 @@ Partial Friend Class Operate58
 		End If
 		DBoolean2go = False
 	End Sub
+
+	Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
+		If Not DefInstance.IsInitializing Then Exit Sub
+		' Button n drives general output bit n of the card, as Operate02's does.
+		Dim Do_Data As Integer
+		Call B_8158_get_gpio_output(intChoiceCardNo, Do_Data)
+		If e.state = 0 Then
+			Do_Data = Do_Data And Not (2 ^ e.buttonNo)
+		Else
+			Do_Data = Do_Data Or (2 ^ e.buttonNo)
+		End If
+		Call B_8158_set_gpio_output(intChoiceCardNo, Do_Data)
+	End Sub
 End Class

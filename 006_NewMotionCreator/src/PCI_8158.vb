@@ -174,6 +174,8 @@ Module PCI_8158
     Declare Function B_8158_get_command Lib "8158.dll" (ByVal AxisNo As Integer, ByRef Cmd As Integer) As Integer
     Declare Function B_8158_get_current_speed Lib "8158.dll" (ByVal AxisNo As Integer, ByRef Speed As Double) As Integer
     Declare Function B_8158_get_gpio_input Lib "8158.dll" (ByVal CardNo As Integer, ByRef DI_Data As Integer) As Integer
+    Declare Function B_8158_get_gpio_output Lib "8158.dll" (ByVal CardNo As Integer, ByRef Do_Data As Integer) As Integer
+    Declare Function B_8158_set_gpio_output Lib "8158.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
     Declare Function B_8158_get_io_status Lib "8158.dll" (ByVal AxisNo As Integer, ByRef IoSts As Integer) As Integer
     Declare Function B_8158_get_position Lib "8158.dll" (ByVal AxisNo As Integer, ByRef Pos As Double) As Integer
     Declare Function B_8158_get_target_pos Lib "8158.dll" (ByVal AxisNo As Integer, ByRef TargetPos As Double) As Integer

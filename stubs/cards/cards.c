@@ -2406,6 +2406,20 @@ EXPORT int32_t B_8158_get_gpio_input(int32_t CardNo, int32_t *DI_Data)
     return 0;
 }
 
+EXPORT int32_t B_8158_get_gpio_output(int32_t CardNo, int32_t *Do_Data)
+{
+    CD(F8158, CardNo);
+    *Do_Data = C->gpio_out;
+    return 0;
+}
+
+EXPORT int32_t B_8158_set_gpio_output(int32_t CardNo, int32_t Do_Data)
+{
+    CD(F8158, CardNo);
+    C->gpio_out = Do_Data;
+    return 0;
+}
+
 EXPORT int32_t B_8158_get_io_status(int32_t AxisNo, int32_t *IoSts)
 {
     AX(F8158, AxisNo);
