@@ -34,7 +34,9 @@ Partial Friend Class Operate58
 	End Sub
 
 	Private Sub Operate58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
-		If (Text7.Text = "Wait INP") Then
+		' A screen that was never loaded (the program's exit closes every child) has no settings.
+		If Single_axis_move_time_dec Is Nothing Then
+		ElseIf (Text7.Text = "Wait INP") Then
 			B_8158_emg_stop(intChoiceAxisNo)
 		Else
 			B_8158_sd_stop(intChoiceAxisNo, Single_axis_move_time_dec(intChoiceAxisNo))
