@@ -290,6 +290,48 @@ ErrorHandler:
 	End Sub
 	
 	''' <summary>
+	''' The boxes beside the Set buttons (master position, slave position, slave command) hold a
+	''' number, as Operate54's Text6 does: non-numeric text is replaced by "0".
+	''' </summary>
+	Private Sub Set_Position_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Master_Position.TextChanged, Set_Slave_Position.TextChanged, Set_Slave_Comm.TextChanged
+		If Not DefInstance.IsInitializing Then Exit Sub
+		On Error GoTo ErrorHandler
+		If para_flag = 1 Then Exit Sub
+		If Not IsNumeric(eventSender.Text) Then eventSender.Text = "0"
+		Exit Sub
+ErrorHandler: 
+		MsgBox("Float Number required ")
+	End Sub
+	
+	''' <summary>
+	''' Set: the card takes the typed master position, slave position or slave command; the
+	''' timer then shows it in the Get boxes.
+	''' </summary>
+	Private Sub Set_Master_Position_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_Master_Position_Bn.Click
+		If Not IsNumeric(Set_Master_Position.Text) Then
+			MsgBox("Float Number required ")
+			Exit Sub
+		End If
+		Call PCI_8154.B_8154_db52_set_master_position(intChoiceCardNo, CInt(CDbl(Set_Master_Position.Text)))
+	End Sub
+	
+	Private Sub Set_Slave_Position_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_Slave_Position_Bn.Click
+		If Not IsNumeric(Set_Slave_Position.Text) Then
+			MsgBox("Float Number required ")
+			Exit Sub
+		End If
+		Call PCI_8154.B_8154_db52_set_slave_position(intChoiceCardNo, CInt(CDbl(Set_Slave_Position.Text)))
+	End Sub
+	
+	Private Sub Set_Slave_Comm_Bn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_Slave_Comm_Bn.Click
+		If Not IsNumeric(Set_Slave_Comm.Text) Then
+			MsgBox("Float Number required ")
+			Exit Sub
+		End If
+		Call PCI_8154.B_8154_db52_set_command(intChoiceCardNo, CInt(CDbl(Set_Slave_Comm.Text)))
+	End Sub
+	
+	''' <summary>
 	''' Int Start: turns the card's interrupt on and starts a wait for each interrupt whose box is
 	''' ticked (INT_S lamps). Int Stop turns it off again.
 	''' </summary>

@@ -147,6 +147,7 @@ Module PCI_8158
     Declare Function B_8158_db52_initial Lib "8158.dll" (ByVal arg1 As Integer) As Integer
     Declare Function B_8158_db52_int_control Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_set_ALM_logic Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
+    Declare Function B_8158_db52_set_command Lib "8158.dll" (ByVal CardNo As Integer, ByVal Cmd As Integer) As Integer
     Declare Function B_8158_db52_set_comparator_data Lib "8158.dll" (ByVal CardNo As Integer, ByVal AxisNo As Integer, ByVal arg3 As Integer, ByVal DB8152_rcmpa As Integer) As Integer
     Declare Function B_8158_db52_set_comparator_do Lib "8158.dll" (ByVal CardNo As Integer, ByVal AxisNo As Integer, ByVal DB8152_cmp_logic As Integer) As Integer
     Declare Function B_8158_db52_set_comparator_mode Lib "8158.dll" (ByVal CardNo As Integer, ByVal AxisNo As Integer, ByVal arg3 As Integer, ByVal DB8152_rcmpamode As Integer) As Integer
@@ -158,9 +159,11 @@ Module PCI_8158
     Declare Function B_8158_db52_set_EZ_logic Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_set_INP_logic Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_set_master_pls_iptmode Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
+    Declare Function B_8158_db52_set_master_position Lib "8158.dll" (ByVal CardNo As Integer, ByVal posi As Integer) As Integer
     Declare Function B_8158_db52_set_ORG_logic Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_set_slave_pls_iptmode Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_set_slave_pls_outmode Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
+    Declare Function B_8158_db52_set_slave_position Lib "8158.dll" (ByVal CardNo As Integer, ByVal posi As Integer) As Integer
     Declare Function B_8158_db52_set_start_position Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_slave_home_move Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8158_db52_slave_r_move Lib "8158.dll" (ByVal CardNo As Integer, ByVal arg2 As Integer, ByVal arg3 As Integer) As Integer

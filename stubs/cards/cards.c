@@ -44,7 +44,7 @@ typedef struct {
 
 typedef struct {
     int gpio_in, gpio_out, db_io, secu;
-    double db_master, db_slave, db_speed;
+    double db_master, db_slave, db_speed, db_cmd;
     int db_moving;
 } card_t;
 
@@ -1629,7 +1629,7 @@ EXPORT int32_t B_8154_db52_emg_stop(int32_t CardNo)
 EXPORT int32_t B_8154_db52_get_command(int32_t CardNo, int32_t *Cmd)
 {
     CD(F8154, CardNo);
-    *Cmd = (int32_t)lround(C->db_slave);
+    *Cmd = (int32_t)lround(C->db_cmd);
     return 0;
 }
 
@@ -1669,6 +1669,14 @@ EXPORT int32_t B_8154_db52_int_control(int32_t CardNo, int32_t arg2)
 EXPORT int32_t B_8154_db52_set_ALM_logic(int32_t CardNo, int32_t arg2)
 {
     REC(CardNo, arg2);
+    return 0;
+}
+
+EXPORT int32_t B_8154_db52_set_command(int32_t CardNo, int32_t Cmd)
+{
+    REC(CardNo, Cmd);
+    CD(F8154, CardNo);
+    C->db_cmd = Cmd;
     return 0;
 }
 
@@ -1738,6 +1746,14 @@ EXPORT int32_t B_8154_db52_set_master_pls_iptmode(int32_t CardNo, int32_t arg2)
     return 0;
 }
 
+EXPORT int32_t B_8154_db52_set_master_position(int32_t CardNo, int32_t posi)
+{
+    REC(CardNo, posi);
+    CD(F8154, CardNo);
+    C->db_master = posi;
+    return 0;
+}
+
 EXPORT int32_t B_8154_db52_set_ORG_logic(int32_t CardNo, int32_t arg2)
 {
     REC(CardNo, arg2);
@@ -1756,6 +1772,14 @@ EXPORT int32_t B_8154_db52_set_slave_pls_outmode(int32_t CardNo, int32_t arg2)
     return 0;
 }
 
+EXPORT int32_t B_8154_db52_set_slave_position(int32_t CardNo, int32_t posi)
+{
+    REC(CardNo, posi);
+    CD(F8154, CardNo);
+    C->db_slave = posi;
+    return 0;
+}
+
 EXPORT int32_t B_8154_db52_set_start_position(int32_t CardNo, int32_t arg2)
 {
     REC(CardNo, arg2);
@@ -1767,6 +1791,7 @@ EXPORT int32_t B_8154_db52_slave_home_move(int32_t CardNo, int32_t arg2)
     REC(CardNo, arg2);
     CD(F8154, CardNo);
     C->db_slave = 0;
+    C->db_cmd = 0;
     C->db_speed = 0;
     C->db_moving = 0;
     return 0;
@@ -1777,6 +1802,7 @@ EXPORT int32_t B_8154_db52_slave_r_move(int32_t CardNo, int32_t arg2, int32_t ar
     REC(CardNo, arg2, arg3);
     CD(F8154, CardNo);
     C->db_slave += arg2;
+    C->db_cmd += arg2;
     C->db_speed = 0;
     C->db_moving = 0;
     return 0;
@@ -2184,7 +2210,7 @@ EXPORT int32_t B_8158_db52_emg_stop(int32_t CardNo)
 EXPORT int32_t B_8158_db52_get_command(int32_t CardNo, int32_t *Cmd)
 {
     CD(F8158, CardNo);
-    *Cmd = (int32_t)lround(C->db_slave);
+    *Cmd = (int32_t)lround(C->db_cmd);
     return 0;
 }
 
@@ -2224,6 +2250,14 @@ EXPORT int32_t B_8158_db52_int_control(int32_t CardNo, int32_t arg2)
 EXPORT int32_t B_8158_db52_set_ALM_logic(int32_t CardNo, int32_t arg2)
 {
     REC(CardNo, arg2);
+    return 0;
+}
+
+EXPORT int32_t B_8158_db52_set_command(int32_t CardNo, int32_t Cmd)
+{
+    REC(CardNo, Cmd);
+    CD(F8158, CardNo);
+    C->db_cmd = Cmd;
     return 0;
 }
 
@@ -2293,6 +2327,14 @@ EXPORT int32_t B_8158_db52_set_master_pls_iptmode(int32_t CardNo, int32_t arg2)
     return 0;
 }
 
+EXPORT int32_t B_8158_db52_set_master_position(int32_t CardNo, int32_t posi)
+{
+    REC(CardNo, posi);
+    CD(F8158, CardNo);
+    C->db_master = posi;
+    return 0;
+}
+
 EXPORT int32_t B_8158_db52_set_ORG_logic(int32_t CardNo, int32_t arg2)
 {
     REC(CardNo, arg2);
@@ -2311,6 +2353,14 @@ EXPORT int32_t B_8158_db52_set_slave_pls_outmode(int32_t CardNo, int32_t arg2)
     return 0;
 }
 
+EXPORT int32_t B_8158_db52_set_slave_position(int32_t CardNo, int32_t posi)
+{
+    REC(CardNo, posi);
+    CD(F8158, CardNo);
+    C->db_slave = posi;
+    return 0;
+}
+
 EXPORT int32_t B_8158_db52_set_start_position(int32_t CardNo, int32_t arg2)
 {
     REC(CardNo, arg2);
@@ -2322,6 +2372,7 @@ EXPORT int32_t B_8158_db52_slave_home_move(int32_t CardNo, int32_t arg2)
     REC(CardNo, arg2);
     CD(F8158, CardNo);
     C->db_slave = 0;
+    C->db_cmd = 0;
     C->db_speed = 0;
     C->db_moving = 0;
     return 0;
@@ -2332,6 +2383,7 @@ EXPORT int32_t B_8158_db52_slave_r_move(int32_t CardNo, int32_t arg2, int32_t ar
     REC(CardNo, arg2, arg3);
     CD(F8158, CardNo);
     C->db_slave += arg2;
+    C->db_cmd += arg2;
     C->db_speed = 0;
     C->db_moving = 0;
     return 0;

@@ -152,6 +152,16 @@ Public Class FamilyDB8152Tests
         Assert.Equal({"DB8152Config54", "DB8152EcamTab54", "DB8152CompTab54"}, Messages.ToArray())
     End Sub
 
+    ' Set beside the slave position box: the card takes the typed position; the timer shows it.
+    <Fact>
+    Public Sub Operate58_SetSlavePosition()
+        Dim f = OpenOperate58()
+        f.Set_Slave_Position.Text = "-7321"
+        f.Set_Slave_Position_Bn.PerformClick()
+        Raise(f, "Timer1_Tick", f, EventArgs.Empty)
+        Assert.Equal(-7321, CInt(f.Get_Slave_Position.Text))
+    End Sub
+
     ' A non-numeric velocity is refused: the box gets the stored value back.
     <Fact>
     Public Sub Operate54_NonNumericVelocityRefused()
