@@ -7,8 +7,6 @@ Option Explicit On
 ''' </summary>
 Public Class Family3234Tests
     Implements IDisposable
-    Private Declare Function nmc_get Lib "libcards.so" (ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-    Private Declare Function nmc_set_io Lib "libcards.so" (ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
 
     Private Shared ReadOnly SysDir As String = Init()
 

@@ -5,14 +5,6 @@ Public Class Family44Tests
 
     Private Shared ReadOnly SysDir As String = StartCards()
 
-    <DllImport("libcards.so", CharSet:=CharSet.Ansi)>
-    Private Shared Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-    End Function
-
-    <DllImport("libcards.so")>
-    Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
-    End Function
-
     ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
         ProgramStart.Started()
@@ -65,16 +57,6 @@ Public Class Family44Tests
         Return f
     End Function
 
-    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
-    End Sub
-
-    ' A click on cell i of a DBoolean: the state is set and its ButtonClick handler runs.
-    Private Shared Sub Press(ByVal form As Object, ByVal box As AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)
-        box.SetState(cell, state)
-        Raise(form, handler, box, New _DDBooleanEvents_ButtonClickEvent(cell, state))
-    End Sub
-
     Private Shared Sub Tick(ByVal form As Object)
         Raise(form, "Timer1_Tick", form, EventArgs.Empty)
     End Sub
@@ -87,12 +69,6 @@ Public Class Family44Tests
             Threading.Thread.Sleep(10)
         Loop
         Return nmc_get(entry, key, argno)
-    End Function
-
-    Private Shared Function Ini(ByVal file As String, ByVal section As String, ByVal key As String) As String
-        Dim buf As String = New String(Chr(0), 255)
-        GetPrivateProfileString(section, key, "", buf, 256, WinDir & "\" & file)
-        Return Left(buf, InStr(buf, Chr(0)) - 1)
     End Function
 
     ' Job 1: settings reach the card, Save writes 8144.ini / 8144MC.ini, a reopened screen shows them.

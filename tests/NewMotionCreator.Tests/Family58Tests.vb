@@ -7,14 +7,6 @@ Public Class Family58Tests
 
     Private Shared ReadOnly SysDir As String = StartCards()
 
-    <DllImport("libcards.so", CharSet:=CharSet.Ansi)>
-    Private Shared Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-    End Function
-
-    <DllImport("libcards.so")>
-    Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
-    End Function
-
     ' A system dir of this class's own with the marker file.
     Private Shared Function StartCards() As String
         ProgramStart.Started()
@@ -71,10 +63,6 @@ Public Class Family58Tests
         Return f
     End Function
 
-    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
-    End Sub
-
     ' A click on cell i of a DBoolean (a set of alternatives): the others go off, the state is set
     ' and its ButtonClick handler runs.
     Private Shared Sub Press(ByVal form As Object, ByVal box As AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)
@@ -101,12 +89,6 @@ Public Class Family58Tests
         Dim p As Double
         B_8158_get_position(axis, p)
         Return p
-    End Function
-
-    Private Shared Function Ini(ByVal file As String, ByVal section As String, ByVal key As String) As String
-        Dim buf As String = New String(Chr(0), 255)
-        GetPrivateProfileString(section, key, "", buf, 256, WinDir & "\" & file)
-        Return Left(buf, InStr(buf, Chr(0)) - 1)
     End Function
 
     ' The tree's 1-Axes node; the screen starts on the first axis of the last card (8) and Next Axis

@@ -8,14 +8,6 @@ Imports AxBelbeLia
 Public Class Family64Tests
     Implements IDisposable
 
-    <DllImport("libcards.so", CharSet:=CharSet.Ansi)>
-    Private Shared Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-    End Function
-
-    <DllImport("libcards.so")>
-    Private Shared Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
-    End Function
-
     Private Const Tree As String = "FENVEVIA\Motion\PCI-8164\"
     Private ReadOnly Messages As New List(Of String)
     Private ReadOnly MsgCloser As New Timer With {.Interval = 30}
@@ -53,18 +45,8 @@ Public Class Family64Tests
         SelectNode(Tree & node)
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
-    End Sub
-
     Private Shared Sub Click(ByVal form As Object, ByVal handler As String)
         Raise(form, handler, form, EventArgs.Empty)
-    End Sub
-
-    ' A click on cell i of a DBoolean: the state is set and its ButtonClick handler runs.
-    Private Shared Sub Press(ByVal form As Object, ByVal box As AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)
-        box.SetState(cell, state)
-        Raise(form, handler, box, New _DDBooleanEvents_ButtonClickEvent(cell, state))
     End Sub
 
     ' Operate64's mode buttons: cell 4 absolute, 3 relative, 2 continuous, 1 pulser, 0 home.

@@ -5,10 +5,6 @@ Public Class FamilyDB8152Tests
 
     Private Shared ReadOnly SysDir As String = StartCards()
 
-    <System.Runtime.InteropServices.DllImport("libcards.so", CharSet:=System.Runtime.InteropServices.CharSet.Ansi)>
-    Private Shared Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
-    End Function
-
     ' As MotionCreatorPro_Load does: system dir with the marker files, two cards of each family.
     Private Shared Function StartCards() As String
         ProgramStart.Started()
@@ -80,10 +76,6 @@ Public Class FamilyDB8152Tests
         bolDB8152Operate58a = True
         Return DB8152Operate58a
     End Function
-
-    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(handler, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Public).Invoke(target, args)
-    End Sub
 
     ' A click on cell i of a DBoolean: that cell alone is on and its ButtonClick handler runs.
     Private Shared Sub Press(ByVal form As Object, ByVal box As AxBelbeLia.AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)

@@ -45,4 +45,31 @@ Public Module ProgramStart
     Public Sub PressOn(ByVal c As Control, Optional ByVal Button As MouseButtons = MouseButtons.Left)
         GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {New MouseEventArgs(Button, 1, 1, 1, 0)})
     End Sub
+
+    ' What the card stand-in last received, and a test's setting of an axis's io bits.
+    <DllImport("libcards.so", CharSet:=CharSet.Ansi)>
+    Public Function nmc_get(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
+    End Function
+
+    <DllImport("libcards.so")>
+    Public Function nmc_set_io(ByVal family As Integer, ByVal card As Integer, ByVal axis As Integer, ByVal bits As Integer) As Integer
+    End Function
+
+    ' Runs a screen's handler as its event does.
+    Public Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ' A click on cell i of a DBoolean: the state is set and its ButtonClick handler runs.
+    Public Sub Press(ByVal form As Object, ByVal box As AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)
+        box.SetState(cell, state)
+        Raise(form, handler, box, New _DDBooleanEvents_ButtonClickEvent(cell, state))
+    End Sub
+
+    ' A value the screens wrote to an INI file in the system folder.
+    Public Function Ini(ByVal file As String, ByVal section As String, ByVal key As String) As String
+        Dim buf As String = New String(Chr(0), 255)
+        GetPrivateProfileString(section, key, "", buf, 256, WinDir & "\" & file)
+        Return Left(buf, InStr(buf, Chr(0)) - 1)
+    End Function
 End Module
