@@ -479,4 +479,16 @@ Module [Global]
         End Select
     End Function
 
+    ''' <summary>
+    ''' The screens' worker threads call this where they would pump window messages: only the thread
+    ''' that owns the screen pumps them (Mono's X11 crashes when a worker thread runs DoEvents); a
+    ''' worker thread yields instead.
+    ''' </summary>
+    Public Sub DoEventsOnUIThread(ByVal Screen As System.Windows.Forms.Control)
+        If Screen.IsHandleCreated AndAlso Not Screen.InvokeRequired Then
+            System.Windows.Forms.Application.DoEvents()
+        Else
+            System.Threading.Thread.Sleep(1)
+        End If
+    End Sub
 End Module

@@ -698,7 +698,7 @@ L0:
                                         Scope.AppendXY(PPdataX(RunPPdataCount), PPdataY(RunPPdataCount), 1)
                                         ' Messages are pumped after each replayed point so the
                                         ' plot redraws as it goes.
-                                        If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                        DoEventsOnUIThread(Me)
 
                                     End If
                                 Else
@@ -714,7 +714,7 @@ L0:
                                     If PPdataX(RunPPdataCount) >= Scope.XAxis.Minimum And PPdataX(RunPPdataCount) <= Scope.XAxis.Maximum And PPdataY(RunPPdataCount) >= Scope.YAxis.Minimum And PPdataY(RunPPdataCount) <= Scope.YAxis.Maximum Then
 
                                         Scope.AppendXY(PPdataX(RunPPdataCount), PPdataY(RunPPdataCount), 1)
-                                        If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                        DoEventsOnUIThread(Me)
 
                                     End If
                                     bolcenter2 = True
@@ -759,7 +759,7 @@ L0:
         Dim Is_Vmoving As Boolean
         Do
 
-            If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+            DoEventsOnUIThread(Me)
 
             If bolInRWData = False Then
 
@@ -870,7 +870,7 @@ L0:
 
         Do
 
-            If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+            DoEventsOnUIThread(Me)
 
             If bolInRWData = False Then
                 ' RunButton is cleared only on the failed checks below. After a successful start,

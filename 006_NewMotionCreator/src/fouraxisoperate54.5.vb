@@ -18,7 +18,7 @@ Partial Friend Class fouraxisoperate54
 		Dim y As Integer
 
 runthread0:
-		If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+		DoEventsOnUIThread(Me)
 		' While this is set no move sequence starts. It is not checked again once an inner loop is
 		' running.
 		If bolInRWData Then GoTo loopthread0
@@ -38,7 +38,7 @@ clockwise_single_repeat_0:
 				If in_move(y) <= 0 Then
 					GoTo clockwise_single_out_repeat0
 				End If
-				If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+				DoEventsOnUIThread(Me)
 				
 				' Only a return of 0 counts as motion finished. Any other value keeps the loop
 				' polling with no pause between checks.
@@ -142,7 +142,7 @@ Counter_clockwise_single_repeat_0:
 				If in_move(y) <= 0 Then
 					GoTo Counter_clockwise_single_out_repeat_0
 				End If
-				If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+				DoEventsOnUIThread(Me)
 				
 				cr = PCI_8154.B_8154_motion_done(intChoiceAxisNoa(y))
 				If cr = 0 And cw = 2 Then 'clockwise
@@ -227,7 +227,7 @@ Counter_clockwise_single_repeat0:
 				If in_move(y) <= 0 Then
 					GoTo Counter_clockwise_single_out_repeat0
 				End If
-				If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+				DoEventsOnUIThread(Me)
 				
 				cr = PCI_8154.B_8154_motion_done(intChoiceAxisNoa(y))
 				If cr = 0 And cw = 2 Then 'clockwise
@@ -314,7 +314,7 @@ Counter_clockwise_single_repeat1:
 				If in_move(y) <= 0 Then
 					GoTo Counter_clockwise_single_out_repeat1
 				End If
-				If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+				DoEventsOnUIThread(Me)
 				
 				cr = PCI_8154.B_8154_motion_done(intChoiceAxisNoa(y))
 				If cr = 0 And cw = 2 Then 'clockwise

@@ -22,7 +22,7 @@ Partial Friend Class fouraxisoperate58
 		' This loop never ends. When idle it yields with DoEvents and sleeps 100 ms, so a start
 		' request is picked up within about that time.
 		While (1)
-			If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+			DoEventsOnUIThread(Me)
 			' While bolInRWData is True, the whole check is skipped for this pass. Thread3_go must
 			' be 1 before any leg cycle starts.
 			If Not bolInRWData Then
@@ -45,7 +45,7 @@ Partial Friend Class fouraxisoperate58
 							' inside, Thread3_go and bolInRWData are not read again, so only
 							' in_move can stop the cycle.
 							While in_move(axis_index) > 0
-								If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+								DoEventsOnUIThread(Me)
 								' Only a motion_done result of 0 advances the cycle. Any other
 								' value keeps polling, with DoEvents between reads.
 								ck = B_8158_motion_done(CShort(intChoiceAxisNoa(axis_index)))
@@ -138,7 +138,7 @@ Partial Friend Class fouraxisoperate58
 						ElseIf intSelectedIndexa(axis_index) = 1 Then 
 							cp = 2
 							While in_move(axis_index) > 0
-								If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+								DoEventsOnUIThread(Me)
 								ck = B_8158_motion_done(CShort(intChoiceAxisNoa(axis_index)))
 								If ck = 0 And cp = 2 Then
 									If in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) > 0 Then
@@ -213,7 +213,7 @@ Partial Friend Class fouraxisoperate58
 						' leg goes to abs2.
 						cp = 1
 						While in_move(axis_index) > 0
-							If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+							DoEventsOnUIThread(Me)
 							ck = B_8158_motion_done(CShort(intChoiceAxisNoa(axis_index)))
 							If ck = 0 And cp = 2 Then
 								If in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) > 0 Then
@@ -290,7 +290,7 @@ Partial Friend Class fouraxisoperate58
 						' negated distance.
 						cp = 1
 						While in_move(axis_index) > 0
-							If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+							DoEventsOnUIThread(Me)
 							ck = B_8158_motion_done(CShort(intChoiceAxisNoa(axis_index)))
 							If ck = 0 And cp = 2 Then
 								If in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) > 0 Then

@@ -25,7 +25,7 @@ Partial Friend Class fouraxisoperate58
 
             ' DoEvents lets form events run inside this loop. Those events can change the flags
             ' and arrays read below.
-            If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+            DoEventsOnUIThread(Me)
 
 			' While bolInRWData is True no stroke is issued. The outer loop only idles.
 			If bolInRWData = False Then
@@ -55,7 +55,7 @@ Partial Friend Class fouraxisoperate58
                             Do While in_move(i) > 0
                                 ' This inner loop does not sleep. It polls the card as fast as
                                 ' DoEvents returns until in_move(i) drops to 0 or below.
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 ret = B_8158_motion_done(intChoiceAxisNoa(i))
                                 ' con_cou picks the next target. With 2 the next stroke goes to
                                 ' abs1 and con_cou becomes 1. With 1 it goes to abs2 and con_cou
@@ -152,7 +152,7 @@ Partial Friend Class fouraxisoperate58
                             ' +rel.
                             con_cou = 2
                             Do While in_move(i) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 ret = B_8158_motion_done(intChoiceAxisNoa(i))
                                 If ret = 0 And con_cou = 2 Then
                                     If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -231,7 +231,7 @@ Partial Friend Class fouraxisoperate58
                             ' targets abs2.
                             con_cou = 1
                             Do While in_move(i) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 ret = B_8158_motion_done(intChoiceAxisNoa(i))
                                 If ret = 0 And con_cou = 2 Then
                                     If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -303,7 +303,7 @@ Partial Friend Class fouraxisoperate58
                             ' Same relative cycle as above, but the first stroke uses -rel.
                             con_cou = 1
                             Do While in_move(i) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 ret = B_8158_motion_done(intChoiceAxisNoa(i))
                                 If ret = 0 And con_cou = 2 Then
                                     If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then

@@ -46,7 +46,7 @@ Partial Friend Class fouraxisoperate58
         ' while idle.
         While (1)
             ' Pumps pending messages for this thread before each check.
-            If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+            DoEventsOnUIThread(Me)
             '在处理读取PCI-8392(H)界面数据时,不能执行该程序(3-5ms)
             If bolInRWData = False Then
 
@@ -72,7 +72,7 @@ Partial Friend Class fouraxisoperate58
                         ' in_move(j) is set to 0. While in_move(j) is 2, no branch matches and the
                         ' loop keeps polling without starting a leg.
                         While in_move(j) > 0
-                            If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                            DoEventsOnUIThread(Me)
                             ' A return of 0 is treated as the axis having finished. Any other
                             ' value just polls again.
                             ch = PCI_8158.B_8158_motion_done(intChoiceAxisNoa(j))
@@ -174,7 +174,7 @@ Partial Friend Class fouraxisoperate58
                         ' round trip returns to the start. For example, rel = 200 gives 0 to 200
                         ' to 0.
                         While in_move(j) > 0
-                            If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                            DoEventsOnUIThread(Me)
                             ch = PCI_8158.B_8158_motion_done(intChoiceAxisNoa(j))
                             If ch = 0 And cm = 2 Then
                                 If in_move(j) = 1 And Single_axis_move_delay(intChoiceAxisNoa(j)) > 0 Then
@@ -264,7 +264,7 @@ Partial Friend Class fouraxisoperate58
                         ' Starting with cm = 1 makes the first leg go to abs2 instead of abs1.
                         ' After that, the cycle alternates exactly as above.
                         While in_move(j) > 0
-                            If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                            DoEventsOnUIThread(Me)
                             ch = PCI_8158.B_8158_motion_done(intChoiceAxisNoa(j))
 
                             If ch = 0 And cm = 2 Then
@@ -336,7 +336,7 @@ Partial Friend Class fouraxisoperate58
                         cm = 1
                         ' Starting with cm = 1 makes the first leg -rel, then +rel, and so on.
                         While in_move(j) > 0
-                            If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                            DoEventsOnUIThread(Me)
                             ch = PCI_8158.B_8158_motion_done(intChoiceAxisNoa(j))
                             If ch = 0 And cm = 2 Then
                                 If in_move(j) = 1 And Single_axis_move_delay(intChoiceAxisNoa(j)) > 0 Then

@@ -23,7 +23,7 @@ Partial Friend Class fouraxisoperate64
 		Dim i, time_done As Integer
 		Dim atime, position As Double
 		Do
-			If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+			DoEventsOnUIThread(Me)
 			' While bolInRWData is True the pass is skipped and only the 50 ms sleep runs.
 			If bolInRWData = False Then
 
@@ -54,7 +54,7 @@ Partial Friend Class fouraxisoperate64
 								' DoEvents lets form events run during this busy poll. Anything
 								' that sets in_move(i) to 0 stops the test after the current
 								' check.
-								If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+								DoEventsOnUIThread(Me)
 
 								bx = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 
@@ -178,7 +178,7 @@ Partial Friend Class fouraxisoperate64
 							cd = 2
 							Do While in_move(i) > 0
 
-								If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+								DoEventsOnUIThread(Me)
 
 								bx = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 
@@ -290,7 +290,7 @@ Partial Friend Class fouraxisoperate64
 							cd = 1
 							Do While in_move(i) > 0
 
-								If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+								DoEventsOnUIThread(Me)
 
 								bx = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 
@@ -401,7 +401,7 @@ Partial Friend Class fouraxisoperate64
 							cd = 1
 							Do While in_move(i) > 0
 
-								If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+								DoEventsOnUIThread(Me)
 
 								bx = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 

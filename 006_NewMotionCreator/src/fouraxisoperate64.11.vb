@@ -21,7 +21,7 @@ Partial Friend Class fouraxisoperate64
         Static enablereverse_buttonend As Integer
         ' Endless loop: the method leaves only when its thread ends.
         While (1)
-            If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+            DoEventsOnUIThread(Me)
             If bolInRWData = False Then
                 ' Thread3_plus is sampled once per outer pass. A change made while a session is
                 ' running takes effect only after in_move drops to 0.
@@ -41,7 +41,7 @@ Partial Friend Class fouraxisoperate64
                             ' The session lasts until in_move(axis) is set to 0 elsewhere. This
                             ' inner loop has no sleep of its own and polls continuously.
                             While in_move(axis) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 ' Leg handling below runs only on passes where B_8164_motion_done
                                 ' returns 0. Any other value just polls again.
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
@@ -136,7 +136,7 @@ Partial Friend Class fouraxisoperate64
                         ElseIf intSelectedIndexa(axis) = 1 Then
                             enablereverse_buttonend = 2
                             While in_move(axis) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then
@@ -215,7 +215,7 @@ Partial Friend Class fouraxisoperate64
                         If intSelectedIndexa(axis) = 0 Then
                             enablereverse_buttonend = 1
                             While in_move(axis) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then
@@ -290,7 +290,7 @@ Partial Friend Class fouraxisoperate64
                         ElseIf intSelectedIndexa(axis) = 1 Then
                             enablereverse_buttonend = 1
                             While in_move(axis) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 i = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(axis))
                                 If i = 0 And enablereverse_buttonend = 2 Then
                                     If in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) > 0 Then

@@ -20,7 +20,7 @@ Partial Friend Class fouraxisoperate64
         While 1
             ' Pumps pending window messages for the calling thread, so a form running this loop
             ' stays responsive.
-            If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+            DoEventsOnUIThread(Me)
             If bolInRWData = True Then
             Else
                 ii = Thread0_plus
@@ -39,7 +39,7 @@ Partial Friend Class fouraxisoperate64
                             ' If in_move(0) is already 0 here, no move is started. The inner loop
                             ' has no sleep of its own and polls as fast as DoEvents returns.
                             Do While in_move(ii0) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 ' Asked on every pass. While this returns nonzero, neither branch
                                 ' runs.
                                 bw = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(ii0))
@@ -141,7 +141,7 @@ Partial Friend Class fouraxisoperate64
                             ' Relative mode. The direction comes from the sign of the distance
                             ' instead of a position read.
                             Do While in_move(ii0) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 bw = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(ii0))
                                 If bw = 0 And cc = 2 Then
                                     If in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) > 0 Then
@@ -223,7 +223,7 @@ Partial Friend Class fouraxisoperate64
                             'WZSD模式
                             cc = 1
                             Do While in_move(ii0) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 bw = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(ii0))
                                 If bw = 0 And cc = 2 Then
                                     If in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) > 0 Then
@@ -301,7 +301,7 @@ Partial Friend Class fouraxisoperate64
                             ' Relative mode starting with the return leg. The first move is -rel,
                             ' followed by +rel.
                             Do While in_move(ii0) > 0
-                                If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+                                DoEventsOnUIThread(Me)
                                 bw = PCI_8164.B_8164_motion_done(intChoiceAxisNoa(ii0))
                                 If bw = 0 And cc = 2 Then
                                     If in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) > 0 Then

@@ -32,7 +32,7 @@ Partial Class twoaxisoperate58
 Thread_repeat_mode_0L19: 
 		' Pumps pending window messages so handlers can change the flags read below before this
 		' pass looks at them.
-		If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+		DoEventsOnUIThread(Me)
 		' While bolInRWData is set no cycle starts. The flag is read only here, so setting it
 		' during a running cycle does not interrupt that cycle.
 		If bolInRWData Then GoTo Thread_repeat_mode_0L20
@@ -60,7 +60,7 @@ Thread_repeat_mode_0L19:
 				' and 3 means the next leg may start. Setting it to 0 or below ends the cycle.
 				' This inner loop has no sleep, so it polls as fast as DoEvents returns.
 				Do While in_move(int_move_start) > 0
-					If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+					DoEventsOnUIThread(Me)
 					' CShort throws OverflowException for an axis number above 32767. Dwell and
 					' the next leg happen only on passes where motion_done returns 0. Other return
 					' values just poll again.
@@ -151,7 +151,7 @@ Thread_repeat_mode_0L19:
 			ElseIf intSelectedIndexa(int_move_start) = 1 Then 
 				i = 2
 				Do While in_move(int_move_start) > 0
-					If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+					DoEventsOnUIThread(Me)
 					i_rtn = B_8158_motion_done(CShort(intChoiceAxisNoa(int_move_start)))
 					If i_rtn = 0 And i = 2 Then
 						If in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) > 0 Then
@@ -222,7 +222,7 @@ Thread_repeat_mode_0L19:
 			If intSelectedIndexa(int_move_start) = 0 Then
 				i = 1
 				Do While in_move(int_move_start) > 0
-					If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+					DoEventsOnUIThread(Me)
 					i_rtn = B_8158_motion_done(CShort(intChoiceAxisNoa(int_move_start)))
 					If i_rtn = 0 And i = 2 Then
 						If in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) > 0 Then
@@ -293,7 +293,7 @@ Thread_repeat_mode_0L19:
 			ElseIf intSelectedIndexa(int_move_start) = 1 Then 
 				i = 1
 				Do While in_move(int_move_start) > 0
-					If IsHandleCreated AndAlso Not InvokeRequired Then System.Windows.Forms.Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+					DoEventsOnUIThread(Me)
 					i_rtn = B_8158_motion_done(CShort(intChoiceAxisNoa(int_move_start)))
 					If i_rtn = 0 And i = 2 Then
 						If in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) > 0 Then

@@ -23,7 +23,7 @@ Partial Friend Class twoaxisoperate64
 		
 		Do While True
 			
-			If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+			DoEventsOnUIThread(Me)
 			
 			' While a read or write is in progress, no motion step is taken, but the 50 ms sleep
 			' still runs.
@@ -47,7 +47,7 @@ Partial Friend Class twoaxisoperate64
 						' then. in_move(0) = 1 means a move has been issued and is awaited, 3
 						' means the next move may be issued, and 0 stops the cycle.
 						Do While in_move(i) > 0
-							If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+							DoEventsOnUIThread(Me)
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							' Only a motion_done status of 0 advances the cycle. Any other status
 							' just loops again after DoEvents.
@@ -144,7 +144,7 @@ Partial Friend Class twoaxisoperate64
 					ElseIf intSelectedIndexa(i) = 1 Then  'PR
 						profile_type = 2
 						Do While in_move(i) > 0
-							If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+							DoEventsOnUIThread(Me)
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -226,7 +226,7 @@ Partial Friend Class twoaxisoperate64
 					If intSelectedIndexa(i) = 0 Then 'CN
 						profile_type = 1
 						Do While in_move(i) > 0
-							If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+							DoEventsOnUIThread(Me)
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
@@ -305,7 +305,7 @@ Partial Friend Class twoaxisoperate64
 						' then by +rel.
 						profile_type = 1
 						Do While in_move(i) > 0
-							If IsHandleCreated AndAlso Not InvokeRequired Then Application.DoEvents() Else System.Threading.Thread.Sleep(1)
+							DoEventsOnUIThread(Me)
 							a_time_status = PCI_8164.B_8164_motion_done(CShort(intChoiceAxisNoa(i)))
 							If a_time_status = 0 And profile_type = 2 Then
 								If in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) > 0 Then
