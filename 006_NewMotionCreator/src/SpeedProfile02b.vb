@@ -2,15 +2,20 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' The speed profile window that Operate02's "Show Speed_Profile" button shows and closes.
+''' The speed profile window that Operate02's "Show Speed_Profile" button shows and closes: the start and
+''' maximum velocity, acceleration and deceleration times (and S-curve parts) of the selected axis.
 ''' </summary>
 Friend Class SpeedProfile02b
     Inherits System.Windows.Forms.Form
     Private Shared m_vb6FormDefInstance As SpeedProfile02b
+    Private Shared m_InitializingDefInstance As Boolean
+    Public WithEvents Label1 As System.Windows.Forms.Label
     Public Shared Property DefInstance() As SpeedProfile02b
         Get
             If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
                 m_vb6FormDefInstance = New SpeedProfile02b()
+                m_InitializingDefInstance = False
             End If
             DefInstance = m_vb6FormDefInstance
         End Get
@@ -20,7 +25,27 @@ Friend Class SpeedProfile02b
     End Property
     Public Sub New()
         MyBase.New()
+        If m_vb6FormDefInstance Is Nothing Then
+            If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
+        End If
+        Label1 = New System.Windows.Forms.Label()
+        Label1.Location = New System.Drawing.Point(12, 12)
+        Label1.Size = New System.Drawing.Size(300, 130)
+        Me.Controls.Add(Label1)
+        Me.ClientSize = New System.Drawing.Size(324, 154)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.TopMost = True
         Me.Text = "PCI-8102 Speed Profile"
-        Me.ClientSize = New System.Drawing.Size(400, 300)
+    End Sub
+
+    Private Sub SpeedProfile02b_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Me.Text = "PCI-8102 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
+        Label1.Text = "Start Velocity = " & Operate02a.Start_Velocity.Text & vbCrLf & _
+            "Maximum Velocity = " & Operate02a.Maximum_Velocity.Text & vbCrLf & _
+            "Tacc = " & Operate02a.T_Acceleration.Text & "   Tdec = " & Operate02a.T_Deceleration.Text & vbCrLf & _
+            "S-curve: " & IIf(Operate02a.grp_Single_axis_move_profile_1.Checked, "VSacc = " & Operate02a.S_Acceleration.Text & "   VSdec = " & Operate02a.S_Deceleration.Text, "off (T-curve)")
     End Sub
 End Class

@@ -315,4 +315,20 @@ Public Class Family54Tests
         Assert.True(jog.Join(3000))
         Assert.True(inter.Join(3000))
     End Sub
+
+    ' Issue 18: the speed profile window shows the opener's speeds and times; closing it resets
+    ' the opener's caption.
+    <Fact>
+    Public Sub Operate54_SpeedProfileShowsTheOpenersProfile()
+        Operate54a = Opens(New Operate54())
+        Dim f = Operate54a
+        f.Start_Velocity.Text = "1234"
+        Raise(f, "CMD_Speed_Profile_Click", f, EventArgs.Empty)
+        Dim p = SpeedProfile54b.DefInstance
+        Dim shown As String = String.Join(vbLf, From c As Control In p.Controls Select c.Text)
+        Assert.Contains("Start Velocity = 1234", shown)
+        Assert.Contains("Axis Number = ", p.Text)
+        p.Close()
+        Assert.Equal("Show Speed_Profile", f.CMD_Speed_Profile.Text)
+    End Sub
 End Class
