@@ -491,4 +491,27 @@ Module [Global]
             System.Threading.Thread.Sleep(1)
         End If
     End Sub
+
+    ''' <summary>
+    ''' The speed profile windows (SpeedProfile##b): one label over a fixed window, above the screens.
+    ''' </summary>
+    Public Function SpeedProfileLabel(ByVal Window As Form) As Label
+        Dim Label1 As New Label()
+        Label1.Location = New Point(12, 12)
+        Label1.Size = New Size(300, 130)
+        Window.Controls.Add(Label1)
+        Window.ClientSize = New Size(324, 154)
+        Window.FormBorderStyle = FormBorderStyle.FixedSingle
+        Window.MaximizeBox = False
+        Window.MinimizeBox = False
+        Window.StartPosition = FormStartPosition.CenterScreen
+        Window.TopMost = True
+        Return Label1
+    End Function
+
+    ''' <summary>Titles a speed profile window with the chosen card and axis and writes the profile in its label.</summary>
+    Public Sub ShowSpeedProfile(ByVal Window As Form, ByVal Label1 As Label, ByVal Model As String, ByVal StartVelocity As String, ByVal MaximumVelocity As String, ByVal Times As String, ByVal SCurve As String)
+        Window.Text = Model & " Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
+        Label1.Text = "Start Velocity = " & StartVelocity & vbCrLf & "Maximum Velocity = " & MaximumVelocity & vbCrLf & Times & vbCrLf & "S-curve: " & SCurve
+    End Sub
 End Module

@@ -28,24 +28,11 @@ Friend Class SpeedProfile32b
         If m_vb6FormDefInstance Is Nothing Then
             If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
         End If
-        Label1 = New System.Windows.Forms.Label()
-        Label1.Location = New System.Drawing.Point(12, 12)
-        Label1.Size = New System.Drawing.Size(300, 130)
-        Me.Controls.Add(Label1)
-        Me.ClientSize = New System.Drawing.Size(324, 154)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.TopMost = True
+        Label1 = SpeedProfileLabel(Me)
         Me.Text = "PCI-8132 Speed Profile"
     End Sub
 
     Private Sub SpeedProfile32b_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Me.Text = "PCI-8132 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
-        Label1.Text = "Start Velocity = " & Operate32a.Start_Velocity.Text & vbCrLf & _
-            "Maximum Velocity = " & Operate32a.Maximum_Velocity.Text & vbCrLf & _
-            "Tacc = " & Operate32a.Acceleration.Text & "   Tdec = " & Operate32a.Deceleration.Text & vbCrLf & _
-            "S-curve: " & IIf(Operate32a.Vel_S_Curve.Checked, "VSacc = " & Operate32a.S_Acceleration.Text & "   VSdec = " & Operate32a.S_Deceleration.Text, "off (T-curve)")
+        ShowSpeedProfile(Me, Label1, "PCI-8132", Operate32a.Start_Velocity.Text, Operate32a.Maximum_Velocity.Text, "Tacc = " & Operate32a.Acceleration.Text & "   Tdec = " & Operate32a.Deceleration.Text, IIf(Operate32a.Vel_S_Curve.Checked, "VSacc = " & Operate32a.S_Acceleration.Text & "   VSdec = " & Operate32a.S_Deceleration.Text, "off (T-curve)"))
     End Sub
 End Class

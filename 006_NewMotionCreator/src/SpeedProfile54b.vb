@@ -17,18 +17,9 @@ Friend Class SpeedProfile54b
 		If m_vb6FormDefInstance Is Nothing AndAlso m_InitializingDefInstance Then
 			m_vb6FormDefInstance = Me
 		End If
-		Label1 = New System.Windows.Forms.Label()
-		Label1.Location = New System.Drawing.Point(12, 12)
-		Label1.Size = New System.Drawing.Size(300, 130)
-		Me.Controls.Add(Label1)
-		Me.ClientSize = New System.Drawing.Size(324, 154)
-		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-		Me.MaximizeBox = False
-		Me.MinimizeBox = False
+		Label1 = SpeedProfileLabel(Me)
 		Me.Name = "SpeedProfile54b"
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
 		Me.Text = "8154 Speed Profile"
-		Me.TopMost = True
 	End Sub
 
 	Public Shared Property DefInstance() As SpeedProfile54b
@@ -46,11 +37,7 @@ Friend Class SpeedProfile54b
 	End Property
 
 	Private Sub SpeedProfile54b_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Me.Text = "PCI-8154 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
-		Label1.Text = "Start Velocity = " & Operate54a.Start_Velocity.Text & vbCrLf & _
-			"Maximum Velocity = " & Operate54a.Maximum_Velocity.Text & vbCrLf & _
-			"Tacc = " & Operate54a.T_Acceleration.Text & "   Tdec = " & Operate54a.T_Deceleration.Text & vbCrLf & _
-			"S-curve: " & IIf(Operate54a.grp_Single_axis_move_profile_1.Checked, "VSacc = " & Operate54a.S_Acceleration.Text & "   VSdec = " & Operate54a.S_Deceleration.Text, "off (T-curve)")
+		ShowSpeedProfile(Me, Label1, "PCI-8154", Operate54a.Start_Velocity.Text, Operate54a.Maximum_Velocity.Text, "Tacc = " & Operate54a.T_Acceleration.Text & "   Tdec = " & Operate54a.T_Deceleration.Text, IIf(Operate54a.grp_Single_axis_move_profile_1.Checked, "VSacc = " & Operate54a.S_Acceleration.Text & "   VSdec = " & Operate54a.S_Deceleration.Text, "off (T-curve)"))
 	End Sub
 
 	Private Sub SpeedProfile54b_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed

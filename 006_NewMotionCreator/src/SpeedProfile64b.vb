@@ -16,16 +16,7 @@ Friend Class SpeedProfile64b
         If m_vb6FormDefInstance Is Nothing Then
             If m_InitializingDefInstance Then m_vb6FormDefInstance = Me
         End If
-        Label1 = New System.Windows.Forms.Label()
-        Label1.Location = New System.Drawing.Point(12, 12)
-        Label1.Size = New System.Drawing.Size(300, 130)
-        Me.Controls.Add(Label1)
-        Me.ClientSize = New System.Drawing.Size(324, 154)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.TopMost = True
+        Label1 = SpeedProfileLabel(Me)
         Me.Text = "8164 Speed Profile"
     End Sub
 
@@ -44,10 +35,6 @@ Friend Class SpeedProfile64b
     End Property
 
     Private Sub SpeedProfile64b_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Me.Text = "PCI-8164 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
-        Label1.Text = "Start Velocity = " & Operate64a.Start_Velocity.Text & vbCrLf & _
-            "Maximum Velocity = " & Operate64a.Maximum_Velocity.Text & vbCrLf & _
-            "Tacc = " & Operate64a.T_Acceleration.Text & "   Tdec = " & Operate64a.T_Deceleration.Text & vbCrLf & _
-            "S-curve: " & IIf(Operate64a.grp_Single_axis_move_profile_1.Checked, "VSacc = " & Operate64a.S_Acceleration.Text & "   VSdec = " & Operate64a.S_Deceleration.Text, "off (T-curve)")
+        ShowSpeedProfile(Me, Label1, "PCI-8164", Operate64a.Start_Velocity.Text, Operate64a.Maximum_Velocity.Text, "Tacc = " & Operate64a.T_Acceleration.Text & "   Tdec = " & Operate64a.T_Deceleration.Text, IIf(Operate64a.grp_Single_axis_move_profile_1.Checked, "VSacc = " & Operate64a.S_Acceleration.Text & "   VSdec = " & Operate64a.S_Deceleration.Text, "off (T-curve)"))
     End Sub
 End Class
