@@ -289,4 +289,30 @@ Public Class Family64Tests
         Click(Operate64a, "ErrorDetectSet_Click")
         Assert.Contains("Integer Number required ", Messages)
     End Sub
+
+    ' Issue 16: the two-axis screen's AxisN Reset zeroes its axis; Servo On Low/High reach the card.
+    <Fact>
+    Public Sub TwoAxis64_ResetAndServoOn()
+        Open("Functions\2-Axes Operate")
+        Dim f = twoaxisoperate64a
+        Dim ax As Integer = intChoiceAxisNo1Of(f)
+        f.Start_Velocity_1.Text = "100"
+        f.Maximum_Velocity_1.Text = "1000"
+        f.Distance1.Text = "700"
+        Click(f, "cmd_GO_UP_1_Click")
+        f.Button1.PerformClick()
+        Dim p, t As Double, c As Integer
+        PCI_8164.B_8164_get_position(ax, p)
+        PCI_8164.B_8164_get_command(ax, c)
+        PCI_8164.B_8164_get_target_pos(ax, t)
+        Assert.Equal({0.0, 0.0, 0.0}, {p, CDbl(c), t})
+        f.grp_SVON_logic_A_0.Checked = True
+        f.grp_SVON_logic_A_1.Checked = True
+        Assert.Equal(1.0, nmc_get("B_8164_set_servo", ax, 2))
+        f.grp_SVON_logic_A_0.Checked = True
+        Assert.Equal(0.0, nmc_get("B_8164_set_servo", ax, 2))
+        f.grp_SVON_logic_B_0.Checked = True
+        f.grp_SVON_logic_B_1.Checked = True
+        Assert.Equal(1.0, nmc_get("B_8164_set_servo", ax + 1, 2))
+    End Sub
 End Class
