@@ -352,7 +352,7 @@ Partial Friend Class TwoDMotion58
             ' A diagonal jog is started only when both axes report 0 from motion_done. LastX and
             ' LastY are advanced by the same StepSize after the call, so the next diagonal press
             ' builds on the updated values.
-            Case "C_XBYF"
+            Case "C_XFYF"
                 txtfrmhelp = ""
                 txtfrmhelp = txtfrmhelp & "Jog = 1                                                                                           " & vbCrLf
                 txtfrmhelp = txtfrmhelp & "                                                                                                  " & vbCrLf

@@ -9,6 +9,7 @@ Partial Friend Class TwoDMotion58
 	Private JogType As Integer = 2
 	Private OpMode As Integer = 2
 	Private HomeSel As Integer = 0
+	Private CmdX As Double
 
 	Private Sub TwoDMotion58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
@@ -159,6 +160,47 @@ Partial Friend Class TwoDMotion58
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_YB")
 		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo2, -1)
+		End If
+	End Sub
+
+	' The diagonal keys jog X and Y together, each as its single-axis key does.
+	Private Sub C_XFYF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_XFYF")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo1, 1)
+			JogStep(intChoiceAxisNo2, 1)
+		End If
+	End Sub
+
+	Private Sub C_XBYF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYF.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_XBYF")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo1, -1)
+			JogStep(intChoiceAxisNo2, 1)
+		End If
+	End Sub
+
+	Private Sub C_XBYB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYB.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_XBYB")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo1, -1)
+			JogStep(intChoiceAxisNo2, -1)
+		End If
+	End Sub
+
+	Private Sub C_XFYB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYB.MouseDown
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If e.Button = System.Windows.Forms.MouseButtons.Right Then
+			frmhelp_txt("C_XFYB")
+		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
+			JogStep(intChoiceAxisNo1, 1)
 			JogStep(intChoiceAxisNo2, -1)
 		End If
 	End Sub
@@ -363,6 +405,32 @@ L0:
 		B_8158_sd_stop(intChoiceAxisNo1, Two_axis_circular_move_time_dec(intChoiceCardNo1))
 		B_8158_sd_stop(intChoiceAxisNo2, Two_axis_circular_move_time_dec(intChoiceCardNo1))
 	End Sub
+
+	' The Run and Stop keys are push keys: released, they go dark again.
+	Private Sub DBoolean2_MouseUpEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseUpEvent) Handles DBoolean2.MouseUpEvent
+		DBoolean2.SetState(0, 0)
+	End Sub
+
+	Private Sub DBoolean1_MouseUpEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseUpEvent) Handles DBoolean1.MouseUpEvent
+		DBoolean1.SetState(0, 0)
+	End Sub
+
+	' Entering the Motion Graph page puts the current X/Y position on the plot at once (as
+	' TwoDMotion32 does); the timer adds the path from there.
+	Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
+		Dim CurPosX, CurPosY As Double
+		If Not DefInstance.IsInitializing Then Exit Sub
+		If SSTab1.SelectedIndex = 1 Then
+			B_8158_get_position(intChoiceAxisNo1, CurPosX)
+			B_8158_get_position(intChoiceAxisNo2, CurPosY)
+			Scope.AppendXY(CurPosX / 1000, CurPosY / 1000, 0)
+		End If
+	End Sub
+
+	' The X command shown is kept as a number (as TwoDMotion54 keeps it); other text leaves the last one.
+	Private Sub T_CmdX_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_CmdX.TextChanged
+		If IsNumeric(T_CmdX.Text) = True Then CmdX = CDbl(T_CmdX.Text)
+	End Sub
 	Private Sub JogEnd(ByVal axis As Integer)
 		If JogType = 2 Then B_8158_sd_stop(axis, 0.1)
 	End Sub
@@ -380,6 +448,26 @@ L0:
 	End Sub
 
 	Private Sub C_YB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YB.MouseUp
+		JogEnd(intChoiceAxisNo2)
+	End Sub
+
+	Private Sub C_XFYF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseUp
+		JogEnd(intChoiceAxisNo1)
+		JogEnd(intChoiceAxisNo2)
+	End Sub
+
+	Private Sub C_XBYF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYF.MouseUp
+		JogEnd(intChoiceAxisNo1)
+		JogEnd(intChoiceAxisNo2)
+	End Sub
+
+	Private Sub C_XBYB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYB.MouseUp
+		JogEnd(intChoiceAxisNo1)
+		JogEnd(intChoiceAxisNo2)
+	End Sub
+
+	Private Sub C_XFYB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYB.MouseUp
+		JogEnd(intChoiceAxisNo1)
 		JogEnd(intChoiceAxisNo2)
 	End Sub
 

@@ -312,4 +312,32 @@ Public Class Family58Tests
         f.Home_Forward.PerformClick()
         Assert.Equal(0.0, Position(8))
     End Sub
+
+    ' Issue 16: the diagonal jog keys move X and Y together (a step, or a continuous jog that their
+    ' release stops); the Run and Stop keys go dark when released.
+    <Fact>
+    Public Sub TwoD58_DiagonalJogAndKeyRelease()
+        SelectNode("FENVEVIA\Motion\PCI-8158\Functions\2D-Motion")
+        Dim f = TwoDMotion58a
+        Opened.Add(f)
+        Dim release = Sub(c As Control) GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        f.B_IJog.Checked = True
+        f.T_Step.Text = "30"
+        Dim x As Double = Position(8), y As Double = Position(9)
+        PressOn(f.C_XBYF)
+        Assert.Equal({x - 30.0, y + 30.0}, {Position(8), Position(9)})
+        f.B_CJog.Checked = True
+        PressOn(f.C_XFYB)
+        Dim vx, vy As Double
+        B_8158_get_current_speed(8, vx)
+        B_8158_get_current_speed(9, vy)
+        Assert.True(vx > 0 And vy < 0)
+        release(f.C_XFYB)
+        B_8158_get_current_speed(8, vx)
+        B_8158_get_current_speed(9, vy)
+        Assert.Equal({0.0, 0.0}, {vx, vy})
+        PressOn(f.DBoolean2)
+        release(f.DBoolean2)
+        Assert.Equal(0, CInt(f.DBoolean2.GetState(0)))
+    End Sub
 End Class
