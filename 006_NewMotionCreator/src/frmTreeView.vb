@@ -157,7 +157,6 @@ Public Class frmTreeView
             TreeView1.SelectedNode = NewNodeCardFuncNode8132
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
-            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Four axes per card. Card 2 has Axis 8 to 11.
@@ -184,6 +183,7 @@ Public Class frmTreeView
             MakeItemSameRoot("1-Axes Operate", 6)
             MakeItemSameRoot("2-Axes Operate", 6)
             MakeItemSameRoot("4-Axes Operate", 6)
+            MakeItemSameRoot("2D-Motion", 6)
         End If
 
         ' Init Tree
@@ -565,18 +565,6 @@ Public Class frmTreeView
                         twoaxisoperate32a.Show()
                     End If
                     boltwoaxisoperate32a = True
-                ElseIf (TreeViewCardNo = "2D-Motion") Then
-                    'TwoDMotion32
-                    If bolTwoDMotion32a Then
-                        TwoDMotion32a.Show()
-                    Else
-                        TwoDMotion32a = New TwoDMotion32()
-                        TwoDMotion32a.MdiParent = frmTreeView0.MdiParent
-                        TwoDMotion32a.Location = New Point(260, 0)
-                        TwoDMotion32a.Size = New Size(760, 650)
-                        TwoDMotion32a.Show()
-                    End If
-                    bolTwoDMotion32a = True
                 Else
                     'Pic32
                     If bolfrmPic32a Then
@@ -639,6 +627,18 @@ Public Class frmTreeView
                         fouraxisoperate34a.Show()
                     End If
                     bolfouraxisoperate34a = True
+                ElseIf (TreeViewCardNo = "2D-Motion") Then
+                    'TwoDMotion32
+                    If bolTwoDMotion32a Then
+                        TwoDMotion32a.Show()
+                    Else
+                        TwoDMotion32a = New TwoDMotion32()
+                        TwoDMotion32a.MdiParent = frmTreeView0.MdiParent
+                        TwoDMotion32a.Location = New Point(260, 0)
+                        TwoDMotion32a.Size = New Size(760, 650)
+                        TwoDMotion32a.Show()
+                    End If
+                    bolTwoDMotion32a = True
                 Else
                     'Pic34
                     If bolfrmPic34a Then

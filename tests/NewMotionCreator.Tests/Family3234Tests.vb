@@ -274,7 +274,7 @@ Public Class Family3234Tests
 
     <Fact>
     Public Sub TwoDMotion32_LineMoveEndsAtCommandAndIsPlotted()
-        Choose("PCI-8132", 2, 0, 0)
+        Choose("PCI-8134", 4, 0, 0)
         TwoDMotion32a = New TwoDMotion32()
         Dim f As TwoDMotion32 = TwoDMotion32a
         f.Show()
@@ -300,5 +300,14 @@ Public Class Family3234Tests
         Pci_8134.get_position(2, x)
         Assert.Equal(0.0, x)
         f.Close()
+    End Sub
+
+    ' Issue 16: the 2D-Motion screen drives the 8134's axes, so it opens from the 8134's Functions.
+    <Fact>
+    Public Sub TwoDMotion32_OpensFromThe8134Functions()
+        Assert.Null(FindNode(frmTreeView0.TreeView1.Nodes, "FENVEVIA\Motion\PCI-8132\Functions\2D-Motion"))
+        SelectNode("FENVEVIA\Motion\PCI-8134\Functions\2D-Motion")
+        Assert.True(bolTwoDMotion32a And TwoDMotion32a.Visible)
+        SelectNode("FENVEVIA\Motion\PCI-8134")
     End Sub
 End Class
