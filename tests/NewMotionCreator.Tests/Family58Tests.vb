@@ -312,4 +312,20 @@ Public Class Family58Tests
         f.Home_Forward.PerformClick()
         Assert.Equal(0.0, Position(8))
     End Sub
+
+    ' Every bank shows all its cells: a click on the top cell of the DO bank sets output bit 7.
+    ' The mode row is a radio group: after Next Axis only the new axis's mode (absolute) is lit.
+    <Fact>
+    Public Sub Operate58_DoBankHasAllCells_NextAxisLightsOneMode()
+        Dim f = OpenOperate(8)
+        Dim outputs As Integer
+        PressOn(f.DO_B_Set)
+        B_8158_get_gpio_output(1, outputs)
+        Assert.Equal(128, outputs And 128)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
+        Raise(f, "Next_Axis_Click", f, EventArgs.Empty)
+        Assert.Equal(1, Enumerable.Range(0, 5).Count(Function(i) f.DBoolean1.GetState(CShort(i)) <> 0))
+        Assert.Equal("Move to Position1", f.Play_Key1.Text)
+    End Sub
+
 End Class
