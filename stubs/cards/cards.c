@@ -8,7 +8,7 @@
  *
  * Plain behaviour, no canned answers: per family, card and axis it keeps what was set and gives
  * it back. Moves (absolute, relative, line, arc) and home end at once at their end point (home
- * at 0); a velocity move reports its speed until a stop. motion_done follows each family's
+ * at 0); a velocity move reports its speed, without sign, until a stop. motion_done follows each family's
  * convention as its callers read it: 8132/8134 nonzero when done; 8102/8154/8158/8164/8174 0
  * when stopped (12, "at FH speed", while a velocity move runs); 8144 through its ByRef status.
  * initial reports the cards: a count (8132, 8134 W_8134_InitialA, 8164) or a card-id bit mask
@@ -136,7 +136,7 @@ static int vmove(int f, int axis, double speed)
 {
     axis_t *a = ax(f, axis);
     if (!a) return ERR_AXIS;
-    a->speed = speed;
+    a->speed = fabs(speed);
     a->moving = 1;
     return 0;
 }
@@ -145,7 +145,7 @@ static int vchange(int f, int axis, double speed)
 {
     axis_t *a = ax(f, axis);
     if (!a) return ERR_AXIS;
-    if (a->moving) a->speed = speed;
+    if (a->moving) a->speed = fabs(speed);
     return 0;
 }
 

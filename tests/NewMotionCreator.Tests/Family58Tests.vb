@@ -328,4 +328,14 @@ Public Class Family58Tests
         Assert.Equal("Move to Position1", f.Play_Key1.Text)
     End Sub
 
+    ' The card reports the speed without sign: a backward continuous move shows 2500.
+    <Fact>
+    Public Sub Operate58_BackwardMoveShowsSpeedWithoutSign()
+        Dim f = OpenOperate(13)
+        f.Maximum_Velocity.Text = "2500"
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 1)
+        Raise(f, "Timer1_Tick", f, EventArgs.Empty)
+        Assert.Equal(2500.0, CDbl(f.Show_Vel.Text))
+    End Sub
 End Class
