@@ -328,10 +328,11 @@ Public Class Family58Tests
         Assert.Equal({x - 30.0, y + 30.0}, {Position(8), Position(9)})
         f.B_CJog.Checked = True
         PressOn(f.C_XFYB)
+        Assert.True(nmc_get("B_8158_sv_move", 8, 3) > 0 And nmc_get("B_8158_sv_move", 9, 3) < 0)
         Dim vx, vy As Double
         B_8158_get_current_speed(8, vx)
         B_8158_get_current_speed(9, vy)
-        Assert.True(vx > 0 And vy < 0)
+        Assert.True(vx > 0 And vy > 0)
         release(f.C_XFYB)
         B_8158_get_current_speed(8, vx)
         B_8158_get_current_speed(9, vy)
@@ -339,5 +340,31 @@ Public Class Family58Tests
         PressOn(f.DBoolean2)
         release(f.DBoolean2)
         Assert.Equal(0, CInt(f.DBoolean2.GetState(0)))
+    End Sub
+
+    ' Every bank shows all its cells: a click on the top cell of the DO bank sets output bit 7.
+    ' The mode row is a radio group: after Next Axis only the new axis's mode (absolute) is lit.
+    <Fact>
+    Public Sub Operate58_DoBankHasAllCells_NextAxisLightsOneMode()
+        Dim f = OpenOperate(8)
+        Dim outputs As Integer
+        PressOn(f.DO_B_Set)
+        B_8158_get_gpio_output(1, outputs)
+        Assert.Equal(128, outputs And 128)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
+        Raise(f, "Next_Axis_Click", f, EventArgs.Empty)
+        Assert.Equal(1, Enumerable.Range(0, 5).Count(Function(i) f.DBoolean1.GetState(CShort(i)) <> 0))
+        Assert.Equal("Move to Position1", f.Play_Key1.Text)
+    End Sub
+
+    ' The card reports the speed without sign: a backward continuous move shows 2500.
+    <Fact>
+    Public Sub Operate58_BackwardMoveShowsSpeedWithoutSign()
+        Dim f = OpenOperate(13)
+        f.Maximum_Velocity.Text = "2500"
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 0, 1)
+        Raise(f, "Timer1_Tick", f, EventArgs.Empty)
+        Assert.Equal(2500.0, CDbl(f.Show_Vel.Text))
     End Sub
 End Class
