@@ -344,16 +344,16 @@ Exit_Renamed:
     Private Sub DisplayData()
 
 
-        ' With Option Strict Off the Integer mode converts to Boolean, so any nonzero value checks
+        ' With Option Strict Off the Byte mode converts to Boolean, so any nonzero value checks
         ' the ON button.
         Repeat_Mode_ON_11.Checked = Repeat_Mode(intChoiceAxisNo1)
-        Repeat_Mode_OFF_11.Checked = Not Repeat_Mode(intChoiceAxisNo1)
+        Repeat_Mode_OFF_11.Checked = Not CBool(Repeat_Mode(intChoiceAxisNo1))
 
         Vel_S_Curve_1.Checked = Curve_Mode(intChoiceAxisNo1)
-        Vel_T_Curve_1.Checked = Not Curve_Mode(intChoiceAxisNo1)
+        Vel_T_Curve_1.Checked = Not CBool(Curve_Mode(intChoiceAxisNo1))
 
         grp_SVON_logic_A_0.Checked = SVON_State(intChoiceAxisNo1)
-        grp_SVON_logic_A_1.Checked = Not SVON_State(intChoiceAxisNo1)
+        grp_SVON_logic_A_1.Checked = Not CBool(SVON_State(intChoiceAxisNo1))
 
         Distance1.Text = Str(OM_Distance(intChoiceAxisNo1))
 
@@ -383,13 +383,13 @@ Exit_Renamed:
         End If
 
         Repeat_Mode_ON_2.Checked = Repeat_Mode(intChoiceAxisNo2)
-        Repeat_Mode_OFF_2.Checked = Not Repeat_Mode(intChoiceAxisNo2)
+        Repeat_Mode_OFF_2.Checked = Not CBool(Repeat_Mode(intChoiceAxisNo2))
 
         Vel_S_Curve_2.Checked = Curve_Mode(intChoiceAxisNo2)
-        Vel_T_Curve_2.Checked = Not Curve_Mode(intChoiceAxisNo2)
+        Vel_T_Curve_2.Checked = Not CBool(Curve_Mode(intChoiceAxisNo2))
 
         grp_SVON_logic_B_0.Checked = SVON_State(intChoiceAxisNo2)
-        grp_SVON_logic_B_1.Checked = Not SVON_State(intChoiceAxisNo2)
+        grp_SVON_logic_B_1.Checked = Not CBool(SVON_State(intChoiceAxisNo2))
 
         Distance2.Text = Str(OM_Distance(intChoiceAxisNo2))
 
