@@ -16,13 +16,13 @@ Partial Friend Class Config44
                     ' Subtracting (x And mask) clears the bit only when it is set. For example,
                     ' &H6000 - (&H6000 And &H2000) = &H4000. If the bit is already clear, nothing
                     ' is subtracted.
-                    di_int_factor(intChoiceAxisNo) = di_int_factor(intChoiceAxisNo) - (di_int_factor(intChoiceAxisNo) And di_subDelete)
+                    di_int_factor(intChoiceCardNo) = di_int_factor(intChoiceCardNo) - (di_int_factor(intChoiceCardNo) And di_subDelete)
                 ElseIf grp_di_int_factor_13.CheckState = System.Windows.Forms.CheckState.Checked Then
-                    di_int_factor(intChoiceAxisNo) = di_int_factor(intChoiceAxisNo) Or di_subDelete
+                    di_int_factor(intChoiceCardNo) = di_int_factor(intChoiceCardNo) Or di_subDelete
                 End If
-                ' The whole mask for the axis is sent, so the other bits go out with their stored
+                ' The whole mask for the card is sent, so the other bits go out with their stored
                 ' values. An Indeterminate state changes no bit but still sends the mask.
-                B_8144_set_gpio_interrupt_factor(intChoiceAxisNo, di_int_factor(intChoiceAxisNo))
+                B_8144_set_gpio_interrupt_factor(intChoiceCardNo, di_int_factor(intChoiceCardNo))
             End If
         End If
     End Sub
@@ -32,11 +32,11 @@ Partial Friend Class Config44
             If check1_flag <> 1 Then
                 Dim di_subDelete As Integer = &H4000
                 If grp_di_int_factor_14.CheckState = System.Windows.Forms.CheckState.Unchecked Then  'Unchecked
-                    di_int_factor(intChoiceAxisNo) = di_int_factor(intChoiceAxisNo) - (di_int_factor(intChoiceAxisNo) And di_subDelete)
+                    di_int_factor(intChoiceCardNo) = di_int_factor(intChoiceCardNo) - (di_int_factor(intChoiceCardNo) And di_subDelete)
                 ElseIf grp_di_int_factor_14.CheckState = System.Windows.Forms.CheckState.Checked Then
-                    di_int_factor(intChoiceAxisNo) = di_int_factor(intChoiceAxisNo) Or di_subDelete
+                    di_int_factor(intChoiceCardNo) = di_int_factor(intChoiceCardNo) Or di_subDelete
                 End If
-                B_8144_set_gpio_interrupt_factor(intChoiceAxisNo, di_int_factor(intChoiceAxisNo))
+                B_8144_set_gpio_interrupt_factor(intChoiceCardNo, di_int_factor(intChoiceCardNo))
             End If
         End If
     End Sub
@@ -46,11 +46,11 @@ Partial Friend Class Config44
             If check1_flag <> 1 Then
                 Dim di_subDelete As Integer = &H8000
                 If grp_di_int_factor_15.CheckState = System.Windows.Forms.CheckState.Unchecked Then  'Unchecked
-                    di_int_factor(intChoiceAxisNo) = di_int_factor(intChoiceAxisNo) - (di_int_factor(intChoiceAxisNo) And di_subDelete)
+                    di_int_factor(intChoiceCardNo) = di_int_factor(intChoiceCardNo) - (di_int_factor(intChoiceCardNo) And di_subDelete)
                 ElseIf grp_di_int_factor_15.CheckState = System.Windows.Forms.CheckState.Checked Then
-                    di_int_factor(intChoiceAxisNo) = di_int_factor(intChoiceAxisNo) Or di_subDelete
+                    di_int_factor(intChoiceCardNo) = di_int_factor(intChoiceCardNo) Or di_subDelete
                 End If
-                B_8144_set_gpio_interrupt_factor(intChoiceAxisNo, di_int_factor(intChoiceAxisNo))
+                B_8144_set_gpio_interrupt_factor(intChoiceCardNo, di_int_factor(intChoiceCardNo))
             End If
         End If
     End Sub
