@@ -126,15 +126,15 @@ Partial Friend Class Operate34
     End Sub
 
     ''' <summary>
-    ''' DBoolean1's cells are the move modes: 0 absolute, 1 relative, 2 continuous, 3 manual pulser,
-    ''' 4 home. The chosen cell is lit and the play keys are named for the mode.
+    ''' DBoolean1's cells are the move modes: 4 absolute, 3 relative, 2 continuous, 1 manual pulser,
+    ''' 0 home. The chosen cell is lit and the play keys are named for the mode.
     ''' </summary>
     Private Sub Show_Move_Mode()
         Dim i As Integer
         For i = 0 To 4
-            DBoolean1.SetState(i, IIf(Move_Mode(intChoiceAxisNo) = i, -1, 0))
+            DBoolean1.SetState(4 - i, IIf(Move_Mode(intChoiceAxisNo) = i, -1, 0))
         Next i
-        ' The play keys are two cells: 0 for Position1 / forward, 1 for Position2 / backward.
+        ' The play keys are two cells: 1 for Position1 / forward, 0 for Position2 / backward.
         DBoolean2.SetState(0, 0)
         DBoolean2.SetState(1, 0)
         Select Case Move_Mode(intChoiceAxisNo)
@@ -160,14 +160,14 @@ Partial Friend Class Operate34
         If IsInitializing = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If e.buttonNo > 4 Then Exit Sub
-        Move_Mode(intChoiceAxisNo) = e.buttonNo
+        Move_Mode(intChoiceAxisNo) = 4 - e.buttonNo
         para_flag = 1
         Show_Move_Mode()
         para_flag = 0
     End Sub
 
     ''' <summary>
-    ''' The play keys: cell 0 moves to Position1 / forward, cell 1 to Position2 / backward, as the
+    ''' The play keys: cell 1 moves to Position1 / forward, cell 0 to Position2 / backward, as the
     ''' move mode and the velocity profile of the axis say. With repeat mode on, the timer keeps
     ''' moving between the two targets until the stop key is pressed.
     ''' </summary>
@@ -179,10 +179,10 @@ Partial Friend Class Operate34
             MsgBox("Axis " & CStr(intChoiceAxisNo) & " is In moving")
             Exit Sub
         End If
-        Start_Move(intChoiceAxisNo, e.buttonNo)
+        Start_Move(intChoiceAxisNo, 1 - e.buttonNo)
         If Repeat_Mode(intChoiceAxisNo) = 1 And Move_Mode(intChoiceAxisNo) <= RELATIVE_MODE Then
             ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo) = 1
-            repeat_next(intChoiceAxisNo) = 1 - e.buttonNo
+            repeat_next(intChoiceAxisNo) = e.buttonNo
         End If
     End Sub
 
