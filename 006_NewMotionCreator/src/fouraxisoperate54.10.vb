@@ -418,9 +418,9 @@ Partial Friend Class fouraxisoperate54
 			ax = PanelAxis(i)
 			PCI_8154.B_8154_get_io_status(ax, ioStatus)
 			' Lamps RDY, ALM, +EL, -EL, ORG, DIR, EMG, PCS, ERC, EZ, CLR, LTC, SD, INP, SVON: io
-			' status bits 0 to 14.
+			' status bits 0 to 14 in cells 14 to 0 (a row counts from the right).
 			For b = 0 To 14
-				lamps(i - 1).SetState(b, CShort((ioStatus >> b) And 1))
+				lamps(i - 1).SetState(14 - b, CShort((ioStatus >> b) And 1))
 			Next b
 			PCI_8154.B_8154_get_current_speed(ax, Speed)
 			velcityarray(i - 1) = Speed * move_direction(ax)

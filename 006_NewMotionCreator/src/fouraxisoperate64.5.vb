@@ -32,65 +32,58 @@ Partial Friend Class fouraxisoperate64
             'Display DI Point Status Change 
             B_8164_get_io_status(intChoiceAxisNo1, status)
 
-            ' Status bits 0-4 go to lamps 9-5, bits 8 and 9 to lamps 4 and 3, bit 11 to lamp 2,
-            ' and bits 12 and 13 to lamps 1 and 0. The value passed is the masked bit itself, not
-            ' 0 or 1. For example, &H10 passes 16 when that bit is set.
-            DBoolean5.SetState(9, status And &H1)
-            DBoolean5.SetState(8, status And &H2)
-            DBoolean5.SetState(7, status And &H4)
-            DBoolean5.SetState(6, status And &H8)
+            ' The lamps count from the right under RDY, ALM, +EL, -EL, ORG, ERC, EZ, CMP, SD, INP:
+            ' status bit 12 goes to lamp 9, bits 0-2 and 4 to lamps 8-5, bit 11 to lamp 4 and bits 8
+            ' and 9 to lamps 1 and 0; EMG (bit 3) and bit 13 have no lamp. The value passed is the
+            ' masked bit itself, not 0 or 1. For example, &H10 passes 16 when that bit is set.
+            DBoolean5.SetState(8, status And &H1)
+            DBoolean5.SetState(7, status And &H2)
+            DBoolean5.SetState(6, status And &H4)
             DBoolean5.SetState(5, status And &H10)
-            DBoolean5.SetState(4, status And &H100)
-            DBoolean5.SetState(3, status And &H200)
+            DBoolean5.SetState(1, status And &H100)
+            DBoolean5.SetState(0, status And &H200)
             If temp > 1 Then
-                DBoolean5.SetState(2, status And &H800)
+                DBoolean5.SetState(4, status And &H800)
             End If
-            DBoolean5.SetState(1, status And &H1000)
-            DBoolean5.SetState(0, status And &H2000)
+            DBoolean5.SetState(9, status And &H1000)
 
             ' The same status variable and the same bit-to-lamp mapping are reused for each of the
             ' four axes.
             B_8164_get_io_status(intChoiceAxisNo2, status)
-            DBoolean8.SetState(9, status And &H1)
-            DBoolean8.SetState(8, status And &H2)
-            DBoolean8.SetState(7, status And &H4)
-            DBoolean8.SetState(6, status And &H8)
+            DBoolean8.SetState(8, status And &H1)
+            DBoolean8.SetState(7, status And &H2)
+            DBoolean8.SetState(6, status And &H4)
             DBoolean8.SetState(5, status And &H10)
-            DBoolean8.SetState(4, status And &H100)
-            DBoolean8.SetState(3, status And &H200)
+            DBoolean8.SetState(1, status And &H100)
+            DBoolean8.SetState(0, status And &H200)
             If temp > 1 Then
-                DBoolean8.SetState(2, status And &H800)
+                DBoolean8.SetState(4, status And &H800)
             End If
-            DBoolean8.SetState(1, status And &H1000)
-            DBoolean8.SetState(0, status And &H2000)
+            DBoolean8.SetState(9, status And &H1000)
 
             B_8164_get_io_status(intChoiceAxisNo3, status)
-            DBoolean9.SetState(9, status And &H1)
-            DBoolean9.SetState(8, status And &H2)
-            DBoolean9.SetState(7, status And &H4)
-            DBoolean9.SetState(6, status And &H8)
+            DBoolean9.SetState(8, status And &H1)
+            DBoolean9.SetState(7, status And &H2)
+            DBoolean9.SetState(6, status And &H4)
             DBoolean9.SetState(5, status And &H10)
-            DBoolean9.SetState(4, status And &H100)
-            DBoolean9.SetState(3, status And &H200)
+            DBoolean9.SetState(1, status And &H100)
+            DBoolean9.SetState(0, status And &H200)
             If temp > 1 Then
-                DBoolean9.SetState(2, status And &H800)
+                DBoolean9.SetState(4, status And &H800)
             End If
-            DBoolean9.SetState(1, status And &H1000)
-            DBoolean9.SetState(0, status And &H2000)
+            DBoolean9.SetState(9, status And &H1000)
 
             B_8164_get_io_status(intChoiceAxisNo4, status)
-            DBoolean10.SetState(9, status And &H1)
-            DBoolean10.SetState(8, status And &H2)
-            DBoolean10.SetState(7, status And &H4)
-            DBoolean10.SetState(6, status And &H8)
+            DBoolean10.SetState(8, status And &H1)
+            DBoolean10.SetState(7, status And &H2)
+            DBoolean10.SetState(6, status And &H4)
             DBoolean10.SetState(5, status And &H10)
-            DBoolean10.SetState(4, status And &H100)
-            DBoolean10.SetState(3, status And &H200)
+            DBoolean10.SetState(1, status And &H100)
+            DBoolean10.SetState(0, status And &H200)
             If temp > 1 Then
-                DBoolean10.SetState(2, status And &H800)
+                DBoolean10.SetState(4, status And &H800)
             End If
-            DBoolean10.SetState(1, status And &H1000)
-            DBoolean10.SetState(0, status And &H2000)
+            DBoolean10.SetState(9, status And &H1000)
 
             B_8164_get_current_speed(intChoiceAxisNo1, Current_Vel)
             ' The speed is multiplied by the axis's move_direction entry. If that entry holds -1,

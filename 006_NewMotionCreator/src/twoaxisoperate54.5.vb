@@ -349,9 +349,9 @@ Partial Friend Class twoaxisoperate54
 		For i = 0 To 1
 			PCI_8154.B_8154_get_io_status(axes(i), ioStatus)
 			' Lamps left to right RDY, ALM, +EL, -EL, ORG, DIR, EMG, PCS, ERC, EZ, CLR, LTC, SD, INP,
-			' SVON: io status bits 0 to 14.
+			' SVON: io status bits 0 to 14 in cells 14 to 0 (a row counts from the right).
 			For b = 0 To 14
-				lamps(i).SetState(b, CShort((ioStatus >> b) And 1))
+				lamps(i).SetState(14 - b, CShort((ioStatus >> b) And 1))
 			Next b
 			PCI_8154.B_8154_get_current_speed(axes(i), Speed)
 			velcityarray(i) = Speed * move_direction(axes(i))

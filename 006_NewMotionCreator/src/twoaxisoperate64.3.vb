@@ -83,7 +83,6 @@ Partial Friend Class twoaxisoperate64
                 DBoolean5.SetState([tagDBoolean].INP_ALM, ioStatus And &H1)
                 DBoolean5.SetState([tagDBoolean].INP_PEL, ioStatus And &H2)
                 DBoolean5.SetState([tagDBoolean].INP_MEL, ioStatus And &H4)
-                DBoolean5.SetState([tagDBoolean].INP_EMG, ioStatus And &H8)
                 DBoolean5.SetState([tagDBoolean].INP_ORG, ioStatus And &H10)
                 DBoolean5.SetState([tagDBoolean].INP_SD, ioStatus And &H100)
                 DBoolean5.SetState([tagDBoolean].INP_INP, ioStatus And &H200)
@@ -91,13 +90,11 @@ Partial Friend Class twoaxisoperate64
                     DBoolean5.SetState([tagDBoolean].INP_ERC, ioStatus And &H800)
                 End If
                 DBoolean5.SetState([tagDBoolean].EXP_RDY, ioStatus And &H1000)
-                DBoolean5.SetState([tagDBoolean].RESERVED, ioStatus And &H2000)
 
                 PCI_8164.B_8164_get_io_status(intChoiceAxisNo2, ioStatus)
                 DBoolean8.SetState([tagDBoolean].INP_ALM, ioStatus And &H1)
                 DBoolean8.SetState([tagDBoolean].INP_PEL, ioStatus And &H2)
                 DBoolean8.SetState([tagDBoolean].INP_MEL, ioStatus And &H4)
-                DBoolean8.SetState([tagDBoolean].INP_EMG, ioStatus And &H8)
                 DBoolean8.SetState([tagDBoolean].INP_ORG, ioStatus And &H10)
                 DBoolean8.SetState([tagDBoolean].INP_SD, ioStatus And &H100)
                 DBoolean8.SetState([tagDBoolean].INP_INP, ioStatus And &H200)
@@ -105,7 +102,6 @@ Partial Friend Class twoaxisoperate64
                     DBoolean8.SetState([tagDBoolean].INP_ERC, ioStatus And &H800)
                 End If
                 DBoolean8.SetState([tagDBoolean].EXP_RDY, ioStatus And &H1000)
-                DBoolean8.SetState([tagDBoolean].RESERVED, ioStatus And &H2000)
 
                 PCI_8164.B_8164_get_current_speed(intChoiceAxisNo1, AxisVelocity)
                 ' The reported speed is multiplied by move_direction for that axis. For example,

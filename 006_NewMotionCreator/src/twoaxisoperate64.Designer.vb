@@ -138,16 +138,16 @@
     Public Two_axis_linear_move_time_acc(12) As Double
     Public Two_axis_linear_move_time_dec(12) As Double
 
+    ' The driver-status lamps, a row counted from the right under the captions RDY, ALM, +EL, -EL,
+    ' ORG, ERC, EZ, CMP, SD, INP; EMG (bit 3) and bit 13 have no lamp there.
     Enum tagDBoolean
-        INP_ALM = 9
-        INP_PEL = 8
-        INP_MEL = 7
-        INP_EMG = 6
+        INP_ALM = 8
+        INP_PEL = 7
+        INP_MEL = 6
         INP_ORG = 5
-        INP_SD = 4
-        INP_INP = 3
-        INP_ERC = 2
-        EXP_RDY = 1
-        RESERVED = 0
+        INP_SD = 1
+        INP_INP = 0
+        INP_ERC = 4
+        EXP_RDY = 9
     End Enum
 End Class
