@@ -16,11 +16,11 @@ Partial Friend Class XYInterpolation02
         ' Only axis 1's profile picks the ticked curve box. Axis 2's profile is neither shown nor
         ' read by stratmove.
         If (Single_axis_move_profile(intChoiceAxisNo1) <> 0) Then
-            Vel_T_Curve.Checked = True
-            Vel_S_Curve.Checked = False
-        Else
             Vel_T_Curve.Checked = False
             Vel_S_Curve.Checked = True
+        Else
+            Vel_T_Curve.Checked = True
+            Vel_S_Curve.Checked = False
         End If
 
         ' Str writes a period as the decimal separator and puts a leading space before values of

@@ -265,17 +265,17 @@ Partial Friend Class XYInterpolation64
 		'***********************************************************************************
 	End Sub
 	Private Sub DisplayData()
-		' A nonzero profile selects the T-curve and zero selects the S-curve, so exactly one of
+		' A nonzero profile selects the S-curve and zero selects the T-curve, so exactly one of
 		' the two radio buttons ends up checked.
 		If Single_axis_move_profile(intChoiceAxisNo1) Then
-			Vel_T_Curve.Checked = True
-		Else
 			Vel_T_Curve.Checked = False
+		Else
+			Vel_T_Curve.Checked = True
 		End If
 		If Single_axis_move_profile(intChoiceAxisNo1) Then
-			Vel_S_Curve.Checked = False
-		Else
 			Vel_S_Curve.Checked = True
+		Else
+			Vel_S_Curve.Checked = False
 		End If
 		' Str reserves a leading character for the sign, so positive values show with a leading
 		' space.
