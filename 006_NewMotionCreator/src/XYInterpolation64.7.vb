@@ -79,10 +79,8 @@ Partial Friend Class XYInterpolation64
         End If
         Me.intChoiceCardNo1 = intChoiceCardNo
         Me.intChoiceAxisNo1 = intChoiceAxisNo
-        If cbo_Operation_Mode_1.SelectedIndex <> 0 Then
-            Me.intChoiceCardNo2 = intChoiceCardNo
-            Me.intChoiceAxisNo2 = intChoiceAxisNo + 1
-        End If
+        Me.intChoiceCardNo2 = intChoiceCardNo
+        Me.intChoiceAxisNo2 = intChoiceAxisNo + 1
         DisplayData()
         para_flag = 0
     End Sub
