@@ -758,6 +758,7 @@
         Me.Timer1.Interval = 100
         Me.ClientSize = New System.Drawing.Size(752, 616)
         Me.Name = "Config64"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Config64"
         CType(Me.DBoolean4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

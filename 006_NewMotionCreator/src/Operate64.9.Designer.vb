@@ -648,6 +648,7 @@ Partial Friend Class Operate64
         Me.Timer1.Interval = 100
         Me.ClientSize = New System.Drawing.Size(754, 640)
         Me.Name = "Operate64"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Single Axis Operation"
         CType(Me.DBoolean3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DBoolean4, System.ComponentModel.ISupportInitialize).EndInit()
