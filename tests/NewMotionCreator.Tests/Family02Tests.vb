@@ -254,4 +254,16 @@ Public Class Family02Tests
         f.Close()
         Assert.False(bolXYInterpolation02a)
     End Sub
+
+    ' Issue 17.5: the stored T-curve is shown as T when Next Card comes back to the axis.
+    <Fact>
+    Public Sub XYInterpolation02_NextCard_ShowsTheStoredCurve()
+        XYInterpolation02a = Opens(New XYInterpolation02())
+        Dim f = XYInterpolation02a
+        f.Vel_T_Curve.Checked = True
+        Raise(f, "Next_Card_Click", f, EventArgs.Empty)
+        Raise(f, "Next_Card_Click", f, EventArgs.Empty)
+        Assert.True(f.Vel_T_Curve.Checked)
+        Assert.False(f.Vel_S_Curve.Checked)
+    End Sub
 End Class

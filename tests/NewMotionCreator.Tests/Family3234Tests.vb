@@ -142,11 +142,13 @@ Public Class Family3234Tests
         f.Maximum_Velocity.Text = "5000"
         f.Position1.Text = "1000"
         f.Distance.Text = "200"
-        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
+        ' The cells count from the right: play key 1 is "Move to Position1", mode 3 "Relative Mode".
+        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
         Assert.Equal(1000.0, nmc_get("B_8132_start_ta_move", 1, 2))
         f.Vel_S_Curve.Checked = True
-        Run(f, "DBoolean1_ButtonClick", f.DBoolean1, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
-        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
+        Run(f, "DBoolean1_ButtonClick", f.DBoolean1, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(3, 1))
+        Assert.Equal("Backward Move", f.Play_Key2.Text)
+        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
         Assert.Equal(-200.0, nmc_get("B_8132_start_rs_move", 1, 2))
         Run(f, "Timer_Renamed_Tick", Tick())
         Assert.Equal(" 800", f.Actual_Position.Text)
@@ -168,7 +170,7 @@ Public Class Family3234Tests
         f.Start_Velocity.Text = "100"
         f.Maximum_Velocity.Text = "3000"
         Run(f, "DBoolean1_ButtonClick", f.DBoolean1, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(2, 1))
-        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
+        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
         Assert.Equal(-3000.0, nmc_get("v_move", 3, 3))
         Run(f, "Timer_Renamed_Tick", Tick())
         Assert.Equal(3000.0, Math.Abs(CDbl(f.Show_Vel.Text)))
@@ -194,7 +196,7 @@ Public Class Family3234Tests
         f.Position1.Text = "100"
         f.Position2.Text = "-100"
         f.Repeat_Mode_ON.Checked = True
-        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
+        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
         Run(f, "Timer_Renamed_Tick", Tick())
         Assert.Equal(-100.0, nmc_get("start_ta_move", 4, 2))
         Run(f, "DBoolean3_ButtonClick", f.DBoolean3, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
@@ -299,6 +301,40 @@ Public Class Family3234Tests
         f.Command1.PerformClick()
         Pci_8134.get_position(2, x)
         Assert.Equal(0.0, x)
+        f.Close()
+    End Sub
+
+    ' Issue 17.1: twoaxisoperate34 shows each stored setting as stored after Next Axis, and the servo
+    ' setting it shows is not sent back inverted.
+    <Fact>
+    Public Sub TwoAxisOperate34_NextAxis_ShowsStoredCurveAndServo()
+        Choose("PCI-8134", 4, 1, 4)
+        twoaxisoperate34a = New twoaxisoperate34()
+        Dim f As twoaxisoperate34 = twoaxisoperate34a
+        f.Show()
+        f.Vel_S_Curve_1.Checked = True
+        f.grp_SVON_logic_A_0.Checked = True
+        f.Next_Axis_2.PerformClick()
+        Assert.True(f.Vel_S_Curve_1.Checked)
+        Assert.True(f.grp_SVON_logic_A_0.Checked)
+        Assert.Equal(1.0, nmc_get("W_8134_Set_SVON", 4, 2))
+        f.Close()
+    End Sub
+
+    ' Issue 17.3: Operate34's cells count from the right, as their captions: mode cell 3 is
+    ' "Relative Mode", play key 1 "Forward Move".
+    <Fact>
+    Public Sub Operate34_ModeCellsAndPlayKeysFollowTheirCaptions()
+        Choose("PCI-8134", 4, 0, 1)
+        Operate34a = New Operate34()
+        Dim f As Operate34 = Operate34a
+        f.Show()
+        f.Distance.Text = "300"
+        f.Vel_T_Curve.Checked = True
+        Run(f, "DBoolean1_ButtonClick", f.DBoolean1, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(3, 1))
+        Assert.Equal("Forward Move", f.Play_Key1.Text)
+        Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
+        Assert.Equal(300.0, nmc_get("start_t_move", 1, 2))
         f.Close()
     End Sub
 End Class

@@ -208,4 +208,14 @@ Public Class Family44Tests
         Raise(f, "Reset_RemainingPulse3_Click", f, EventArgs.Empty)
         Assert.Equal(0.0, nmc_get("B_8144_set_remaining_pulse", 7, 2))
     End Sub
+
+    ' Issue 17.2: GPIO interrupt bit 14 goes to the chosen card's mask, on the card and in the file.
+    <Fact>
+    Public Sub Config44_GpioInterruptBit14_ReachesTheCard()
+        Dim f = Opens(New Config44())
+        f.grp_di_int_factor_14.Checked = True
+        Assert.Equal(&H4000, CInt(nmc_get("B_8144_set_gpio_interrupt_factor", 1, 2)) And &H4000)
+        Raise(f, "Save_Config_Click", f, EventArgs.Empty)
+        Assert.Equal(&H4000, CInt(Ini("8144MC.ini", "Card1", "di_int_factor")) And &H4000)
+    End Sub
 End Class

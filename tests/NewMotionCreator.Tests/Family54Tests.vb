@@ -315,4 +315,20 @@ Public Class Family54Tests
         Assert.True(jog.Join(3000))
         Assert.True(inter.Join(3000))
     End Sub
+
+    ' Issue 17.4: the two- and four-axis screens light each driver lamp under its caption; a row
+    ' counts from the right, so RDY (io bit 0) is cell 14 and SVON (bit 14) cell 0.
+    <Fact>
+    Public Sub TwoAndFourAxisOperate54_DriverLampsUnderTheirCaptions()
+        nmc_set_io(8154, MAX_CARDS_PCI_8154 - 1, 0, &H1)                ' RDY of panel 1's axis
+        twoaxisoperate54a = Opens(New twoaxisoperate54())
+        Tick(twoaxisoperate54a)
+        Assert.NotEqual(0, CInt(twoaxisoperate54a.DBoolean5.GetState(14)))
+        Assert.Equal(0, CInt(twoaxisoperate54a.DBoolean5.GetState(0)))
+        fouraxisoperate54a = Opens(New fouraxisoperate54())
+        Tick(fouraxisoperate54a)
+        Assert.NotEqual(0, CInt(fouraxisoperate54a.DBoolean5.GetState(14)))
+        Assert.Equal(0, CInt(fouraxisoperate54a.DBoolean5.GetState(0)))
+        nmc_set_io(8154, MAX_CARDS_PCI_8154 - 1, 0, 0)
+    End Sub
 End Class

@@ -234,9 +234,9 @@ Public Class Family64Tests
         f.Distance2.Text = "3000"
         Click(f, "cmd_GO_UP_2_Click")
         Assert.Equal(3000.0, nmc_get("B_8164_start_tr_move", 5, 2))
-        nmc_set_io(8164, 1, 1, &H2)                   ' +EL of axis 5
+        nmc_set_io(8164, 1, 1, &H2)                   ' +EL of axis 5, third lamp from the left
         Click(f, "Timer1_Tick")
-        Assert.NotEqual(0, CInt(f.DBoolean8.GetState(8)))
+        Assert.NotEqual(0, CInt(f.DBoolean8.GetState(7)))
     End Sub
 
     ' Job 4: XY interpolation, a line and an arc on the card's X/Y axes; the graph is replotted.
@@ -288,5 +288,44 @@ Public Class Family64Tests
         Operate64a.ErrorDetect.Text = "abc"
         Click(Operate64a, "ErrorDetectSet_Click")
         Assert.Contains("Integer Number required ", Messages)
+    End Sub
+
+    ' Issue 17.4: the two-axis screen's driver lamps light under their captions, a row counted from
+    ' the right: RDY cell 9, ALM (bit 0) cell 8, +EL (bit 1) cell 7, INP (bit 9) cell 0.
+    <Fact>
+    Public Sub TwoAxis64_DriverLampsUnderTheirCaptions()
+        Open("Functions\2-Axes Operate")
+        Dim f = twoaxisoperate64a
+        nmc_set_io(8164, 1, 0, &H1 Or &H200)          ' ALM and INP of axis 4
+        Click(f, "Timer1_Tick")
+        Assert.NotEqual(0, CInt(f.DBoolean5.GetState(8)))
+        Assert.NotEqual(0, CInt(f.DBoolean5.GetState(0)))
+        Assert.Equal(0, CInt(f.DBoolean5.GetState(9)))
+        Assert.Equal(0, CInt(f.DBoolean5.GetState(7)))
+    End Sub
+
+    ' Issue 17.5 and 17.6: Next Card in Absolute mode pairs Y with X on the new card, and the
+    ' stored T-curve is shown as T when the screen comes back to the axis.
+    <Fact>
+    Public Sub XYInterpolation64_NextCard_PairsBothAxesAndShowsTheStoredCurve()
+        Open("Functions\XY-Interpolation")
+        Dim f = XYInterpolation64a
+        f.cbo_Operation_Mode_1.SelectedIndex = 0                   ' Absolute
+        f.Vel_T_Curve.Checked = True
+        Dim x As String = f.TextBox9.Text
+        Click(f, "Next_Card_Click")
+        Assert.Equal("Axis " & (CInt(Mid(f.TextBox9.Text, 6)) + 1), f.Show_Vel_20.Text)
+        Click(f, "Next_Card_Click")
+        Assert.Equal(x, f.TextBox9.Text)
+        Assert.True(f.Vel_T_Curve.Checked)
+    End Sub
+
+    ' Issue 17.7: Config64 and Operate64 open at (260, 0), where the tree places them, beside it.
+    <Fact>
+    Public Sub Config64AndOperate64_OpenBesideTheTree()
+        Open("Hardware\Card 1\Axis 5")
+        Assert.Equal(New Point(260, 0), Config64a.Location)
+        Open("Functions\1-Axes Operate")
+        Assert.Equal(New Point(260, 0), Operate64a.Location)
     End Sub
 End Class
