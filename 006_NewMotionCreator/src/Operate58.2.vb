@@ -13,11 +13,11 @@ Partial Friend Class Operate58
 	Dim inp_enable() As Integer
 	Dim SVON_logic() As Integer
 	Dim LIMIT_Logic() As Integer
-	Public org_logic() As Integer
-	Public ez_logic() As Integer
-	Public ez_count() As Integer
-	Public Home_mode() As Integer
-	Public ERC_Out() As Integer
+	Public org_logic(128) As Integer
+	Public ez_logic(128) As Integer
+	Public ez_count(128) As Integer
+	Public Home_mode(128) As Integer
+	Public ERC_Out(128) As Integer
 	Dim ltc_logic() As Integer
 	Dim ltc_src() As Integer
 	Dim pcs_logic() As Integer
@@ -41,22 +41,22 @@ Partial Friend Class Operate58
 	Dim PLUS_Limit() As Double
 	Dim NEG_Limit() As Double
 	Dim FA_Speed() As Double
-	Public Speed_range() As Double
-	Public Fix_speed_flag() As Integer
-	Public Single_axis_move_profile() As Integer
+	Public Speed_range(128) As Double
+	Public Fix_speed_flag(128) As Integer
+	Public Single_axis_move_profile(128) As Integer
 	Dim Single_axis_move_repeat_mode() As Integer
 	Dim Single_axis_move_position_abs1() As Double
 	Dim Single_axis_move_position_abs2() As Double
 	Dim Single_axis_move_position_rel() As Double
 	Dim Single_axis_move_speed_min() As Double
-	Public Single_axis_move_speed_max() As Double
+	Public Single_axis_move_speed_max(128) As Double
 	Dim Single_axis_move_time_acc() As Double
 	Dim Single_axis_move_time_dec() As Double
 	Dim Single_axis_move_s_vsacc() As Double
 	Dim Single_axis_move_s_vsdec() As Double
 	Dim Single_axis_move_delay() As Double
-	Public Manual_Pulser_move_input_mode() As Integer
-	Public Manual_Pulser_move_input_inverse() As Integer
+	Public Manual_Pulser_move_input_mode(128) As Integer
+	Public Manual_Pulser_move_input_inverse(128) As Integer
 	''' <summary>
 	''' Reads both configuration files for every installed card and pushes each axis setting to the
 	''' hardware. The first file must be read before the second, because the hardware calls in the

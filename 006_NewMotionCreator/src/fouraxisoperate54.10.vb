@@ -105,10 +105,6 @@ Partial Friend Class fouraxisoperate54
 		DisplayData()
 		Call ChartRange()
 		para_flag = 0
-		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
-		Thread_1 = New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
-		Thread_2 = New System.Threading.Thread(AddressOf Thread_repeat_mode_2)
-		Thread_3 = New System.Threading.Thread(AddressOf Thread_repeat_mode_3)
 		For Each t As System.Threading.Thread In New System.Threading.Thread() {Thread_0, Thread_1, Thread_2, Thread_3}
 			t.IsBackground = True
 			t.Start()

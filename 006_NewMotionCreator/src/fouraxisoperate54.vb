@@ -189,7 +189,7 @@ Partial Friend Class fouraxisoperate54
 	Dim Single_axis_move_speed_min() As Double
 	Dim Single_axis_move_speed_max() As Double
 	Dim Single_axis_move_time_acc() As Double
-	Dim Single_axis_move_time_dec() As Double
+	Dim Single_axis_move_time_dec(128) As Double
 	Dim Single_axis_move_s_vsacc() As Double
 	Dim Single_axis_move_s_vsdec() As Double
 	Dim Single_axis_move_delay() As Double
@@ -216,13 +216,13 @@ Partial Friend Class fouraxisoperate54
 	Dim intSelectedIndexa() As Integer
 	
 	' 线程 0 定义
-	Dim Thread_0 As System.Threading.Thread
+	Dim Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
 	' 线程 1 定义
-	Dim Thread_1 As System.Threading.Thread
+	Dim Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
 	' 线程 2 定义
-	Dim Thread_2 As System.Threading.Thread
+	Dim Thread_2 As New System.Threading.Thread(AddressOf Thread_repeat_mode_2)
 	' 线程 3 定义
-	Dim Thread_3 As System.Threading.Thread
+	Dim Thread_3 As New System.Threading.Thread(AddressOf Thread_repeat_mode_3)
 	
 	''' <summary>
 	''' A System.Threading.Thread can be started only once, so starting Thread_0 to Thread_3 again

@@ -223,10 +223,6 @@ Partial Friend Class fouraxisoperate58
 		ReDim Single_axis_move_speed_max(n), Single_axis_move_time_acc(n), Single_axis_move_time_dec(n)
 		ReDim Single_axis_move_s_vsacc(n), Single_axis_move_s_vsdec(n), Single_axis_move_delay(n)
 		ReDim in_move(3), velcityarray(3), intChoiceAxisNoa(3), intSelectedIndexa(3)
-		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
-		Thread_1 = New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
-		Thread_2 = New System.Threading.Thread(AddressOf Thread_repeat_mode_2)
-		Thread_3 = New System.Threading.Thread(AddressOf Thread_repeat_mode_3)
 		Thread_0.IsBackground = True
 		Thread_1.IsBackground = True
 		Thread_2.IsBackground = True

@@ -280,7 +280,7 @@ Friend Partial Class fouraxisoperate58
     Private Single_axis_move_speed_min() As Double
     Private Single_axis_move_speed_max() As Double
     Private Single_axis_move_time_acc() As Double
-    Private Single_axis_move_time_dec() As Double
+    Private Single_axis_move_time_dec(128) As Double
     Private Single_axis_move_s_vsacc() As Double
     Private Single_axis_move_s_vsdec() As Double
     Private Single_axis_move_delay() As Double
@@ -315,10 +315,10 @@ Friend Partial Class fouraxisoperate58
     ''' must only be touched from the thread that created them, so work on these threads has to
     ''' reach controls through Invoke or BeginInvoke, or the call throws or misbehaves.
     ''' </summary>
-    Dim Thread_0 As Thread
-    Dim Thread_1 As Thread
-    Dim Thread_2 As Thread
-    Dim Thread_3 As Thread
+    Dim Thread_0 As New Thread(AddressOf Thread_repeat_mode_0)
+    Dim Thread_1 As New Thread(AddressOf Thread_repeat_mode_1)
+    Dim Thread_2 As New Thread(AddressOf Thread_repeat_mode_2)
+    Dim Thread_3 As New Thread(AddressOf Thread_repeat_mode_3)
     ''' <summary>
     ''' The go and plus counters are plain Integer fields with no lock or Interlocked access here.
     ''' Any read-modify-write on them from more than one thread can lose updates.

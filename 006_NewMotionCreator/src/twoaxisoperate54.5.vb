@@ -91,8 +91,6 @@ Partial Friend Class twoaxisoperate54
 			DChartMaxMin(Single_axis_move_speed_max(intChoiceAxisNo2))
 		End If
 		para_flag = 0
-		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
-		Thread_1 = New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
 		Thread_0.IsBackground = True
 		Thread_1.IsBackground = True
 		Thread_0.Start()

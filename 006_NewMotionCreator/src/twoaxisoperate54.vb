@@ -18,7 +18,7 @@ Partial Friend Class twoaxisoperate54
 	Dim Single_axis_move_speed_min() As Double
 	Dim Single_axis_move_speed_max() As Double
 	Dim Single_axis_move_time_acc() As Double
-	Dim Single_axis_move_time_dec() As Double
+	Dim Single_axis_move_time_dec(128) As Double
 	Dim Single_axis_move_s_vsacc() As Double
 	Dim Single_axis_move_s_vsdec() As Double
 	Dim Single_axis_move_delay() As Double
@@ -28,8 +28,8 @@ Partial Friend Class twoaxisoperate54
 	Dim intChoiceAxisNo2 As Integer
 	Dim para_flag As Integer
 	Dim bolInRWData As Boolean
-	Dim Thread_0 As System.Threading.Thread
-	Dim Thread_1 As System.Threading.Thread
+	Dim Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+	Dim Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
 	Private Shared m_vb6FormDefInstance As twoaxisoperate54
 	Private Shared m_InitializingDefInstance As Boolean
 	Private m_IsInitializing As Boolean

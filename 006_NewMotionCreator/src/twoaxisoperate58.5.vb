@@ -43,8 +43,6 @@ Partial Friend Class twoaxisoperate58
 		End If
 		para_flag = 0
 
-		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
-		Thread_1 = New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
 		Thread_0.IsBackground = True
 		Thread_1.IsBackground = True
 		Thread_0.Start()

@@ -8,8 +8,8 @@ Partial Friend Class twoaxisoperate58
     Private intChoiceCardNo2 As Integer
     Private intChoiceAxisNo2 As Integer
     Private para_flag As Integer
-    Private Thread_0 As System.Threading.Thread
-    Private Thread_1 As System.Threading.Thread
+    Private Thread_0 As New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+    Private Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
     Private components As System.ComponentModel.IContainer
     Private Shared m_vb6FormDefInstance As twoaxisoperate58
     Private Shared m_InitializingDefInstance As Boolean
@@ -98,7 +98,7 @@ Partial Friend Class twoaxisoperate58
     Dim Single_axis_move_speed_max() As Double
 
     Dim Single_axis_move_time_acc() As Double
-    Dim Single_axis_move_time_dec() As Double
+    Dim Single_axis_move_time_dec(128) As Double
     Dim Single_axis_move_s_vsacc() As Double
     Dim Single_axis_move_s_vsdec() As Double
     Dim Single_axis_move_delay() As Double

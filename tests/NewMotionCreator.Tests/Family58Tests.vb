@@ -312,4 +312,21 @@ Public Class Family58Tests
         f.Home_Forward.PerformClick()
         Assert.Equal(0.0, Position(8))
     End Sub
+
+    ' Exit closes the screens the start created and nobody opened: their Closed runs without an
+    ' exception. With Operate58 as the start leaves it (never loaded), 2-Axes and 4-Axes Operate
+    ' open from the tree.
+    <Fact>
+    Public Sub UnloadedScreensClose_TwoAndFourAxisOpenBeforeOperate58()
+        For Each f As Form In New Form() {twoaxisoperate58a, fouraxisoperate58a, twoaxisoperate54a, fouraxisoperate54a}
+            Raise(f, f.GetType().Name & "_Closed", f, EventArgs.Empty)
+        Next
+        Operate58a = New Operate58()
+        bolOperate58a = False
+        SelectNode("FENVEVIA\Motion\PCI-8158\Functions\2-Axes Operate")
+        Assert.True(twoaxisoperate58a.Visible)
+        SelectNode("FENVEVIA\Motion\PCI-8158\Functions\4-Axes Operate")
+        Opened.Add(fouraxisoperate58a)
+        Assert.True(fouraxisoperate58a.Visible)
+    End Sub
 End Class
