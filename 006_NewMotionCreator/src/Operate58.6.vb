@@ -5,6 +5,13 @@ Partial Friend Class Operate58
 	Inherits System.Windows.Forms.Form
 
 	''' <summary>
+	''' The repeat run Thread_0 drives (as Operate54's Thread_repeat_mode_0): its axis, mode (0
+	''' absolute, 1 relative) and first direction (move button 1 forward, 0 backward).
+	''' </summary>
+	Private Thread_0 As System.Threading.Thread
+	Private repeat_axis, repeat_mode_sel, repeat_plus As Integer
+
+	''' <summary>
 	''' Starts on the first axis of the last card (eight axes per card), sizes the per-axis arrays
 	''' for every card, reads the INI files and fills the panel. IsInitializing is set last.
 	''' </summary>
@@ -30,6 +37,9 @@ Partial Friend Class Operate58
 		para_flag = 1
 		Call DisplayData()
 		para_flag = 0
+		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
+		Thread_0.IsBackground = True
+		Thread_0.Start()
 		DefInstance.IsInitializing = True
 	End Sub
 
@@ -45,6 +55,8 @@ Partial Friend Class Operate58
 		SpeedProfile58b.DefInstance.Close()
 		CMD_Show_Vel.Text = "Show Curve"
 		bolOperate58a = False
+		in_move = 0
+		If Thread_0 IsNot Nothing Then Thread_0.Abort()
 		DefInstance.IsInitializing = False
 	End Sub
 
@@ -212,6 +224,15 @@ Partial Friend Class Operate58
 			Exit Sub
 		End If
 
+		If ((DBoolean1.GetState(4) <> 0) Or (DBoolean1.GetState(3) <> 0)) And Single_axis_move_repeat_mode(intChoiceAxisNo) <> 0 Then
+			' Repeat mode starts no move here: Thread_0 runs the moves until Stop.
+			repeat_axis = intChoiceAxisNo
+			If DBoolean1.GetState(4) <> 0 Then repeat_mode_sel = 0 Else repeat_mode_sel = 1
+			repeat_plus = e.buttonNo
+			in_move = 1
+			DBoolean2go = False
+			Exit Sub
+		End If
 		If (DBoolean1.GetState(4) <> 0) Then
 			' Absolute: forward goes to Position1, backward to Position2.
 			If (e.buttonNo = 1) Then pos = Single_axis_move_position_abs1(intChoiceAxisNo) Else pos = Single_axis_move_position_abs2(intChoiceAxisNo)
@@ -274,6 +295,50 @@ Partial Friend Class Operate58
 			DBoolean2.SetState(1, 0)
 		End If
 		DBoolean2go = False
+	End Sub
+
+	''' <summary>
+	''' The repeat loop: while in_move is 1 it waits for the axis to stop, waits the move delay and
+	''' starts the next move the other way (Position1 / +Distance, then Position2 / -Distance). It
+	''' touches no control; Operate58_Closed ends it.
+	''' </summary>
+	Private Sub Thread_repeat_mode_0()
+		Dim cw As Integer
+		Dim target, cur_pos As Double
+		Do
+			If Not bolInRWData And in_move = 1 Then
+				cw = repeat_plus
+				Do While in_move = 1
+					If B_8158_motion_done(repeat_axis) = 0 Then
+						If Single_axis_move_delay(repeat_axis) > 0 Then System.Threading.Thread.Sleep(CInt(Single_axis_move_delay(repeat_axis)))
+						If in_move <> 1 Then Exit Do
+						If repeat_mode_sel = 0 Then
+							If cw = 1 Then target = Single_axis_move_position_abs1(repeat_axis) Else target = Single_axis_move_position_abs2(repeat_axis)
+							If Single_axis_move_profile(repeat_axis) = 0 Then
+								B_8158_start_ta_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis))
+							Else
+								B_8158_start_sa_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis), Single_axis_move_s_vsacc(repeat_axis), Single_axis_move_s_vsdec(repeat_axis))
+							End If
+							B_8158_get_target_pos(repeat_axis, target)
+							B_8158_get_position(repeat_axis, cur_pos)
+							If target > cur_pos Then move_direction(repeat_axis) = 1 Else move_direction(repeat_axis) = -1
+						Else
+							target = Single_axis_move_position_rel(repeat_axis)
+							If cw <> 1 Then target = -target
+							If Single_axis_move_profile(repeat_axis) = 0 Then
+								B_8158_start_tr_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis))
+							Else
+								B_8158_start_sr_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis), Single_axis_move_s_vsacc(repeat_axis), Single_axis_move_s_vsdec(repeat_axis))
+							End If
+							If target > 0 Then move_direction(repeat_axis) = 1 Else move_direction(repeat_axis) = -1
+						End If
+						cw = 1 - cw
+					End If
+					System.Threading.Thread.Sleep(10)
+				Loop
+			End If
+			System.Threading.Thread.Sleep(100)
+		Loop
 	End Sub
 
 	Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick

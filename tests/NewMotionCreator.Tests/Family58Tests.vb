@@ -329,4 +329,24 @@ Public Class Family58Tests
         Opened.Add(fouraxisoperate58a)
         Assert.True(fouraxisoperate58a.Visible)
     End Sub
+
+    ' Repeat Mode ON: a forward relative move on axis 13 runs back (-150) and forth until Stop.
+    <Fact>
+    Public Sub Operate58_RepeatModeRunsBackAndForthUntilStop()
+        Dim f = OpenOperate(13)
+        f.Distance.Text = "150"
+        f.Move_Delay.Text = "0"
+        f.grp_Single_axis_move_repeat_mode_1.Checked = True
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 3, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Dim back As Boolean = False
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until back Or Now > until
+            Application.DoEvents()
+            back = (nmc_get("B_8158_start_tr_move", 13, 2) = -150.0)
+        Loop
+        Assert.True(back)
+        Press(f, f.DBoolean3, "DBoolean3_ButtonClick_1", 0, 1)
+        Assert.True(f.Next_Card.Enabled)
+    End Sub
 End Class
