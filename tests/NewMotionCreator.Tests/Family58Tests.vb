@@ -367,4 +367,41 @@ Public Class Family58Tests
         Raise(f, "Timer1_Tick", f, EventArgs.Empty)
         Assert.Equal(2500.0, CDbl(f.Show_Vel.Text))
     End Sub
+
+    ' Exit closes the screens the start created and nobody opened: their Closed runs without an
+    ' exception. With Operate58 as the start leaves it (never loaded), 2-Axes and 4-Axes Operate
+    ' open from the tree.
+    <Fact>
+    Public Sub UnloadedScreensClose_TwoAndFourAxisOpenBeforeOperate58()
+        For Each f As Form In New Form() {twoaxisoperate58a, fouraxisoperate58a, twoaxisoperate54a, fouraxisoperate54a}
+            Raise(f, f.GetType().Name & "_Closed", f, EventArgs.Empty)
+        Next
+        Operate58a = New Operate58()
+        bolOperate58a = False
+        SelectNode("FENVEVIA\Motion\PCI-8158\Functions\2-Axes Operate")
+        Assert.True(twoaxisoperate58a.Visible)
+        SelectNode("FENVEVIA\Motion\PCI-8158\Functions\4-Axes Operate")
+        Opened.Add(fouraxisoperate58a)
+        Assert.True(fouraxisoperate58a.Visible)
+    End Sub
+
+    ' Repeat Mode ON: a forward relative move on axis 13 runs back (-150) and forth until Stop.
+    <Fact>
+    Public Sub Operate58_RepeatModeRunsBackAndForthUntilStop()
+        Dim f = OpenOperate(13)
+        f.Distance.Text = "150"
+        f.Move_Delay.Text = "0"
+        f.grp_Single_axis_move_repeat_mode_1.Checked = True
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 3, 1)
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Dim back As Boolean = False
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until back Or Now > until
+            Application.DoEvents()
+            back = (nmc_get("B_8158_start_tr_move", 13, 2) = -150.0)
+        Loop
+        Assert.True(back)
+        Press(f, f.DBoolean3, "DBoolean3_ButtonClick_1", 0, 1)
+        Assert.True(f.Next_Card.Enabled)
+    End Sub
 End Class
