@@ -164,44 +164,16 @@ Partial Friend Class TwoDMotion58
 		End If
 	End Sub
 
-	' The diagonal keys jog X and Y together, each as its single-axis key does.
-	Private Sub C_XFYF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseDown
+	' The diagonal keys jog X and Y together, each as its single-axis key does; the key's name gives
+	' each axis's direction (C_XFYB: X forward, Y backward).
+	Private Sub C_Diagonal_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseDown, C_XBYF.MouseDown, C_XBYB.MouseDown, C_XFYB.MouseDown
 		If Not DefInstance.IsInitializing Then Exit Sub
+		Dim key As String = sender.Name
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
-			frmhelp_txt("C_XFYF")
+			frmhelp_txt(key)
 		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
-			JogStep(intChoiceAxisNo1, 1)
-			JogStep(intChoiceAxisNo2, 1)
-		End If
-	End Sub
-
-	Private Sub C_XBYF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYF.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
-		If e.Button = System.Windows.Forms.MouseButtons.Right Then
-			frmhelp_txt("C_XBYF")
-		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
-			JogStep(intChoiceAxisNo1, -1)
-			JogStep(intChoiceAxisNo2, 1)
-		End If
-	End Sub
-
-	Private Sub C_XBYB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYB.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
-		If e.Button = System.Windows.Forms.MouseButtons.Right Then
-			frmhelp_txt("C_XBYB")
-		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
-			JogStep(intChoiceAxisNo1, -1)
-			JogStep(intChoiceAxisNo2, -1)
-		End If
-	End Sub
-
-	Private Sub C_XFYB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYB.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
-		If e.Button = System.Windows.Forms.MouseButtons.Right Then
-			frmhelp_txt("C_XFYB")
-		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
-			JogStep(intChoiceAxisNo1, 1)
-			JogStep(intChoiceAxisNo2, -1)
+			JogStep(intChoiceAxisNo1, IIf(Mid(key, 4, 1) = "F", 1, -1))
+			JogStep(intChoiceAxisNo2, IIf(Mid(key, 6, 1) = "F", 1, -1))
 		End If
 	End Sub
 
@@ -451,22 +423,7 @@ L0:
 		JogEnd(intChoiceAxisNo2)
 	End Sub
 
-	Private Sub C_XFYF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseUp
-		JogEnd(intChoiceAxisNo1)
-		JogEnd(intChoiceAxisNo2)
-	End Sub
-
-	Private Sub C_XBYF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYF.MouseUp
-		JogEnd(intChoiceAxisNo1)
-		JogEnd(intChoiceAxisNo2)
-	End Sub
-
-	Private Sub C_XBYB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XBYB.MouseUp
-		JogEnd(intChoiceAxisNo1)
-		JogEnd(intChoiceAxisNo2)
-	End Sub
-
-	Private Sub C_XFYB_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYB.MouseUp
+	Private Sub C_Diagonal_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseUp, C_XBYF.MouseUp, C_XBYB.MouseUp, C_XFYB.MouseUp
 		JogEnd(intChoiceAxisNo1)
 		JogEnd(intChoiceAxisNo2)
 	End Sub

@@ -540,50 +540,22 @@ PROC_ERR:
 	End Sub
 	' AxisN Reset: position, command, error counter and target of that panel's axis back to 0,
 	' as fouraxisoperate64 does it.
-	Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
-		Call PCI_8164.B_8164_set_position(intChoiceAxisNo1, 0)
-		Call PCI_8164.B_8164_set_command(intChoiceAxisNo1, 0)
-		Call PCI_8164.B_8164_reset_error_counter(intChoiceAxisNo1)
-		Call PCI_8164.B_8164_reset_target_pos(intChoiceAxisNo1, 0)
+	Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click, Button2.Click
+		Dim axis As Integer = IIf(eventSender Is Button1, intChoiceAxisNo1, intChoiceAxisNo2)
+		Call PCI_8164.B_8164_set_position(axis, 0)
+		Call PCI_8164.B_8164_set_command(axis, 0)
+		Call PCI_8164.B_8164_reset_error_counter(axis)
+		Call PCI_8164.B_8164_reset_target_pos(axis, 0)
 	End Sub
 	
-	Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
-		Call PCI_8164.B_8164_set_position(intChoiceAxisNo2, 0)
-		Call PCI_8164.B_8164_set_command(intChoiceAxisNo2, 0)
-		Call PCI_8164.B_8164_reset_error_counter(intChoiceAxisNo2)
-		Call PCI_8164.B_8164_reset_target_pos(intChoiceAxisNo2, 0)
-	End Sub
-	
-	' Servo On Low/High: the newly checked button's logic goes to the card at once.
-	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
+	' Servo On Low/High (grp_SVON_logic_<panel A or B>_<logic>): the newly checked button's logic
+	' goes to the card at once.
+	Private Sub grp_SVON_logic_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged, grp_SVON_logic_A_1.CheckedChanged, grp_SVON_logic_B_0.CheckedChanged, grp_SVON_logic_B_1.CheckedChanged
 		If DefInstance.IsInitializing = False Then Exit Sub
 		If sender.Checked Then
-			SVON_logic(intChoiceAxisNo1) = 0
-			Call PCI_8164.B_8164_set_servo(intChoiceAxisNo1, SVON_logic(intChoiceAxisNo1))
-		End If
-	End Sub
-	
-	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
-		If sender.Checked Then
-			SVON_logic(intChoiceAxisNo1) = 1
-			Call PCI_8164.B_8164_set_servo(intChoiceAxisNo1, SVON_logic(intChoiceAxisNo1))
-		End If
-	End Sub
-	
-	Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
-		If sender.Checked Then
-			SVON_logic(intChoiceAxisNo2) = 0
-			Call PCI_8164.B_8164_set_servo(intChoiceAxisNo2, SVON_logic(intChoiceAxisNo2))
-		End If
-	End Sub
-	
-	Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
-		If sender.Checked Then
-			SVON_logic(intChoiceAxisNo2) = 1
-			Call PCI_8164.B_8164_set_servo(intChoiceAxisNo2, SVON_logic(intChoiceAxisNo2))
+			Dim axis As Integer = IIf(Mid(sender.Name, 16, 1) = "A", intChoiceAxisNo1, intChoiceAxisNo2)
+			SVON_logic(axis) = CInt(Mid(sender.Name, 18, 1))
+			Call PCI_8164.B_8164_set_servo(axis, SVON_logic(axis))
 		End If
 	End Sub
 End Class
