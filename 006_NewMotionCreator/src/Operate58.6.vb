@@ -166,7 +166,6 @@ Partial Friend Class Operate58
 	''' </summary>
 	Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
 		If Not DefInstance.IsInitializing Then Exit Sub
-		Dim para_temp, target_old, pos, dist As Double
 		Dim dir As Integer
 		If (DBoolean2go = True) Then Exit Sub
 		DBoolean2go = True
@@ -234,33 +233,9 @@ Partial Friend Class Operate58
 			Exit Sub
 		End If
 		If (DBoolean1.GetState(4) <> 0) Then
-			' Absolute: forward goes to Position1, backward to Position2.
-			If (e.buttonNo = 1) Then pos = Single_axis_move_position_abs1(intChoiceAxisNo) Else pos = Single_axis_move_position_abs2(intChoiceAxisNo)
-			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
-				B_8158_start_ta_move(intChoiceAxisNo, pos, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
-			Else
-				B_8158_start_sa_move(intChoiceAxisNo, pos, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
-			End If
-			B_8158_get_target_pos(intChoiceAxisNo, target_old)
-			B_8158_get_position(intChoiceAxisNo, para_temp)
-			If (target_old > para_temp) Then
-				move_direction(intChoiceAxisNo) = 1
-			Else
-				move_direction(intChoiceAxisNo) = -1
-			End If
+			Start_Point_Move(intChoiceAxisNo, 0, e.buttonNo = 1)
 		ElseIf (DBoolean1.GetState(3) <> 0) Then
-			' Relative: forward moves by +Distance, backward by -Distance.
-			If (e.buttonNo = 1) Then dist = Single_axis_move_position_rel(intChoiceAxisNo) Else dist = -1 * Single_axis_move_position_rel(intChoiceAxisNo)
-			If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
-				B_8158_start_tr_move(intChoiceAxisNo, dist, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
-			Else
-				B_8158_start_sr_move(intChoiceAxisNo, dist, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
-			End If
-			If (dist > 0) Then
-				move_direction(intChoiceAxisNo) = 1
-			Else
-				move_direction(intChoiceAxisNo) = -1
-			End If
+			Start_Point_Move(intChoiceAxisNo, 1, e.buttonNo = 1)
 		ElseIf (DBoolean1.GetState(2) <> 0) Then
 			' Continuous: forward at the set speeds, backward with both speeds negated.
 			If (e.buttonNo = 1) Then dir = 1 Else dir = -1
@@ -298,13 +273,40 @@ Partial Friend Class Operate58
 	End Sub
 
 	''' <summary>
+	''' Starts one move of the axis with its stored speeds and profile, as the play keys and the repeat
+	''' loop do: absolute (Sel 0) forward to Position1, backward to Position2; relative (Sel 1) forward
+	''' by +Distance, backward by -Distance. move_direction follows the move.
+	''' </summary>
+	Private Sub Start_Point_Move(ByVal axis As Integer, ByVal Sel As Integer, ByVal Forward As Boolean)
+		Dim target, cur_pos As Double
+		If Sel = 0 Then
+			If Forward Then target = Single_axis_move_position_abs1(axis) Else target = Single_axis_move_position_abs2(axis)
+			If Single_axis_move_profile(axis) = 0 Then
+				B_8158_start_ta_move(axis, target, Single_axis_move_speed_min(axis), Single_axis_move_speed_max(axis), Single_axis_move_time_acc(axis), Single_axis_move_time_dec(axis))
+			Else
+				B_8158_start_sa_move(axis, target, Single_axis_move_speed_min(axis), Single_axis_move_speed_max(axis), Single_axis_move_time_acc(axis), Single_axis_move_time_dec(axis), Single_axis_move_s_vsacc(axis), Single_axis_move_s_vsdec(axis))
+			End If
+			B_8158_get_target_pos(axis, target)
+			B_8158_get_position(axis, cur_pos)
+			If target > cur_pos Then move_direction(axis) = 1 Else move_direction(axis) = -1
+		Else
+			If Forward Then target = Single_axis_move_position_rel(axis) Else target = -Single_axis_move_position_rel(axis)
+			If Single_axis_move_profile(axis) = 0 Then
+				B_8158_start_tr_move(axis, target, Single_axis_move_speed_min(axis), Single_axis_move_speed_max(axis), Single_axis_move_time_acc(axis), Single_axis_move_time_dec(axis))
+			Else
+				B_8158_start_sr_move(axis, target, Single_axis_move_speed_min(axis), Single_axis_move_speed_max(axis), Single_axis_move_time_acc(axis), Single_axis_move_time_dec(axis), Single_axis_move_s_vsacc(axis), Single_axis_move_s_vsdec(axis))
+			End If
+			If target > 0 Then move_direction(axis) = 1 Else move_direction(axis) = -1
+		End If
+	End Sub
+
+	''' <summary>
 	''' The repeat loop: while in_move is 1 it waits for the axis to stop, waits the move delay and
 	''' starts the next move the other way (Position1 / +Distance, then Position2 / -Distance). It
 	''' touches no control; Operate58_Closed ends it.
 	''' </summary>
 	Private Sub Thread_repeat_mode_0()
 		Dim cw As Integer
-		Dim target, cur_pos As Double
 		Do
 			If Not bolInRWData And in_move = 1 Then
 				cw = repeat_plus
@@ -312,26 +314,7 @@ Partial Friend Class Operate58
 					If B_8158_motion_done(repeat_axis) = 0 Then
 						If Single_axis_move_delay(repeat_axis) > 0 Then System.Threading.Thread.Sleep(CInt(Single_axis_move_delay(repeat_axis)))
 						If in_move <> 1 Then Exit Do
-						If repeat_mode_sel = 0 Then
-							If cw = 1 Then target = Single_axis_move_position_abs1(repeat_axis) Else target = Single_axis_move_position_abs2(repeat_axis)
-							If Single_axis_move_profile(repeat_axis) = 0 Then
-								B_8158_start_ta_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis))
-							Else
-								B_8158_start_sa_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis), Single_axis_move_s_vsacc(repeat_axis), Single_axis_move_s_vsdec(repeat_axis))
-							End If
-							B_8158_get_target_pos(repeat_axis, target)
-							B_8158_get_position(repeat_axis, cur_pos)
-							If target > cur_pos Then move_direction(repeat_axis) = 1 Else move_direction(repeat_axis) = -1
-						Else
-							target = Single_axis_move_position_rel(repeat_axis)
-							If cw <> 1 Then target = -target
-							If Single_axis_move_profile(repeat_axis) = 0 Then
-								B_8158_start_tr_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis))
-							Else
-								B_8158_start_sr_move(repeat_axis, target, Single_axis_move_speed_min(repeat_axis), Single_axis_move_speed_max(repeat_axis), Single_axis_move_time_acc(repeat_axis), Single_axis_move_time_dec(repeat_axis), Single_axis_move_s_vsacc(repeat_axis), Single_axis_move_s_vsdec(repeat_axis))
-							End If
-							If target > 0 Then move_direction(repeat_axis) = 1 Else move_direction(repeat_axis) = -1
-						End If
+						Start_Point_Move(repeat_axis, repeat_mode_sel, cw = 1)
 						cw = 1 - cw
 					End If
 					System.Threading.Thread.Sleep(10)
