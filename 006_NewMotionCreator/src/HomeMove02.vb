@@ -67,6 +67,7 @@ ErrLine:
 	End Sub
 	
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+        If DefInstance.IsInitializing = False Then Exit Sub
 		' Polls for Home_mode changes made outside this form. load_jpg_flag holds the mode whose
 		' picture is shown.
 		If load_jpg_flag <> Operate02a.Home_mode(intChoiceAxisNo) Then

@@ -190,12 +190,9 @@ ERROR_DB:
         End If
         Me.intChoiceCardNo1 = intChoiceCardNo
         Me.intChoiceAxisNo1 = intChoiceAxisNo
-        ' When the mode is not index 0, the second axis becomes the next axis on the same card as
-        ' the first.
-        If cbo_Operation_Mode_1.SelectedIndex <> 0 Then
-            Me.intChoiceCardNo2 = intChoiceCardNo
-            Me.intChoiceAxisNo2 = intChoiceAxisNo + 1
-        End If
+        ' The second axis becomes the next axis on the same card as the first.
+        Me.intChoiceCardNo2 = intChoiceCardNo
+        Me.intChoiceAxisNo2 = intChoiceAxisNo + 1
         DisplayData()
         ' Cleared only after DisplayData, so later edits are stored again.
         para_flag = 0

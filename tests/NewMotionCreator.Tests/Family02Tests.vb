@@ -183,6 +183,27 @@ Public Class Family02Tests
         Assert.Equal(2.0, nmc_get("B_8102_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
+    ' Issue 22.1: the Home Mode dialog, shown modally by Operate02 and closed with its Close, does
+    ' not act on its timer's tick once an axis outside 8102's arrays is selected (DB8152-ECAM's
+    ' Next Card leaves -8).
+    <Fact>
+    Public Sub HomeMove02_ClosedDialogsTimerIgnoresOtherAxes()
+        Operate02a = Opens(New Operate02())
+        Dim f = Operate02a
+        Dim h = HomeMove02.DefInstance
+        Dim closer As New Timer With {.Interval = 30}
+        AddHandler closer.Tick, Sub() If h.Modal Then Raise(h, "Close_Renamed_Click", h, EventArgs.Empty)
+        closer.Start()
+        For i As Short = 1 To 4
+            f.DBoolean1.SetState(i, 0)
+        Next
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)          ' home: the dialog until Close
+        closer.Stop()
+        intChoiceAxisNo = -8
+        Tick(h)
+        intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads
+    End Sub
+
     ' Job 4: both axes move to their targets; repeat mode runs until stopped; plots clear.
     <Fact>
     Public Sub TwoAxisOperate02_MovesRepeatAndClear()
@@ -265,5 +286,15 @@ Public Class Family02Tests
         Raise(f, "Next_Card_Click", f, EventArgs.Empty)
         Assert.True(f.Vel_T_Curve.Checked)
         Assert.False(f.Vel_S_Curve.Checked)
+    End Sub
+
+    ' Issue 22.3: Next Card in Absolute mode pairs Y with X on the new card.
+    <Fact>
+    Public Sub XYInterpolation02_NextCard_PairsBothAxes()
+        XYInterpolation02a = Opens(New XYInterpolation02())
+        Dim f = XYInterpolation02a
+        f.cbo_Operation_Mode_1.SelectedIndex = 0                   ' Absolute
+        Raise(f, "Next_Card_Click", f, EventArgs.Empty)
+        Assert.Equal("Axis " & (CInt(Mid(f.TextBox9.Text, 6)) + 1), f.Show_Vel_20.Text)
     End Sub
 End Class
