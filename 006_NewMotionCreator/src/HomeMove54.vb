@@ -118,6 +118,7 @@ Error_Handler:
         MsgBox("Positive Integer Number required ")
     End Sub
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+		If DefInstance.IsInitializing = False Then Exit Sub
 		' The picture is reloaded only when Home_mode no longer matches the last loaded mode, so
 		' mode changes made elsewhere also update the diagram.
 		If load_jpg_flag <> Operate54a.Home_mode(intChoiceAxisNo) Then

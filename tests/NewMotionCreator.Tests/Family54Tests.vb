@@ -236,6 +236,28 @@ Public Class Family54Tests
         Assert.Equal(2.0, nmc_get("B_8154_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
+    ' Issue 22.1: once Close has shut the modal Home Mode dialog, its timer no longer reads
+    ' Home_mode, so a later selection of an axis the family lacks (another family's higher axis)
+    ' does no harm.
+    <Fact>
+    Public Sub HomeMove54_ClosedDialogTimerIdle()
+        Operate54a = Opens(New Operate54())
+        Dim f = Operate54a
+        Dim h = HomeMove54.DefInstance
+        Dim closer As New Timer With {.Interval = 30}
+        AddHandler closer.Tick, Sub() If h.Visible Then Raise(h, "Close_Renamed_Click", h.Close_Renamed, EventArgs.Empty)
+        closer.Start()
+        For i As Short = 1 To 4
+            f.DBoolean1.SetState(i, 0)
+        Next
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)          ' home: ShowDialog until Close
+        closer.Stop()
+        Dim ax As Integer = intChoiceAxisNo
+        intChoiceAxisNo = 4 * MAX_CARDS_PCI_8154 + 1
+        Tick(h)
+        intChoiceAxisNo = ax
+    End Sub
+
     ' Job 3: both axes reach their targets; repeat mode runs until stopped; Save writes the distance.
     <Fact>
     Public Sub TwoAxisOperate54_MovesRepeatAndSave()
