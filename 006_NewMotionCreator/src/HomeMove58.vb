@@ -119,6 +119,7 @@ err_:
 	End Sub
 
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+		If DefInstance.IsInitializing = False Then Exit Sub
 		' load_jpg_flag holds the mode whose picture is shown. The file is reloaded only when
 		' Home_mode changes, including changes made outside this form.
 		If load_jpg_flag <> Operate58a.Home_mode(intChoiceAxisNo) Then

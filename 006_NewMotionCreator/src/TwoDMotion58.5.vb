@@ -307,6 +307,16 @@ Partial Friend Class TwoDMotion58
 		Scope.ClearPlots()
 	End Sub
 
+	Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
+		If (cbo_Operation_Mode.SelectedIndex = 0) Then
+			labDistance1.Text = "Position X :"
+			labDistance2.Text = "Position Y :"
+		Else
+			labDistance1.Text = "Distance X :"
+			labDistance2.Text = "Distance Y :"
+		End If
+	End Sub
+
 	Private Sub SX_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles SX.Scroll
 		If Lock1.Checked Then SY.Value = eventArgs.NewValue
 		SX.Value = eventArgs.NewValue

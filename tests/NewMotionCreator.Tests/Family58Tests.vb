@@ -244,6 +244,23 @@ Public Class Family58Tests
         Assert.Contains("MPconfig58", Messages)
     End Sub
 
+    ' Issue 22: the Home Mode dialog, closed with its Close button, stops its timer from acting: an
+    ' axis the 8158 arrays do not have, selected later in the tree, is not read.
+    <Fact>
+    Public Sub HomeMove58_ClosedDialogTimerDoesNotAct()
+        Dim f = OpenOperate()
+        Dim h = HomeMove58.DefInstance
+        MsgCloser.Stop()
+        Dim closer As New Timer With {.Interval = 30}
+        AddHandler closer.Tick, Sub() If h.Modal Then h.Close_Renamed.PerformClick()
+        closer.Start()
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)
+        closer.Stop()
+        intChoiceAxisNo = 8 * MAX_CARDS_PCI_8158 + 1
+        Raise(h, "Timer1_Tick", h, EventArgs.Empty)
+        intChoiceAxisNo = 8
+    End Sub
+
     ' Job 3: the two-axis screen moves its first axis (8) by its distance.
     <Fact>
     Public Sub TwoAxis58_GoMovesTheAxisByItsDistance()
@@ -311,6 +328,17 @@ Public Class Family58Tests
         Assert.Equal(y + 400.0, Position(9))
         f.Home_Forward.PerformClick()
         Assert.Equal(0.0, Position(8))
+    End Sub
+
+    ' Operation Mode of a line: Absolute names the values positions, Relative distances.
+    <Fact>
+    Public Sub TwoD58_OperationModeNamesTheValues()
+        Dim f = Opens(New TwoDMotion58())
+        f.O_Mode0.Checked = True
+        f.cbo_Operation_Mode.SelectedIndex = 0
+        Assert.Equal({"Position X :", "Position Y :"}, {f.labDistance1.Text, f.labDistance2.Text})
+        f.cbo_Operation_Mode.SelectedIndex = 1
+        Assert.Equal({"Distance X :", "Distance Y :"}, {f.labDistance1.Text, f.labDistance2.Text})
     End Sub
 
     ' Issue 16: the diagonal jog keys move X and Y together (a step, or a continuous jog that their
