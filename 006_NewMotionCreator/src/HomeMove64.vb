@@ -81,6 +81,7 @@ errhandle:
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+        If Not HomeMove64.DefInstance.IsInitializing Then Exit Sub
         ' Reloads the diagram when home_move_mode changes outside this form. After a click,
         ' load_jpg_flag already matches, so the image is not loaded twice.
         If load_jpg_flag <> Operate64a.home_move_mode(intChoiceAxisNo) Then

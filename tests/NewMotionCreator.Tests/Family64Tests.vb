@@ -354,4 +354,26 @@ Public Class Family64Tests
         Open("Functions\1-Axes Operate")
         Assert.Equal(New Point(260, 0), Operate64a.Location)
     End Sub
+
+    ' Issue 22.1: HomeMove64 closed with its Close button no longer acts on its timer, which would
+    ' read home_move_mode at an axis of another family (DB8152-ECAM's Next Card leaves -8).
+    <Fact>
+    Public Sub HomeMove64_ClosedDialogsTimerIgnoresAnotherFamilysAxis()
+        Open("Functions\1-Axes Operate")
+        Dim h As HomeMove64 = HomeMove64.DefInstance
+        Dim closer As New Timer With {.Interval = 30}
+        AddHandler closer.Tick, Sub() If h.Modal Then Click(h, "Close_Renamed_Click")
+        MsgCloser.Stop()
+        closer.Start()
+        Mode(Operate64a, 0)
+        closer.Stop()
+        MsgCloser.Start()
+        Dim ax As Integer = intChoiceAxisNo
+        intChoiceAxisNo = -8
+        Try
+            Click(h, "Timer1_Tick")
+        Finally
+            intChoiceAxisNo = ax
+        End Try
+    End Sub
 End Class
