@@ -106,6 +106,7 @@ control_no:
         End If
     End Sub
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+        If HomeMove74.DefInstance.IsInitializing = False Then Return
         ' load_jpg_flag holds the mode now pictured, so the picture follows Home_mode when it
         ' changes elsewhere.
         If load_jpg_flag <> Operate74a.Home_mode(intChoiceAxisNo) Then

@@ -169,6 +169,25 @@ Public Class Family74Tests
         Assert.Equal(2.0, nmc_get("B_8174_set_pulser_iptmode", 4, 2))
     End Sub
 
+    ' Issue 22: the Home Mode dialog, shown by Operate74 and closed with its Close button, stops
+    ' acting, so a later selection of an axis this family has not (DB8152-ECAM's Next Card leaves -8)
+    ' does not end the program from its timer.
+    <Fact>
+    Public Sub HomeMove74_ClosedDialogTimerIgnoresOtherAxis()
+        Operate74a = Opens(New Operate74())
+        Dim h = HomeMove74.DefInstance
+        Dim closer As EventHandler = Sub(s, e) If h.Modal Then Raise(h, "Close_Renamed_Click", h, EventArgs.Empty)
+        AddHandler MsgCloser.Tick, closer
+        Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1)  ' Home Mode: ShowDialog
+        RemoveHandler MsgCloser.Tick, closer
+        intChoiceAxisNo = -8
+        Try
+            Tick(h)
+        Finally
+            intChoiceAxisNo = 4                                             ' for Operate74's Closed
+        End Try
+    End Sub
+
     ' Rule: a value that is not a number is refused and the stored one is kept.
     <Fact>
     Public Sub Operate74_NonNumericPositionRefused()
