@@ -191,14 +191,10 @@ Public Class Family02Tests
         Operate02a = Opens(New Operate02())
         Dim f = Operate02a
         Dim h = HomeMove02.DefInstance
-        Dim closer As New Timer With {.Interval = 30}
-        AddHandler closer.Tick, Sub() If h.Modal Then Raise(h, "Close_Renamed_Click", h, EventArgs.Empty)
-        closer.Start()
         For i As Short = 1 To 4
             f.DBoolean1.SetState(i, 0)
         Next
-        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)          ' home: the dialog until Close
-        closer.Stop()
+        CloseWithItsButton(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' home: the dialog until Close
         intChoiceAxisNo = -8
         Tick(h)
         intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads

@@ -244,14 +244,10 @@ Public Class Family54Tests
         Operate54a = Opens(New Operate54())
         Dim f = Operate54a
         Dim h = HomeMove54.DefInstance
-        Dim closer As New Timer With {.Interval = 30}
-        AddHandler closer.Tick, Sub() If h.Visible Then Raise(h, "Close_Renamed_Click", h.Close_Renamed, EventArgs.Empty)
-        closer.Start()
         For i As Short = 1 To 4
             f.DBoolean1.SetState(i, 0)
         Next
-        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)          ' home: ShowDialog until Close
-        closer.Stop()
+        CloseWithItsButton(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' home: ShowDialog until Close
         Dim ax As Integer = intChoiceAxisNo
         intChoiceAxisNo = 4 * MAX_CARDS_PCI_8154 + 1
         Tick(h)

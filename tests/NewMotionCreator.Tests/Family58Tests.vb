@@ -250,12 +250,8 @@ Public Class Family58Tests
     Public Sub HomeMove58_ClosedDialogTimerDoesNotAct()
         Dim f = OpenOperate()
         Dim h = HomeMove58.DefInstance
-        MsgCloser.Stop()
-        Dim closer As New Timer With {.Interval = 30}
-        AddHandler closer.Tick, Sub() If h.Modal Then h.Close_Renamed.PerformClick()
-        closer.Start()
-        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1)
-        closer.Stop()
+        MsgCloser.Stop()                                            ' it would close the dialog without its button
+        CloseWithItsButton(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))
         intChoiceAxisNo = 8 * MAX_CARDS_PCI_8158 + 1
         Raise(h, "Timer1_Tick", h, EventArgs.Empty)
         intChoiceAxisNo = 8

@@ -361,12 +361,8 @@ Public Class Family64Tests
     Public Sub HomeMove64_ClosedDialogsTimerIgnoresAnotherFamilysAxis()
         Open("Functions\1-Axes Operate")
         Dim h As HomeMove64 = HomeMove64.DefInstance
-        Dim closer As New Timer With {.Interval = 30}
-        AddHandler closer.Tick, Sub() If h.Modal Then Click(h, "Close_Renamed_Click")
-        MsgCloser.Stop()
-        closer.Start()
-        Mode(Operate64a, 0)
-        closer.Stop()
+        MsgCloser.Stop()                                            ' it would close the dialog without its button
+        CloseWithItsButton(h, Sub() Mode(Operate64a, 0))
         MsgCloser.Start()
         Dim ax As Integer = intChoiceAxisNo
         intChoiceAxisNo = -8

@@ -176,10 +176,7 @@ Public Class Family74Tests
     Public Sub HomeMove74_ClosedDialogTimerIgnoresOtherAxis()
         Operate74a = Opens(New Operate74())
         Dim h = HomeMove74.DefInstance
-        Dim closer As EventHandler = Sub(s, e) If h.Modal Then Raise(h, "Close_Renamed_Click", h, EventArgs.Empty)
-        AddHandler MsgCloser.Tick, closer
-        Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1)  ' Home Mode: ShowDialog
-        RemoveHandler MsgCloser.Tick, closer
+        CloseWithItsButton(h, Sub() Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' Home Mode: ShowDialog
         intChoiceAxisNo = -8
         Try
             Tick(h)

@@ -60,6 +60,15 @@ Public Module ProgramStart
         target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
     End Sub
 
+    ' Runs show, which shows the dialog modally, and presses the dialog's Close button while it is up.
+    Public Sub CloseWithItsButton(ByVal dialog As Form, ByVal show As Action)
+        Dim closer As New Timer With {.Interval = 30}
+        AddHandler closer.Tick, Sub() If dialog.Modal Then Raise(dialog, "Close_Renamed_Click", dialog, EventArgs.Empty)
+        closer.Start()
+        show()
+        closer.Stop()
+    End Sub
+
     ' A click on cell i of a DBoolean: the state is set and its ButtonClick handler runs.
     Public Sub Press(ByVal form As Object, ByVal box As AxDBoolean, ByVal handler As String, ByVal cell As Short, ByVal state As Short)
         box.SetState(cell, state)
