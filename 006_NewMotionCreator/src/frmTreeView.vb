@@ -505,15 +505,16 @@ Public Class frmTreeView
             End If
         Next i
 
+        ' Every selection first closes every open sub-window, so at most one sub-window is open
+        ' after this handler finishes. Selecting "FENVEVIA" or "Motion" leaves the card type empty,
+        ' matches no case, and so just closes everything. The windows close while the choice
+        ' globals still hold the previous selection, so each Closed handler stops its own axes.
+        Call CloseSubForm()
+
         ' The choice globals are refreshed and the card panel is redrawn before any window below
         ' is created or shown, so they already hold the new selection by then.
         RenewChoiceCardAxis()
         DisplayCardInfo()
-
-        ' Every selection first closes every open sub-window, so at most one sub-window is open
-        ' after this handler finishes. Selecting "FENVEVIA" or "Motion" leaves the card type empty,
-        ' matches no case, and so just closes everything.
-        Call CloseSubForm()
 
         ' Activate corrsponding form according to the settings of TreeView
         Select Case TreeViewCardType

@@ -257,6 +257,17 @@ Public Class Family58Tests
         intChoiceAxisNo = 8
     End Sub
 
+    ' A selection in the tree closes Operate58 before taking the new node's axis: its Closed stops
+    ' its own axis 8 with that axis's deceleration, not axis 3 of the PCI-8164 node selected.
+    <Fact>
+    Public Sub Operate58_ClosedByTreeSelectionStopsItsOwnAxis()
+        Dim f = OpenOperate()
+        f.T_Deceleration.Text = "0.37"
+        SelectNode("FENVEVIA\Motion\PCI-8164\Hardware\Card 0\Axis 3")
+        Opened.Add(Config64a)
+        Assert.Equal(0.37, nmc_get("B_8158_sd_stop", 8, 2))
+    End Sub
+
     ' Job 3: the two-axis screen moves its first axis (8) by its distance.
     <Fact>
     Public Sub TwoAxis58_GoMovesTheAxisByItsDistance()
