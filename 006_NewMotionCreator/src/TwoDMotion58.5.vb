@@ -308,12 +308,18 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
-		If (cbo_Operation_Mode.SelectedIndex = 0) Then
+		If OpMode = 0 And cbo_Operation_Mode.SelectedIndex = 0 Then
 			labDistance1.Text = "Position X :"
 			labDistance2.Text = "Position Y :"
-		Else
+		ElseIf OpMode = 0 Then
 			labDistance1.Text = "Distance X :"
 			labDistance2.Text = "Distance Y :"
+		ElseIf OpMode = 1 Then
+			Dim k As String = If(cbo_Operation_Mode.SelectedIndex = 0, "ABS ", "Dis ")
+			labDistance1.Text = k & "EndPos X :"
+			labDistance2.Text = k & "EndPos Y :"
+			labPos_Center_X.Text = k & "Center X :"
+			labPos_Center_Y.Text = k & "Center Y :"
 		End If
 	End Sub
 
@@ -463,6 +469,7 @@ L0:
 		Frm_Distance.Enabled = (mode < 2)
 		Frm_DIR.Enabled = (mode = 1)
 		Frm_Pos_Dist.Enabled = (mode = 1)
+		cbo_Operation_Mode_SelectedIndexChanged(cbo_Operation_Mode, EventArgs.Empty)
 	End Sub
 
 	Private Sub O_HX_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HX.CheckedChanged

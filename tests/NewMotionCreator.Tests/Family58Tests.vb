@@ -428,4 +428,16 @@ Public Class Family58Tests
         Press(f, f.DBoolean3, "DBoolean3_ButtonClick_1", 0, 1)
         Assert.True(f.Next_Card.Enabled)
     End Sub
+
+    ' Issue 22: in Circular mode Operation Mode names the arc's end and centre ABS or Dis, and going
+    ' back to Linear names the line's values again.
+    <Fact>
+    Public Sub TwoD58_OperationModeNamesTheArcValues()
+        Dim f = Opens(New TwoDMotion58())
+        f.O_Mode1.Checked = True
+        f.cbo_Operation_Mode.SelectedIndex = 0
+        Assert.Equal({"ABS EndPos X :", "ABS EndPos Y :", "ABS Center X :", "ABS Center Y :"}, {f.labDistance1.Text, f.labDistance2.Text, f.labPos_Center_X.Text, f.labPos_Center_Y.Text})
+        f.O_Mode0.Checked = True
+        Assert.Equal({"Position X :", "Position Y :"}, {f.labDistance1.Text, f.labDistance2.Text})
+    End Sub
 End Class
