@@ -303,6 +303,7 @@ Partial Friend Class Operate54
 	Private Sub Operate54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		in_move = 0
 		If Thread_0 IsNot Nothing Then Thread_0.Abort()
+		DefInstance.IsInitializing = False
 	End Sub
 
 	Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Show_Vel.Click

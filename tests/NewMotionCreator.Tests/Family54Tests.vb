@@ -254,6 +254,16 @@ Public Class Family54Tests
         intChoiceAxisNo = ax
     End Sub
 
+    ' A closed Operate54 leaves its handlers idle: opened again, its boxes fill without a message.
+    <Fact>
+    Public Sub Operate54_ClosedThenOpenedAgainShowsNoMessage()
+        Opens(New Operate54()).Close()
+        Messages.Clear()
+        Operate54a = Opens(New Operate54())
+        Application.DoEvents()
+        Assert.Empty(Messages)
+    End Sub
+
     ' Job 3: both axes reach their targets; repeat mode runs until stopped; Save writes the distance.
     <Fact>
     Public Sub TwoAxisOperate54_MovesRepeatAndSave()
