@@ -62,8 +62,18 @@ Public Module ProgramStart
 
     ' Runs show, which shows the dialog modally, and presses the dialog's Close button while it is up.
     Public Sub CloseWithItsButton(ByVal dialog As Form, ByVal show As Action)
+        CloseWhileUp(dialog, show, Sub() Raise(dialog, "Close_Renamed_Click", dialog, EventArgs.Empty))
+    End Sub
+
+    ' As CloseWithItsButton, but shuts the dialog with its window's close box (the title bar's X,
+    ' which takes Form.Close's path).
+    Public Sub CloseWithItsBox(ByVal dialog As Form, ByVal show As Action)
+        CloseWhileUp(dialog, show, AddressOf dialog.Close)
+    End Sub
+
+    Private Sub CloseWhileUp(ByVal dialog As Form, ByVal show As Action, ByVal close As Action)
         Dim closer As New Timer With {.Interval = 30}
-        AddHandler closer.Tick, Sub() If dialog.Modal Then Raise(dialog, "Close_Renamed_Click", dialog, EventArgs.Empty)
+        AddHandler closer.Tick, Sub() If dialog.Modal Then close()
         closer.Start()
         show()
         closer.Stop()
