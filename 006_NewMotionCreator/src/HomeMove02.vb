@@ -99,7 +99,7 @@ ErrLine:
 	End Sub
 	
 	Private Sub HomeMove02_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-		
+		DefInstance.IsInitializing = False
 	End Sub
     Dim m_IsInitializing As Boolean = False
 

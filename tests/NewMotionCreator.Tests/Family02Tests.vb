@@ -200,6 +200,22 @@ Public Class Family02Tests
         intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads
     End Sub
 
+    ' Issue 26.1: the same, but the dialog is closed with its window's close box: its timer's
+    ' tick does not act either.
+    <Fact>
+    Public Sub HomeMove02_ClosedByItsBoxTimerIgnoresOtherAxes()
+        Operate02a = Opens(New Operate02())
+        Dim f = Operate02a
+        Dim h = HomeMove02.DefInstance
+        For i As Short = 1 To 4
+            f.DBoolean1.SetState(i, 0)
+        Next
+        CloseWithItsBox(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))      ' home: the dialog until its X
+        intChoiceAxisNo = -8
+        Tick(h)
+        intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads
+    End Sub
+
     ' Job 4: both axes move to their targets; repeat mode runs until stopped; plots clear.
     <Fact>
     Public Sub TwoAxisOperate02_MovesRepeatAndClear()
