@@ -143,5 +143,6 @@ Error_Handler:
 		End If
 	End Sub
 	Private Sub HomeMove54_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+		HomeMove54.DefInstance.IsInitializing = False
 	End Sub
 End Class

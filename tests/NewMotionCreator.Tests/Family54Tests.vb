@@ -254,6 +254,22 @@ Public Class Family54Tests
         intChoiceAxisNo = ax
     End Sub
 
+    ' Issue 26.1: shut by its window's close box instead, the Home Mode dialog's timer is as idle.
+    <Fact>
+    Public Sub HomeMove54_ClosedByItsBoxTimerIdle()
+        Operate54a = Opens(New Operate54())
+        Dim f = Operate54a
+        Dim h = HomeMove54.DefInstance
+        For i As Short = 1 To 4
+            f.DBoolean1.SetState(i, 0)
+        Next
+        CloseWithItsBox(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))      ' home: ShowDialog until the close box
+        Dim ax As Integer = intChoiceAxisNo
+        intChoiceAxisNo = 4 * MAX_CARDS_PCI_8154 + 1
+        Tick(h)
+        intChoiceAxisNo = ax
+    End Sub
+
     ' A closed Operate54 leaves its handlers idle: opened again, its boxes fill without a message.
     <Fact>
     Public Sub Operate54_ClosedThenOpenedAgainShowsNoMessage()
