@@ -153,5 +153,6 @@ err_:
 	End Sub
 
 	Private Sub HomeMove58_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+		DefInstance.IsInitializing = False
 	End Sub
 End Class

@@ -257,6 +257,19 @@ Public Class Family58Tests
         intChoiceAxisNo = 8
     End Sub
 
+    ' Issue 26.1: the Home Mode dialog, closed with its window's close box, stops its timer from
+    ' acting as its Close button does: an axis the 8158 arrays do not have is not read.
+    <Fact>
+    Public Sub HomeMove58_ClosedByItsBoxTimerDoesNotAct()
+        Dim f = OpenOperate()
+        Dim h = HomeMove58.DefInstance
+        MsgCloser.Stop()                                            ' it would close the dialog itself
+        CloseWithItsBox(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))
+        intChoiceAxisNo = 8 * MAX_CARDS_PCI_8158 + 1
+        Raise(h, "Timer1_Tick", h, EventArgs.Empty)
+        intChoiceAxisNo = 8
+    End Sub
+
     ' A selection in the tree closes Operate58 before taking the new node's axis: its Closed stops
     ' its own axis 8 with that axis's deceleration, not axis 3 of the PCI-8164 node selected.
     <Fact>
