@@ -136,6 +136,6 @@ control_no:
         End If
     End Sub
     Private Sub HomeMove74_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-
+        HomeMove74.DefInstance.IsInitializing = False
     End Sub
 End Class

@@ -185,6 +185,21 @@ Public Class Family74Tests
         End Try
     End Sub
 
+    ' Issue 26.1: closed with its window's close box (title bar X) instead of its Close button, the
+    ' Home Mode dialog's timer no longer acts either: an axis this family has not is not read.
+    <Fact>
+    Public Sub HomeMove74_ClosedByItsBoxTimerIgnoresOtherAxis()
+        Operate74a = Opens(New Operate74())
+        Dim h = HomeMove74.DefInstance
+        CloseWithItsBox(h, Sub() Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' Home Mode: ShowDialog
+        intChoiceAxisNo = -8
+        Try
+            Tick(h)
+        Finally
+            intChoiceAxisNo = 4                                             ' for Operate74's Closed
+        End Try
+    End Sub
+
     ' Rule: a value that is not a number is refused and the stored one is kept.
     <Fact>
     Public Sub Operate74_NonNumericPositionRefused()
