@@ -106,6 +106,10 @@ errhandle:
             Call B_8164_set_home_config(intChoiceAxisNo, Operate64a.home_move_mode(intChoiceAxisNo), Operate64a.org_logic(intChoiceAxisNo), Operate64a.ez_logic(intChoiceAxisNo), Operate64a.ez_count(intChoiceAxisNo), Operate64a.ERC_output(intChoiceAxisNo))
         End If
     End Sub
+
+    Private Sub HomeMove64_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        HomeMove64.DefInstance.IsInitializing = False
+    End Sub
 #Region "Upgrade Support "
 	Private Shared m_vb6FormDefInstance As HomeMove64
 	Private Shared m_InitializingDefInstance As Boolean

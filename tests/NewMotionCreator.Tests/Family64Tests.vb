@@ -372,4 +372,22 @@ Public Class Family64Tests
             intChoiceAxisNo = ax
         End Try
     End Sub
+
+    ' Issue 26.1: HomeMove64 closed with its window's close box no longer acts on its timer either,
+    ' as when closed with its Close button.
+    <Fact>
+    Public Sub HomeMove64_ClosedByItsBoxDialogsTimerIgnoresAnotherFamilysAxis()
+        Open("Functions\1-Axes Operate")
+        Dim h As HomeMove64 = HomeMove64.DefInstance
+        MsgCloser.Stop()                                            ' it would close the dialog without its box
+        CloseWithItsBox(h, Sub() Mode(Operate64a, 0))
+        MsgCloser.Start()
+        Dim ax As Integer = intChoiceAxisNo
+        intChoiceAxisNo = -8
+        Try
+            Click(h, "Timer1_Tick")
+        Finally
+            intChoiceAxisNo = ax
+        End Try
+    End Sub
 End Class
