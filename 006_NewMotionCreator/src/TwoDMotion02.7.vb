@@ -97,12 +97,16 @@ Partial Friend Class TwoDMotion02
     End Sub
 
     Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
-        If (cbo_Operation_Mode.SelectedIndex = 0) Then
-            labDistance1.Text = "Position X:"
-            labDistance2.Text = "Position Y:"
-        Else
-            labDistance1.Text = "Distance X:"
-            labDistance2.Text = "Distance Y:"
+        Dim Absolute As Boolean = (cbo_Operation_Mode.SelectedIndex = 0)
+        If OpMode = 0 Then
+            labDistance1.Text = If(Absolute, "Position X:", "Distance X:")
+            labDistance2.Text = If(Absolute, "Position Y:", "Distance Y:")
+        ElseIf OpMode = 1 Then
+            Dim k As String = If(Absolute, "ABS ", "Dis ")
+            labDistance1.Text = k & "EndPos X:"
+            labDistance2.Text = k & "EndPos Y:"
+            labPos_Center_X.Text = k & "Center X:"
+            labPos_Center_Y.Text = k & "Center Y:"
         End If
     End Sub
 

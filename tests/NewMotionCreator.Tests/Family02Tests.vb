@@ -254,6 +254,19 @@ Public Class Family02Tests
         Assert.False(Double.IsNaN(Called("B_8102_home_move", ax1, 2)))
     End Sub
 
+    ' Issue 26.2: in Circular mode Operation Mode names the arc's end and centre ABS or Dis, and going
+    ' back to Linear names the line's values again.
+    <Fact>
+    Public Sub TwoD02_OperationModeNamesTheArcValues()
+        TwoDMotion02a = Opens(New TwoDMotion02())
+        Dim f = TwoDMotion02a
+        f.O_Mode1.Checked = True
+        f.cbo_Operation_Mode.SelectedIndex = 0
+        Assert.Equal({"ABS EndPos X:", "ABS EndPos Y:", "ABS Center X:", "ABS Center Y:"}, {f.labDistance1.Text, f.labDistance2.Text, f.labPos_Center_X.Text, f.labPos_Center_Y.Text})
+        f.O_Mode0.Checked = True
+        Assert.Equal({"Position X:", "Position Y:"}, {f.labDistance1.Text, f.labDistance2.Text})
+    End Sub
+
     ' Job 6: the tree's XY-Interpolation node; line and arc moves.
     <Fact>
     Public Sub XYInterpolation02_LineAndArc()
