@@ -276,8 +276,7 @@ Partial Friend Class TwoDMotion02
             Frm_Interpolation_Parameters.Enabled = True
             Frm_Distance.Enabled = True
             Frm_Pos_Dist.Enabled = False
-            ' Combo index 0 means absolute targets, any other index means relative distances. The
-            ' labels are only refreshed when the mode changes, not when the combo changes.
+            ' Combo index 0 means absolute targets, any other index means relative distances.
             If (cbo_Operation_Mode.SelectedIndex = 0) Then
                 labDistance1.Text = "Position X:"
                 labDistance2.Text = "Position Y:"

@@ -97,16 +97,10 @@ Partial Friend Class TwoDMotion02
     End Sub
 
     Private Sub cbo_Operation_Mode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbo_Operation_Mode.SelectedIndexChanged
-        Dim Absolute As Boolean = (cbo_Operation_Mode.SelectedIndex = 0)
         If OpMode = 0 Then
-            labDistance1.Text = If(Absolute, "Position X:", "Distance X:")
-            labDistance2.Text = If(Absolute, "Position Y:", "Distance Y:")
+            O_Mode0_CheckedChanged(O_Mode0, eventArgs)
         ElseIf OpMode = 1 Then
-            Dim k As String = If(Absolute, "ABS ", "Dis ")
-            labDistance1.Text = k & "EndPos X:"
-            labDistance2.Text = k & "EndPos Y:"
-            labPos_Center_X.Text = k & "Center X:"
-            labPos_Center_Y.Text = k & "Center Y:"
+            O_Mode1_CheckedChanged(O_Mode1, eventArgs)
         End If
     End Sub
 
