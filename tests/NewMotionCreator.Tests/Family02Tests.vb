@@ -183,34 +183,18 @@ Public Class Family02Tests
         Assert.Equal(2.0, nmc_get("B_8102_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
-    ' Issue 22.1: the Home Mode dialog, shown modally by Operate02 and closed with its Close, does
-    ' not act on its timer's tick once an axis outside 8102's arrays is selected (DB8152-ECAM's
-    ' Next Card leaves -8).
-    <Fact>
-    Public Sub HomeMove02_ClosedDialogsTimerIgnoresOtherAxes()
+    ' Issues 22.1, 26.1: the Home Mode dialog, shown modally by Operate02 and closed with its Close
+    ' button or its window's close box, does not act on its timer's tick once an axis outside 8102's
+    ' arrays is selected (DB8152-ECAM's Next Card leaves -8).
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub HomeMove02_ClosedDialogsTimerIgnoresOtherAxes(ByVal byItsBox As Boolean)
         Operate02a = Opens(New Operate02())
         Dim f = Operate02a
         Dim h = HomeMove02.DefInstance
         For i As Short = 1 To 4
             f.DBoolean1.SetState(i, 0)
         Next
-        CloseWithItsButton(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' home: the dialog until Close
-        intChoiceAxisNo = -8
-        Tick(h)
-        intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads
-    End Sub
-
-    ' Issue 26.1: the same, but the dialog is closed with its window's close box: its timer's
-    ' tick does not act either.
-    <Fact>
-    Public Sub HomeMove02_ClosedByItsBoxTimerIgnoresOtherAxes()
-        Operate02a = Opens(New Operate02())
-        Dim f = Operate02a
-        Dim h = HomeMove02.DefInstance
-        For i As Short = 1 To 4
-            f.DBoolean1.SetState(i, 0)
-        Next
-        CloseWithItsBox(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))      ' home: the dialog until its X
+        CloseWithItsButtonOrBox(byItsBox, h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' home: the dialog until it is shut
         intChoiceAxisNo = -8
         Tick(h)
         intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads

@@ -236,34 +236,18 @@ Public Class Family54Tests
         Assert.Equal(2.0, nmc_get("B_8154_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
-    ' Issue 22.1: once Close has shut the modal Home Mode dialog, its timer no longer reads
-    ' Home_mode, so a later selection of an axis the family lacks (another family's higher axis)
-    ' does no harm.
-    <Fact>
-    Public Sub HomeMove54_ClosedDialogTimerIdle()
+    ' Issues 22.1, 26.1: once Close or the window's close box has shut the modal Home Mode dialog,
+    ' its timer no longer reads Home_mode, so a later selection of an axis the family lacks (another
+    ' family's higher axis) does no harm.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub HomeMove54_ClosedDialogTimerIdle(ByVal byItsBox As Boolean)
         Operate54a = Opens(New Operate54())
         Dim f = Operate54a
         Dim h = HomeMove54.DefInstance
         For i As Short = 1 To 4
             f.DBoolean1.SetState(i, 0)
         Next
-        CloseWithItsButton(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' home: ShowDialog until Close
-        Dim ax As Integer = intChoiceAxisNo
-        intChoiceAxisNo = 4 * MAX_CARDS_PCI_8154 + 1
-        Tick(h)
-        intChoiceAxisNo = ax
-    End Sub
-
-    ' Issue 26.1: shut by its window's close box instead, the Home Mode dialog's timer is as idle.
-    <Fact>
-    Public Sub HomeMove54_ClosedByItsBoxTimerIdle()
-        Operate54a = Opens(New Operate54())
-        Dim f = Operate54a
-        Dim h = HomeMove54.DefInstance
-        For i As Short = 1 To 4
-            f.DBoolean1.SetState(i, 0)
-        Next
-        CloseWithItsBox(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))      ' home: ShowDialog until the close box
+        CloseWithItsButtonOrBox(byItsBox, h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' home: ShowDialog until it is shut
         Dim ax As Integer = intChoiceAxisNo
         intChoiceAxisNo = 4 * MAX_CARDS_PCI_8154 + 1
         Tick(h)

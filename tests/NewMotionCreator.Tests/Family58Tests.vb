@@ -244,27 +244,15 @@ Public Class Family58Tests
         Assert.Contains("MPconfig58", Messages)
     End Sub
 
-    ' Issue 22: the Home Mode dialog, closed with its Close button, stops its timer from acting: an
-    ' axis the 8158 arrays do not have, selected later in the tree, is not read.
-    <Fact>
-    Public Sub HomeMove58_ClosedDialogTimerDoesNotAct()
+    ' Issues 22, 26.1: the Home Mode dialog, closed with its Close button or its window's close box,
+    ' stops its timer from acting: an axis the 8158 arrays do not have, selected later in the tree,
+    ' is not read.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub HomeMove58_ClosedDialogTimerDoesNotAct(ByVal byItsBox As Boolean)
         Dim f = OpenOperate()
         Dim h = HomeMove58.DefInstance
-        MsgCloser.Stop()                                            ' it would close the dialog without its button
-        CloseWithItsButton(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))
-        intChoiceAxisNo = 8 * MAX_CARDS_PCI_8158 + 1
-        Raise(h, "Timer1_Tick", h, EventArgs.Empty)
-        intChoiceAxisNo = 8
-    End Sub
-
-    ' Issue 26.1: the Home Mode dialog, closed with its window's close box, stops its timer from
-    ' acting as its Close button does: an axis the 8158 arrays do not have is not read.
-    <Fact>
-    Public Sub HomeMove58_ClosedByItsBoxTimerDoesNotAct()
-        Dim f = OpenOperate()
-        Dim h = HomeMove58.DefInstance
-        MsgCloser.Stop()                                            ' it would close the dialog itself
-        CloseWithItsBox(h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))
+        MsgCloser.Stop()                                            ' it would close the dialog by itself
+        CloseWithItsButtonOrBox(byItsBox, h, Sub() Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 0, 1))
         intChoiceAxisNo = 8 * MAX_CARDS_PCI_8158 + 1
         Raise(h, "Timer1_Tick", h, EventArgs.Empty)
         intChoiceAxisNo = 8

@@ -355,32 +355,15 @@ Public Class Family64Tests
         Assert.Equal(New Point(260, 0), Operate64a.Location)
     End Sub
 
-    ' Issue 22.1: HomeMove64 closed with its Close button no longer acts on its timer, which would
-    ' read home_move_mode at an axis of another family (DB8152-ECAM's Next Card leaves -8).
-    <Fact>
-    Public Sub HomeMove64_ClosedDialogsTimerIgnoresAnotherFamilysAxis()
+    ' Issues 22.1, 26.1: HomeMove64 closed with its Close button or its window's close box no longer
+    ' acts on its timer, which would read home_move_mode at an axis of another family (DB8152-ECAM's
+    ' Next Card leaves -8).
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub HomeMove64_ClosedDialogsTimerIgnoresAnotherFamilysAxis(ByVal byItsBox As Boolean)
         Open("Functions\1-Axes Operate")
         Dim h As HomeMove64 = HomeMove64.DefInstance
-        MsgCloser.Stop()                                            ' it would close the dialog without its button
-        CloseWithItsButton(h, Sub() Mode(Operate64a, 0))
-        MsgCloser.Start()
-        Dim ax As Integer = intChoiceAxisNo
-        intChoiceAxisNo = -8
-        Try
-            Click(h, "Timer1_Tick")
-        Finally
-            intChoiceAxisNo = ax
-        End Try
-    End Sub
-
-    ' Issue 26.1: HomeMove64 closed with its window's close box no longer acts on its timer either,
-    ' as when closed with its Close button.
-    <Fact>
-    Public Sub HomeMove64_ClosedByItsBoxDialogsTimerIgnoresAnotherFamilysAxis()
-        Open("Functions\1-Axes Operate")
-        Dim h As HomeMove64 = HomeMove64.DefInstance
-        MsgCloser.Stop()                                            ' it would close the dialog without its box
-        CloseWithItsBox(h, Sub() Mode(Operate64a, 0))
+        MsgCloser.Stop()                                            ' it would close the dialog by itself
+        CloseWithItsButtonOrBox(byItsBox, h, Sub() Mode(Operate64a, 0))
         MsgCloser.Start()
         Dim ax As Integer = intChoiceAxisNo
         intChoiceAxisNo = -8

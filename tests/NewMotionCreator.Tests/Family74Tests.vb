@@ -169,29 +169,14 @@ Public Class Family74Tests
         Assert.Equal(2.0, nmc_get("B_8174_set_pulser_iptmode", 4, 2))
     End Sub
 
-    ' Issue 22: the Home Mode dialog, shown by Operate74 and closed with its Close button, stops
-    ' acting, so a later selection of an axis this family has not (DB8152-ECAM's Next Card leaves -8)
-    ' does not end the program from its timer.
-    <Fact>
-    Public Sub HomeMove74_ClosedDialogTimerIgnoresOtherAxis()
+    ' Issues 22, 26.1: the Home Mode dialog, shown by Operate74 and closed with its Close button or
+    ' its window's close box, stops acting, so a later selection of an axis this family has not
+    ' (DB8152-ECAM's Next Card leaves -8) does not end the program from its timer.
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub HomeMove74_ClosedDialogTimerIgnoresOtherAxis(ByVal byItsBox As Boolean)
         Operate74a = Opens(New Operate74())
         Dim h = HomeMove74.DefInstance
-        CloseWithItsButton(h, Sub() Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' Home Mode: ShowDialog
-        intChoiceAxisNo = -8
-        Try
-            Tick(h)
-        Finally
-            intChoiceAxisNo = 4                                             ' for Operate74's Closed
-        End Try
-    End Sub
-
-    ' Issue 26.1: closed with its window's close box (title bar X) instead of its Close button, the
-    ' Home Mode dialog's timer no longer acts either: an axis this family has not is not read.
-    <Fact>
-    Public Sub HomeMove74_ClosedByItsBoxTimerIgnoresOtherAxis()
-        Operate74a = Opens(New Operate74())
-        Dim h = HomeMove74.DefInstance
-        CloseWithItsBox(h, Sub() Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' Home Mode: ShowDialog
+        CloseWithItsButtonOrBox(byItsBox, h, Sub() Press(Operate74a, Operate74a.DBoolean1, "DBoolean1_ButtonClick", 0, 1))   ' Home Mode: ShowDialog
         intChoiceAxisNo = -8
         Try
             Tick(h)

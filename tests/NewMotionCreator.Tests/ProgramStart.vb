@@ -60,20 +60,14 @@ Public Module ProgramStart
         target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
     End Sub
 
-    ' Runs show, which shows the dialog modally, and presses the dialog's Close button while it is up.
-    Public Sub CloseWithItsButton(ByVal dialog As Form, ByVal show As Action)
-        CloseWhileUp(dialog, show, Sub() Raise(dialog, "Close_Renamed_Click", dialog, EventArgs.Empty))
-    End Sub
-
-    ' As CloseWithItsButton, but shuts the dialog with its window's close box (the title bar's X,
-    ' which takes Form.Close's path).
-    Public Sub CloseWithItsBox(ByVal dialog As Form, ByVal show As Action)
-        CloseWhileUp(dialog, show, AddressOf dialog.Close)
-    End Sub
-
-    Private Sub CloseWhileUp(ByVal dialog As Form, ByVal show As Action, ByVal close As Action)
+    ' Runs show, which shows the dialog modally, and while it is up shuts it with its Close button or,
+    ' byItsBox, with its window's close box (the title bar's X, which takes Form.Close's path).
+    Public Sub CloseWithItsButtonOrBox(ByVal byItsBox As Boolean, ByVal dialog As Form, ByVal show As Action)
         Dim closer As New Timer With {.Interval = 30}
-        AddHandler closer.Tick, Sub() If dialog.Modal Then close()
+        AddHandler closer.Tick, Sub()
+                                    If Not dialog.Modal Then Return
+                                    If byItsBox Then dialog.Close() Else Raise(dialog, "Close_Renamed_Click", dialog, EventArgs.Empty)
+                                End Sub
         closer.Start()
         show()
         closer.Stop()
