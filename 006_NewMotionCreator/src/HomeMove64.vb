@@ -64,8 +64,8 @@ Friend Class HomeMove64
     End Sub
 
     Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
-        ' The handlers act only between Load, which sets this flag, and the Close click, which
-        ' clears it.
+        ' The handlers act only between Load, which sets this flag, and Closed, which clears it
+        ' (the Close button and the window's close box alike).
         If Not HomeMove64.DefInstance.IsInitializing Then Exit Sub
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
