@@ -64,6 +64,16 @@ Public Class Family02Tests
         Raise(form, "Timer1_Tick", form, EventArgs.Empty)
     End Sub
 
+    ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
+    Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
+        Dim until As Date = Now.AddSeconds(10)
+        Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return nmc_get(entry, key, argno)
+    End Function
+
     Private Shared ReadOnly LeftClick As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
     ' Job 1: each setting reaches the card, Save writes 8102.ini / 8102MC.ini, a reopened screen shows it.

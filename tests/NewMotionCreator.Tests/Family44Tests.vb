@@ -61,6 +61,16 @@ Public Class Family44Tests
         Raise(form, "Timer1_Tick", form, EventArgs.Empty)
     End Sub
 
+    ' Waits (pumping messages) until the stand-in's last call of entry for key has value in argno.
+    Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer, ByVal value As Double) As Double
+        Dim until As Date = Now.AddSeconds(10)
+        Do While nmc_get(entry, key, argno) <> value And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return nmc_get(entry, key, argno)
+    End Function
+
     ' Job 1: settings reach the card, Save writes 8144.ini / 8144MC.ini, a reopened screen shows them.
     <Fact>
     Public Sub Config44_SettingsReachCard_SaveAndReload()

@@ -69,6 +69,19 @@ Public Class Family54Tests
         Raise(form, "Timer1_Tick", form, EventArgs.Empty)
     End Sub
 
+    ' Waits (pumping messages) until the stand-in's last call of entry for key has this argument.
+    Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer, Optional ByVal value As Double = Double.NaN) As Double
+        Dim until As Date = Now.AddSeconds(10)
+        Do While Now < until
+            Dim v As Double = nmc_get(entry, key, argno)
+            If Double.IsNaN(value) And Not Double.IsNaN(v) Then Return v
+            If v = value Then Return v
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return nmc_get(entry, key, argno)
+    End Function
+
     Private Shared ReadOnly LeftClick As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
     ' Job 1: each setting reaches the card, Save writes 8154.ini / 8154MC.ini, a reopened screen shows it.

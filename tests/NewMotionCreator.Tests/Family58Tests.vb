@@ -75,6 +75,16 @@ Public Class Family58Tests
         Raise(form, handler, box, New _DDBooleanEvents_ButtonClickEvent(cell, state))
     End Sub
 
+    ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
+    Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
+        Dim until As Date = Now.AddSeconds(10)
+        Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return nmc_get(entry, key, argno)
+    End Function
+
     Private Shared Function Position(ByVal axis As Integer) As Double
         Dim p As Double
         B_8158_get_position(axis, p)
@@ -278,7 +288,13 @@ Public Class Family58Tests
         f.Move_Delay_2.Text = "0"
         f.Repeat_Mode_ON_2.Checked = True
         f.cmd_GO_UP_2.PerformClick()
-        Assert.Equal(-50.0, Called("B_8158_start_tr_move", 9, 2, -50.0))
+        Dim back As Boolean = False
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until back Or Now > until
+            Application.DoEvents()
+            back = (nmc_get("B_8158_start_tr_move", 9, 2) = -50.0)
+        Loop
+        Assert.True(back)
         f.cmd_STOP_2.PerformClick()
         Assert.True(f.cmd_GO_UP_2.Enabled)
     End Sub
@@ -414,7 +430,13 @@ Public Class Family58Tests
         f.grp_Single_axis_move_repeat_mode_1.Checked = True
         Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 3, 1)
         Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
-        Assert.Equal(-150.0, Called("B_8158_start_tr_move", 13, 2, -150.0))
+        Dim back As Boolean = False
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until back Or Now > until
+            Application.DoEvents()
+            back = (nmc_get("B_8158_start_tr_move", 13, 2) = -150.0)
+        Loop
+        Assert.True(back)
         Press(f, f.DBoolean3, "DBoolean3_ButtonClick_1", 0, 1)
         Assert.True(f.Next_Card.Enabled)
     End Sub

@@ -57,6 +57,16 @@ Public Class Family74Tests
         Raise(form, "Timer1_Tick", form, EventArgs.Empty)
     End Sub
 
+    ' Waits (pumping messages) until the stand-in has seen a call of entry for key.
+    Private Shared Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer) As Double
+        Dim until As Date = Now.AddSeconds(10)
+        Do While Double.IsNaN(nmc_get(entry, key, argno)) And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return nmc_get(entry, key, argno)
+    End Function
+
     ' The points the XY graph stand-in was handed (its lists of PlotXY/AppendXY points).
     Private Shared Function PlottedPoints(ByVal graph As Object) As Integer
         Dim t As Type = graph.GetType()
@@ -202,7 +212,12 @@ Public Class Family74Tests
         f.T_Step.Text = "50"
         f.SSTab1.SelectedIndex = 1
         Raise(f, "C_XF_MouseDown", f.C_XF, LeftClick)
-        Assert.Equal(50.0, Called("B_8174_start_tr_move", ax1, 2, 50.0))
+        Dim until As Date = Now.AddSeconds(10)
+        Do While nmc_get("B_8174_start_tr_move", ax1, 2) <> 50.0 And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Assert.Equal(50.0, nmc_get("B_8174_start_tr_move", ax1, 2))
         Raise(f, "C_XF_MouseUp", f.C_XF, LeftClick)
         Tick(f)
         Assert.NotEqual(0, PlottedPoints(f.Scope))                   ' the XY plot shows the path

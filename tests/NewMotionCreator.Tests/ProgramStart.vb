@@ -79,20 +79,6 @@ Public Module ProgramStart
         Raise(form, handler, box, New _DDBooleanEvents_ButtonClickEvent(cell, state))
     End Sub
 
-    ' Waits (pumping messages) until the stand-in's last call of entry for key has this argument
-    ' (without one, until it has seen a call at all).
-    Public Function Called(ByVal entry As String, ByVal key As Integer, ByVal argno As Integer, Optional ByVal value As Double = Double.NaN) As Double
-        Dim until As Date = Now.AddSeconds(10)
-        Do While Now < until
-            Dim v As Double = nmc_get(entry, key, argno)
-            If Double.IsNaN(value) And Not Double.IsNaN(v) Then Return v
-            If v = value Then Return v
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return nmc_get(entry, key, argno)
-    End Function
-
     ' A value the screens wrote to an INI file in the system folder.
     Public Function Ini(ByVal file As String, ByVal section As String, ByVal key As String) As String
         Dim buf As String = New String(Chr(0), 255)
