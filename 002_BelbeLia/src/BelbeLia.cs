@@ -205,7 +205,7 @@ helper.m_LinkErrorDelegate = (_DDBooleanEvents_LinkErrorEventHandler) System.Del
                 // The count is taken before the loop, and the loop breaks right after RemoveAt.
                 // Because of that, the index shift caused by RemoveAt is never seen, and the test
                 // below can tell that this was the last sink.
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -254,7 +254,7 @@ helper.m_LinkOpenDelegate = (_DDBooleanEvents_LinkOpenEventHandler) System.Deleg
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -297,7 +297,7 @@ helper.m_LinkNotifyDelegate = (_DDBooleanEvents_LinkNotifyEventHandler) System.D
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -340,7 +340,7 @@ helper.m_LinkCloseDelegate = (_DDBooleanEvents_LinkCloseEventHandler) System.Del
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -383,7 +383,7 @@ helper.m_ReadyStateChangeDelegate = (_DDBooleanEvents_ReadyStateChangeEventHandl
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -426,7 +426,7 @@ helper.m_MouseUpDelegate = (_DDBooleanEvents_MouseUpEventHandler) System.Delegat
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -466,7 +466,7 @@ helper.m_MouseMoveDelegate = (_DDBooleanEvents_MouseMoveEventHandler) System.Del
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -506,7 +506,7 @@ helper.m_MouseDownDelegate = (_DDBooleanEvents_MouseDownEventHandler) System.Del
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -550,7 +550,7 @@ helper.m_KeyUpDelegate = (_DDBooleanEvents_KeyUpEventHandler) System.Delegate.Co
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -590,7 +590,7 @@ helper.m_KeyPressDelegate = (_DDBooleanEvents_KeyPressEventHandler) System.Deleg
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -630,7 +630,7 @@ helper.m_KeyDownDelegate = (_DDBooleanEvents_KeyDownEventHandler) System.Delegat
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -670,7 +670,7 @@ helper.m_DblClickDelegate = (_DDBooleanEvents_DblClickEventHandler) System.Deleg
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -713,7 +713,7 @@ helper.m_ClickDelegate = (_DDBooleanEvents_ClickEventHandler) System.Delegate.Co
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
@@ -753,7 +753,7 @@ helper.m_ButtonClickDelegate = (_DDBooleanEvents_ButtonClickEventHandler) System
         {
             lock(this)
             {
-                int numListeners = m_aEventSinkHelpers.Count;
+                int numListeners = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < numListeners; i++)
                 {
 _DDBooleanEvents_SinkHelper helper = (_DDBooleanEvents_SinkHelper )m_aEventSinkHelpers[i];
