@@ -6,7 +6,6 @@ namespace DBGRAPHLib
 	/// <summary>
 	/// Delegate declaration.
 	/// </summary>
-	[TypeLibType(((short)(16)))]
 	[ComVisible(false)]
 	public delegate void _DDXYGraphEvents_MouseMoveEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 	
@@ -14,13 +13,11 @@ namespace DBGRAPHLib
 	/// Delegate declaration.
 	/// </summary>
 	[ComVisible(false)]
-	[TypeLibType(((short)(16)))]
 	public delegate void _DDXYGraphEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 	
 	/// <summary>
 	/// Delegate declaration.
 	/// </summary>
-	[TypeLibType(((short)(16)))]
 	[ComVisible(false)]
 	public delegate void _DDXYGraphEvents_ReadyStateChangeEventHandler();
 	
