@@ -94,7 +94,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -158,7 +158,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -215,7 +215,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -272,7 +272,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -329,7 +329,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -386,7 +386,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -443,7 +443,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -500,7 +500,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -557,7 +557,7 @@ namespace DorvaTor
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
