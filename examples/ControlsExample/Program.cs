@@ -14,8 +14,8 @@ namespace ControlsExample
             var slide = new AxBelbeLia.AxDSlide();
             var segment = new AxBelbeLia.AxD7Segment();
             var meter = new AxBelbeLia.AxDLEDMeter();
-            var graph = new AxDorvaTor.AxDGraph();
-            var inten = new AxDorvaTor.AxDIntenGraph();
+            var graph = new AxDBGRAPHLib.AxDGraph();
+            var inten = new AxDBGRAPHLib.AxDIntenGraph();
             using (var form = new Form())
             {
                 form.Controls.AddRange(new Control[] { knob, slide, segment, meter, graph, inten });

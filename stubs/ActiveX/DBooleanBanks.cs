@@ -11,7 +11,7 @@ using System.Windows.Forms;
 #if AXBELBELIA
 namespace AxBelbeLia
 #else
-namespace AxDorvaTor
+namespace AxDBGRAPHLib
 #endif
 {
     public abstract partial class AxHost

@@ -22,7 +22,7 @@ namespace Controls.Tests
             var b = new AxBelbeLia.AxDBoolean();
             b.TopColor = Color.Orange;
             b.SetState(3, -1);
-            var g = new AxDorvaTor.AxDXYGraph();
+            var g = new AxDBGRAPHLib.AxDXYGraph();
             g.YAxis.Maximum = 12.5;
             Assert.Equal(Color.Orange.ToArgb(), b.TopColor.ToArgb());
             Assert.Equal(1, b.GetState(3));
@@ -59,7 +59,7 @@ namespace Controls.Tests
         [Fact]
         public void ClearPlotsEmptiesTheGraph()
         {
-            var g = new AxDorvaTor.AxDXYGraph { Size = new Size(100, 100) };
+            var g = new AxDBGRAPHLib.AxDXYGraph { Size = new Size(100, 100) };
             g.XAxis.Minimum = 0; g.XAxis.Maximum = 10;
             g.YAxis.Minimum = 0; g.YAxis.Maximum = 10;
             object xy = new double[] { 0, 0, 10, 10 };

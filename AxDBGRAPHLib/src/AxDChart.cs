@@ -1,26 +1,26 @@
-namespace AxDorvaTor
+namespace AxDBGRAPHLib
 {
     using System;
     using System.ComponentModel;
     using System.Windows.Forms;
-    using DorvaTor;
+    using DBGRAPHLib;
 
     /// <summary>
-    /// This class wraps the ActiveX control DorvaTor.DChart and exposes it as a .NET control,
+    /// This class wraps the ActiveX control DBGRAPHLib.DChart and exposes it as a .NET control,
     /// with the members the program uses.
     /// </summary>
     [DesignTimeVisible(true)]
     [AxHost.Clsid("{1083e7a6-799f-11d5-9e88-0080ad894b72}")]
     public class AxDChart : AxHost
     {
-        private DorvaTor._DDChart ocx = null;
+        private DBGRAPHLib._DDChart ocx = null;
 
         public AxDChart() : base("1083e7a6-799f-11d5-9e88-0080ad894b72")
         {
         }
 
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        virtual public DorvaTor.DAxis YAxis
+        virtual public DBGRAPHLib.DAxis YAxis
         {
             get
             {
@@ -74,7 +74,7 @@ namespace AxDorvaTor
         {
             try
             {
-                ocx = (DorvaTor._DDChart)GetOcx();
+                ocx = (DBGRAPHLib._DDChart)GetOcx();
             }
             catch (System.Exception)
             {

@@ -1,4 +1,4 @@
-namespace DorvaTor {
+namespace DBGRAPHLib {
     using System.Runtime.InteropServices;
     using System.Runtime.InteropServices.ComTypes;
     

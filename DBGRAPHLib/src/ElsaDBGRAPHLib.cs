@@ -2,7 +2,7 @@ using System;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace DorvaTor
+namespace DBGRAPHLib
 {
   /// <summary>
   /// Creatable COM control class; the runtime creates the object from the Guid and forwards each
@@ -11,7 +11,7 @@ namespace DorvaTor
   /// </summary>
   [ComImport]
   [ClassInterface(ClassInterfaceType.None)]
-  [ComSourceInterfaces("DorvaTor._DDXYGraphEvents\0\0")]
+  [ComSourceInterfaces("DBGRAPHLib._DDXYGraphEvents\0\0")]
   [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
   [Guid("1083E7A9-799F-11D5-9E88-0080AD894B72")]
   public partial class DXYGraphClass : _DDXYGraph, DXYGraph, _DDXYGraphEvents_Event

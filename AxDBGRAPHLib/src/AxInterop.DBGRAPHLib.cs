@@ -5,9 +5,9 @@ using System.ComponentModel;
 using Microsoft.Win32;
 using System.Drawing;
 using System.Windows.Forms;
-using DorvaTor;
+using DBGRAPHLib;
 
-namespace AxDorvaTor
+namespace AxDBGRAPHLib
 {
     /// <summary>
     /// The DXYGraph event payloads mirror the IntenGraph ones and follow the same field and

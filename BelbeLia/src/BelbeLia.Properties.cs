@@ -1,4 +1,4 @@
-// The properties and types that the wrappers (005) use of the indicator controls and the type library lacks.
+// The properties and types that the wrappers (AxBelbeLia) use of the indicator controls and the type library lacks.
 namespace BelbeLia
 {
     public interface _DDBooleanEvents_Event { }

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.Threading
-Imports AxDorvaTor
+Imports AxDBGRAPHLib
 Imports AxBelbeLia
 Partial Friend Class DB8152Operate54
 	Inherits System.Windows.Forms.Form

@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports DorvaTor
+Imports DBGRAPHLib
 Imports System.IO.Ports
 Imports System.Threading
 Imports System

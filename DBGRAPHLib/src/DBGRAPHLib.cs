@@ -2,7 +2,7 @@ using System;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace DorvaTor
+namespace DBGRAPHLib
 {
 	/// <summary>
 	/// COM class for the chart control; calls are dispatched to the control by DispId.

@@ -1,14 +1,14 @@
-namespace AxDorvaTor
+namespace AxDBGRAPHLib
 {
     using System;
     using System.Runtime.InteropServices;
     using System.ComponentModel;
     using System.Drawing;
     using System.Windows.Forms;
-    using DorvaTor;
+    using DBGRAPHLib;
 
     /// <summary>
-    /// This class wraps the ActiveX control DorvaTor.DGraph and
+    /// This class wraps the ActiveX control DBGRAPHLib.DGraph and
     /// exposes it as a .NET control.
     /// </summary>
     [DesignTimeVisible(true)]
@@ -20,7 +20,7 @@ namespace AxDorvaTor
         /// first, so calls made before the handle exists either fall back to base values or throw
         /// InvalidActiveXStateException.
         /// </summary>
-        private DorvaTor._DDGraph ocx = null;
+        private DBGRAPHLib._DDGraph ocx = null;
 
         private AxDGraphEventMulticaster eventMulticaster = null;
         private AxHost.ConnectionPointCookie cookie;
@@ -147,7 +147,7 @@ namespace AxDorvaTor
 
         [DispId(3)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        virtual public DorvaTor.enumPlotMode PlotMode
+        virtual public DBGRAPHLib.enumPlotMode PlotMode
         {
             get
             {
@@ -188,7 +188,7 @@ namespace AxDorvaTor
         [DispId(5)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot1
+        virtual public DBGRAPHLib.DPlot Plot1
         {
             get
             {
@@ -207,7 +207,7 @@ namespace AxDorvaTor
         [DispId(6)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot2
+        virtual public DBGRAPHLib.DPlot Plot2
         {
             get
             {
@@ -226,7 +226,7 @@ namespace AxDorvaTor
         [DispId(7)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot3
+        virtual public DBGRAPHLib.DPlot Plot3
         {
             get
             {
@@ -245,7 +245,7 @@ namespace AxDorvaTor
         [DispId(8)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot4
+        virtual public DBGRAPHLib.DPlot Plot4
         {
             get
             {
@@ -264,7 +264,7 @@ namespace AxDorvaTor
         [DispId(9)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot5
+        virtual public DBGRAPHLib.DPlot Plot5
         {
             get
             {
@@ -283,7 +283,7 @@ namespace AxDorvaTor
         [DispId(10)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot6
+        virtual public DBGRAPHLib.DPlot Plot6
         {
             get
             {
@@ -302,7 +302,7 @@ namespace AxDorvaTor
         [DispId(11)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot7
+        virtual public DBGRAPHLib.DPlot Plot7
         {
             get
             {
@@ -321,7 +321,7 @@ namespace AxDorvaTor
         [DispId(12)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DPlot Plot8
+        virtual public DBGRAPHLib.DPlot Plot8
         {
             get
             {
@@ -344,7 +344,7 @@ namespace AxDorvaTor
         [DispId(13)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DSAxis XAxis
+        virtual public DBGRAPHLib.DSAxis XAxis
         {
             get
             {
@@ -363,7 +363,7 @@ namespace AxDorvaTor
         [DispId(14)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         [Browsable(false)]
-        virtual public DorvaTor.DAxis YAxis
+        virtual public DBGRAPHLib.DAxis YAxis
         {
             get
             {
@@ -665,7 +665,7 @@ namespace AxDorvaTor
                 // The cookie ties eventMulticaster to the control's _DDGraphEvents connection
                 // point. The multicaster receives the COM events and calls the internal RaiseOn
                 // methods below.
-                cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(DorvaTor._DDGraphEvents));
+                cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(DBGRAPHLib._DDGraphEvents));
             }
             catch (System.Exception) 
             {
@@ -696,7 +696,7 @@ namespace AxDorvaTor
             {
                 // GetOcx returns the native object, and it is cast to the dispatch interface that
                 // the properties and methods on this class call into.
-                ocx = (DorvaTor._DDGraph) GetOcx();
+                ocx = (DBGRAPHLib._DDGraph) GetOcx();
             }
             catch (System.Exception) 
             {

@@ -1,6 +1,6 @@
 // The .NET-side event delegates, event classes and multicasters that the graph wrappers use and
 // that the first commit lacks, written like AxDXYGraphEventMulticaster and the XYGraph event classes.
-namespace AxDorvaTor
+namespace AxDBGRAPHLib
 {
     using System;
 
@@ -99,7 +99,7 @@ namespace AxDorvaTor
         }
     }
 
-    public class AxDGraphEventMulticaster : DorvaTor._DDGraphEvents
+    public class AxDGraphEventMulticaster : DBGRAPHLib._DDGraphEvents
     {
         private AxDGraph parent;
 
@@ -160,7 +160,7 @@ namespace AxDorvaTor
         }
     }
 
-    public class AxDIntenGraphEventMulticaster : DorvaTor._DDIntenGraphEvents
+    public class AxDIntenGraphEventMulticaster : DBGRAPHLib._DDIntenGraphEvents
     {
         private AxDIntenGraph parent;
 

@@ -1,4 +1,4 @@
-namespace DorvaTor
+namespace DBGRAPHLib
 {
     using System;
     using System.Runtime.CompilerServices;

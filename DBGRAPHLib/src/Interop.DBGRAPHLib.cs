@@ -1,6 +1,6 @@
 #pragma warning disable 1591
 
-namespace DorvaTor
+namespace DBGRAPHLib
 {
     /// <summary>
     /// Managed view of the intensity graph control's dispatch interface. The Guid must equal the

@@ -1,5 +1,5 @@
-// The properties and types that the wrappers (001) use of the graph controls and the type library lacks.
-namespace DorvaTor
+// The properties and types that the wrappers (AxDBGRAPHLib) use of the graph controls and the type library lacks.
+namespace DBGRAPHLib
 {
     public interface _DDChartEvents_Event { }
     public interface _DDXYGraphEvents_Event { }

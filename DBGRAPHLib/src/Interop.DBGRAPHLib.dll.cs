@@ -1,4 +1,4 @@
-namespace DorvaTor {
+namespace DBGRAPHLib {
     
     
     /// <summary>
@@ -32,7 +32,7 @@ namespace DorvaTor {
     ///</summary>
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.GuidAttribute("1083E7A3-799F-11D5-9E88-0080AD894B72")]
-    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDGraphEvents\0\0")]
+    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DBGRAPHLib._DDGraphEvents\0\0")]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     public partial class DGraphClass : _DDGraph, DGraph, _DDGraphEvents_Event {
@@ -212,7 +212,7 @@ namespace DorvaTor {
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.GuidAttribute("1083E7AF-799F-11D5-9E88-0080AD894B72")]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
-    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDIntenChartEvents\0\0")]
+    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DBGRAPHLib._DDIntenChartEvents\0\0")]
     public class DIntenChartClass : _DDIntenChart, DIntenChart, _DDIntenChartEvents_Event {
         /// <summary>
         /// xyData is passed as a VARIANT by ref and adds one plane to the chart. The short result
@@ -303,7 +303,7 @@ namespace DorvaTor {
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     [System.Runtime.InteropServices.GuidAttribute("1083E7AC-799F-11D5-9E88-0080AD894B72")]
-    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DorvaTor._DDIntenGraphEvents\0\0")]
+    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("DBGRAPHLib._DDIntenGraphEvents\0\0")]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public partial class DIntenGraphClass : _DDIntenGraph, DIntenGraph, _DDIntenGraphEvents_Event {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]

@@ -3,7 +3,7 @@ using System.Collections;
 using System.Runtime.InteropServices;
 using System.Threading;
 
-namespace DorvaTor
+namespace DBGRAPHLib
 {
 	internal sealed partial class _DDGraphEvents_EventProvider : _DDGraphEvents_Event, IDisposable
 	{

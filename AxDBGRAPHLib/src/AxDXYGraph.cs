@@ -5,10 +5,10 @@ using System.Drawing;
 using System.Windows.Forms;
 using stdole;
 using Font = System.Drawing.Font;
-using AxDorvaTor;
-using DorvaTor;
+using AxDBGRAPHLib;
+using DBGRAPHLib;
 
-namespace AxDorvaTor
+namespace AxDBGRAPHLib
 {
 	/// <summary>
 	/// The CLSID here must match the one passed to the base constructor. AxHost uses it to create
@@ -22,7 +22,7 @@ namespace AxDorvaTor
 		/// throws InvalidActiveXStateException, except BackColor and Font, which fall back to the
 		/// base values.
 		/// </summary>
-		private DorvaTor._DDXYGraph ocx;
+		private DBGRAPHLib._DDXYGraph ocx;
 
 		private AxDXYGraphEventMulticaster eventMulticaster;
 
@@ -186,7 +186,7 @@ namespace AxDorvaTor
 		/// handed out as live references to the control's own objects.
 		/// </summary>
 		[DispId(4), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(false)]
-		public virtual DorvaTor.DAxis XAxis
+		public virtual DBGRAPHLib.DAxis XAxis
 		{
 			get
 			{
@@ -207,7 +207,7 @@ namespace AxDorvaTor
 		}
 
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(false), DispId(5)]
-		public virtual DorvaTor.DAxis YAxis
+		public virtual DBGRAPHLib.DAxis YAxis
 		{
 			get
 			{
@@ -228,7 +228,7 @@ namespace AxDorvaTor
 		}
 
 		[Browsable(false), DispId(6), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-		public virtual DorvaTor.DPlot Plot1
+		public virtual DBGRAPHLib.DPlot Plot1
 		{
 			get
 			{
@@ -249,7 +249,7 @@ namespace AxDorvaTor
 		}
 
 		[DispId(7), Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-		public virtual DorvaTor.DPlot Plot2
+		public virtual DBGRAPHLib.DPlot Plot2
 		{
 			get
 			{
@@ -270,7 +270,7 @@ namespace AxDorvaTor
 		}
 
 		[Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(8)]
-		public virtual DorvaTor.DPlot Plot3
+		public virtual DBGRAPHLib.DPlot Plot3
 		{
 			get
 			{
@@ -291,7 +291,7 @@ namespace AxDorvaTor
 		}
 
 		[Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(9)]
-		public virtual DorvaTor.DPlot Plot4
+		public virtual DBGRAPHLib.DPlot Plot4
 		{
 			get
 			{
@@ -312,7 +312,7 @@ namespace AxDorvaTor
 		}
 
 		[Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(10)]
-		public virtual DorvaTor.DPlot Plot5
+		public virtual DBGRAPHLib.DPlot Plot5
 		{
 			get
 			{
@@ -333,7 +333,7 @@ namespace AxDorvaTor
 		}
 
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(false), DispId(11)]
-		public virtual DorvaTor.DPlot Plot6
+		public virtual DBGRAPHLib.DPlot Plot6
 		{
 			get
 			{
@@ -354,7 +354,7 @@ namespace AxDorvaTor
 		}
 
 		[Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), DispId(12)]
-		public virtual DorvaTor.DPlot Plot7
+		public virtual DBGRAPHLib.DPlot Plot7
 		{
 			get
 			{
@@ -375,7 +375,7 @@ namespace AxDorvaTor
 		}
 
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(false), DispId(13)]
-		public virtual DorvaTor.DPlot Plot8
+		public virtual DBGRAPHLib.DPlot Plot8
 		{
 			get
 			{
@@ -795,7 +795,7 @@ namespace AxDorvaTor
 				eventMulticaster = new AxDXYGraphEventMulticaster(this);
 				// The cookie holds the connection point link. DetachSink needs it to disconnect,
 				// so it must be kept for the lifetime of the sink.
-				cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(DorvaTor._DDXYGraphEvents));
+				cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(DBGRAPHLib._DDXYGraphEvents));
 			}
 			catch (System.Exception)
 			{
@@ -822,7 +822,7 @@ namespace AxDorvaTor
 				// If the cast fails, the exception is swallowed and ocx stays null. From then on
 				// every property and method throws InvalidActiveXStateException instead of failing
 				// here.
-				ocx = (DorvaTor._DDXYGraph)GetOcx();
+				ocx = (DBGRAPHLib._DDXYGraph)GetOcx();
 			}
 			catch (System.Exception)
 			{
