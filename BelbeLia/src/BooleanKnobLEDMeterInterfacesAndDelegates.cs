@@ -11,7 +11,7 @@ namespace BelbeLia {
     
     
     /// <summary>
-    /// TypeLibType(16) is FHidden. ComVisible(false) keeps these managed delegates out of COM
+    /// ComVisible(false) keeps these managed delegates out of COM
     /// registration; they exist only for managed event wiring.
     /// </summary>
     [ComVisible(false)]
@@ -347,8 +347,8 @@ namespace BelbeLia {
         
         /// <summary>
         /// Events reach the sink by DispId alone, so each DispId must match the control's type
-        /// library exactly. Here LinkNotify is 4 and LinkError is 3, the reverse of the boolean and
-        /// LED meter event interfaces. Do not renumber these to follow declaration order.
+        /// library exactly. Here LinkNotify is 4 and LinkError is 3, the reverse of their order on
+        /// the boolean event interface. Do not renumber these to follow declaration order.
         /// </summary>
         [DispId(1)]
         [PreserveSig()]
@@ -470,8 +470,8 @@ namespace BelbeLia {
     public delegate void _DDLEDMeterEvents_LinkErrorEventHandler(short linkerr);
     
     /// <summary>
-    /// The LED meter's events use DispIds 1 to 4 in a different order from the other event
-    /// interfaces. Each handler is matched by DispId, so keep these values as they stand.
+    /// The LED meter's events use DispIds 1 to 4, where the link events of the other event
+    /// interfaces use 2 to 5. Each handler is matched by DispId, so keep these values as they stand.
     /// </summary>
     [ComImport()]
     [TypeLibType(4096)]

@@ -4,7 +4,7 @@ namespace BelbeLia {
     
     
     /// <summary>
-    /// TypeLibType 16 marks these delegates hidden. ComVisible(false) keeps them out of any
+    /// ComVisible(false) keeps these delegates out of any
     /// exported type library, so they serve only managed handlers.
     /// </summary>
     [ComVisibleAttribute(false)]

@@ -4,7 +4,7 @@ namespace DBGRAPHLib {
     
     
     /// <summary>
-    /// TypeLibType 16 marks this delegate as hidden in the type library. Button and Shift are bit
+    /// Button and Shift are bit
     /// masks of the pressed buttons and modifier keys, and x and y are container pixels.
     /// </summary>
     [ComVisibleAttribute(false)]

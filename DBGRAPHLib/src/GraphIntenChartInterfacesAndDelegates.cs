@@ -226,8 +226,8 @@ namespace DBGRAPHLib
         [DispId(0x19), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void SetZAxisColor(short index, [ComAliasName("stdole.OLE_COLOR")] uint Color);
         /// <summary>
-        /// SetYAxisGrid has a higher DispId than SetZAxisColor even though it comes after it in
-        /// this listing. Only the DispId decides which method runs.
+        /// SetYAxisGrid's DispId follows SetZAxisColor's, not SetXAxisGrid's, as the order of
+        /// this listing shows. Only the DispId decides which method runs.
         /// </summary>
         [DispId(0x1a), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void SetYAxisGrid(int MajorGrid, int MinorGrid);
