@@ -49,7 +49,7 @@ namespace DBGRAPHLib {
         /// Data is marshalled as a VARIANT because of UnmanagedType.Struct, so a managed array
         /// reaches the control as a SAFEARRAY inside a VARIANT. It is passed by ref, so the control
         /// may write back into the caller's variable. PlotNo picks which plot of the graph receives
-        /// the data. The short return comes straight from the control, and the shown code does not
+        /// the data. The short return comes straight from the control, and this class does not
         /// interpret it.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -57,7 +57,7 @@ namespace DBGRAPHLib {
         public virtual extern short PlotGraph([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Struct)] ref object Data, short PlotNo);
         /// <summary>
         /// This removes the data of every plot at once. Per-plot settings made through SetPlotParam
-        /// or SetPlotColor are separate calls, and the shown code does not say whether clearing
+        /// or SetPlotColor are separate calls, and this class does not say whether clearing
         /// keeps them.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -80,7 +80,7 @@ namespace DBGRAPHLib {
         [System.Runtime.InteropServices.DispIdAttribute(18)]
         public virtual extern void SetXAxisViewNumber(int ViewNumber);
         /// <summary>
-        /// Min and Max are doubles passed as given. The shown code does not check that Min is below
+        /// Min and Max are doubles passed as given. This class does not check that Min is below
         /// Max, so callers should keep that order.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -110,7 +110,7 @@ namespace DBGRAPHLib {
         [System.Runtime.InteropServices.DispIdAttribute(22)]
         public virtual extern void SetXAxisTickSpacing(short TickMode, double MajorNumer, double MinorNumber, double BaseNember);
         /// <summary>
-        /// TickMode is a short and selects how the following three numbers are read. The shown code
+        /// TickMode is a short and selects how the following three numbers are read. This class
         /// attaches no meaning to particular mode values.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -192,7 +192,7 @@ namespace DBGRAPHLib {
         [System.Runtime.InteropServices.DispIdAttribute(37)]
         public virtual extern int PrintScreenGraph();
         /// <summary>
-        /// FENVEVIA is passed through as an int. The shown code gives no meaning for it.
+        /// FENVEVIA is passed through as an int. This class gives no meaning for it.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(40)]
