@@ -157,12 +157,10 @@ m_ButtonClickDelegate = null;
         /// </summary>
         void Init()
         {
-            System.Runtime.InteropServices.UCOMIConnectionPoint tmp = null;
             Guid eventsGuid = new System.Guid(new byte[]{0x13, 0x50, 0x2E, 0x11, 0xCE, 0x79, 0xD5, 0x11, 0xBB, 0x68, 0x00, 0x60, 0x97, 0x6F, 0xED, 0x15});
             // The events interface is looked up by its GUID. FindConnectionPoint fails if the
             // container does not expose that interface.
-            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.UCOMIConnectionPoint) tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out m_ConnectionPoint);
             // The list gets replaced here, so a sink list never outlives the connection point it
             // was registered with.
             m_aEventSinkHelpers = new System.Collections.ArrayList();

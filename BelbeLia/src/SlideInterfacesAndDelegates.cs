@@ -60,7 +60,7 @@ namespace BelbeLia {
     [ComImport]
     [GuidAttribute("112E500C-79CE-11D5-BB68-0060976FED15")]
     [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
-    [TypeLibTypeAttribute(((short)(4112)))]
+    [TypeLibTypeAttribute(4112)]
     public partial interface _DDSlide {
         
         /// <summary>
@@ -68,77 +68,77 @@ namespace BelbeLia {
         /// LinkNotify and LinkOpen use the same index.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(18)))]
+        [DispIdAttribute(18)]
         void LinkRequest(short ptrIndex);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(19)))]
+        [DispIdAttribute(19)]
         void SetNumericMinMax(double Min, double Max);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(20)))]
+        [DispIdAttribute(20)]
         void SetNumericLog(int IsLog);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(21)))]
+        [DispIdAttribute(21)]
         void SetNumericInverted(int IsInverted);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(22)))]
+        [DispIdAttribute(22)]
         void SetNumericMapping(int IsMapping, double MappingMin, double MappingMax);
         
         /// <summary>
         /// TickMode is passed as a short; enumSpacing holds the matching values.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(23)))]
+        [DispIdAttribute(23)]
         void SetTickSpacing(short TickMode, double MajorNumber, double MinorNumber, 
                             double BaseNumber);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(24)))]
+        [DispIdAttribute(24)]
         void SetTickMark(int TopLeftTick, int BottomRightTick, int MajorTick, 
                          int MinorTick);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(25)))]
+        [DispIdAttribute(25)]
         void SetTickLabel(int TopLeftLabel, int BottomRightLabel);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(26)))]
+        [DispIdAttribute(26)]
         void SetPointerParam(short PointerNumber, short Mode, short FillStyle, 
                              short Style, int IsVisible);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(27)))]
+        [DispIdAttribute(27)]
         void SetPointerColor(short PointerNumber, [ComAliasName("stdole.OLE_COLOR")] uint FillColor, 
                              [ComAliasName("stdole.OLE_COLOR")] uint PointerColor);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(28)))]
+        [DispIdAttribute(28)]
         void SetLabelFormat([MarshalAs(UnmanagedType.BStr)] string FormatString);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(29)))]
+        [DispIdAttribute(29)]
         void SetPointerValue(short PointerNumber, double Value);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(30)))]
+        [DispIdAttribute(30)]
         double GetPointerValue(short PointerNumber);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(31)))]
+        [DispIdAttribute(31)]
         void LinkPoke(short ptrIndex, short datatype);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(35)))]
+        [DispIdAttribute(35)]
         void InternalTest(int ADLINK);
         
         /// <summary>
         /// -552 is the standard DISPID for a control's About box.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-552)))]
+        [DispIdAttribute(-552)]
         void AboutBox();
     }
     
@@ -150,27 +150,27 @@ namespace BelbeLia {
     [ComImport]
     [GuidAttribute("112E500D-79CE-11D5-BB68-0060976FED15")]
     [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
-    [TypeLibTypeAttribute(((short)(4096)))]
+    [TypeLibTypeAttribute(4096)]
     public interface _DDSlideEvents {
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(1)))]
+        [DispIdAttribute(1)]
         void Change(short PointerNo, [MarshalAs(UnmanagedType.Struct)] object Value);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(2)))]
+        [DispIdAttribute(2)]
         void LinkClose(short ptrIndex);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(3)))]
+        [DispIdAttribute(3)]
         void LinkError(short ptrIndex, short linkerr);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(4)))]
+        [DispIdAttribute(4)]
         void LinkNotify(short ptrIndex);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(5)))]
+        [DispIdAttribute(5)]
         void LinkOpen(short ptrIndex, short Cancel);
         
         /// <summary>
@@ -178,41 +178,41 @@ namespace BelbeLia {
         /// and ready-state. The control's stock events arrive on these ids.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-600)))]
+        [DispIdAttribute(-600)]
         void Click();
         
         /// <summary>
         /// A handler that changes KeyCode sends the new value back to the control.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-602)))]
+        [DispIdAttribute(-602)]
         void KeyDown(ref short KeyCode, short Shift);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-603)))]
+        [DispIdAttribute(-603)]
         void KeyPress(ref short KeyAscii);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-604)))]
+        [DispIdAttribute(-604)]
         void KeyUp(ref short KeyCode, short Shift);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-605)))]
+        [DispIdAttribute(-605)]
         void MouseDown(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
                        [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-606)))]
+        [DispIdAttribute(-606)]
         void MouseMove(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
                        [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-607)))]
+        [DispIdAttribute(-607)]
         void MouseUp(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, 
                      [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-609)))]
+        [DispIdAttribute(-609)]
         void ReadyStateChange();
     }
 }

@@ -30,7 +30,6 @@ namespace DBGRAPHLib
 		/// </summary>
 		private void Init()
 		{
-			UCOMIConnectionPoint pCP;
 			// IID of the event source interface the control fires through.
 			Guid iid = new Guid(new byte[16]
 			{
@@ -51,8 +50,7 @@ namespace DBGRAPHLib
 				75,
 				114
 			});
-			m_ConnectionPointContainer.FindConnectionPoint(ref iid, out pCP);
-			m_ConnectionPoint = (UCOMIConnectionPoint)pCP;
+			m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
