@@ -18,14 +18,14 @@ namespace BelbeLia {
     public delegate void _DDBooleanEvents_ButtonClickEventHandler(short ButtonNo, short state);
     
     /// <summary>
-    /// This is a dispatch-only source interface for the boolean button control. TypeLibType(4096)
-    /// is FDispatchable. The DispId values, not the method names or their order, are what tie each
+    /// This is a dispatch-only source interface for the boolean button control. The DispId
+    /// values, not the method names or their order, are what tie each
     /// method to a fired event.
     /// </summary>
     [ComImport()]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("112E5013-79CE-11D5-BB68-0060976FED15")]
-    [InterfaceType(2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDBooleanEvents {
         
         /// <summary>
@@ -159,14 +159,14 @@ namespace BelbeLia {
     public delegate void _DDBooleanEvents_LinkErrorEventHandler(short linkerr);
     
     /// <summary>
-    /// This is the knob's dispatch interface. TypeLibType(4112) is FHidden plus FDispatchable.
+    /// This is the knob's dispatch interface, hidden and dispatchable.
     /// Calls go through IDispatch by DispId, so a wrong DispId calls a different method or fails at
     /// run time, not at compile time.
     /// </summary>
     [ComImport()]
-    [TypeLibType(4112)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
     [Guid("112E500F-79CE-11D5-BB68-0060976FED15")]
-    [InterfaceType(2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public partial interface _DDKnob {
         
         /// <summary>
@@ -335,14 +335,14 @@ namespace BelbeLia {
     public delegate void _DDKnobEvents_LinkErrorEventHandler(short ptrIndex, short linkerr);
     
     /// <summary>
-    /// InterfaceType(2) is InterfaceIsIDispatch, so every event is delivered through
+    /// The interface is InterfaceIsIDispatch, so every event is delivered through
     /// IDispatch::Invoke by DispId. The GUID must match the control's event interface, or the
     /// connection point will not accept the sink.
     /// </summary>
     [ComImport()]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("112E5010-79CE-11D5-BB68-0060976FED15")]
-    [InterfaceType(2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDKnobEvents {
         
         /// <summary>
@@ -426,9 +426,9 @@ namespace BelbeLia {
     /// as the knob. Its link methods take no pointer index, unlike the knob's.
     /// </summary>
     [ComImport()]
-    [TypeLibType(4112)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
     [Guid("112E5018-79CE-11D5-BB68-0060976FED15")]
-    [InterfaceType(2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public partial interface _DDLEDMeter {
         
         [DispId(-552)]
@@ -474,9 +474,9 @@ namespace BelbeLia {
     /// interfaces use 2 to 5. Each handler is matched by DispId, so keep these values as they stand.
     /// </summary>
     [ComImport()]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("112E5019-79CE-11D5-BB68-0060976FED15")]
-    [InterfaceType(2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDLEDMeterEvents {
         
         [DispId(1)]

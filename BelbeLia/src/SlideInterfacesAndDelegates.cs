@@ -54,13 +54,13 @@ namespace BelbeLia {
     
     /// <summary>
     /// This is a dispinterface, so every call goes through IDispatch by DispId. Each DispId must
-    /// match the control's type library, while member order here has no effect. TypeLibType 4112
-    /// combines the dispatchable flag (4096) with the hidden flag (16).
+    /// match the control's type library, while member order here has no effect. It is flagged
+    /// hidden as well as dispatchable.
     /// </summary>
     [ComImport]
     [GuidAttribute("112E500C-79CE-11D5-BB68-0060976FED15")]
     [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
-    [TypeLibTypeAttribute(4112)]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden)]
     public partial interface _DDSlide {
         
         /// <summary>
@@ -143,14 +143,14 @@ namespace BelbeLia {
     }
     
     /// <summary>
-    /// This is the source interface the control fires events on; TypeLibType 4096 marks it
+    /// This is the source interface the control fires events on; its flags mark it
     /// dispatchable only. The _DDSlideEvents_*EventHandler delegates mirror these signatures one
     /// for one. A change to one must be matched in the other.
     /// </summary>
     [ComImport]
     [GuidAttribute("112E500D-79CE-11D5-BB68-0060976FED15")]
     [InterfaceTypeAttribute(ComInterfaceType.InterfaceIsIDispatch)]
-    [TypeLibTypeAttribute(4096)]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FDispatchable)]
     public interface _DDSlideEvents {
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]

@@ -13,7 +13,7 @@ namespace DBGRAPHLib
     /// must match the control's type library. The Guid must also match the registered interface, or
     /// the cast from the control's object fails.
     /// </summary>
-    [ComImport, Guid("1083E7A1-799F-11D5-9E88-0080AD894B72"), TypeLibType(0x1010), InterfaceType(2)]
+    [ComImport, Guid("1083E7A1-799F-11D5-9E88-0080AD894B72"), TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public partial interface _DDGraph
     {
         /// <summary>
@@ -99,11 +99,11 @@ namespace DBGRAPHLib
     }
 
     /// <summary>
-    /// This is the source interface for the control's events. Flag 0x1000 marks it dispatchable
+    /// This is the source interface for the control's events. Its flags mark it dispatchable
     /// only, and event calls arrive by DispId. The DispIds -600 through -607 and -609 are the
     /// standard OLE stock events, so their argument shapes follow the stock definitions.
     /// </summary>
-    [ComImport, Guid("1083E7A2-799F-11D5-9E88-0080AD894B72"), TypeLibType(0x1000), InterfaceType(2)]
+    [ComImport, Guid("1083E7A2-799F-11D5-9E88-0080AD894B72"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDGraphEvents
     {
         [DispId(-600), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
@@ -184,7 +184,7 @@ namespace DBGRAPHLib
     /// numbering, so its DispIds must not be copied from _DDGraph even where the method names are
     /// the same.
     /// </summary>
-    [ComImport, Guid("1083E7AD-799F-11D5-9E88-0080AD894B72"), TypeLibType(0x1010), InterfaceType(2)]
+    [ComImport, Guid("1083E7AD-799F-11D5-9E88-0080AD894B72"), TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FHidden), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDIntenChart
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
@@ -241,7 +241,7 @@ namespace DBGRAPHLib
     /// This is the event source for the intensity chart. Its stock DispIds and signatures are
     /// identical to _DDGraphEvents, but it is a separate interface with its own Guid.
     /// </summary>
-    [ComImport, TypeLibType(0x1000), InterfaceType(2), Guid("1083E7AE-799F-11D5-9E88-0080AD894B72")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("1083E7AE-799F-11D5-9E88-0080AD894B72")]
     public interface _DDIntenChartEvents
     {
         [DispId(-600), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
