@@ -70,12 +70,12 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
 				// The cookie is kept so the matching remove can Unadvise exactly this sink.
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_ReadyStateChangeDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_ReadyStateChangeDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -95,15 +95,15 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
 					// The null check skips sinks that were created for other events, since only
 					// one delegate field is set per sink.
-					if (_DDGraphEvents_SinkHelper.m_ReadyStateChangeDelegate != null && _DDGraphEvents_SinkHelper.m_ReadyStateChangeDelegate.Equals(h))
+					if (helper.m_ReadyStateChangeDelegate != null && helper.m_ReadyStateChangeDelegate.Equals(h))
 					{
 						// The list shifts after RemoveAt, but the loop breaks straight away, so no
 						// element is skipped.
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						// count was taken before the removal, so 1 means the list is now empty.
 						// The connection point is then released and both fields reset, and the
 						// next add starts over through Init.
@@ -136,11 +136,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_MouseUpDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_MouseUpDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -159,11 +159,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_MouseUpDelegate != null && _DDGraphEvents_SinkHelper.m_MouseUpDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_MouseUpDelegate != null && helper.m_MouseUpDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -193,11 +193,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_MouseMoveDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_MouseMoveDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -216,11 +216,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_MouseMoveDelegate != null && _DDGraphEvents_SinkHelper.m_MouseMoveDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_MouseMoveDelegate != null && helper.m_MouseMoveDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -250,11 +250,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_MouseDownDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_MouseDownDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -273,11 +273,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_MouseDownDelegate != null && _DDGraphEvents_SinkHelper.m_MouseDownDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_MouseDownDelegate != null && helper.m_MouseDownDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -307,11 +307,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_KeyUpDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_KeyUpDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -330,11 +330,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_KeyUpDelegate != null && _DDGraphEvents_SinkHelper.m_KeyUpDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_KeyUpDelegate != null && helper.m_KeyUpDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -364,11 +364,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_KeyPressDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_KeyPressDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -387,11 +387,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_KeyPressDelegate != null && _DDGraphEvents_SinkHelper.m_KeyPressDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_KeyPressDelegate != null && helper.m_KeyPressDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -421,11 +421,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_KeyDownDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_KeyDownDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -444,11 +444,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_KeyDownDelegate != null && _DDGraphEvents_SinkHelper.m_KeyDownDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_KeyDownDelegate != null && helper.m_KeyDownDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -478,11 +478,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_DblClickDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_DblClickDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -501,11 +501,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_DblClickDelegate != null && _DDGraphEvents_SinkHelper.m_DblClickDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_DblClickDelegate != null && helper.m_DblClickDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -535,11 +535,11 @@ namespace DBGRAPHLib
 					Init();
 				}
 				int pdwCookie = 0;
-				_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = new _DDGraphEvents_SinkHelper();
-				m_ConnectionPoint.Advise(_DDGraphEvents_SinkHelper, out pdwCookie);
-				_DDGraphEvents_SinkHelper.m_dwCookie = pdwCookie;
-				_DDGraphEvents_SinkHelper.m_ClickDelegate = h;
-				m_aEventSinkHelpers.Add(_DDGraphEvents_SinkHelper);
+				_DDGraphEvents_SinkHelper helper = new _DDGraphEvents_SinkHelper();
+				m_ConnectionPoint.Advise(helper, out pdwCookie);
+				helper.m_dwCookie = pdwCookie;
+				helper.m_ClickDelegate = h;
+				m_aEventSinkHelpers.Add(helper);
 			}
 			finally
 			{
@@ -558,11 +558,11 @@ namespace DBGRAPHLib
 				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
-					_DDGraphEvents_SinkHelper _DDGraphEvents_SinkHelper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
-					if (_DDGraphEvents_SinkHelper.m_ClickDelegate != null && _DDGraphEvents_SinkHelper.m_ClickDelegate.Equals(h))
+					_DDGraphEvents_SinkHelper helper = (_DDGraphEvents_SinkHelper)m_aEventSinkHelpers[i];
+					if (helper.m_ClickDelegate != null && helper.m_ClickDelegate.Equals(h))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
-						m_ConnectionPoint.Unadvise(_DDGraphEvents_SinkHelper.m_dwCookie);
+						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
 						if (count == 1)
 						{
 							Marshal.ReleaseComObject(m_ConnectionPoint);
