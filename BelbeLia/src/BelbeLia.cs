@@ -39,14 +39,14 @@ namespace BelbeLia
         /// A callback whose slot is null returns without doing anything. This is the case for every
         /// event this sink was not created for.
         /// </summary>
-        public void LinkError(System.Int16 a)
+        public void LinkError(System.Int16 linkerr)
         {
-            if (m_LinkErrorDelegate != null) m_LinkErrorDelegate(a);
+            if (m_LinkErrorDelegate != null) m_LinkErrorDelegate(linkerr);
         }
 
-        public void LinkOpen(System.Int16 a)
+        public void LinkOpen(System.Int16 Cancel)
         {
-            if (m_LinkOpenDelegate != null) m_LinkOpenDelegate(a);
+            if (m_LinkOpenDelegate != null) m_LinkOpenDelegate(Cancel);
         }
 
         public void LinkNotify()
@@ -64,41 +64,41 @@ namespace BelbeLia
             if (m_ReadyStateChangeDelegate != null) m_ReadyStateChangeDelegate();
         }
 
-        public void MouseUp(System.Int16 a, System.Int16 b, System.Int32 c, System.Int32 d)
+        public void MouseUp(System.Int16 Button, System.Int16 Shift, System.Int32 x, System.Int32 y)
         {
-            if (m_MouseUpDelegate != null) m_MouseUpDelegate(a, b, c, d);
+            if (m_MouseUpDelegate != null) m_MouseUpDelegate(Button, Shift, x, y);
         }
 
-        public void MouseMove(System.Int16 a, System.Int16 b, System.Int32 c, System.Int32 d)
+        public void MouseMove(System.Int16 Button, System.Int16 Shift, System.Int32 x, System.Int32 y)
         {
-            if (m_MouseMoveDelegate != null) m_MouseMoveDelegate(a, b, c, d);
+            if (m_MouseMoveDelegate != null) m_MouseMoveDelegate(Button, Shift, x, y);
         }
 
-        public void MouseDown(System.Int16 a, System.Int16 b, System.Int32 c, System.Int32 d)
+        public void MouseDown(System.Int16 Button, System.Int16 Shift, System.Int32 x, System.Int32 y)
         {
-            if (m_MouseDownDelegate != null) m_MouseDownDelegate(a, b, c, d);
+            if (m_MouseDownDelegate != null) m_MouseDownDelegate(Button, Shift, x, y);
         }
 
         /// <summary>
-        /// a is passed by ref, so any change the handler makes to it is written back into this
+        /// KeyCode is passed by ref, so any change the handler makes to it is written back into this
         /// method's parameter.
         /// </summary>
-        public void KeyUp(ref System.Int16 a, System.Int16 b)
+        public void KeyUp(ref System.Int16 KeyCode, System.Int16 Shift)
         {
-            if (m_KeyUpDelegate != null) m_KeyUpDelegate(ref a, b);
+            if (m_KeyUpDelegate != null) m_KeyUpDelegate(ref KeyCode, Shift);
         }
 
         /// <summary>
-        /// Any change the handler makes to a is written back through the ref parameter.
+        /// Any change the handler makes to KeyAscii is written back through the ref parameter.
         /// </summary>
-        public void KeyPress(ref System.Int16 a)
+        public void KeyPress(ref System.Int16 KeyAscii)
         {
-            if (m_KeyPressDelegate != null) m_KeyPressDelegate(ref a);
+            if (m_KeyPressDelegate != null) m_KeyPressDelegate(ref KeyAscii);
         }
 
-        public void KeyDown(ref System.Int16 a, System.Int16 b)
+        public void KeyDown(ref System.Int16 KeyCode, System.Int16 Shift)
         {
-            if (m_KeyDownDelegate != null) m_KeyDownDelegate(ref a, b);
+            if (m_KeyDownDelegate != null) m_KeyDownDelegate(ref KeyCode, Shift);
         }
 
         public void DblClick()
@@ -111,9 +111,9 @@ namespace BelbeLia
             if (m_ClickDelegate != null) m_ClickDelegate();
         }
 
-        public void ButtonClick(System.Int16 a, System.Int16 b)
+        public void ButtonClick(System.Int16 ButtonNo, System.Int16 state)
         {
-            if (m_ButtonClickDelegate != null) m_ButtonClickDelegate(a, b);
+            if (m_ButtonClickDelegate != null) m_ButtonClickDelegate(ButtonNo, state);
         }
         /// <summary>
         /// Internal, so only code in this assembly creates sinks. Every slot starts null, so the
@@ -811,9 +811,9 @@ if (numListeners == 1)
         /// <summary>
         /// Events with no handler assigned return without doing anything.
         /// </summary>
-        public void LinkOpen(System.Int16 a)
+        public void LinkOpen(System.Int16 Cancel)
         {
-            if (m_LinkOpenDelegate != null) m_LinkOpenDelegate(a);
+            if (m_LinkOpenDelegate != null) m_LinkOpenDelegate(Cancel);
         }
 
         public void LinkNotify()
@@ -821,9 +821,9 @@ if (numListeners == 1)
             if (m_LinkNotifyDelegate != null) m_LinkNotifyDelegate();
         }
 
-        public void LinkError(System.Int16 a)
+        public void LinkError(System.Int16 linkerr)
         {
-            if (m_LinkErrorDelegate != null) m_LinkErrorDelegate(a);
+            if (m_LinkErrorDelegate != null) m_LinkErrorDelegate(linkerr);
         }
 
         public void LinkClose()
