@@ -25,13 +25,13 @@ namespace AxBelbeLia
         
         private AxHost.ConnectionPointCookie cookie;
         
-        private _DDLEDMeterEvents_LinkOpenEventHandler bh;
+        private _DDLEDMeterEvents_LinkOpenEventHandler linkOpenHandler;
         
-        private System.EventHandler bi;
+        private System.EventHandler linkNotifyHandler;
         
-        private _DDLEDMeterEvents_LinkErrorEventHandler bj;
+        private _DDLEDMeterEvents_LinkErrorEventHandler linkErrorHandler;
         
-        private System.EventHandler bk;
+        private System.EventHandler linkCloseHandler;
         
         /// <summary>
         /// The string passed to the base constructor must match the ClsidAttribute above, because
@@ -528,12 +528,12 @@ namespace AxBelbeLia
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.bh = ((_DDLEDMeterEvents_LinkOpenEventHandler)(System.Delegate.Combine(this.bh, value)));
+                this.linkOpenHandler = ((_DDLEDMeterEvents_LinkOpenEventHandler)(System.Delegate.Combine(this.linkOpenHandler, value)));
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.bh = ((_DDLEDMeterEvents_LinkOpenEventHandler)(System.Delegate.Remove(this.bh, value)));
+                this.linkOpenHandler = ((_DDLEDMeterEvents_LinkOpenEventHandler)(System.Delegate.Remove(this.linkOpenHandler, value)));
             }
         }
         
@@ -542,12 +542,12 @@ namespace AxBelbeLia
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.bi = ((System.EventHandler)(System.Delegate.Combine(this.bi, value)));
+                this.linkNotifyHandler = ((System.EventHandler)(System.Delegate.Combine(this.linkNotifyHandler, value)));
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.bi = ((System.EventHandler)(System.Delegate.Remove(this.bi, value)));
+                this.linkNotifyHandler = ((System.EventHandler)(System.Delegate.Remove(this.linkNotifyHandler, value)));
             }
         }
         
@@ -556,12 +556,12 @@ namespace AxBelbeLia
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.bj = ((_DDLEDMeterEvents_LinkErrorEventHandler)(System.Delegate.Combine(this.bj, value)));
+                this.linkErrorHandler = ((_DDLEDMeterEvents_LinkErrorEventHandler)(System.Delegate.Combine(this.linkErrorHandler, value)));
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.bj = ((_DDLEDMeterEvents_LinkErrorEventHandler)(System.Delegate.Remove(this.bj, value)));
+                this.linkErrorHandler = ((_DDLEDMeterEvents_LinkErrorEventHandler)(System.Delegate.Remove(this.linkErrorHandler, value)));
             }
         }
         
@@ -574,12 +574,12 @@ namespace AxBelbeLia
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.bk = ((System.EventHandler)(System.Delegate.Combine(this.bk, value)));
+                this.linkCloseHandler = ((System.EventHandler)(System.Delegate.Combine(this.linkCloseHandler, value)));
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.bk = ((System.EventHandler)(System.Delegate.Remove(this.bk, value)));
+                this.linkCloseHandler = ((System.EventHandler)(System.Delegate.Remove(this.linkCloseHandler, value)));
             }
         }
         
@@ -681,33 +681,33 @@ namespace AxBelbeLia
         /// </summary>
         internal void RaiseOnLinkOpen(object sender, _DDLEDMeterEvents_LinkOpenEvent e)
         {
-            if ((this.bh != null))
+            if ((this.linkOpenHandler != null))
             {
-                this.bh(sender, e);
+                this.linkOpenHandler(sender, e);
             }
         }
         
         internal void RaiseOnLinkNotify(object sender, System.EventArgs e)
         {
-            if ((this.bi != null))
+            if ((this.linkNotifyHandler != null))
             {
-                this.bi(sender, e);
+                this.linkNotifyHandler(sender, e);
             }
         }
         
         internal void RaiseOnLinkError(object sender, _DDLEDMeterEvents_LinkErrorEvent e)
         {
-            if ((this.bj != null))
+            if ((this.linkErrorHandler != null))
             {
-                this.bj(sender, e);
+                this.linkErrorHandler(sender, e);
             }
         }
         
         internal void RaiseOnLinkClose(object sender, System.EventArgs e)
         {
-            if ((this.bk != null))
+            if ((this.linkCloseHandler != null))
             {
-                this.bk(sender, e);
+                this.linkCloseHandler(sender, e);
             }
         }
     }
