@@ -129,9 +129,7 @@ namespace AxBelbeLia
 			{
 				if (ocx != null && PropsValid())
 				{
-					// The object returned by the conversion is cast to the Windows Forms Font
-					// type.
-					return (Font)GetFontFromIFont(ocx.Font);
+					return GetFontFromIFont(ocx.Font);
 				}
 				else
 				{

@@ -92,7 +92,7 @@ namespace AxBelbeLia
 					// The control exposes an OLE font; GetFontFromIFont builds a managed Font from
 					// it on each read, so two reads may return different Font objects for the same
 					// setting.
-					return ((System.Drawing.Font)GetFontFromIFont(ocx.Font));
+					return GetFontFromIFont(ocx.Font);
 				}
 				return base.Font;
 			}

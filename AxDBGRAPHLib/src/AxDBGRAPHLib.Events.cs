@@ -132,21 +132,21 @@ namespace AxDBGRAPHLib
         {
             _DDGraphEvents_KeyUpEvent e = new _DDGraphEvents_KeyUpEvent(keyCode, shift);
             parent.RaiseOnKeyUpEvent(parent, e);
-            keyCode = (short)e.keyCode;
+            keyCode = e.keyCode;
         }
 
         public virtual void KeyDown(ref short keyCode, short shift)
         {
             _DDGraphEvents_KeyDownEvent e = new _DDGraphEvents_KeyDownEvent(keyCode, shift);
             parent.RaiseOnKeyDownEvent(parent, e);
-            keyCode = (short)e.keyCode;
+            keyCode = e.keyCode;
         }
 
         public virtual void KeyPress(ref short keyAscii)
         {
             _DDGraphEvents_KeyPressEvent e = new _DDGraphEvents_KeyPressEvent(keyAscii);
             parent.RaiseOnKeyPressEvent(parent, e);
-            keyAscii = (short)e.keyAscii;
+            keyAscii = e.keyAscii;
         }
 
         public virtual void DblClick()
@@ -193,21 +193,21 @@ namespace AxDBGRAPHLib
         {
             _DDIntenGraphEvents_KeyUpEvent e = new _DDIntenGraphEvents_KeyUpEvent(keyCode, shift);
             parent.RaiseOnKeyUpEvent(parent, e);
-            keyCode = (short)e.keyCode;
+            keyCode = e.keyCode;
         }
 
         public virtual void KeyDown(ref short keyCode, short shift)
         {
             _DDIntenGraphEvents_KeyDownEvent e = new _DDIntenGraphEvents_KeyDownEvent(keyCode, shift);
             parent.RaiseOnKeyDownEvent(parent, e);
-            keyCode = (short)e.keyCode;
+            keyCode = e.keyCode;
         }
 
         public virtual void KeyPress(ref short keyAscii)
         {
             _DDIntenGraphEvents_KeyPressEvent e = new _DDIntenGraphEvents_KeyPressEvent(keyAscii);
             parent.RaiseOnKeyPressEvent(parent, e);
-            keyAscii = (short)e.keyAscii;
+            keyAscii = e.keyAscii;
         }
 
         public virtual void DblClick()

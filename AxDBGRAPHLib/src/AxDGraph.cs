@@ -91,7 +91,7 @@ namespace AxDBGRAPHLib
                 // Same fallback as BackColor. The native IFont is only read once the control
                 // exists and PropsValid reports true.
                 if (ocx != null && PropsValid())
-                    return (System.Drawing.Font)GetFontFromIFont(ocx.Font);
+                    return GetFontFromIFont(ocx.Font);
                 return base.Font;
             }
 

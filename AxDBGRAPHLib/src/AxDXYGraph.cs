@@ -100,7 +100,7 @@ namespace AxDBGRAPHLib
 				{
 					// The control exposes its font as a COM IFont, so each read builds a new .NET
 					// Font and each write builds a new IFont.
-					return (Font)AxHost.GetFontFromIFont(ocx.Font);
+					return AxHost.GetFontFromIFont(ocx.Font);
 				}
 				return base.Font;
 			}
@@ -177,7 +177,7 @@ namespace AxDBGRAPHLib
 				{
 					throw new AxHost.InvalidActiveXStateException("PlotNum", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.PlotNum = (value);
+				ocx.PlotNum = value;
 			}
 		}
 

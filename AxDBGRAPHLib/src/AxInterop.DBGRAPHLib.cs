@@ -141,7 +141,7 @@ namespace AxDBGRAPHLib
             // Copies the handler's value back into the ref parameter, so a handler that changes
             // e.keyCode alters the key code the control receives. Setting it to zero is passed
             // back like any other value.
-            keyCode = (short)e.keyCode;
+            keyCode = e.keyCode;
         }
 
         virtual public void KeyPress(ref short keyAscii)
@@ -150,7 +150,7 @@ namespace AxDBGRAPHLib
             parent.RaiseOnKeyPressEvent(parent, e);
             // Writes e.keyAscii back through the ref parameter, which is how a KeyPress handler
             // replaces or suppresses the character the control sees.
-            keyAscii = (short)e.keyAscii;
+            keyAscii = e.keyAscii;
         }
 
         virtual public void KeyDown(ref short keyCode, short shift)
@@ -159,7 +159,7 @@ namespace AxDBGRAPHLib
             parent.RaiseOnKeyDownEvent(parent, e);
             // Same write-back as KeyUp: a KeyDown handler's change to e.keyCode reaches the
             // control through the ref parameter.
-            keyCode = (short)e.keyCode;
+            keyCode = e.keyCode;
         }
 
         virtual public void DblClick()
