@@ -194,7 +194,7 @@ namespace AxDBGRAPHLib
         public event _DDIntenGraphEvents_KeyUpEventHandler KeyUpEvent;
         public event _DDIntenGraphEvents_KeyPressEventHandler KeyPressEvent;
         public event _DDIntenGraphEvents_KeyDownEventHandler KeyDownEvent;
-        new public event EventHandler DblClick;
+        public event EventHandler DblClick;
         public event EventHandler ClickEvent;
         /// <summary>
         /// The string passed to the base constructor must equal the ClsidAttribute value, or the
@@ -661,8 +661,7 @@ namespace AxDBGRAPHLib
         }
 
         /// <summary>
-        /// Backs the DblClick event, which is declared with new and so hides Control.DblClick.
-        /// Handlers attached through a Control reference are not called from here.
+        /// Backs the DblClick event.
         /// </summary>
         internal void RaiseOnDblClick(object sender, EventArgs e)
         {
