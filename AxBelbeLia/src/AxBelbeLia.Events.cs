@@ -1,4 +1,4 @@
-// The event classes and multicasters of the knob and slide wrappers that the first commit lacks,
+// The event classes and multicasters of the knob and slide wrappers,
 // written like AxDBooleanEventMulticaster.cs.
 namespace AxBelbeLia
 {

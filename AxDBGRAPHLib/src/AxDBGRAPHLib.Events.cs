@@ -1,5 +1,5 @@
-// The .NET-side event delegates, event classes and multicasters that the graph wrappers use and
-// that the first commit lacks, written like AxDXYGraphEventMulticaster and the XYGraph event classes.
+// The .NET-side event delegates, event classes and multicasters that the graph wrappers use,
+// written like AxDXYGraphEventMulticaster and the XYGraph event classes.
 namespace AxDBGRAPHLib
 {
     using System;
