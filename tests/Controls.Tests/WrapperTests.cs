@@ -7,7 +7,7 @@ namespace Controls.Tests
     public class WrapperTests
     {
         // Reports a press as the host does when the user clicks the control.
-        private class Boolean : AxBelbeLia.AxDBoolean
+        private class PressableBoolean : AxBelbeLia.AxDBoolean
         {
             public void Press(int x, int y)
             {
@@ -32,7 +32,7 @@ namespace Controls.Tests
         [Fact]
         public void AClickOnACellReachesButtonClickWithItsIndexAndState()
         {
-            var b = new Boolean { Size = new Size(200, 40) };
+            var b = new PressableBoolean { Size = new Size(200, 40) };
             b.SetState(0, 1);
             b.SetState(4, 0);
             AxBelbeLia._DDBooleanEvents_ButtonClickEvent got = null;
@@ -47,7 +47,7 @@ namespace Controls.Tests
         [Fact]
         public void AClickOnALampChangesNothing()
         {
-            var b = new Boolean { Size = new Size(40, 40) };
+            var b = new PressableBoolean { Size = new Size(40, 40) };
             b.ControlMode = BelbeLia.enumCtrlMode.dbIndicator;
             bool clicked = false;
             b.ButtonClick += (s, e) => clicked = true;
