@@ -864,7 +864,7 @@ namespace AxBelbeLia
 		/// <summary>
 		/// AxHost calls this once the control has been created, before CreateSink, so ocx is set by
 		/// the time events are wired. If the cast or GetOcx throws, ocx stays null and every member
-		/// guarded by the null check below throws InvalidActiveXStateException instead of reaching
+		/// guarded by a null check throws InvalidActiveXStateException instead of reaching
 		/// the control.
 		/// </summary>
 		protected override void AttachInterfaces()
