@@ -92,7 +92,7 @@ namespace AxBelbeLia
 					// The control exposes an OLE font; GetFontFromIFont builds a managed Font from
 					// it on each read, so two reads may return different Font objects for the same
 					// setting.
-					return ((System.Drawing.Font)GetFontFromIFont(ocx.Font));
+					return GetFontFromIFont(ocx.Font);
 				}
 				return base.Font;
 			}
@@ -864,7 +864,7 @@ namespace AxBelbeLia
 		/// <summary>
 		/// AxHost calls this once the control has been created, before CreateSink, so ocx is set by
 		/// the time events are wired. If the cast or GetOcx throws, ocx stays null and every member
-		/// guarded by the null check below throws InvalidActiveXStateException instead of reaching
+		/// guarded by a null check throws InvalidActiveXStateException instead of reaching
 		/// the control.
 		/// </summary>
 		protected override void AttachInterfaces()
