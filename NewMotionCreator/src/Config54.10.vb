@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' The Config54 handlers its controls call for and nothing had (issue 9): a right-button
+''' The Config54 handlers its controls call for and nothing had: a right-button
 ''' MouseDown on a setting shows that setting's help text, as its neighbours do (Config54.7.vb:41),
 ''' and the soft-limit enable, position-compare logic, slow-down enable and soft-limit value
 ''' settings go to the card as their help texts (Config54.8.vb) and Load_Config54 do.
