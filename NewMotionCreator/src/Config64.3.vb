@@ -265,8 +265,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     ''' <summary>
-    ''' Redraws the screen from stored data each time the form is activated. It has no Handles
-    ''' clause, so it runs only where it is attached with AddHandler.
+    ''' Redraws the screen from stored data each time the form is activated.
     ''' </summary>
     Private Sub Config64_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Call DisplayData()
