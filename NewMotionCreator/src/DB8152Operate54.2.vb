@@ -100,10 +100,10 @@ Partial Friend Class DB8152Operate54
             intChoiceAxisNoa = intChoiceAxisNo
             If e.buttonNo = 1 Then  'Play
                 ' DBoolean6 state 1 is master run mode and state 0 is slave run mode. While
-                ' running, DBoolean6 switches to normal mode in grey. The stop handler restores
-                ' momentary mode and the orange colours.
+                ' running, DBoolean6 switches to indicator mode in grey. The stop handler restores
+                ' control mode and its blue colours.
                 If DBoolean6.GetState(1) = 1 Then  ' Master Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Indicator Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     ' ECAM mode numbers passed to the card: DBoolean5 state 2 gives 0, state 1
@@ -124,7 +124,7 @@ Partial Friend Class DB8152Operate54
                         DBoolean2.SetState(1, 0)
                     End If
                 ElseIf DBoolean6.GetState(0) = 1 Then  ' Slave1 Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Indicator Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     If DBoolean1.GetState(2) = 1 Then   ' Slave Velocity Mode
@@ -147,7 +147,7 @@ Partial Friend Class DB8152Operate54
                 ' Master ECAM start is the same for play and reverse. Only slave moves depend on
                 ' direction.
                 If DBoolean6.GetState(1) = 1 Then  ' Master Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Indicator Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     If DBoolean5.GetState(2) = 1 Then   ' ECAM Mode
@@ -163,7 +163,7 @@ Partial Friend Class DB8152Operate54
                         DBoolean2.SetState(1, 0)
                     End If
                 ElseIf DBoolean6.GetState(0) = 1 Then  ' Slave1 Run Mode
-                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Normal Mode
+                    DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator  ' Indicator Mode
                     DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
                     If DBoolean1.GetState(2) = 1 Then   ' Slave Velocity Mode
@@ -362,7 +362,7 @@ abc:
         If DefInstance.IsInitializing = False Then Exit Sub
         ' Acts only on press (state 1). The release that follows is ignored.
         If e.state = 1 Then ' Stop Command
-            DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl  ' Momentary Mode
+            DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl  ' Control Mode
 
             DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8000)
             DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)

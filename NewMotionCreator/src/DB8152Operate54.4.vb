@@ -100,7 +100,7 @@ Partial Friend Class DB8152Operate54
                 Me.DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl
                 Me.DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
                 Me.DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                ' The control of the inactive mode turns into a grey switch and its group is
+                ' The control of the inactive mode turns into a grey indicator and its group is
                 ' disabled. The ECAM branch mirrors this with DBoolean1 and GroupSlave_Motion.
                 Me.DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 Me.DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)

@@ -136,12 +136,12 @@ check_number_4:
         Dim Button0, Button1 As Boolean
         If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
         If para_flag = 1 Then Exit Sub
-		' Only state 1 carries on to choose master or slave. Any other state re-enables DBoolean2
+		' Only state 1 carries on to choose master or slave. Any other state greys out DBoolean2
 		' and returns before DB8152_Mode changes.
 		If e.state = 1 Then
 			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
-			' OLE colors are stored as BGR, so &HFF8080 is a light blue used for the disabled
-			' look, and &HC0C0C0 is the gray normal look.
+			' OLE colors are stored as BGR, so &HFF8080 is a light blue used for the control
+			' look, and &HC0C0C0 is the gray indicator look.
 			DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
 			DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 		Else
@@ -153,7 +153,7 @@ check_number_4:
 		If e.buttonNo > 1 Then Exit Sub
 		Button0 = CBool(DBoolean6.GetState(0))
 		Button1 = CBool(DBoolean6.GetState(1))
-		' Button 0 alone sets mode 1: it enables the slave group and DBoolean5 and locks DBoolean1
+		' Button 0 alone sets mode 1: it enables the slave group and DBoolean1 and locks DBoolean5
 		' and the cam group. Button 1 alone sets mode 0 and reverses all four. Any other
 		' combination changes nothing.
 		If (Button0 = True) And (Button1 = False) Then 

@@ -129,7 +129,7 @@ Partial Friend Class DB8152Operate58
         intChoiceAxisNoa = intChoiceAxisNo
         If e.buttonNo = 1 Then
             If DBoolean6.GetState(1) = 1 Then
-                ' Locks the run-mode selector until the stop handler restores modeTwoOneOn and its
+                ' Locks the run-mode selector until the stop handler restores dbControl and its
                 ' colours.
                 DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbIndicator
                 DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(12632256)
@@ -427,7 +427,7 @@ ErrorHandler:
             Exit Sub
         End If
 
-        ' Unlocks the run-mode selector that Start locked with modeOnlyOneButton.
+        ' Unlocks the run-mode selector that Start locked with dbIndicator.
         DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl
         DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
         DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
