@@ -55,10 +55,10 @@ Partial Friend Class DB8152Operate58
                 ' In this branch DBoolean1 and the slave-motion group are active, while DBoolean5
                 ' is greyed and the ECAM group is disabled. The other branch does the reverse, so
                 ' each group is enabled in exactly one branch.
-                DBoolean6.ControlMode = 1 : DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : DBoolean6.SetState(0, -1)
-                DBoolean2.ControlMode = 1 : DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : GroupSlave_Motion.Enabled = True
-                DBoolean1.ControlMode = 1 : DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                DBoolean5.ControlMode = 0 : DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : GroupECAM.Enabled = False
+                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl : DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : DBoolean6.SetState(0, -1)
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl : DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : GroupSlave_Motion.Enabled = True
+                DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbControl : DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+                DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbIndicator : DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : GroupECAM.Enabled = False
 
                 ' Inverted as well: slave mode 2 gives state 0 (home keys), 1 gives state 1 and 0
                 ' gives state 2. States 1 and 2 share the same key labels. A mode outside 0 to 2
@@ -69,10 +69,10 @@ Partial Friend Class DB8152Operate58
                     Case 2 : DBoolean1.SetState(2, -1) : Play_Key2.Text = "Backward Move" : Play_Key1.Text = "Forward Move"
                 End Select
             Case 1
-                DBoolean6.ControlMode = 1 : DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : DBoolean6.SetState(1, -1)
-                DBoolean2.ControlMode = 1 : DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : GroupECAM.Enabled = True
-                DBoolean5.ControlMode = 1 : DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                DBoolean1.ControlMode = 0 : DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : GroupSlave_Motion.Enabled = False
+                DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl : DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : DBoolean6.SetState(1, -1)
+                DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl : DBoolean2.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean2.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0) : GroupECAM.Enabled = True
+                DBoolean5.ControlMode = BelbeLia.enumCtrlMode.dbControl : DBoolean5.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080) : DBoolean5.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+                DBoolean1.ControlMode = BelbeLia.enumCtrlMode.dbIndicator : DBoolean1.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : DBoolean1.TopColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) : GroupSlave_Motion.Enabled = False
                 ' Inverted the same way: ECAM mode 2 gives state 0 (EZ), 1 gives SRST and 0 gives
                 ' Normal. Both keys always get the same label.
                 Select Case (2 - DB8152_ECAM_Mode([Global].intChoiceCardNo))
