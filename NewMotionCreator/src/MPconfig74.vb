@@ -93,7 +93,7 @@ Friend Class MPconfig74
             Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 0
             ' Mode and inverse always go to the card together, so the stored value of the other
             ' group must be current for this axis.
-            B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
+            B_8174_set_pulser_iptmode(intChoiceAxisNo, Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
         End If
     End Sub
 
@@ -101,7 +101,7 @@ Friend Class MPconfig74
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 1
-            B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
+            B_8174_set_pulser_iptmode(intChoiceAxisNo, Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
         End If
     End Sub
 
@@ -109,7 +109,7 @@ Friend Class MPconfig74
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 2
-            B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
+            B_8174_set_pulser_iptmode(intChoiceAxisNo, Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
         End If
     End Sub
 
@@ -117,7 +117,7 @@ Friend Class MPconfig74
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 3
-            B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
+            B_8174_set_pulser_iptmode(intChoiceAxisNo, Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
         End If
     End Sub
 
@@ -125,7 +125,7 @@ Friend Class MPconfig74
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 1
-            B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
+            B_8174_set_pulser_iptmode(intChoiceAxisNo, Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
         End If
     End Sub
 
@@ -133,7 +133,7 @@ Friend Class MPconfig74
         If Not DefInstance.IsInitializing Then Exit Sub
         If sender.Checked Then
             Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 0
-            B_8174_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
+            B_8174_set_pulser_iptmode(intChoiceAxisNo, Operate74a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate74a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
         End If
     End Sub
 
