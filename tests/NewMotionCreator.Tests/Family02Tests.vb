@@ -76,7 +76,7 @@ Public Class Family02Tests
 
     Private Shared ReadOnly LeftClick As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
-    ' Job 1: each setting reaches the card, Save writes 8102.ini / 8102MC.ini, a reopened screen shows it.
+    ' Each setting reaches the card, Save writes 8102.ini / 8102MC.ini, a reopened screen shows it.
     <Fact>
     Public Sub Config02_SettingsReachCard_SaveAndReload()
         Dim f = Opens(New Config02())
@@ -96,7 +96,7 @@ Public Class Family02Tests
         Assert.True(g.grp_PLS_outmode_3.Checked)
     End Sub
 
-    ' Job 1: Next Axis moves on; the io lamps follow the io bits set in the stand-in.
+    ' Next Axis moves on; the io lamps follow the io bits set in the stand-in.
     <Fact>
     Public Sub Config02_NextAxisAndIoLamps()
         Dim f = Opens(New Config02())
@@ -109,7 +109,7 @@ Public Class Family02Tests
         Assert.NotEqual(0, CInt(f.DBoolean4.GetState(12)))
     End Sub
 
-    ' Job 2: absolute, relative (S profile) and continuous moves, stop; the timer shows the command.
+    ' Absolute, relative (S profile) and continuous moves, stop; the timer shows the command.
     <Fact>
     Public Sub Operate02_MovesAndStop()
         Operate02a = Opens(New Operate02())
@@ -139,7 +139,7 @@ Public Class Family02Tests
         Assert.False(Double.IsNaN(nmc_get("B_8102_sd_stop", ax, 2)))
     End Sub
 
-    ' Job 2: set position; the speed profile and velocity chart windows open and close.
+    ' Set position; the speed profile and velocity chart windows open and close.
     <Fact>
     Public Sub Operate02_SetPosition_SpeedProfile_VelocityChart()
         Operate02a = Opens(New Operate02())
@@ -171,7 +171,7 @@ Public Class Family02Tests
         Assert.Equal(800.0, nmc_get("B_8102_start_ta_move", intChoiceAxisNo, 2))
     End Sub
 
-    ' Job 3: the home and pulser setup dialogs send their mode to the card.
+    ' The home and pulser setup dialogs send their mode to the card.
     <Fact>
     Public Sub HomeAndPulserDialogsApplyMode()
         Operate02a = Opens(New Operate02())
@@ -183,7 +183,7 @@ Public Class Family02Tests
         Assert.Equal(2.0, nmc_get("B_8102_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
-    ' Issues 22.1, 26.1: the Home Mode dialog, shown modally by Operate02 and closed with its Close
+    ' The Home Mode dialog, shown modally by Operate02 and closed with its Close
     ' button or its window's close box, does not act on its timer's tick once an axis outside 8102's
     ' arrays is selected (DB8152-ECAM's Next Card leaves -8).
     <Theory, InlineData(False), InlineData(True)>
@@ -200,7 +200,7 @@ Public Class Family02Tests
         intChoiceAxisNo = 0                                         ' back to the selection Operate02's Closed reads
     End Sub
 
-    ' Job 4: both axes move to their targets; repeat mode runs until stopped; plots clear.
+    ' Both axes move to their targets; repeat mode runs until stopped; plots clear.
     <Fact>
     Public Sub TwoAxisOperate02_MovesRepeatAndClear()
         twoaxisoperate02a = Opens(New twoaxisoperate02())
@@ -226,7 +226,7 @@ Public Class Family02Tests
         Raise(f, "btnClearPlots_Click", f, EventArgs.Empty)
     End Sub
 
-    ' Job 5: jog, line to a point, arc, home.
+    ' Jog, line to a point, arc, home.
     <Fact>
     Public Sub TwoDMotion02_JogLineArcHome()
         TwoDMotion02a = Opens(New TwoDMotion02())
@@ -254,7 +254,7 @@ Public Class Family02Tests
         Assert.False(Double.IsNaN(Called("B_8102_home_move", ax1, 2)))
     End Sub
 
-    ' Issue 26.2: in Circular mode Operation Mode names the arc's end and centre ABS or Dis, and going
+    ' In Circular mode Operation Mode names the arc's end and centre ABS or Dis, and going
     ' back to Linear names the line's values again.
     <Fact>
     Public Sub TwoD02_OperationModeNamesTheArcValues()
@@ -267,7 +267,7 @@ Public Class Family02Tests
         Assert.Equal({"Position X:", "Position Y:"}, {f.labDistance1.Text, f.labDistance2.Text})
     End Sub
 
-    ' Job 6: the tree's XY-Interpolation node; line and arc moves.
+    ' The tree's XY-Interpolation node; line and arc moves.
     <Fact>
     Public Sub XYInterpolation02_LineAndArc()
         XYInterpolation02a = Opens(New XYInterpolation02())
@@ -285,7 +285,7 @@ Public Class Family02Tests
         Assert.False(bolXYInterpolation02a)
     End Sub
 
-    ' Issue 17.5: the stored T-curve is shown as T when Next Card comes back to the axis.
+    ' The stored T-curve is shown as T when Next Card comes back to the axis.
     <Fact>
     Public Sub XYInterpolation02_NextCard_ShowsTheStoredCurve()
         XYInterpolation02a = Opens(New XYInterpolation02())
@@ -297,7 +297,7 @@ Public Class Family02Tests
         Assert.False(f.Vel_S_Curve.Checked)
     End Sub
 
-    ' Issue 22.3: Next Card in Absolute mode pairs Y with X on the new card.
+    ' Next Card in Absolute mode pairs Y with X on the new card.
     <Fact>
     Public Sub XYInterpolation02_NextCard_PairsBothAxes()
         XYInterpolation02a = Opens(New XYInterpolation02())

@@ -304,7 +304,7 @@ Public Class Family3234Tests
         f.Close()
     End Sub
 
-    ' Issue 16: the 2D-Motion screen drives the 8134's axes, so it opens from the 8134's Functions.
+    ' The 2D-Motion screen drives the 8134's axes, so it opens from the 8134's Functions.
     <Fact>
     Public Sub TwoDMotion32_OpensFromThe8134Functions()
         Assert.Null(FindNode(frmTreeView0.TreeView1.Nodes, "FENVEVIA\Motion\PCI-8132\Functions\2D-Motion"))
@@ -313,7 +313,7 @@ Public Class Family3234Tests
         SelectNode("FENVEVIA\Motion\PCI-8134")
     End Sub
 
-    ' Issue 17.1: twoaxisoperate34 shows each stored setting as stored after Next Axis, and the servo
+    ' twoaxisoperate34 shows each stored setting as stored after Next Axis, and the servo
     ' setting it shows is not sent back inverted.
     <Fact>
     Public Sub TwoAxisOperate34_NextAxis_ShowsStoredCurveAndServo()
@@ -330,7 +330,7 @@ Public Class Family3234Tests
         f.Close()
     End Sub
 
-    ' Issue 17.3: Operate34's cells count from the right, as their captions: mode cell 3 is
+    ' Operate34's cells count from the right, as their captions: mode cell 3 is
     ' "Relative Mode", play key 1 "Forward Move".
     <Fact>
     Public Sub Operate34_ModeCellsAndPlayKeysFollowTheirCaptions()

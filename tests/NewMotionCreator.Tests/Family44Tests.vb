@@ -71,7 +71,7 @@ Public Class Family44Tests
         Return nmc_get(entry, key, argno)
     End Function
 
-    ' Job 1: settings reach the card, Save writes 8144.ini / 8144MC.ini, a reopened screen shows them.
+    ' Settings reach the card, Save writes 8144.ini / 8144MC.ini, a reopened screen shows them.
     <Fact>
     Public Sub Config44_SettingsReachCard_SaveAndReload()
         Dim f = Opens(New Config44())
@@ -89,7 +89,7 @@ Public Class Family44Tests
         Assert.True(g.grp_ORG_Stop_Enable_1.Checked)
     End Sub
 
-    ' Job 1: the io lamps follow the io bits set in the stand-in.
+    ' The io lamps follow the io bits set in the stand-in.
     <Fact>
     Public Sub Config44_IoLamps()
         Dim f = Opens(New Config44())
@@ -100,7 +100,7 @@ Public Class Family44Tests
         Assert.NotEqual(0, CInt(f.DBoolean4.GetState(4)))
     End Sub
 
-    ' Job 2: relative moves with T and S profiles, continuous move, stop; the timer shows the command.
+    ' Relative moves with T and S profiles, continuous move, stop; the timer shows the command.
     <Fact>
     Public Sub Operate44_MovesAndStop()
         Operate44a = Opens(New Operate44())
@@ -127,7 +127,7 @@ Public Class Family44Tests
         Assert.False(Double.IsNaN(nmc_get("B_8144_emg_stop", 4, 1)))
     End Sub
 
-    ' Job 2: remaining pulses set and shown, GPIO output set and input shown, interrupt counters
+    ' Remaining pulses set and shown, GPIO output set and input shown, interrupt counters
     ' cleared, the speed profile window.
     <Fact>
     Public Sub Operate44_RemainingPulses_Gpio_Interrupts_SpeedProfile()
@@ -189,7 +189,7 @@ Public Class Family44Tests
         Assert.Contains(Messages, Function(m) m IsNot Nothing AndAlso m.StartsWith("Integer 0~15 required"))
     End Sub
 
-    ' Job 3: each axis moves, repeat mode goes back and forth, remaining pulses reset per axis.
+    ' Each axis moves, repeat mode goes back and forth, remaining pulses reset per axis.
     <Fact>
     Public Sub FourAxisOperate44_MovesRepeatAndReset()
         fouraxisoperate44a = Opens(New fouraxisoperate44())
@@ -209,7 +209,7 @@ Public Class Family44Tests
         Assert.Equal(0.0, nmc_get("B_8144_set_remaining_pulse", 7, 2))
     End Sub
 
-    ' Issue 17.2: GPIO interrupt bit 14 goes to the chosen card's mask, on the card and in the file.
+    ' GPIO interrupt bit 14 goes to the chosen card's mask, on the card and in the file.
     <Fact>
     Public Sub Config44_GpioInterruptBit14_ReachesTheCard()
         Dim f = Opens(New Config44())

@@ -84,7 +84,7 @@ Public Class Family54Tests
 
     Private Shared ReadOnly LeftClick As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
-    ' Job 1: each setting reaches the card, Save writes 8154.ini / 8154MC.ini, a reopened screen shows it.
+    ' Each setting reaches the card, Save writes 8154.ini / 8154MC.ini, a reopened screen shows it.
     <Fact>
     Public Sub Config54_SettingsReachCard_SaveAndReload()
         Dim f = Opens(New Config54())
@@ -104,7 +104,7 @@ Public Class Family54Tests
         Assert.Equal("5000", g.set_soft_PLUS_Limit.Text)
     End Sub
 
-    ' Job 1: Next Card / Next Axis move on; the io lamps follow the io bits set in the stand-in.
+    ' Next Card / Next Axis move on; the io lamps follow the io bits set in the stand-in.
     <Fact>
     Public Sub Config54_NextCardNextAxisAndIoLamps()
         Dim f = Opens(New Config54())
@@ -120,7 +120,7 @@ Public Class Family54Tests
         Assert.NotEqual(0, CInt(f.DBoolean4.GetState(12)))
     End Sub
 
-    ' Job 2: absolute, relative (S profile) and continuous moves, stop; the timer shows the command.
+    ' Absolute, relative (S profile) and continuous moves, stop; the timer shows the command.
     <Fact>
     Public Sub Operate54_MovesAndStop()
         Operate54a = Opens(New Operate54())
@@ -152,7 +152,7 @@ Public Class Family54Tests
         Assert.False(Double.IsNaN(nmc_get("B_8154_sd_stop", ax, 2)))
     End Sub
 
-    ' Job 2: repeat mode moves the axis back and forth until Stop; Close ends the repeat thread.
+    ' Repeat mode moves the axis back and forth until Stop; Close ends the repeat thread.
     <Fact>
     Public Sub Operate54_RepeatUntilStop()
         Operate54a = Opens(New Operate54())
@@ -172,7 +172,7 @@ Public Class Family54Tests
         Assert.True(t.Join(3000))
     End Sub
 
-    ' Job 2: set position; the speed profile and velocity chart windows open and close.
+    ' Set position; the speed profile and velocity chart windows open and close.
     <Fact>
     Public Sub Operate54_SetPosition_SpeedProfile_VelocityChart()
         Operate54a = Opens(New Operate54())
@@ -224,7 +224,7 @@ Public Class Family54Tests
         Assert.True(f.Next_Card.Enabled)
     End Sub
 
-    ' Job 2: the home and pulser setup dialogs send their mode to the card.
+    ' The home and pulser setup dialogs send their mode to the card.
     <Fact>
     Public Sub HomeAndPulserDialogsApplyMode()
         Operate54a = Opens(New Operate54())
@@ -236,7 +236,7 @@ Public Class Family54Tests
         Assert.Equal(2.0, nmc_get("B_8154_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
-    ' Issues 22.1, 26.1: once Close or the window's close box has shut the modal Home Mode dialog,
+    ' Once Close or the window's close box has shut the modal Home Mode dialog,
     ' its timer no longer reads Home_mode, so a later selection of an axis the family lacks (another
     ' family's higher axis) does no harm.
     <Theory, InlineData(False), InlineData(True)>
@@ -264,7 +264,7 @@ Public Class Family54Tests
         Assert.Empty(Messages)
     End Sub
 
-    ' Job 3: both axes reach their targets; repeat mode runs until stopped; Save writes the distance.
+    ' Both axes reach their targets; repeat mode runs until stopped; Save writes the distance.
     <Fact>
     Public Sub TwoAxisOperate54_MovesRepeatAndSave()
         twoaxisoperate54a = Opens(New twoaxisoperate54())
@@ -289,7 +289,7 @@ Public Class Family54Tests
         Assert.Equal("500", Ini("8154MC.ini", "Axis" & ax1, "Single_axis_move_position_rel"))
     End Sub
 
-    ' Job 3: four axes; a panel-3 move, then repeat mode on panel 1, stopped; Close ends the threads.
+    ' Four axes; a panel-3 move, then repeat mode on panel 1, stopped; Close ends the threads.
     <Fact>
     Public Sub FourAxisOperate54_MovesRepeatAndClose()
         fouraxisoperate54a = Opens(New fouraxisoperate54())
@@ -310,7 +310,7 @@ Public Class Family54Tests
         Assert.True(t.Join(3000))
     End Sub
 
-    ' Job 4: jog, line and arc moves, home; the XY plot takes the path; Close ends the threads.
+    ' Jog, line and arc moves, home; the XY plot takes the path; Close ends the threads.
     <Fact>
     Public Sub TwoDMotion54_JogLineArcHomeAndPlot()
         TwoDMotion54a = Opens(New TwoDMotion54())
@@ -344,7 +344,7 @@ Public Class Family54Tests
         Assert.True(inter.Join(3000))
     End Sub
 
-    ' Issue 18: the speed profile window shows the opener's speeds and times; closing it resets
+    ' The speed profile window shows the opener's speeds and times; closing it resets
     ' the opener's caption.
     <Fact>
     Public Sub Operate54_SpeedProfileShowsTheOpenersProfile()
@@ -360,7 +360,7 @@ Public Class Family54Tests
         Assert.Equal("Show Speed_Profile", f.CMD_Speed_Profile.Text)
     End Sub
 
-    ' Issue 17.4: the two- and four-axis screens light each driver lamp under its caption; a row
+    ' The two- and four-axis screens light each driver lamp under its caption; a row
     ' counts from the right, so RDY (io bit 0) is cell 14 and SVON (bit 14) cell 0.
     <Fact>
     Public Sub TwoAndFourAxisOperate54_DriverLampsUnderTheirCaptions()

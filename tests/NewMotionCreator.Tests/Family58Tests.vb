@@ -102,7 +102,7 @@ Public Class Family58Tests
         Return Operate58a
     End Function
 
-    ' Job 1: a setting reaches the card, Save writes 8158.ini / 8158MC.ini, a reopened screen shows it.
+    ' A setting reaches the card, Save writes 8158.ini / 8158MC.ini, a reopened screen shows it.
     <Fact>
     Public Sub Config58_SettingReachesCard_SaveAndReload()
         intChoiceAxisNo = 13
@@ -119,7 +119,7 @@ Public Class Family58Tests
         Assert.True(g.grp_alm_logic_1.Checked)
     End Sub
 
-    ' Job 1: Next Axis runs through the card's eight axes, Next Card moves on; the io lamps follow
+    ' Next Axis runs through the card's eight axes, Next Card moves on; the io lamps follow
     ' the io bits set in the stand-in.
     <Fact>
     Public Sub Config58_NextAxisNextCardAndIoLamps()
@@ -146,7 +146,7 @@ Public Class Family58Tests
         Assert.Equal(2.0, nmc_get("B_8158_set_move_ratio", 10, 2))
     End Sub
 
-    ' Job 2: relative moves forward in the T profile and backward in the S profile, on axis 12.
+    ' Relative moves forward in the T profile and backward in the S profile, on axis 12.
     <Fact>
     Public Sub Operate58_RelativeMovesInTAndSProfile()
         Dim f = OpenOperate(12)
@@ -161,7 +161,7 @@ Public Class Family58Tests
         Assert.Equal(0.0, Position(12))
     End Sub
 
-    ' Job 2: absolute move to Position1, set position, stop.
+    ' Absolute move to Position1, set position, stop.
     <Fact>
     Public Sub Operate58_AbsoluteMoveSetPositionAndStop()
         Dim f = OpenOperate(14)
@@ -177,7 +177,7 @@ Public Class Family58Tests
         Assert.True(f.Next_Card.Enabled)
     End Sub
 
-    ' Job 2: a continuous move runs at its speed until Stop; a home move ends at 0.
+    ' A continuous move runs at its speed until Stop; a home move ends at 0.
     <Fact>
     Public Sub Operate58_ContinuousMoveUntilStopAndHome()
         Dim f = OpenOperate(10)
@@ -219,7 +219,7 @@ Public Class Family58Tests
         Assert.Equal("321", g.Distance.Text.Trim())
     End Sub
 
-    ' Job 2: the speed profile and velocity windows open and close from their buttons.
+    ' The speed profile and velocity windows open and close from their buttons.
     <Fact>
     Public Sub Operate58_SpeedProfileAndVelocityWindows()
         Dim f = OpenOperate()
@@ -234,7 +234,7 @@ Public Class Family58Tests
         Assert.Equal("Show Curve", f.CMD_Show_Vel.Text)
     End Sub
 
-    ' Job 2: the home and pulser modes open their setup dialogs.
+    ' The home and pulser modes open their setup dialogs.
     <Fact>
     Public Sub Operate58_HomeAndPulserModesOpenTheirDialogs()
         Dim f = OpenOperate()
@@ -244,7 +244,7 @@ Public Class Family58Tests
         Assert.Contains("MPconfig58", Messages)
     End Sub
 
-    ' Issues 22, 26.1: the Home Mode dialog, closed with its Close button or its window's close box,
+    ' The Home Mode dialog, closed with its Close button or its window's close box,
     ' stops its timer from acting: an axis the 8158 arrays do not have, selected later in the tree,
     ' is not read.
     <Theory, InlineData(False), InlineData(True)>
@@ -269,7 +269,7 @@ Public Class Family58Tests
         Assert.Equal(0.37, nmc_get("B_8158_sd_stop", 8, 2))
     End Sub
 
-    ' Job 3: the two-axis screen moves its first axis (8) by its distance.
+    ' The two-axis screen moves its first axis (8) by its distance.
     <Fact>
     Public Sub TwoAxis58_GoMovesTheAxisByItsDistance()
         Dim f = Opens(New twoaxisoperate58())
@@ -280,7 +280,7 @@ Public Class Family58Tests
         Assert.Equal(before + 400.0, Position(8))
     End Sub
 
-    ' Job 3: in repeat mode the second axis (9) runs forward, then back (-50), until STOP.
+    ' In repeat mode the second axis (9) runs forward, then back (-50), until STOP.
     <Fact>
     Public Sub TwoAxis58_RepeatModeRunsUntilStop()
         Dim f = Opens(New twoaxisoperate58())
@@ -299,7 +299,7 @@ Public Class Family58Tests
         Assert.True(f.cmd_GO_UP_2.Enabled)
     End Sub
 
-    ' Job 3: the four-axis screen's fourth axis (11) reaches its absolute target.
+    ' The four-axis screen's fourth axis (11) reaches its absolute target.
     <Fact>
     Public Sub FourAxis58_FourthAxisReachesItsTarget()
         Dim f = Opens(New fouraxisoperate58())
@@ -309,7 +309,7 @@ Public Class Family58Tests
         Assert.Equal(900.0, Position(11))
     End Sub
 
-    ' Job 4: an incremental jog on X (axis 8) moves it by the step; the timer shows the position.
+    ' An incremental jog on X (axis 8) moves it by the step; the timer shows the position.
     <Fact>
     Public Sub TwoD58_IncrementalJogMovesXAndTimerShowsIt()
         Dim f = Opens(New TwoDMotion58())
@@ -322,7 +322,7 @@ Public Class Family58Tests
         Assert.Equal(before + 30.0, CDbl(f.T_CurX.Text))
     End Sub
 
-    ' Job 4: a relative line of X and Y (axes 8, 9) by the set distances, then home of X.
+    ' A relative line of X and Y (axes 8, 9) by the set distances, then home of X.
     <Fact>
     Public Sub TwoD58_LineMoveAndHome()
         Dim f = Opens(New TwoDMotion58())
@@ -349,7 +349,7 @@ Public Class Family58Tests
         Assert.Equal({"Distance X :", "Distance Y :"}, {f.labDistance1.Text, f.labDistance2.Text})
     End Sub
 
-    ' Issue 16: the diagonal jog keys move X and Y together (a step, or a continuous jog that their
+    ' The diagonal jog keys move X and Y together (a step, or a continuous jog that their
     ' release stops); the Run and Stop keys go dark when released.
     <Fact>
     Public Sub TwoD58_DiagonalJogAndKeyRelease()
@@ -441,7 +441,7 @@ Public Class Family58Tests
         Assert.True(f.Next_Card.Enabled)
     End Sub
 
-    ' Issue 22: in Circular mode Operation Mode names the arc's end and centre ABS or Dis, and going
+    ' In Circular mode Operation Mode names the arc's end and centre ABS or Dis, and going
     ' back to Linear names the line's values again.
     <Fact>
     Public Sub TwoD58_OperationModeNamesTheArcValues()

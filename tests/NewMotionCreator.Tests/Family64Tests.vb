@@ -78,7 +78,7 @@ Public Class Family64Tests
         Return v
     End Function
 
-    ' Job 1: a setting reaches the card, Save writes 8164.ini, the screen opened again shows it.
+    ' A setting reaches the card, Save writes 8164.ini, the screen opened again shows it.
     <Fact>
     Public Sub Config64_SettingReachesCard_SaveAndReload()
         Open("Hardware\Card 1\Axis 5")
@@ -95,7 +95,7 @@ Public Class Family64Tests
         Assert.True(Config64a.grp_Pulse_output_mode_6.Checked)
     End Sub
 
-    ' Job 1: Next Axis / Next Card move on; the io lamps follow the axis' io bits.
+    ' Next Axis / Next Card move on; the io lamps follow the axis' io bits.
     <Fact>
     Public Sub Config64_NextAxisNextCardAndIoLamps()
         Open("Hardware\Card 1\Axis 6")
@@ -112,7 +112,7 @@ Public Class Family64Tests
         Assert.Equal(3, intChoiceAxisNo)
     End Sub
 
-    ' Job 2: absolute, relative (S profile) and continuous moves, speed change and stop.
+    ' Absolute, relative (S profile) and continuous moves, speed change and stop.
     <Fact>
     Public Sub Operate64_MovesSpeedChangeAndStop()
         Open("Functions\1-Axes Operate")
@@ -145,7 +145,7 @@ Public Class Family64Tests
         Assert.Equal(0.1, nmc_get("B_8164_sd_stop", ax, 2))
     End Sub
 
-    ' Job 2: home with HomeMove64's mode, pulser move with MPconfig64, set position.
+    ' Home with HomeMove64's mode, pulser move with MPconfig64, set position.
     <Fact>
     Public Sub Operate64_HomePulserAndSetPosition()
         Open("Functions\1-Axes Operate")
@@ -172,7 +172,7 @@ Public Class Family64Tests
         Assert.Equal(750, CInt(f.Text5_1.Text))
     End Sub
 
-    ' Job 2: error-counter check on and off, velocity chart and speed profile windows.
+    ' Error-counter check on and off, velocity chart and speed profile windows.
     <Fact>
     Public Sub Operate64_ErrorCheck_VelocityChart_SpeedProfile()
         Open("Functions\1-Axes Operate")
@@ -195,7 +195,7 @@ Public Class Family64Tests
         Assert.Equal("Show Speed_Profile", f.CMD_Speed_Profile.Text)
     End Sub
 
-    ' Job 3: the two-axis screen moves its axis and runs a repeat until STOP.
+    ' The two-axis screen moves its axis and runs a repeat until STOP.
     <Fact>
     Public Sub TwoAxis64_MoveAndRepeatMode()
         Open("Functions\2-Axes Operate")
@@ -223,7 +223,7 @@ Public Class Family64Tests
         Return CInt(f.GetType().GetField("intChoiceAxisNo1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
     End Function
 
-    ' Job 3: the four-axis screen's second panel (axis 5) reaches its axis; its lamps show the io bits.
+    ' The four-axis screen's second panel (axis 5) reaches its axis; its lamps show the io bits.
     <Fact>
     Public Sub FourAxis64_SecondPanelMovesAndShowsIo()
         Open("Functions\4-Axes Operate")
@@ -239,7 +239,7 @@ Public Class Family64Tests
         Assert.NotEqual(0, CInt(f.DBoolean8.GetState(7)))
     End Sub
 
-    ' Job 4: XY interpolation, a line and an arc on the card's X/Y axes; the graph is replotted.
+    ' XY interpolation, a line and an arc on the card's X/Y axes; the graph is replotted.
     <Fact>
     Public Sub XYInterpolation64_LineAndArc()
         Open("Functions\XY-Interpolation")
@@ -290,7 +290,7 @@ Public Class Family64Tests
         Assert.Contains("Integer Number required ", Messages)
     End Sub
 
-    ' Issue 16: the two-axis screen's AxisN Reset zeroes its axis; Servo On Low/High reach the card.
+    ' The two-axis screen's AxisN Reset zeroes its axis; Servo On Low/High reach the card.
     <Fact>
     Public Sub TwoAxis64_ResetAndServoOn()
         Open("Functions\2-Axes Operate")
@@ -316,7 +316,7 @@ Public Class Family64Tests
         Assert.Equal(1.0, nmc_get("B_8164_set_servo", ax + 1, 2))
     End Sub
 
-    ' Issue 17.4: the two-axis screen's driver lamps light under their captions, a row counted from
+    ' The two-axis screen's driver lamps light under their captions, a row counted from
     ' the right: RDY cell 9, ALM (bit 0) cell 8, +EL (bit 1) cell 7, INP (bit 9) cell 0.
     <Fact>
     Public Sub TwoAxis64_DriverLampsUnderTheirCaptions()
@@ -330,7 +330,7 @@ Public Class Family64Tests
         Assert.Equal(0, CInt(f.DBoolean5.GetState(7)))
     End Sub
 
-    ' Issue 17.5 and 17.6: Next Card in Absolute mode pairs Y with X on the new card, and the
+    ' Next Card in Absolute mode pairs Y with X on the new card, and the
     ' stored T-curve is shown as T when the screen comes back to the axis.
     <Fact>
     Public Sub XYInterpolation64_NextCard_PairsBothAxesAndShowsTheStoredCurve()
@@ -346,7 +346,7 @@ Public Class Family64Tests
         Assert.True(f.Vel_T_Curve.Checked)
     End Sub
 
-    ' Issue 17.7: Config64 and Operate64 open at (260, 0), where the tree places them, beside it.
+    ' Config64 and Operate64 open at (260, 0), where the tree places them, beside it.
     <Fact>
     Public Sub Config64AndOperate64_OpenBesideTheTree()
         Open("Hardware\Card 1\Axis 5")
@@ -355,7 +355,7 @@ Public Class Family64Tests
         Assert.Equal(New Point(260, 0), Operate64a.Location)
     End Sub
 
-    ' Issues 22.1, 26.1: HomeMove64 closed with its Close button or its window's close box no longer
+    ' HomeMove64 closed with its Close button or its window's close box no longer
     ' acts on its timer, which would read home_move_mode at an axis of another family (DB8152-ECAM's
     ' Next Card leaves -8).
     <Theory, InlineData(False), InlineData(True)>

@@ -82,7 +82,7 @@ Public Class Family74Tests
 
     Private Shared ReadOnly LeftClick As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
-    ' Job 1: settings reach the card, Save writes 8174.ini / 8174MC.ini, a reopened screen shows them.
+    ' Settings reach the card, Save writes 8174.ini / 8174MC.ini, a reopened screen shows them.
     <Fact>
     Public Sub Config74_SettingsReachCard_SaveAndReload()
         Dim f = Opens(New Config74())
@@ -101,7 +101,7 @@ Public Class Family74Tests
         Assert.True(g.grp_el_enable_1.Checked)
     End Sub
 
-    ' Job 1: Next Axis / Next Card move on; the io lamps follow the io bits set in the stand-in.
+    ' Next Axis / Next Card move on; the io lamps follow the io bits set in the stand-in.
     <Fact>
     Public Sub Config74_NextAxisNextCardAndIoLamps()
         Dim f = Opens(New Config74())
@@ -116,7 +116,7 @@ Public Class Family74Tests
         Assert.Equal(0, intChoiceCardNo)
     End Sub
 
-    ' Job 2: absolute, relative (S profile) and continuous moves, stop, set position.
+    ' Absolute, relative (S profile) and continuous moves, stop, set position.
     <Fact>
     Public Sub Operate74_MovesStopAndSetPosition()
         Operate74a = Opens(New Operate74())
@@ -149,7 +149,7 @@ Public Class Family74Tests
         Assert.Equal(750, CInt(f.Command_Position.Text))
     End Sub
 
-    ' Job 2: the speed profile and velocity chart windows, the home and pulser setup dialogs.
+    ' The speed profile and velocity chart windows, the home and pulser setup dialogs.
     <Fact>
     Public Sub Operate74_SpeedProfileVelocityHomeAndPulser()
         Operate74a = Opens(New Operate74())
@@ -169,7 +169,7 @@ Public Class Family74Tests
         Assert.Equal(2.0, nmc_get("B_8174_set_pulser_iptmode", 4, 2))
     End Sub
 
-    ' Issues 22, 26.1: the Home Mode dialog, shown by Operate74 and closed with its Close button or
+    ' The Home Mode dialog, shown by Operate74 and closed with its Close button or
     ' its window's close box, stops acting, so a later selection of an axis this family has not
     ' (DB8152-ECAM's Next Card leaves -8) does not end the program from its timer.
     <Theory, InlineData(False), InlineData(True)>
@@ -197,7 +197,7 @@ Public Class Family74Tests
         Assert.Equal(800.0, nmc_get("B_8174_start_ta_move", 4, 2))
     End Sub
 
-    ' Job 3: jog, line to a point, arc, home; the XY plot shows the path.
+    ' Jog, line to a point, arc, home; the XY plot shows the path.
     <Fact>
     Public Sub TwoDMotion74_JogLineArcHome()
         TwoDMotion74a = Opens(New TwoDMotion74())

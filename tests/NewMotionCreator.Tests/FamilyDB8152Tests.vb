@@ -98,7 +98,7 @@ Public Class FamilyDB8152Tests
         Return v
     End Function
 
-    ' Job 1: slave run mode, relative then velocity moves, stop; the timer shows the positions.
+    ' Slave run mode, relative then velocity moves, stop; the timer shows the positions.
     <Fact>
     Public Sub Operate54_SlaveMovesStopAndPositions()
         Dim f = OpenOperate54()
@@ -120,7 +120,7 @@ Public Class FamilyDB8152Tests
         Assert.Equal(before + 2500, CInt(f.Get_Slave_Position.Text))
     End Sub
 
-    ' Job 1: master run mode in SRST mode sends the start point, then starts and stops the E-cam.
+    ' Master run mode in SRST mode sends the start point, then starts and stops the E-cam.
     <Fact>
     Public Sub Operate58_MasterSrstStartStop()
         Dim f = OpenOperate58()
@@ -172,7 +172,7 @@ Public Class FamilyDB8152Tests
         Assert.Contains("DB8152_Velocity=4321", System.IO.File.ReadAllText(System.IO.Path.Combine(SysDir, "8154MC.ini")).Replace(" ", ""))
     End Sub
 
-    ' Job 2: Setup Config opens the signal dialog; Set applies the logic to the card.
+    ' Setup Config opens the signal dialog; Set applies the logic to the card.
     <Fact>
     Public Sub Config54_SetAppliesSignalLogic()
         OpenOperate54()
@@ -197,7 +197,7 @@ Public Class FamilyDB8152Tests
         Assert.Equal(0.0, Card("B_8158_db52_set_INP_logic", 2))
     End Sub
 
-    ' Job 3: a point is added, the table saved to a file, changed, loaded back and built on the card.
+    ' A point is added, the table saved to a file, changed, loaded back and built on the card.
     <Fact>
     Public Sub EcamTab54_EditSaveLoadBuild()
         OpenOperate54()
@@ -244,7 +244,7 @@ Public Class FamilyDB8152Tests
         Assert.Contains("Read Error!!!", Messages)
     End Sub
 
-    ' Job 4: the enabled comparators' data, modes and logic reach the card.
+    ' The enabled comparators' data, modes and logic reach the card.
     <Fact>
     Public Sub CompTab54_SetSendsEnabledComparators()
         OpenOperate54()
