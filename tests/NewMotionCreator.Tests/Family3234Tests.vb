@@ -67,7 +67,7 @@ Public Class Family3234Tests
         Loop
     End Sub
 
-    Private Shared Function Tick As Object()
+    Private Shared Function TickArgs As Object()
         Return New Object() {Nothing, EventArgs.Empty}
     End Function
 
@@ -79,7 +79,7 @@ Public Class Family3234Tests
         f.Show()
         f.POM_CWCCW_Mode.Checked = True
         f.ORG_Active_High.Checked = True
-        Run(f, "Timer1_Tick", Tick())
+        Run(f, "Timer1_Tick", TickArgs())
         Assert.Equal(1.0, nmc_get("B_8132_set_pls_outmode", 2, 2))
         Assert.Equal(1.0, nmc_get("B_8132_set_home_config", 2, 3))
         WithMsgBoxClosed(Sub() f.Save_Config.PerformClick())
@@ -102,7 +102,7 @@ Public Class Family3234Tests
         f.Next_Axis.PerformClick()
         Assert.Equal(6, intChoiceAxisNo)
         nmc_set_io(8134, 1, 2, 1 Or 16)
-        Run(f, "Timer1_Tick", Tick())
+        Run(f, "Timer1_Tick", TickArgs())
         Assert.Equal(System.Drawing.ColorTranslator.FromOle(&HFF00), f.IO_Status_PEL.BackColor)
         Assert.Equal(System.Drawing.ColorTranslator.FromOle(&HFF00), f.IO_Status_ORG.BackColor)
         Assert.Equal(System.Drawing.ColorTranslator.FromOle(&HFF), f.IO_Status_MEL.BackColor)
@@ -127,8 +127,8 @@ Public Class Family3234Tests
         shown.Show()
         Dim hidden As New Config32()
         shown.PIA_Enable.Checked = True
-        Run(hidden, "Timer1_Tick", Tick())
-        Run(shown, "Timer1_Tick", Tick())
+        Run(hidden, "Timer1_Tick", TickArgs())
+        Run(shown, "Timer1_Tick", TickArgs())
         Assert.Equal(1.0, nmc_get("B_8132_set_cnt_src", 0, 2))
         shown.Close()
     End Sub
@@ -150,7 +150,7 @@ Public Class Family3234Tests
         Assert.Equal("Backward Move", f.Play_Key2.Text)
         Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
         Assert.Equal(-200.0, nmc_get("B_8132_start_rs_move", 1, 2))
-        Run(f, "Timer_Renamed_Tick", Tick())
+        Run(f, "Timer_Renamed_Tick", TickArgs())
         Assert.Equal(" 800", f.Actual_Position.Text)
         f.Set_Position_1.Text = "50"
         f.Set_Position_Bn.PerformClick()
@@ -172,7 +172,7 @@ Public Class Family3234Tests
         Run(f, "DBoolean1_ButtonClick", f.DBoolean1, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(2, 1))
         Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
         Assert.Equal(-3000.0, nmc_get("v_move", 3, 3))
-        Run(f, "Timer_Renamed_Tick", Tick())
+        Run(f, "Timer_Renamed_Tick", TickArgs())
         Assert.Equal(3000.0, Math.Abs(CDbl(f.Show_Vel.Text)))
         f.CMD_Show_Vel.PerformClick()
         Assert.Equal("Close Curve", f.CMD_Show_Vel.Text)
@@ -197,10 +197,10 @@ Public Class Family3234Tests
         f.Position2.Text = "-100"
         f.Repeat_Mode_ON.Checked = True
         Run(f, "DBoolean2_ButtonClick", f.DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(1, 1))
-        Run(f, "Timer_Renamed_Tick", Tick())
+        Run(f, "Timer_Renamed_Tick", TickArgs())
         Assert.Equal(-100.0, nmc_get("start_ta_move", 4, 2))
         Run(f, "DBoolean3_ButtonClick", f.DBoolean3, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(0, 1))
-        Run(f, "Timer_Renamed_Tick", Tick())
+        Run(f, "Timer_Renamed_Tick", TickArgs())
         Assert.Equal(-100.0, nmc_get("start_ta_move", 4, 2))
         f.Close()
     End Sub
@@ -289,7 +289,7 @@ Public Class Family3234Tests
         Pci_8134.get_position(3, y)
         Assert.Equal(300.0, x)
         Assert.Equal(400.0, y)
-        Run(f, "Timer1_Tick", Tick())
+        Run(f, "Timer1_Tick", TickArgs())
         Assert.Equal(" 300", f.T_CurX.Text)
         ' A step jog X+ and a home of X.
         f.O_Mode2.Checked = True
