@@ -862,7 +862,7 @@ EXPORT int32_t B_8132_version_info(int32_t CardNo, int32_t *lhv, int32_t *lsv, i
 }
 
 /* Called by the family-32 handlers (Operate32 continuous, pulser and home moves, fix / unfix
-   speed); not in the first list. */
+   speed). */
 EXPORT int32_t B_8132_v_move(int32_t AxisNo, double str_vel, double max_vel, double Tacc)
 {
     REC(AxisNo, str_vel, max_vel, Tacc);
@@ -1582,7 +1582,7 @@ EXPORT int32_t B_8144_tv_move(int32_t AxisNo, double Single_axis_move_speed_min,
     return vmove(F8144, AxisNo, arg3);
 }
 
-/* Called by the family-44 handlers (Operate44 Set Command and DO output); not in the first list. */
+/* Called by the family-44 handlers (Operate44 Set Command and DO output). */
 EXPORT int32_t B_8144_set_command(int32_t AxisNo, int32_t Cmd)
 {
     REC(AxisNo, Cmd);
@@ -2155,7 +2155,7 @@ EXPORT int32_t B_8154_sv_move(int32_t AxisNo, double Jog_speed, double Jog_ori_s
 }
 
 /* Called by the family-54 handlers (Operate54 continuous T-curve, home search and pulser moves;
-   Config54 soft limit off); not in the first list. */
+   Config54 soft limit off). */
 EXPORT int32_t B_8154_tv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
 {
     REC(AxisNo, StrVel, MaxVel, Tacc);
@@ -2705,7 +2705,7 @@ EXPORT int32_t B_8158_start_tr_move(int32_t AxisNo, double Single_axis_move_posi
 }
 
 /* Called by the family-58 handlers (Operate58 continuous, home and pulser moves; Config58 soft
-   limit off); not in the first list. */
+   limit off). */
 EXPORT int32_t B_8158_tv_move(int32_t AxisNo, double StrVel, double MaxVel, double Tacc)
 {
     REC(AxisNo, StrVel, MaxVel, Tacc);
@@ -2742,7 +2742,7 @@ EXPORT int32_t B_8158_disable_soft_limit(int32_t AxisNo)
     return 0;
 }
 
-/* Called by TwoDMotion58 (line and arc moves of the card's first two axes); not in the first list. */
+/* Called by TwoDMotion58 (line and arc moves of the card's first two axes). */
 EXPORT int32_t B_8158_start_ta_move_xy(int32_t CardNo, double PosX, double PosY, double StrVel, double MaxVel, double Tacc, double Tdec)
 {
     REC(CardNo, PosX, PosY, StrVel, MaxVel, Tacc, Tdec);
@@ -3136,7 +3136,7 @@ EXPORT int32_t B_8164_version_info(int32_t CardNo, int32_t *lhv, int32_t *lsv, i
     return 0;
 }
 
-/* Called by the family-64 handlers (Operate64 error-counter check Set/Off); not in the first list. */
+/* Called by the family-64 handlers (Operate64 error-counter check Set/Off). */
 EXPORT int32_t B_8164_set_error_counter_check(int32_t AxisNo, int32_t Tolerance, int32_t On_Off)
 {
     REC(AxisNo, Tolerance, On_Off);
@@ -3433,7 +3433,7 @@ EXPORT int32_t B_8174_tv_move(int32_t AxisNo, double Single_axis_move_speed_min,
 }
 
 /* Called by the family-74 handlers (Config74 soft limit off, MPconfig74, Operate74 DO output,
-   TwoDMotion74 line and arc moves); not in the first list. */
+   TwoDMotion74 line and arc moves). */
 EXPORT int32_t B_8174_disable_soft_limit(int32_t AxisNo)
 {
     REC(AxisNo);
