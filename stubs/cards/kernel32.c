@@ -153,7 +153,7 @@ static int eq_span(const char *a, const char *b, const char *s)
 {
     const char *sa = s, *sb = s + strlen(s);
     trim(&sa, &sb);
-    return (size_t)(b - a) == (size_t)(sb - sa) && strncasecmp(a, sa, b - a) == 0;
+    return b - a == sb - sa && strncasecmp(a, sa, b - a) == 0;
 }
 
 /* Section header name span, or 0. */
