@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' The handlers the 8154 single-axis screen calls for and lacks (issue 9): Load, the mode and
+''' The handlers the 8154 single-axis screen calls for and lacks: Load, the mode and
 ''' move buttons, Show Curve, Set Position and the interrupt factor's Set button. Written from
 ''' the same screen of family 64 (Operate64.2.vb) with the B_8154 calls.
 ''' </summary>

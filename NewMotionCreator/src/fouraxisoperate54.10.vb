@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' What the 8154 four-axis screen calls for and lacked (issue 9): Load, the GO +/-, STOP, Next
+''' What the 8154 four-axis screen calls for and lacked: Load, the GO +/-, STOP, Next
 ''' Card / Next Axis (panels 2 to 4) and Axis Reset buttons, the settings of panels 3 and 4 and
 ''' the others no piece handled, SVON, the status timer, and the repeat mode: panel 1 runs in the
 ''' screen's own Thread_repeat_mode_0 (fouraxisoperate54.5.vb), panels 2 to 4 in the same loop

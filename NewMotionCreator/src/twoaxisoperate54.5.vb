@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' What the 8154 two-axis screen calls for and lacked (issue 9): Load, the GO +/-, STOP, Next
+''' What the 8154 two-axis screen calls for and lacked: Load, the GO +/-, STOP, Next
 ''' Card / Next Axis (panel 2), Axis Reset and SVON buttons, the status timer, and the repeat
 ''' mode, whose worker threads Thread_0 and Thread_1 twoaxisoperate54_Closed aborts. Written from
 ''' the same screen of family 64 (twoaxisoperate64.2.vb, .3.vb) with the B_8154 calls that the
