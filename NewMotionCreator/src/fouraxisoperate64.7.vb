@@ -291,11 +291,11 @@ ChkErr:
         If (Operate64a.Fix_speed_flag(intChoiceAxisNo) = 0) Then
             ' Math.Abs keeps Maximum above Minimum even for a negative argument. For example,
             ' -2000 gives a range from -2000 to 2000, and 0 gives a range from 0 to 0.
-            CType(DChart1.YAxis, DBGRAPHLib.DAxis).Maximum = Math.Abs(DChartMax)
-            CType(DChart1.YAxis, DBGRAPHLib.DAxis).Minimum = -1 * Math.Abs(DChartMax)
+            DChart1.YAxis.Maximum = Math.Abs(DChartMax)
+            DChart1.YAxis.Minimum = -1 * Math.Abs(DChartMax)
         Else
-            CType(DChart1.YAxis, DBGRAPHLib.DAxis).Maximum = Math.Abs(DChartMax)
-            CType(DChart1.YAxis, DBGRAPHLib.DAxis).Minimum = -1 * Math.Abs(DChartMax)
+            DChart1.YAxis.Maximum = Math.Abs(DChartMax)
+            DChart1.YAxis.Minimum = -1 * Math.Abs(DChartMax)
         End If
 
     End Sub

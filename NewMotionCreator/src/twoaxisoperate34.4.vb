@@ -234,8 +234,8 @@ Inputerr:
 	Private Sub DChartMaxMin(ByVal DChartMax As Double)
 		'clear the charts before setting max and min values
 		DChart1.ClearPlots()
-		CType(DChart1.YAxis, DBGRAPHLib.DAxis).Maximum = Math.Abs(DChartMax)
-		CType(DChart1.YAxis, DBGRAPHLib.DAxis).Minimum = -1 * Math.Abs(DChartMax)
+		DChart1.YAxis.Maximum = Math.Abs(DChartMax)
+		DChart1.YAxis.Minimum = -1 * Math.Abs(DChartMax)
 	End Sub
 	''' <summary>
 	''' Returns Nothing for Nothing. Array.Clone makes a shallow copy, so element objects are shared
