@@ -211,7 +211,7 @@ Partial Friend Class fouraxisoperate58
 
 	Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		DefInstance = Me
-		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
+		Dim n As Integer = MAX_AXES_PER_CARD_PCI_8158 * MAX_CARDS_PCI_8158
 		ReDim move_direction(n), alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
 		ReDim org_logic(n), ez_logic(n), ez_count(n), Home_mode(n), ERC_Out(n), ltc_logic(n), ltc_src(n), pcs_logic(n)
 		ReDim erc_logic(n), ERC_Pulse_Width(n), erc_mode(n), sd_logic(n), sd_enable(n), sd_mode(n), sd_latch(n)
