@@ -117,9 +117,8 @@ Partial Friend Class fouraxisoperate64
 #Region " 变量定义 "
 
     ''' <summary>
-    ''' Declared without bounds, so this array is Nothing until a ReDim sizes it, and indexing it
-    ''' before then throws NullReferenceException; the same holds for every unbounded array in this
-    ''' region.
+    ''' Declared with (48), indices 0 through 48, as is every per-axis array in this region, so each
+    ''' exists from construction and holds 49 entries.
     ''' </summary>
     Public move_direction(48) As Int32
 
@@ -245,8 +244,7 @@ Partial Friend Class fouraxisoperate64
     Dim timer1go As Boolean
 
     ''' <summary>
-    ''' velcityarray is Nothing until it is sized, so any reader must wait until it has been
-    ''' assigned.
+    ''' velcityarray holds the signed speeds of slots 1 to 4 in indices 0 to 3, as Timer1 plots them.
     ''' </summary>
     Dim velcityarray(3) As Double
 
@@ -269,8 +267,7 @@ Partial Friend Class fouraxisoperate64
     ''' </summary>
     Dim Thread0_plus, Thread1_plus, Thread2_plus, Thread3_plus As Int32
     ''' <summary>
-    ''' in_move is unbounded like the arrays above and must be sized before any axis entry is read
-    ''' or written.
+    ''' in_move is sized at declaration like the arrays above, one entry per slot (indices 0 to 3).
     ''' </summary>
     Dim in_move(3) As Int32
 
