@@ -27,7 +27,7 @@ Module PCI_8144
     Declare Function B_8144_start_tr_move Lib "8144.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double) As Integer
     Declare Function B_8144_sv_move Lib "8144.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_speed_min As Double, ByVal arg3 As Double, ByVal Single_axis_move_time_acc As Double) As Integer
     Declare Function B_8144_tv_move Lib "8144.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_speed_min As Double, ByVal arg3 As Double, ByVal Single_axis_move_time_acc As Double) As Integer
-    ' Called by the family-44 handlers; not in the first list.
+    ' Called by the family-44 handlers.
     Declare Function B_8144_set_gpio_output Lib "8144.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
     Declare Function B_8144_set_command Lib "8144.dll" (ByVal AxisNo As Integer, ByVal Cmd As Integer) As Integer
 

@@ -222,7 +222,7 @@ Module PCI_8154
     Declare Function B_8154_start_tr_move_xy Lib "8154.dll" (ByVal CardNo As Integer, ByVal StepSize As Double, ByVal StepSize3 As Double, ByVal Jog_speed As Double, ByVal Jog_ori_speed As Double, ByVal Jog_acc As Double, ByVal Jog_acc7 As Double) As Integer
     Declare Function B_8154_sv_move Lib "8154.dll" (ByVal AxisNo As Integer, ByVal Jog_speed As Double, ByVal Jog_ori_speed As Double, ByVal Jog_acc As Double, ByVal Jog_acc5 As Double) As Integer
     ' Called by the family-54 handlers (Operate54 continuous T-curve, home search and pulser moves;
-    ' Config54 soft limit off); not in the first list.
+    ' Config54 soft limit off).
     Declare Function B_8154_tv_move Lib "8154.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
     Declare Function B_8154_home_search Lib "8154.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
     Declare Function B_8154_pulser_vmove Lib "8154.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer

@@ -216,14 +216,14 @@ Module PCI_8158
     Declare Function B_8158_start_ta_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_abs1 As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
     Declare Function B_8158_start_tr_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
     ' Called by the family-58 handlers (Operate58 continuous, home and pulser moves; Config58 soft
-    ' limit off); not in the first list.
+    ' limit off).
     Declare Function B_8158_tv_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
     Declare Function B_8158_sv_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal SVacc As Double) As Integer
     Declare Function B_8158_home_move Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
     Declare Function B_8158_home_search Lib "8158.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
     Declare Function B_8158_pulser_vmove Lib "8158.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer
     Declare Function B_8158_disable_soft_limit Lib "8158.dll" (ByVal AxisNo As Integer) As Integer
-    ' Called by TwoDMotion58 (line and arc moves of the card's first two axes); not in the first list.
+    ' Called by TwoDMotion58 (line and arc moves of the card's first two axes).
     Declare Function B_8158_start_ta_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
     Declare Function B_8158_start_tr_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal DisX As Double, ByVal DisY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double) As Integer
     Declare Function B_8158_start_sa_move_xy Lib "8158.dll" (ByVal CardNo As Integer, ByVal PosX As Double, ByVal PosY As Double, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal Tdec As Double, ByVal SVacc As Double, ByVal SVdec As Double) As Integer

@@ -49,7 +49,7 @@ Module PCI_8174
     Declare Function B_8174_start_tr_move Lib "8174.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_position_rel As Double, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_time_dec As Double) As Integer
     Declare Function B_8174_sv_move Lib "8174.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double, ByVal Single_axis_move_s_vsacc As Double) As Integer
     Declare Function B_8174_tv_move Lib "8174.dll" (ByVal AxisNo As Integer, ByVal Single_axis_move_speed_min As Double, ByVal Single_axis_move_speed_max As Double, ByVal Single_axis_move_time_acc As Double) As Integer
-    ' Called by the family-74 handlers; not in the first list.
+    ' Called by the family-74 handlers.
     Declare Function B_8174_set_gpio_output Lib "8174.dll" (ByVal CardNo As Integer, ByVal Do_Data As Integer) As Integer
     Declare Function B_8174_set_pulser_iptmode Lib "8174.dll" (ByVal AxisNo As Integer, ByVal InputMode As Integer, ByVal Inverse As Integer) As Integer
     Declare Function B_8174_disable_soft_limit Lib "8174.dll" (ByVal AxisNo As Integer) As Integer

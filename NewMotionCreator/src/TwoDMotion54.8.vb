@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' The TwoDMotion54 handlers its controls call for and nothing had (issue 9): the diagonal jog
+''' The TwoDMotion54 handlers its controls call for and nothing had: the diagonal jog
 ''' buttons (Jog 1 +X+Y, 2 -X+Y, 3 -X-Y, 4 +X-Y, as JogThread32 reads them) handled like the
 ''' single-axis ones (TwoDMotion54.2.vb:341-428), the help text of the other settings on a right
 ''' click (as T_SVel_MouseDown) and the Absolute/Relative choice refreshing the labels.
