@@ -3,8 +3,7 @@ Partial Friend Class TwoDMotion02
 
     ''' <summary>
     ''' Arrays from here to Single_axis_move_profile are indexed by axis number (card * 2 + axis).
-    ''' They stay Nothing until sized, so they must hold at least 2 * MAX_CARDS_PCI_8102 entries
-    ''' before Load_Config02 runs.
+    ''' They hold 33 entries (0 to 32), of which Load_Config02 uses 2 * MAX_CARDS_PCI_8102.
     ''' </summary>
     Dim alm_logic(32) As Integer
     Dim alm_mode(32) As Integer

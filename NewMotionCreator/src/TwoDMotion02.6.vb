@@ -168,8 +168,8 @@ Partial Friend Class TwoDMotion02
     Private Sub JogWindow_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         intChoiceCardNo1 = [Global].MAX_CARDS_PCI_8102 - 1
-        ' Uses the last card, with four axes per card. For example, if MAX_CARDS_PCI_8102 is 2,
-        ' the card index is 1 and the axes are 4 and 5.
+        ' Uses the last card, with two axes per card. For example, if MAX_CARDS_PCI_8102 is 2,
+        ' the card index is 1 and the axes are 2 and 3.
         intChoiceAxisNo1 = ([Global].MAX_CARDS_PCI_8102 - 1) * 2
         intChoiceCardNo2 = [Global].MAX_CARDS_PCI_8102 - 1
         intChoiceAxisNo2 = ([Global].MAX_CARDS_PCI_8102 - 1) * 2 + 1

@@ -230,7 +230,6 @@ Partial Friend Class TwoDMotion32
 			CloseHandle(hInterThread)
 		End If
 		bn = 0
-		' (End would stop the whole program when this MDI child closes.)
 	End Sub
 	
 	Private Sub HScroll1_Change(ByVal newScrollValue As Integer)

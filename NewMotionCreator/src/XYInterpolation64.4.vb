@@ -3,7 +3,7 @@ Option Explicit On
 Partial Friend Class XYInterpolation64
 	Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Reads two random-access files of settings into the shared arrays, then pushes the axis
+    ''' Reads two binary files of settings into the shared arrays, then pushes the axis
     ''' settings to every card. A missing file is first created from the values currently held in
     ''' memory, so on a first run the arrays are stored and applied unchanged.
     ''' </summary>
@@ -14,8 +14,8 @@ Partial Friend Class XYInterpolation64
         DesFile = WinDir & "\8164.ini"
 
         If Dir(DesFile) = "" Then
-            ' FilePut without a record number writes the next record in turn, one value per
-            ' record, so these loops define the file layout. They must stay in the same order as
+            ' FilePut without a position writes each value right after the previous one,
+            ' so these loops define the file layout. They must stay in the same order as
             ' the FileGet loops below. Inserting, removing or reordering one array shifts every
             ' later value.
             FileOpen(3, DesFile, OpenMode.Binary)
@@ -114,14 +114,14 @@ Partial Friend Class XYInterpolation64
             FileOpen(3, DesFile, OpenMode.Binary)
         End If
 
-        ' Rewind to the first record, because after a fresh write the position is past the last
+        ' Rewind to the first byte, because after a fresh write the position is past the last
         ' value and the reads would not line up with the layout.
         Seek(3, 1)
         For i = 0 To 47
             FileGet(3, hEvent(i))
         Next i
         For i = 0 To 47
-            ' The stored counts are read only to keep the record position in step with the layout,
+            ' The stored counts are read only to keep the read position in step with the layout,
             ' then discarded. The same happens for the two interrupt factor arrays below, so all
             ' three always start at zero after a load.
             FileGet(3, Int_count(i))
