@@ -9,10 +9,10 @@ Partial Friend Class XYInterpolation64
         min(0) = DXYGraph1.XAxis.Minimum
         max(1) = DXYGraph1.YAxis.Maximum
         min(1) = DXYGraph1.YAxis.Minimum
-        Dim E As Double = max(0) - min(0)
-        Dim g As Double = max(1) - min(1)
-        posx_c = min(0) + (E / 2)
-        posy_c = min(1) + (g / 2)
+        Dim rangeX As Double = max(0) - min(0)
+        Dim rangeY As Double = max(1) - min(1)
+        posx_c = min(0) + (rangeX / 2)
+        posy_c = min(1) + (rangeY / 2)
         Select Case Graph_Mode
             Case 0 '中心定位
                 DXYGraph1.XAxis.Maximum = CInt(CDbl(Command_Position_1.Text) / 1000) + 8
@@ -20,27 +20,27 @@ Partial Friend Class XYInterpolation64
                 DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + 8
                 DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - 8
             Case 1 '放大
-                DXYGraph1.XAxis.Maximum = (posx_c + (E / 4))
-                DXYGraph1.XAxis.Minimum = (posx_c - (E / 4))
-                DXYGraph1.YAxis.Maximum = (posy_c + (g / 4))
-                DXYGraph1.YAxis.Minimum = (posy_c - (g / 4))
+                DXYGraph1.XAxis.Maximum = (posx_c + (rangeX / 4))
+                DXYGraph1.XAxis.Minimum = (posx_c - (rangeX / 4))
+                DXYGraph1.YAxis.Maximum = (posy_c + (rangeY / 4))
+                DXYGraph1.YAxis.Minimum = (posy_c - (rangeY / 4))
             Case 2 '缩小
-                DXYGraph1.XAxis.Maximum = (posx_c + E)
-                DXYGraph1.XAxis.Minimum = (posx_c - E)
-                DXYGraph1.YAxis.Maximum = (posy_c + g)
-                DXYGraph1.YAxis.Minimum = (posy_c - g)
+                DXYGraph1.XAxis.Maximum = (posx_c + rangeX)
+                DXYGraph1.XAxis.Minimum = (posx_c - rangeX)
+                DXYGraph1.YAxis.Maximum = (posy_c + rangeY)
+                DXYGraph1.YAxis.Minimum = (posy_c - rangeY)
             Case 3 '向上滚动
-                DXYGraph1.YAxis.Maximum = (max(1) + (g / 4))
-                DXYGraph1.YAxis.Minimum = (min(1) + (g / 4))
+                DXYGraph1.YAxis.Maximum = (max(1) + (rangeY / 4))
+                DXYGraph1.YAxis.Minimum = (min(1) + (rangeY / 4))
             Case 4 '向下滚动
-                DXYGraph1.YAxis.Maximum = (max(1) - (g / 4))
-                DXYGraph1.YAxis.Minimum = (min(1) - (g / 4))
+                DXYGraph1.YAxis.Maximum = (max(1) - (rangeY / 4))
+                DXYGraph1.YAxis.Minimum = (min(1) - (rangeY / 4))
             Case 5 '向左滚动
-                DXYGraph1.XAxis.Maximum = (max(0) + (E / 4))
-                DXYGraph1.XAxis.Minimum = (min(0) + (E / 4))
+                DXYGraph1.XAxis.Maximum = (max(0) + (rangeX / 4))
+                DXYGraph1.XAxis.Minimum = (min(0) + (rangeX / 4))
             Case 6 '向右滚动
-                DXYGraph1.XAxis.Maximum = (max(0) - (E / 4))
-                DXYGraph1.XAxis.Minimum = (min(0) - (E / 4))
+                DXYGraph1.XAxis.Maximum = (max(0) - (rangeX / 4))
+                DXYGraph1.XAxis.Minimum = (min(0) - (rangeX / 4))
         End Select
     End Sub
     Private Sub btnClearPlots_Click(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearPlots.Click
