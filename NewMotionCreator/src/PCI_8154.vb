@@ -180,7 +180,7 @@ Module PCI_8154
     Declare Function B_8154_get_io_status Lib "8154.dll" (ByVal AxisNo As Integer, ByRef IoSts As Integer) As Integer
     Declare Function B_8154_get_position Lib "8154.dll" (ByVal AxisNo As Integer, ByRef Pos As Double) As Integer
     Declare Function B_8154_get_target_pos Lib "8154.dll" (ByVal AxisNo As Integer, ByRef TargetPos As Double) As Integer
-    Declare Function B_8154_get_version Lib "8154.dll" (ByVal CardNo As Integer, ByRef dll_ver As Integer, ByRef DRIVER_Ver As Integer, ByRef Dll_Ver_CHECK As Integer) As Integer
+    Declare Function B_8154_get_version Lib "8154.dll" (ByVal CardNo As Integer, ByRef Fw_Ver As Integer, ByRef DRIVER_Ver As Integer, ByRef Dll_Ver As Integer) As Integer
     Declare Function B_8154_home_move Lib "8154.dll" (ByVal arg1 As Integer, ByVal arg2 As Double, ByVal arg3 As Double, ByVal Two_axis_circular_move_time_acc As Double) As Integer
     Declare Function B_8154_initial Lib "8154.dll" (ByRef CardIdInBit As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8154_int_control Lib "8154.dll" (ByVal AxisNo As Integer, ByVal INT_enable As Integer) As Integer

@@ -10,7 +10,7 @@ Partial Friend Class TwoDMotion02
     ' File Write
     Sub Save_Config02()
         Dim tmpStr As String
-        Dim HSL_Motion_Version As Integer
+        Dim Driver_Version As Integer
         Dim DLL_Version As Integer
         Dim FW_Version As Integer
         Dim AxisNo As Integer, ret As Long
@@ -27,14 +27,14 @@ Partial Friend Class TwoDMotion02
         DesFile = WinDir & "\8102.ini"
         '-------------------------------------
 
-        HSL_Motion.B_8102_get_version(CShort(intChoiceCardNo), FW_Version, HSL_Motion_Version, DLL_Version)
+        HSL_Motion.B_8102_get_version(CShort(intChoiceCardNo), FW_Version, Driver_Version, DLL_Version)
 
         ' The System section holds versions only and is written even when no card is installed.
         TmpSection = "System"
         TmpKey = "MOTIONCREATOR_Ver"
         ret = WritePrivateProfileString(TmpSection, TmpKey, MOTIONCREATOR_Ver, DesFile)
 
-        tmpStr = CStr(HSL_Motion_Version)
+        tmpStr = CStr(Driver_Version)
         TmpSection = "System"
         TmpKey = "DRVIER_Ver"
         ret = WritePrivateProfileString(TmpSection, TmpKey, tmpStr, DesFile)

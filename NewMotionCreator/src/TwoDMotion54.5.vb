@@ -14,8 +14,8 @@ Partial Friend Class TwoDMotion54
     Public Sub Save_Config54()
         Dim temp_str As String
         Dim DRIVER_Ver As Integer
-        Dim dll_ver As Integer
-        Dim Dll_Ver_CHECK As Integer
+        Dim Fw_Ver As Integer
+        Dim Dll_Ver As Integer
         Dim i, j As Integer
         Dim SectionName As String
         Dim Success As Long
@@ -26,20 +26,20 @@ Partial Friend Class TwoDMotion54
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
 
         DesFile = WinDir & "\8154.ini"
-        ' Versions are read once, from the card in intChoiceCardNo. The same dll_ver value is then
+        ' Versions are read once, from the card in intChoiceCardNo. The same Fw_Ver value is then
         ' written as FIRMWARE_Ver under every card's section.
-        PCI_8154.B_8154_get_version(intChoiceCardNo, dll_ver, DRIVER_Ver, Dll_Ver_CHECK)
+        PCI_8154.B_8154_get_version(intChoiceCardNo, Fw_Ver, DRIVER_Ver, Dll_Ver)
 
         SectionName = "System"
         Success = WritePrivateProfileString(SectionName, "MOTIONCREATOR_Ver", MOTIONCREATOR_Ver, DesFile)
         temp_str = CStr(DRIVER_Ver)
         Success = WritePrivateProfileString(SectionName, "DRVIER_Ver", temp_str, DesFile)
-        temp_str = CStr(Dll_Ver_CHECK)
+        temp_str = CStr(Dll_Ver)
         Success = WritePrivateProfileString(SectionName, "DLL_Ver", temp_str, DesFile)
         For j = 0 To MAX_CARDS_PCI_8154 - 1
             If CARDS_PCI_8154_Status(j) = True Then
                 SectionName = "Card" & CStr(j)
-                temp_str = CStr(dll_ver)
+                temp_str = CStr(Fw_Ver)
                 Success = WritePrivateProfileString(SectionName, "FIRMWARE_Ver", temp_str, DesFile)
                 ' Axis numbers run four per card, and only the first two axes of each card are
                 ' written. For example, card 1 writes sections Axis4 and Axis5.

@@ -9,8 +9,8 @@ Partial Friend Class TwoDMotion58
 	''' sections in either file keep whatever they held before.
 	''' </summary>
 	Public Sub Save_Config58()
-		Dim DllVer_integer, Temp_integer, j, CardNo As Integer
-		Dim AxisNo As Integer
+		Dim DllVer_integer, DriverVer_integer, j, CardNo As Integer
+		Dim FirmwareVer_integer As Integer
 		Dim sec, sKey, sValue As String
 		Dim Rtn As Long
 		Dim OldCursor As System.Windows.Forms.Cursor
@@ -20,15 +20,15 @@ Partial Friend Class TwoDMotion58
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 		
 		DesFile = WinDir & "\8158.ini"
-		' Temp_integer and DllVer_integer receive the values written below as DRVIER_Ver and
+		' DriverVer_integer and DllVer_integer receive the values written below as DRVIER_Ver and
 		' DLL_Ver.
-		PCI_8158.B_8158_get_version(intChoiceCardNo, AxisNo, Temp_integer, DllVer_integer)
+		PCI_8158.B_8158_get_version(intChoiceCardNo, FirmwareVer_integer, DriverVer_integer, DllVer_integer)
 		
 		
 		sec = "System"
 		sKey = "MOTIONCREATOR_Ver"
 		Rtn = WritePrivateProfileString(sec, sKey, MOTIONCREATOR_Ver, DesFile)
-		sValue = CStr(Temp_integer)
+		sValue = CStr(DriverVer_integer)
 		' The key is spelled DRVIER_Ver, and any reader of the file must ask for that same
 		' spelling.
 		sKey = "DRVIER_Ver"
@@ -42,7 +42,7 @@ Partial Friend Class TwoDMotion58
 		For CardNo = 0 To MAX_CARDS_PCI_8158 - 1 Step 1
 			If CARDS_PCI_8158_Status(CardNo) = True Then
 				sec = "Card" & CStr(CardNo)
-				sValue = CStr(AxisNo)
+				sValue = CStr(FirmwareVer_integer)
 				sKey = "FIRMWARE_Ver"
 				Rtn = WritePrivateProfileString(sec, sKey, sValue, DesFile)
 				' Each card owns a block of eight axis numbers, and only its first two are saved.

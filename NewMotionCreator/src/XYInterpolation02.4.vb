@@ -14,7 +14,7 @@ Partial Friend Class XYInterpolation02
     ''' </summary>
     Public Sub Save_Config02()
         Dim msg As String
-        Dim f As Integer
+        Dim Firmware_Ver1 As Integer
         Dim RetVal As Integer
         Dim Driver_Ver1, DLL_Ver1 As Integer
         '====================================
@@ -34,7 +34,7 @@ Partial Friend Class XYInterpolation02
 
         ' All three version values come from the card in intChoiceCardNo only. RetVal is never
         ' read. The locals start at 0, so 0 is written unless the call sets them.
-        RetVal = B_8102_get_version(intChoiceCardNo, f, Driver_Ver1, DLL_Ver1)
+        RetVal = B_8102_get_version(intChoiceCardNo, Firmware_Ver1, Driver_Ver1, DLL_Ver1)
 
 
         '<== 需將 Driver_Ver1 宣告為 Integer 而非String
@@ -65,10 +65,10 @@ Partial Friend Class XYInterpolation02
             If CARDS_PCI_8102_Status(K) = True Then 'Add 20110322
                 'Add 20120309
                 msg = "Card" & CStr(K)
-                ' f was read once from the chosen card, so every installed card's section gets
+                ' Firmware_Ver1 was read once from the chosen card, so every installed card's section gets
                 ' that same firmware value.
                 TmpFile = "FIRMWARE_Ver"
-                Key = CStr(f)
+                Key = CStr(Firmware_Ver1)
                 wStr = WritePrivateProfileString(msg, TmpFile, Key, DesFile)
                 'Add 20120309
 
