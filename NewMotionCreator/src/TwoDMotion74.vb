@@ -117,7 +117,7 @@ Partial Friend Class TwoDMotion74
 
                 ' Only the first two of each card's four axis slots are used. Card 0 covers axes 0
                 ' and 1, card 1 covers axes 4 and 5, card 2 covers axes 8 and 9.
-                For j = 4 * CInt(i) To 4 * CInt(i) + 1
+                For j = 4 * i To 4 * i + 1
                     Secname = "Axis" & CStr(j)
 
                     'ALM Logic
@@ -427,7 +427,7 @@ Partial Friend Class TwoDMotion74
 
                 ' Same axis mapping as the first pass, for example axes 4 and 5 for card 1. All
                 ' reads for an axis finish before any B_8174 call is made for it.
-                For j = 4 * CInt(i) To 4 * CInt(i) + 1
+                For j = 4 * i To 4 * i + 1
                     Secname = "Axis" & CStr(j)
 
                     'interpolation factor
