@@ -213,15 +213,15 @@ Partial Friend Class XYInterpolation02
             intChoiceCardNo = intChoiceCardNo1
             intChoiceAxisNo = intChoiceAxisNo1
 
-            Dim startsita As Integer
+            Dim Operation_Mode1 As Integer
             ' Index 0 uses the ta/sa calls and reads each direction back from the card. Index 1
             ' uses tr/sr and takes the direction from the sign of the stored distance. Any other
             ' index starts nothing.
-            startsita = Me.cbo_Operation_Mode_1.SelectedIndex
+            Operation_Mode1 = Me.cbo_Operation_Mode_1.SelectedIndex
 
             Select Case plus
                 Case 1
-                    Select Case startsita
+                    Select Case Operation_Mode1
                         Case 0
 
                             If Single_axis_move_profile(intChoiceAxisNo) = 0 Then 'profile = T
@@ -294,7 +294,7 @@ Partial Friend Class XYInterpolation02
                     End Select
 
                 Case Else
-                    Select Case startsita
+                    Select Case Operation_Mode1
                         Case 0
 
                             If Single_axis_move_profile(intChoiceAxisNo) = 0 Then 'profile = T
@@ -383,8 +383,8 @@ Partial Friend Class XYInterpolation02
 
             intChoiceCardNo = intChoiceCardNo1
             intChoiceAxisNo = intChoiceAxisNo1
-            Dim startsita As Integer
-            startsita = Me.cbo_Operation_Mode_1.SelectedIndex
+            Dim Operation_Mode1 As Integer
+            Operation_Mode1 = Me.cbo_Operation_Mode_1.SelectedIndex
             ' CDbl raises InvalidCastException on empty or non-numeric text. stratmove has no
             ' handler, so the exception reaches the Go click handler after the controls are
             ' already disabled.
@@ -397,7 +397,7 @@ Partial Friend Class XYInterpolation02
 
             Select Case plus
                 Case 1
-                    Select Case startsita
+                    Select Case Operation_Mode1
                         Case 0
 
                             If Single_axis_move_profile(intChoiceAxisNo) = 0 Then 'profile = T
@@ -466,7 +466,7 @@ Partial Friend Class XYInterpolation02
                     End Select
 
                 Case Else
-                    Select Case startsita
+                    Select Case Operation_Mode1
                         Case 0
 
                             If Single_axis_move_profile(intChoiceAxisNo) = 0 Then 'profile = T
