@@ -653,8 +653,8 @@ Public Class frmTreeView
                     End If
                     bolfrmPic34a = True
                 End If
-            ' PCI-8102 adds a "2D-Motion" function node. Its text must match the one added in
-            ' Load.
+            ' PCI-8102 adds "2D-Motion" and "XY-Interpolation" function nodes. Their texts must
+            ' match the ones added in Load.
             Case "PCI-8102"
                 If TreeViewAxisNo <> "" Then
                     'Config02
@@ -962,8 +962,8 @@ Public Class frmTreeView
                 End If
                 'Cases for 74
             Case "PCI-8174"
-                ' PCI-8174 only has a "1-Axes Operate" function node, so any other non-axis node
-                ' opens Pic74.
+                ' PCI-8174 has only "1-Axes Operate" and "2D-Motion" function nodes, so any other
+                ' non-axis node opens Pic74.
                 If TreeViewAxisNo <> "" Then
                     'config74
                     If bolConfig74a Then
