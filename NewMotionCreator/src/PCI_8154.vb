@@ -180,7 +180,7 @@ Module PCI_8154
     Declare Function B_8154_get_io_status Lib "8154.dll" (ByVal AxisNo As Integer, ByRef IoSts As Integer) As Integer
     Declare Function B_8154_get_position Lib "8154.dll" (ByVal AxisNo As Integer, ByRef Pos As Double) As Integer
     Declare Function B_8154_get_target_pos Lib "8154.dll" (ByVal AxisNo As Integer, ByRef TargetPos As Double) As Integer
-    Declare Function B_8154_get_version Lib "8154.dll" (ByVal CardNo As Integer, ByRef dll_ver As Integer, ByRef DRIVER_Ver As Integer, ByRef Dll_Ver_CHECK As Integer) As Integer
+    Declare Function B_8154_get_version Lib "8154.dll" (ByVal CardNo As Integer, ByRef Fw_Ver As Integer, ByRef DRIVER_Ver As Integer, ByRef Dll_Ver As Integer) As Integer
     Declare Function B_8154_home_move Lib "8154.dll" (ByVal arg1 As Integer, ByVal arg2 As Double, ByVal arg3 As Double, ByVal Two_axis_circular_move_time_acc As Double) As Integer
     Declare Function B_8154_initial Lib "8154.dll" (ByRef CardIdInBit As Integer, ByVal arg2 As Integer) As Integer
     Declare Function B_8154_int_control Lib "8154.dll" (ByVal AxisNo As Integer, ByVal INT_enable As Integer) As Integer
@@ -222,7 +222,7 @@ Module PCI_8154
     Declare Function B_8154_start_tr_move_xy Lib "8154.dll" (ByVal CardNo As Integer, ByVal StepSize As Double, ByVal StepSize3 As Double, ByVal Jog_speed As Double, ByVal Jog_ori_speed As Double, ByVal Jog_acc As Double, ByVal Jog_acc7 As Double) As Integer
     Declare Function B_8154_sv_move Lib "8154.dll" (ByVal AxisNo As Integer, ByVal Jog_speed As Double, ByVal Jog_ori_speed As Double, ByVal Jog_acc As Double, ByVal Jog_acc5 As Double) As Integer
     ' Called by the family-54 handlers (Operate54 continuous T-curve, home search and pulser moves;
-    ' Config54 soft limit off); not in the first list.
+    ' Config54 soft limit off).
     Declare Function B_8154_tv_move Lib "8154.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double) As Integer
     Declare Function B_8154_home_search Lib "8154.dll" (ByVal AxisNo As Integer, ByVal StrVel As Double, ByVal MaxVel As Double, ByVal Tacc As Double, ByVal ORGOffset As Double) As Integer
     Declare Function B_8154_pulser_vmove Lib "8154.dll" (ByVal AxisNo As Integer, ByVal SpeedLimit As Double) As Integer
