@@ -517,7 +517,7 @@ Partial Friend Class Config02
                 [Global].txtfrmhelp = ""
                 [Global].txtfrmhelp = [Global].txtfrmhelp & "FA_Speed(intChoiceAxisNo) = CDbl(Set_FA_Speed.Text)               " & Chr(13) & Chr(10)
                 [Global].txtfrmhelp = [Global].txtfrmhelp & "                                                                  " & Chr(13) & Chr(10)
-                [Global].txtfrmhelp = [Global].txtfrmhelp & "B_8102_set_fa_speed(intChoiceAxisNo, strFA_Speed(intChoiceAxisNo))" & Chr(13) & Chr(10)
+                [Global].txtfrmhelp = [Global].txtfrmhelp & "B_8102_set_fa_speed(intChoiceAxisNo, FA_Speed(intChoiceAxisNo))" & Chr(13) & Chr(10)
             Case "pin23_input"
                 [Global].txtfrmhelp = ""
                 [Global].txtfrmhelp = [Global].txtfrmhelp & "PIN32(intChoiceCardNo) = CDbl(pin23_input.Text)               " & Chr(13) & Chr(10)
