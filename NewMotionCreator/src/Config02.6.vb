@@ -41,9 +41,10 @@ Partial Friend Class Config02
         Dim inti, axisinti As Integer
 
         Dim YY As System.Windows.Forms.Cursor
-        ' The caller's cursor is kept here and restored once every card has been configured.
+        ' The caller's cursor is kept here and restored when loading ends, also when a read fails.
         YY = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\8102.ini"
         ' The buffer is refilled with nulls before each read, so text from a longer earlier value
@@ -156,8 +157,10 @@ Partial Friend Class Config02
                     trim_string1 = New String(Chr(0), 255)
                     b1 = GetPrivateProfileString(AxisName1, "SD_Latch", "0", trim_string1, 256, DesFile)
                     sd_latch(axisinti) = CInt(trim_string1)
+                    trim_string1 = New String(Chr(0), 255)
                     b1 = GetPrivateProfileString(AxisName1, "SVON_logic", "0", trim_string1, 256, DesFile)
                     SVON_logic(axisinti) = CInt(trim_string1)
+                    trim_string1 = New String(Chr(0), 255)
                     b1 = GetPrivateProfileString(AxisName1, "Limit_mode", "0", trim_string1, 256, DesFile)
                     Limit_mode(axisinti) = CInt(trim_string1)
                     ' A missing Move_Ratio key reads as the default "0". Here that 0, like an
@@ -189,11 +192,12 @@ Partial Friend Class Config02
                     trim_string1 = New String(Chr(0), 255)
                     b1 = GetPrivateProfileString(AxisName1, "Speed_range", "0", trim_string1, 256, DesFile)
                     Speed_range(axisinti) = CDbl(trim_string1)
+                    If Speed_range(axisinti) = 0 Then Speed_range(axisinti) = 100000
                     trim_string1 = New String(Chr(0), 255)
                     ' Home_mode is read from both files. This read comes second, so the 8102MC.ini
-                    ' value is the one passed to B_8102_set_home_config. Save_Config02 writes the
-                    ' same value to both files.
-                    b1 = GetPrivateProfileString(AxisName1, "Home_mode", "0", trim_string1, 256, DesFile)
+                    ' value, where that file has one, is the one passed to B_8102_set_home_config.
+                    ' Save_Config02 writes the same value to both files.
+                    b1 = GetPrivateProfileString(AxisName1, "Home_mode", CStr(Home_mode(axisinti)), trim_string1, 256, DesFile)
                     Home_mode(axisinti) = CInt(trim_string1)
                     ' The card is configured only in this second pass, after both INI files have
                     ' filled the arrays for this axis. Moving these calls into the first loop
@@ -231,7 +235,9 @@ Partial Friend Class Config02
                 B_8102_int_control(CShort(inti), CShort(INT_enable((2 * inti))))
             End If
         Next
+        Finally
         Me.Cursor = YY
+        End Try
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
@@ -254,8 +260,8 @@ Partial Friend Class Config02
         Dim AxisName1, CardName1 As String
         Dim b1 As Long
         Dim vdllver As Integer
-        ' The versions come from card intChoiceCardNo alone. The FIRMWARE_Ver written below for
-        ' every installed card is this single value.
+        ' The System section's versions come from card intChoiceCardNo. Each installed card's
+        ' FIRMWARE_Ver is read from that card in the loop below.
         B_8102_get_version(CShort(intChoiceCardNo), vernum1, ldllver, vdllver)
 
         b1 = WritePrivateProfileString("System", "MOTIONCREATOR_Ver", MOTIONCREATOR_Ver, DesFile)
@@ -269,8 +275,7 @@ Partial Friend Class Config02
             ' in the file with their old values.
             If CARDS_PCI_8102_Status(inti) Then '判斷是否依ID號的卡存在
                 CardName1 = "Card" & CStr(inti)
-                ' vernum1 is the firmware number of intChoiceCardNo, so all cards receive the same
-                ' FIRMWARE_Ver.
+                B_8102_get_version(CShort(inti), vernum1, ldllver, vdllver)
                 trim_string1 = CStr(vernum1)
                 b1 = WritePrivateProfileString(CardName1, "FIRMWARE_Ver", trim_string1, DesFile)
 
