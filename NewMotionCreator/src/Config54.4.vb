@@ -117,6 +117,7 @@ Partial Friend Class Config54
         Dim I As Integer, J As Integer
         OldCursor = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
         DesFile = WinDir & "\8154.ini"
         Dim retVal As Long
         Dim Section As String
@@ -258,6 +259,7 @@ Partial Friend Class Config54
                     retVal = GetPrivateProfileString(Section, "PIN23", "0", strResult, 256, DesFile)
                     PIN23(J) = CInt(strResult)
 
+                    strResult = New String(Chr(0), 255)
                     retVal = GetPrivateProfileString(Section, "Limit_mode", "0", strResult, 256, DesFile)
                     Limit_mode(J) = CInt(strResult)
 
@@ -303,11 +305,12 @@ Partial Friend Class Config54
                     retVal = GetPrivateProfileString(Section, "Speed_range", "0", strResult, 256, DesFile)
                     ' This replaces any Speed_range value set during the first pass.
                     Speed_range(J) = CDbl(strResult)
+                    If Speed_range(J) = 0 Then Speed_range(J) = 100000
 
                     strResult = New String(Chr(0), 255)
-                    retVal = GetPrivateProfileString(Section, "Home_mode", "0", strResult, 256, DesFile)
+                    retVal = GetPrivateProfileString(Section, "Home_mode", CStr(Home_mode(J)), strResult, 256, DesFile)
                     ' Home_mode is in both files. This read replaces the one from 8154.ini, so
-                    ' 8154MC.ini decides the value applied to the card.
+                    ' 8154MC.ini, where it has the key, decides the value applied to the card.
                     Home_mode(J) = CInt(strResult)
 
                     B_8154_set_limit_logic(J, LIMIT_Logic(J))
@@ -359,7 +362,9 @@ Partial Friend Class Config54
 
             End If
         Next I
+        Finally
         Me.Cursor = OldCursor
+        End Try
     End Sub
 
 
@@ -379,8 +384,8 @@ Partial Friend Class Config54
 
         Dim firmware_ver, drv_ver, dll_ver As Integer
 
-        ' Versions are queried from the card numbered intChoiceCardNo only. The same dll_ver text
-        ' is then written into every present card's section.
+        ' The System section's versions are queried from the card numbered intChoiceCardNo. Each
+        ' present card's section gets the dll_ver text queried from that card.
         B_8154_get_version(intChoiceCardNo, dll_ver, firmware_ver, drv_ver)
         retVal = WritePrivateProfileString("System", "MOTIONCREATOR_Ver", MOTIONCREATOR_Ver, DesFile)
         ' With Option Strict Off, numbers become text in the current culture. Under a
@@ -395,6 +400,7 @@ Partial Friend Class Config54
         For I = 0 To MAX_CARDS_PCI_8154 - 1
             If CARDS_PCI_8154_Status(I) Then
                 Section = "Card" & I
+                B_8154_get_version(I, dll_ver, firmware_ver, drv_ver)
                 strValue = dll_ver
                 retVal = WritePrivateProfileString(Section, "FIRMWARE_Ver", strValue, DesFile)
                 For J = 4 * I To 4 * I + 3
