@@ -82,6 +82,7 @@ Partial Friend Class Config58
 		Dim MouseCursor As System.Windows.Forms.Cursor
 		MouseCursor = Cursor
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
+		Try
 		
 		
 		DesFile = WinDir & "\8158.ini"
@@ -240,8 +241,7 @@ Partial Friend Class Config58
                     KeyName = "Limit_mode"
                     KeyDefault = "0"
 
-                    ' This read reuses the buffer filled by the PIN23 read just above instead of
-                    ' allocating a new one.
+                    strTemp = New String(Chr(0), 255)
                     intTemp = GetPrivateProfileString(MCrtl_ClassName, KeyName, KeyDefault, strTemp, 256, DesFile)
                     Limit_mode(Axis_No) = CInt(strTemp)
 
@@ -297,12 +297,13 @@ Partial Friend Class Config58
                     strTemp = New String(Chr(0), 255)
                     intTemp = GetPrivateProfileString(MCrtl_ClassName, "Speed_range", "0", strTemp, 256, DesFile)
                     Speed_range(Axis_No) = CDbl(strTemp)
+                    If Speed_range(Axis_No) = 0 Then Speed_range(Axis_No) = 100000
 
                     strTemp = New String(Chr(0), 255)
                     ' Home_mode is stored in both files. This read replaces the value from
-                    ' 8158.ini, so 8158MC.ini decides the homing mode sent to the card. Save
-                    ' writes the same value to both files to keep them equal.
-                    intTemp = GetPrivateProfileString(MCrtl_ClassName, "Home_mode", "0", strTemp, 256, DesFile)
+                    ' 8158.ini, so 8158MC.ini, where it has the key, decides the homing mode sent
+                    ' to the card. Save writes the same value to both files to keep them equal.
+                    intTemp = GetPrivateProfileString(MCrtl_ClassName, "Home_mode", CStr(Home_mode(Axis_No)), strTemp, 256, DesFile)
                     Home_mode(Axis_No) = CInt(strTemp)
 
                     PCI_8158.B_8158_set_limit_logic(Axis_No, LIMIT_Logic(Axis_No))
@@ -354,9 +355,10 @@ Partial Friend Class Config58
 
         Next
 
-        ' Put back the cursor saved on entry. This is reached only if every read and card call
-        ' above succeeded.
+        Finally
+        ' Put back the cursor saved on entry, also when a read or card call above fails.
         Cursor = MouseCursor
+        End Try
 	End Sub
 	
 	''' <summary>
@@ -398,8 +400,8 @@ Partial Friend Class Config58
 		
 		DesFile = WinDir & "\8158.ini"
 		
-        ' The version is queried once, from the card numbered intChoiceCardNo, not from each card
-        ' in the loop.
+        ' The System section's versions are queried from the card numbered intChoiceCardNo. Each
+        ' card's FIRMWARE_Ver is queried from that card in the loop.
         PCI_8158.B_8158_get_version(intChoiceCardNo, ISubClass, Version, DLLVersion)
         test_string = CStr(Version)
 
@@ -428,8 +430,9 @@ Partial Friend Class Config58
 
                 MCrtl_ClassName = "Card" & CStr(CIndex)
 
-                ' Every installed card gets the same FIRMWARE_Ver, the subclass number returned by
-                ' the single version query above.
+                ' Every installed card gets its own FIRMWARE_Ver, the subclass number returned by
+                ' the version query of that card.
+                PCI_8158.B_8158_get_version(CIndex, ISubClass, Version, DLLVersion)
                 test_string = CStr(ISubClass)
 
                 KeyValue = test_string
@@ -652,8 +655,7 @@ Partial Friend Class Config58
                     intTemp = WritePrivateProfileString(KeyDefault, KeyName, KeyValue, DesFile)
 
                     ' The saved value is whatever the array holds. After a load it is the value
-                    ' read from 8158MC.ini, since the default of 100000 is set before that read
-                    ' overwrites it.
+                    ' read from 8158MC.ini, or 100000 when that file lacks the key or holds 0.
                     KeyValue = CStr(Speed_range(Axis_No))
                     KeyName = "Speed_range"
                     KeyDefault = MCrtl_ClassName
