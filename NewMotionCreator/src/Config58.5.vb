@@ -96,10 +96,12 @@ Partial Friend Class Config58
         set_Hardware_Limit_mode_1.Checked = Limit_mode(intChoiceAxisNo)
         set_Hardware_Limit_mode_0.Checked = Not CBool(Limit_mode(intChoiceAxisNo))
 
-        ' The soft limit mode group is only ever disabled here, never re-enabled. Once an axis
-        ' with Soft_Limit_enable = 0 is shown, the group stays disabled for later axes too.
+        ' The soft limit mode group is disabled for an axis with Soft_Limit_enable = 0 and
+        ' enabled for any other axis.
         If Soft_Limit_enable(intChoiceAxisNo) = 0 Then
             grp_set_Soft_Limit_mode.Enabled = False
+        Else
+            grp_set_Soft_Limit_mode.Enabled = True
         End If
 
         grp_sd_logic_1.Checked = sd_logic(intChoiceAxisNo)
