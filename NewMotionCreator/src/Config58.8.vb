@@ -18,61 +18,67 @@ Partial Friend Class Config58
             ' Handlers on this form act only while DefInstance.IsInitializing is True; otherwise
             ' the event is ignored.
             If DefInstance.IsInitializing Then
-        ' An error from the card call jumps to ErrorHandler, which does nothing. The error is
-        ' dropped, and PIN23 keeps the value set below.
+        ' An error from the card call jumps to ErrorHandler, which shows it to the user. PIN23
+        ' is set only after the call succeeds.
         On Error GoTo ErrorHandler
-            PIN23(intChoiceAxisNo) = 0
             ' Every call sends both the input function and the logic level. PIN23 and gpio_logic
             ' for this axis must therefore both hold usable values before any of these handlers
             ' runs.
-            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
+            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 0, gpio_logic(intChoiceAxisNo))
+            PIN23(intChoiceAxisNo) = 0
         Exit Sub
 ErrorHandler:
+            MsgBox(Err.Description)
     End If
     End Sub
     Private Sub Set_gpio_input_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_1.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
+            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 1, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 1
-            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 ErrorHandler:
+            MsgBox(Err.Description)
     End If
     End Sub
     Private Sub Set_gpio_input_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_2.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
+            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 2, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 2
-            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 ErrorHandler:
+            MsgBox(Err.Description)
     End If
     End Sub
     Private Sub Set_gpio_input_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_3.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
+            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 3, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 3
-            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 ErrorHandler:
+            MsgBox(Err.Description)
     End If
     End Sub
     Private Sub Set_gpio_input_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_4.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
+            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 4, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 4
-            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 ErrorHandler:
+            MsgBox(Err.Description)
     End If
     End Sub
     Private Sub Set_gpio_input_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_5.CheckedChanged
         If DefInstance.IsInitializing Then
         On Error GoTo ErrorHandler
+            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 5, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 5
-            PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 ErrorHandler:
+            MsgBox(Err.Description)
     End If
     End Sub
     Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_gpio_logic_0.CheckedChanged
