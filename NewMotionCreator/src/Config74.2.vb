@@ -76,10 +76,10 @@ Partial Friend Class Config74
         Dim iX, iY, iZ, ibd As Integer
         Dim MyCursor As System.Windows.Forms.Cursor
 
-        ' Restored at the end. If a conversion below throws, the rest is skipped and the wait
-        ' cursor stays.
+        ' Restored at the end, also when a conversion below throws and the rest is skipped.
         MyCursor = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         ' OPEN CONFIG FILE
         DesFile = WinDir + "\8174.ini"
@@ -233,8 +233,8 @@ Partial Friend Class Config74
                     strKey = "Home_mode"
                     strTemp = "0"
                     r = GetPrivateProfileString(strCase, strKey, strTemp, section, 256, DesFile)
-                    ' This value is replaced by the Home_mode read from 8174MC.ini before it
-                    ' reaches the card.
+                    ' This value is replaced by the Home_mode read from 8174MC.ini, where that
+                    ' file has one, before it reaches the card.
                     Home_mode(i) = CInt(section)
 
 
@@ -321,6 +321,7 @@ Partial Friend Class Config74
                     r = GetPrivateProfileString(strCase, strKey, strTemp, section, 256, DesFile)
                     PIN23(i) = CInt(section)
 
+                    section = New String(Chr(0), 255)
                     strKey = "Limit_mode"
                     strTemp = "0"
                     r = GetPrivateProfileString(strCase, strKey, strTemp, section, 256, DesFile)
@@ -378,15 +379,18 @@ Partial Friend Class Config74
                     strKey = "Speed_range"
                     strTemp = "0"
                     r = GetPrivateProfileString(strCase, strKey, strTemp, section, 256, DesFile)
-                    ' Speed_range is read only from this file; a missing key gives 0.
+                    ' Speed_range is read only from this file; a missing key or 0 gives 100000.
                     Speed_range(i) = CDbl(section)
+                    If (Speed_range(i) = 0) Then
+                        Speed_range(i) = 100000
+                    End If
 
                     section = New String(Chr(0), 255)
                     strKey = "Home_mode"
-                    strTemp = "0"
+                    strTemp = CStr(Home_mode(i))
                     r = GetPrivateProfileString(strCase, strKey, strTemp, section, 256, DesFile)
-                    ' Overwrites the Home_mode read from 8174.ini. If the key is missing here it
-                    ' becomes 0, whatever 8174.ini held.
+                    ' Overwrites the Home_mode read from 8174.ini. If the key is missing here the
+                    ' 8174.ini value stays.
                     Home_mode(i) = CInt(section)
 
                     ' From here on each axis is configured on the card with the values collected
@@ -414,8 +418,8 @@ Partial Friend Class Config74
 
                     B_8174_set_feedback_src(i, Feedback_Src(i))
 
-                    ' Uses the Home_mode taken from 8174MC.ini together with ORG, EZ and ERC
-                    ' values from 8174.ini.
+                    ' Uses the Home_mode taken from 8174MC.ini (or 8174.ini) together with ORG, EZ
+                    ' and ERC values from 8174.ini.
                     B_8174_set_home_config(i, Home_mode(i), org_logic(i), ez_logic(i), ez_count(i), ERC_Out(i))
 
                     B_8174_set_soft_limit(i, PLUS_Limit(i), NEG_Limit(i))
@@ -442,7 +446,9 @@ Partial Friend Class Config74
 
             End If
         Next
+        Finally
         Me.Cursor = MyCursor
+        End Try
 
     End Sub
 
@@ -488,8 +494,8 @@ Partial Friend Class Config74
             If (CARDS_PCI_8174_Status(ktemp)) Then
                 strCase = "Card" & CStr(ktemp)
 
-                ' Every active card's section receives the firmware version of the single card
-                ' queried above.
+                ' Every active card's section receives the firmware version of that card.
+                B_8174_get_version(ktemp, bm_8174_fw_ver, bm_8174_driver_ver, bm_8174_dll_ver)
                 section = CStr(bm_8174_fw_ver)
                 strKey = "FIRMWARE_Ver"
                 r = WritePrivateProfileString(strCase, strKey, section, DesFile)
