@@ -242,6 +242,13 @@ Friend Class DB8152CompTab54
 	''' so the card always gets what the arrays hold.
 	''' </summary>
 	Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Set.Click
+		If Not (IsNumeric(rcmpa0.Text) AndAlso IsNumeric(rcmpa1.Text) AndAlso IsNumeric(rcmpa2.Text) AndAlso IsNumeric(rcmpa3.Text) AndAlso _
+		        IsNumeric(rcmpa4.Text) AndAlso IsNumeric(rcmpa5.Text) AndAlso IsNumeric(rcmpa6.Text) AndAlso IsNumeric(rcmpa7.Text) AndAlso _
+		        IsNumeric(rcmpb0.Text) AndAlso IsNumeric(rcmpb1.Text) AndAlso IsNumeric(rcmpb2.Text) AndAlso IsNumeric(rcmpb3.Text) AndAlso _
+		        IsNumeric(rcmpb4.Text) AndAlso IsNumeric(rcmpb5.Text) AndAlso IsNumeric(rcmpb6.Text) AndAlso IsNumeric(rcmpb7.Text)) Then
+			MsgBox("Compare values must be numeric.")
+			Exit Sub
+		End If
 		If chk_cmp0.CheckState = System.Windows.Forms.CheckState.Checked Then
 			DB8152Operate54a.DB8152_cmp_enable(intChoiceCardNo, 0) = 1
 		Else
@@ -293,9 +300,9 @@ Friend Class DB8152CompTab54
 		
 		
 		
-		' The text is converted implicitly under Option Strict Off. If it does not convert to the
-		' array's element type, the exception leaves the enable flags above already changed and
-		' nothing sent to the card.
+		' The text is converted implicitly under Option Strict Off. Non-numeric text is turned
+		' away at the top of this handler, before the enable flags above are changed or anything
+		' is sent to the card.
 		DB8152Operate54a.DB8152_rcmpa(intChoiceCardNo, 0) = rcmpa0.Text
 		DB8152Operate54a.DB8152_rcmpa(intChoiceCardNo, 1) = rcmpa1.Text
 		DB8152Operate54a.DB8152_rcmpa(intChoiceCardNo, 2) = rcmpa2.Text
