@@ -27,8 +27,8 @@ Partial Friend Class DB8152EcamTab54
 
     '*********************************************************************
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
-        Me.Close()
         DefInstance.IsInitializing = False
+        Me.Close()
     End Sub
     '*********************************************************************
     Private Sub DB8152EcamTab54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
