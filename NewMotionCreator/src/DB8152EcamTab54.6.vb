@@ -302,7 +302,7 @@ Partial Friend Class DB8152EcamTab54
         ' the count at or below 128 is not checked here, so it relies on how the stored count was
         ' set. The master and slave structures are filled completely before this single call, so
         ' the controller receives both tables together in one call.
-        Call B_8154_db52_build_ecam_table(0, dbMaster, dbSlave, DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+        Call B_8154_db52_build_ecam_table(intChoiceCardNo, dbMaster, dbSlave, DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo))
 
 
     End Sub
