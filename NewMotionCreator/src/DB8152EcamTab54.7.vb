@@ -45,6 +45,7 @@ Partial Friend Class DB8152EcamTab54
 			Next a
 			
 			For a = 0 To DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) - 2 
+				If a > DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) - 2 Then Exit For
 				' Of two equal master positions, the later point's slave value survives the shift.
 				If DB8152Operate54a.DB8152_Ecam_Table_Master(intChoiceCardNo, a) = DB8152Operate54a.DB8152_Ecam_Table_Master(intChoiceCardNo, a + 1) Then 
 					DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) = DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) - 1
