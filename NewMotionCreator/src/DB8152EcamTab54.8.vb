@@ -801,8 +801,8 @@ Partial Class DB8152EcamTab54
 
     ''' <summary>
     ''' Applies the master/slave pair typed by the user. If a row from 1 on already has that master,
-    ''' only its slave is replaced. Otherwise a new row is inserted after the last row whose master
-    ''' is smaller, and the table is shown again.
+    ''' only its slave is replaced. Otherwise, while the table has fewer than 128 rows, a new row is
+    ''' inserted after the last row whose master is smaller, and the table is shown again.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim jIndex As Integer
@@ -836,7 +836,8 @@ Partial Class DB8152EcamTab54
         ' An exact match updates the slave in place and leaves the count and order unchanged.
         If jIndex >= 0 Then
             DB8152Operate54a.DB8152_Ecam_Table_Slave(intChoiceCardNo, jIndex) = CInt(Set_Slave_axis.Text)
-        Else
+        ElseIf DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) < 128 Then
+            Dim intNewSlave As Integer = CInt(Set_Slave_axis.Text)
             ' The count is raised before the shift, so the loop below starts at the new last slot,
             ' which is the old count.
             DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) = _
@@ -854,7 +855,7 @@ Partial Class DB8152EcamTab54
             ' Fills the slot freed by the shift. For the example above, the masters become 0, 90,
             ' 120, 180.
             DB8152Operate54a.DB8152_Ecam_Table_Master(intChoiceCardNo, iIndex + 1) = CInt(Set_Master_axis.Text)
-            DB8152Operate54a.DB8152_Ecam_Table_Slave(intChoiceCardNo, iIndex + 1) = CInt(Set_Slave_axis.Text)
+            DB8152Operate54a.DB8152_Ecam_Table_Slave(intChoiceCardNo, iIndex + 1) = intNewSlave
         End If
 
         ' Redraws the rows and the plot from the table just changed.
