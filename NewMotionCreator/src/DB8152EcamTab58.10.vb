@@ -42,6 +42,7 @@ Partial Class DB8152EcamTab58
             MsgBox("Read Error!!!")
         Else
             FileOpen(1, DesFile, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
+            Try
 
             ' The file format is the count on its own, then master and slave values in alternating
             ' pairs. The save handler writes the same layout.
@@ -78,7 +79,9 @@ Partial Class DB8152EcamTab58
                 MsgBox("Data Error!!!")
             End If
 
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
 
             DataCompositor()
             DisplayData()
