@@ -36,10 +36,10 @@ Partial Friend Class DB8152EcamTab58
 	End Property	
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Close_Renamed.Click
-        Me.Close()
         ' Clearing the flag makes the ERC handlers ignore any CheckedChanged raised while the form
         ' is being torn down.
         DB8152EcamTab58.DefInstance.IsInitializing = False
+        Me.Close()
 	End Sub
 	
 	Private Sub DB8152EcamTab58_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
