@@ -68,6 +68,7 @@ Partial Friend Class DB8152Operate54
         If DefInstance.IsInitializing = False Then Exit Sub
         If DBoolean2go = False Then
             DBoolean2go = True
+            Try
             ' Only button 0 (reverse) and button 1 (play) start motion. The guard must be cleared
             ' on every early exit, or later clicks and timer polls stay blocked.
             If e.buttonNo > 1 Then
@@ -186,7 +187,9 @@ Partial Friend Class DB8152Operate54
                     DBoolean2.SetState(1, 0)
                 End If
             End If
-            DBoolean2go = False
+            Finally
+                DBoolean2go = False
+            End Try
         End If
     End Sub
 
