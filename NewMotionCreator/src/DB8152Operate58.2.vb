@@ -126,6 +126,7 @@ Partial Friend Class DB8152Operate58
         Set_Slave_Position_Bn.Enabled = False
         Set_Slave_Comm_Bn.Enabled = False
 
+        Try
         intChoiceAxisNoa = intChoiceAxisNo
         If e.buttonNo = 1 Then
             If DBoolean6.GetState(1) = 1 Then
@@ -216,6 +217,22 @@ Partial Friend Class DB8152Operate58
                 DBoolean2.SetState(1, 0)
             End If
         End If
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MsgBox("Enter a number in each value box")
+            DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl
+            DBoolean6.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF8080)
+            DBoolean6.TopColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+            DBoolean2.SetState(0, 0)
+            DBoolean2.SetState(1, 0)
+            Next_Card.Enabled = True
+            Setup_Config.Enabled = True
+            Save_Config.Enabled = True
+            Set_ECAM_Tab_Bn.Enabled = True
+            Set_Comp_data_Bn.Enabled = True
+            Set_Master_Position_Bn.Enabled = True
+            Set_Slave_Position_Bn.Enabled = True
+            Set_Slave_Comm_Bn.Enabled = True
+        End Try
 
         DBoolean2go = False
     End Sub
