@@ -31,7 +31,9 @@ Friend Class HomeMove02
 			load_jpg_flag = Operate02a.Home_mode(intChoiceAxisNo)
 			' Str puts a leading space before non-negative numbers, so mode 3 loads "mode 3.jpg"
 			' from the current directory.
+			Dim oldImage As Image = Image1.Image
 			Image1.Image = Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+			If oldImage IsNot Nothing Then oldImage.Dispose()
 		End If
 	End Sub
 	
@@ -72,7 +74,9 @@ ErrLine:
 		' picture is shown.
 		If load_jpg_flag <> Operate02a.Home_mode(intChoiceAxisNo) Then
 			load_jpg_flag = Operate02a.Home_mode(intChoiceAxisNo)
+			Dim oldImage As Image = Image1.Image
 			Image1.Image = Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+			If oldImage IsNot Nothing Then oldImage.Dispose()
 		End If
 	End Sub
 	
