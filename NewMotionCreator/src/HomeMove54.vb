@@ -78,7 +78,9 @@ Friend Class HomeMove54
                 load_jpg_flag = Operate54a.Home_mode(intChoiceAxisNo)
                 ' Str puts a leading space before a non-negative number, so mode 5 loads "mode
                 ' 5.jpg" from the current directory.
+                Dim oldImage As Image = Image1.Image
                 Image1.Image = Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         End If
     End Sub
@@ -105,9 +107,9 @@ Friend Class HomeMove54
 		
 		On Error GoTo Error_Handler
         If para_flag = 1 Then Exit Sub
-		' Non-numeric text makes CInt raise an error and negative text jumps there too, so both
-		' end at the same message. Zero is accepted.
-		If CInt(Text1.Text) >= 0 Then
+		' Non-numeric text makes CInt raise an error and negative text or a count above 32767
+		' jumps there too, so all end at the same message. Zero is accepted.
+		If CInt(Text1.Text) >= 0 AndAlso CInt(Text1.Text) <= Short.MaxValue Then
             Operate54a.ez_count(intChoiceAxisNo) = CInt(Text1.Text)
             Call B_8154_set_home_config(CShort(intChoiceAxisNo), CShort(Operate54a.Home_mode(intChoiceAxisNo)), CShort(Operate54a.org_logic(intChoiceAxisNo)), CShort(Operate54a.ez_logic(intChoiceAxisNo)), CShort(Operate54a.ez_count(intChoiceAxisNo)), CShort(Operate54a.ERC_Out(intChoiceAxisNo)))
         Else
@@ -123,7 +125,9 @@ Error_Handler:
 		' mode changes made elsewhere also update the diagram.
 		If load_jpg_flag <> Operate54a.Home_mode(intChoiceAxisNo) Then
 			load_jpg_flag = Operate54a.Home_mode(intChoiceAxisNo)
+			Dim oldImage As Image = Image1.Image
 			Image1.Image = Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+			If oldImage IsNot Nothing Then oldImage.Dispose()
 		End If
 	End Sub
 	Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_output_1.CheckedChanged
