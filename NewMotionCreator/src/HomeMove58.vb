@@ -71,7 +71,9 @@ Friend Class HomeMove58
 			load_jpg_flag = Operate58a.Home_mode(intChoiceAxisNo)
 			' Str puts a leading space before a non-negative number, so mode 3 loads "mode 3.jpg"
 			' from the current directory.
+			Dim oldImage As System.Drawing.Image = Image1.Image
 			Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+			If oldImage IsNot Nothing Then oldImage.Dispose()
 		End If
 	End Sub
 
@@ -124,7 +126,9 @@ err_:
 		' Home_mode changes, including changes made outside this form.
 		If load_jpg_flag <> Operate58a.Home_mode(intChoiceAxisNo) Then
 			load_jpg_flag = Operate58a.Home_mode(intChoiceAxisNo)
+			Dim oldImage As System.Drawing.Image = Image1.Image
 			Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+			If oldImage IsNot Nothing Then oldImage.Dispose()
 		End If
 	End Sub
 
