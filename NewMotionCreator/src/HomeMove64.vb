@@ -44,7 +44,9 @@ Friend Class HomeMove64
             load_jpg_flag = Operate64a.home_move_mode(intChoiceAxisNo)
             ' Str puts a leading space before a non-negative number, so mode 3 loads "mode 3.jpg"
             ' from the current directory. FromFile throws if that file is missing.
+            Dim oldImage As System.Drawing.Image = Image1.Image
             Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+            If Not oldImage Is Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -86,7 +88,9 @@ errhandle:
         ' load_jpg_flag already matches, so the image is not loaded twice.
         If load_jpg_flag <> Operate64a.home_move_mode(intChoiceAxisNo) Then
             load_jpg_flag = Operate64a.home_move_mode(intChoiceAxisNo)
+            Dim oldImage As System.Drawing.Image = Image1.Image
             Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+            If Not oldImage Is Nothing Then oldImage.Dispose()
         End If
 
     End Sub
