@@ -70,7 +70,9 @@ Partial Friend Class HomeMove74
             load_jpg_flag = Operate74a.Home_mode(intChoiceAxisNo)
             ' Str puts a leading space before a non-negative number, so mode 3 loads "mode 3.jpg"
             ' from the current directory.
+            Dim oldImage As System.Drawing.Image = Image1.Image
             Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 	Private Sub HomeMove74_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -92,11 +94,11 @@ Partial Friend Class HomeMove74
         If HomeMove74.DefInstance.IsInitializing = False Then
             Return
         End If
-        ' Text that CInt cannot convert jumps to the message below. A count above 32767 is stored
-        ' first, then CShort overflows and also lands there, so the card is not updated.
+        ' Text that CInt cannot convert jumps to the message below. A count above 32767 also
+        ' lands there, so the card is not updated.
         On Error GoTo control_no
         If para_flag = 1 Then Exit Sub
-        If CInt(Text1.Text) >= 0 Then
+        If CInt(Text1.Text) >= 0 AndAlso CInt(Text1.Text) <= Short.MaxValue Then
             Operate74a.ez_count(intChoiceAxisNo) = CInt(Text1.Text)
             B_8174_set_home_config(CShort(intChoiceAxisNo), CShort(Operate74a.Home_mode(intChoiceAxisNo)), CShort(Operate74a.org_logic(intChoiceAxisNo)), CShort(Operate74a.ez_logic(intChoiceAxisNo)), CShort(Operate74a.ez_count(intChoiceAxisNo)), CShort(Operate74a.ERC_Out(intChoiceAxisNo)))
         Else
@@ -111,7 +113,9 @@ control_no:
         ' changes elsewhere.
         If load_jpg_flag <> Operate74a.Home_mode(intChoiceAxisNo) Then
             load_jpg_flag = Operate74a.Home_mode(intChoiceAxisNo)
+            Dim oldImage As System.Drawing.Image = Image1.Image
             Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
