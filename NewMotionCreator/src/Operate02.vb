@@ -16,9 +16,11 @@ Partial Friend Class Operate02
         Dim status As Long
         Dim mycursor As Cursor
 
-        ' The current cursor is kept so it can be put back once all cards are configured.
+        ' The current cursor is kept so it can be put back once loading ends, also when a read
+        ' fails.
         mycursor = Cursor
         Cursor = Cursors.WaitCursor
+        Try
 
         ' First pass: signal logic, pulse, homing and limit settings come from this file.
         DesFile = WinDir & "\8102.ini"
@@ -201,11 +203,13 @@ Partial Friend Class Operate02
                     sd_latch(Axis) = buf
 
                     'Load SVON_logic
+                    buf = New String(Chr(0), 255)
                     status = GetPrivateProfileString(NO_Axis2, "SVON_logic", "0", buf, 256, DesFile)
                     SVON_logic(Axis) = buf
 
 
                     'Load limit_mode
+                    buf = New String(Chr(0), 255)
                     status = GetPrivateProfileString(NO_Axis2, "Limit_mode", "0", buf, 256, DesFile)
                     Limit_mode(Axis) = buf
 
@@ -273,9 +277,12 @@ Partial Friend Class Operate02
                     'Load speed range
                     buf = New String(Chr(0), 255)
                     status = GetPrivateProfileString(NO_Axis2, "Speed_range", "0", buf, 256, DesFile)
-                    ' This overwrites the value set in the first pass, including the 100000
-                    ' default; a missing key here leaves 0.
+                    ' This overwrites the value set in the first pass; a missing key or 0 gives
+                    ' 100000.
                     Speed_range(Axis) = buf
+                    If Speed_range(Axis) = 0 Then
+                        Speed_range(Axis) = 100000
+                    End If
 
                     'Load speed mode flag
                     buf = New String(Chr(0), 255)
@@ -367,7 +374,7 @@ Partial Friend Class Operate02
                     ' Home_mode is read a second time, so an entry in 8102MC.ini takes precedence
                     ' over the one in 8102.ini. This is the value passed to
                     ' B_8102_set_home_config.
-                    status = GetPrivateProfileString(NO_Axis2, "Home_mode", "0", buf, 256, DesFile)
+                    status = GetPrivateProfileString(NO_Axis2, "Home_mode", CStr(Home_mode(Axis)), buf, 256, DesFile)
                     Home_mode(Axis) = buf
 
                     ' From here on, the values gathered from both files are applied to this axis.
@@ -418,8 +425,10 @@ Partial Friend Class Operate02
 
         Next Card
 
+        Finally
         ' Puts back the cursor saved at the start.
         Cursor = mycursor
+        End Try
 
     End Sub
 
