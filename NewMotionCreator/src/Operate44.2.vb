@@ -184,6 +184,8 @@ Partial Friend Class Operate44
                         MsgBox("Press 'Operation Mode' Button First")
                         DBoolean2.SetState(0, 0)
                         DBoolean2.SetState(1, 0)
+                        DBoolean2go = False
+                        DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
                     End If
                 Else
                     If DBoolean1.GetState(1) = 1 Then     '-+
@@ -231,6 +233,8 @@ Partial Friend Class Operate44
                         MsgBox("Press 'Operation Mode' Button First")
                         DBoolean2.SetState(0, 0)
                         DBoolean2.SetState(1, 0)
+                        DBoolean2go = False
+                        DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
                     End If
                 End If
             End If
@@ -451,6 +455,7 @@ goterr1:
         Dim modename As String
         OldCursor = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\8144.ini"
         bin = New String(Chr(0), 255)
@@ -572,7 +577,9 @@ goterr1:
                 PCI_8144.B_8144_set_gpio_interrupt_factor(CShort(i), di_int_factor(i))
             End If
         Next i
+        Finally
         Me.Cursor = OldCursor
+        End Try
     End Sub
 
 
