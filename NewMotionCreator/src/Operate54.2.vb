@@ -70,9 +70,10 @@ Partial Friend Class Operate54
         Dim bytesRead As Long
         Dim oldCursor As System.Windows.Forms.Cursor
         ' The wait cursor is shown for the whole load, and the previous cursor is restored at the
-        ' end.
+        ' end, also when a read fails.
         oldCursor = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\8154.ini"
         ' Each read starts from a fresh buffer of nulls that GetPrivateProfileString fills in
@@ -181,8 +182,10 @@ Partial Friend Class Operate54
                     temp = New String(Chr(0), 255)
                     bytesRead = GetPrivateProfileString(axis, "SD_Latch", "0", temp, 256, DesFile)
                     sd_latch(k) = CInt(temp)
+                    temp = New String(Chr(0), 255)
                     bytesRead = GetPrivateProfileString(axis, "SVON_logic", "0", temp, 256, DesFile)
                     SVON_logic(k) = CInt(temp)
+                    temp = New String(Chr(0), 255)
                     bytesRead = GetPrivateProfileString(axis, "Limit_mode", "0", temp, 256, DesFile)
                     Limit_mode(k) = CInt(temp)
                     '初始設定
@@ -215,6 +218,7 @@ Partial Friend Class Operate54
                     temp = New String(Chr(0), 255)
                     bytesRead = GetPrivateProfileString(axis, "Speed_range", "0", temp, 256, DesFile)
                     Speed_range(k) = CDbl(temp)
+                    If Speed_range(k) = 0 Then Speed_range(k) = 100000
                     temp = New String(Chr(0), 255)
                     bytesRead = GetPrivateProfileString(axis, "Fix_speed_flag", "0", temp, 256, DesFile)
                     Fix_speed_flag(k) = CInt(temp)
@@ -264,9 +268,9 @@ Partial Friend Class Operate54
                     bytesRead = GetPrivateProfileString(axis, "Manual_Pulser_move_input_inverse", "0", temp, 256, DesFile)
                     Manual_Pulser_move_input_inverse(k) = CInt(temp)
                     temp = New String(Chr(0), 255)
-                    ' Home_mode is read again from 8154MC.ini and overrides the value taken from
-                    ' 8154.ini. This second value is the one passed to set_home_config.
-                    bytesRead = GetPrivateProfileString(axis, "Home_mode", "0", temp, 256, DesFile)
+                    ' Home_mode is read again from 8154MC.ini and, where that file has it, overrides
+                    ' the value taken from 8154.ini. The result is passed to set_home_config.
+                    bytesRead = GetPrivateProfileString(axis, "Home_mode", CStr(Home_mode(k)), temp, 256, DesFile)
                     Home_mode(k) = CInt(temp)
                     ' The card is programmed only after both files have been read for this axis,
                     ' because the calls mix values from both: LIMIT_Logic comes from 8154.ini and
@@ -311,7 +315,9 @@ Partial Friend Class Operate54
                 Call B_8154_int_control(CShort(i), CShort(INT_enable(2 * i)))
             End If
         Next
+        Finally
         Me.Cursor = oldCursor
+        End Try
     End Sub
 
 End Class
