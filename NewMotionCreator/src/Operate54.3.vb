@@ -29,8 +29,8 @@ Partial Friend Class Operate54
         'Save Axis Information
 
         Dim FWVer, DLLVer, drvVer As Integer
-        ' The version call runs once, for intChoiceCardNo only. Its FWVer is the value written
-        ' under every installed card below.
+        ' This version call, for intChoiceCardNo, supplies the System section's versions. Each
+        ' installed card's firmware version is read again in the loop below.
         B_8154_get_version(intChoiceCardNo, FWVer, DLLVer, drvVer)
 
         sSection = "System"
@@ -56,6 +56,7 @@ Partial Friend Class Operate54
                 ' Integer values are assigned to the String INI_IO by implicit conversion under
                 ' Option Strict Off.
                 sSection = "Card" & CardNo
+                B_8154_get_version(CardNo, FWVer, DLLVer, drvVer)
                 INI_IO = FWVer
                 dwRet = WritePrivateProfileString(sSection, "FIRMWARE_Ver", INI_IO, DesFile)
 
