@@ -70,10 +70,11 @@ Partial Friend Class Operate58
 		Dim strKey As String
 		Dim OldCursor As System.Windows.Forms.Cursor
 		
-		' The cursor is restored only at the end. A key value that CInt or CDbl cannot convert
-		' throws and leaves the procedure with the wait cursor still showing.
+		' The cursor is restored at the end, also when a key value that CInt or CDbl cannot
+		' convert throws.
 		OldCursor = Me.Cursor
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+		Try
 		DesFile = WinDir & "\8158.ini"
 		strServer = New String(Chr(0), 255)
 		Dim wCardCount As Integer
@@ -211,6 +212,7 @@ Partial Friend Class Operate58
 					strServer = New String(Chr(0), 255)
 					lRet = GetPrivateProfileString(strSection, "Speed_range", "0", strServer, 256, DesFile)
 					Speed_range(k) = CDbl(strServer)
+					If Speed_range(k) = 0 Then Speed_range(k) = 100000
 					strServer = New String(Chr(0), 255)
 					lRet = GetPrivateProfileString(strSection, "Fix_speed_flag", "0", strServer, 256, DesFile)
 					Fix_speed_flag(k) = CInt(strServer)
@@ -261,8 +263,9 @@ Partial Friend Class Operate58
 					Manual_Pulser_move_input_inverse(k) = CInt(strServer)
 					strServer = New String(Chr(0), 255)
 					' Home_mode was already read from the first file. This read replaces it, so
-					' set_home_config gets the second file's value, or 0 if the key is absent.
-					lRet = GetPrivateProfileString(strSection, "Home_mode", "0", strServer, 256, DesFile)
+					' set_home_config gets the second file's value, or the first's if the key is
+					' absent.
+					lRet = GetPrivateProfileString(strSection, "Home_mode", CStr(Home_mode(k)), strServer, 256, DesFile)
 					Home_mode(k) = CInt(strServer)
 					' The hardware is configured per axis only after both files have been read for
 					' that axis.
@@ -302,6 +305,8 @@ Partial Friend Class Operate58
 				Call B_8158_int_control(wCardCount, INT_enable(2 * wCardCount))
 			End If
 		Next wCardCount
+		Finally
 		Me.Cursor = OldCursor
+		End Try
 	End Sub
 End Class
