@@ -309,6 +309,8 @@ Partial Friend Class Operate64
 				Velocity64.DefInstance.TopMost = True
 				DBoolean2.SetState(0, 0)
 				DBoolean2.SetState(1, 0)
+				DBoolean2go = False
+				DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
 			End If
 		Else
 			If (DBoolean1.GetState(4) = 1) And True Then
@@ -391,9 +393,9 @@ Partial Friend Class Operate64
 					' stored max speed.
 					Para_OK = PCI_8164.B_8164_home_search(intChoiceAxisNo, Single_axis_move_speed_min(intChoiceAxisNo), -System.Math.Abs(Single_axis_move_speed_max(intChoiceAxisNo)), Single_axis_move_time_acc(intChoiceAxisNo), CDbl(HomeMove64.DefInstance.Text3.Text))
 				End If
-				' Homing direction follows the sign of the stored max speed, whichever button was
-				' pressed.
-				If (Single_axis_move_speed_max(intChoiceAxisNo) > 0) Then
+				' A home move follows the sign of the stored max speed, whichever button was
+				' pressed; a home search on this button goes negative.
+				If (Check1.CheckState = 0) And (Single_axis_move_speed_max(intChoiceAxisNo) > 0) Then
 					move_direction(intChoiceAxisNo) = 1
 				Else
 					move_direction(intChoiceAxisNo) = -1
@@ -404,6 +406,8 @@ Partial Friend Class Operate64
 				Velocity64.DefInstance.TopMost = True
 				DBoolean2.SetState(0, 0)
 				DBoolean2.SetState(1, 0)
+				DBoolean2go = False
+				DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
 			End If
 		End If
 		DBoolean2go = False
@@ -459,12 +463,16 @@ Partial Friend Class Operate64
 
 
 
+		On Error GoTo ErrorHandler
 		'******* Set new Position
 		Para_OK = PCI_8164.B_8164_set_position(intChoiceAxisNo, CDbl(Text6.Text))
 		' CInt rounds half to even, so 2.5 sets the command to 2 while the position gets 2.5.
 		Para_OK = PCI_8164.B_8164_set_command(intChoiceAxisNo, CInt(CDbl(Text6.Text)))
 		Para_OK = PCI_8164.B_8164_reset_error_counter(intChoiceAxisNo)
 		Para_OK = PCI_8164.B_8164_reset_target_pos(intChoiceAxisNo, CDbl(Text6.Text))
+		Exit Sub
+ErrorHandler:
+		VB.MsgBox("Float Number required ")
 
 
 	End Sub
