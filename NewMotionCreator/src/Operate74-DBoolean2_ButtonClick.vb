@@ -214,6 +214,8 @@ Partial Friend Class Operate74
 					Velocity74.DefInstance.TopMost = True
 					DBoolean2.SetState(0, 0)
 					DBoolean2.SetState(1, 0)
+					DBoolean2go = False
+					DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
 				End If
 				
 				
@@ -311,7 +313,7 @@ Partial Friend Class Operate74
 						B_8174_home_search(intChoiceAxisNO, Single_axis_move_speed_min(intChoiceAxisNO), -Math.Abs(Single_axis_move_speed_max(intChoiceAxisNO)), Single_axis_move_time_acc(intChoiceAxisNO), CDbl(HomeMove74.DefInstance.Text3.Text))
 					End If
 					
-					If Single_axis_move_speed_max(intChoiceAxisNO) > 0 Then
+					If Check1.CheckState = 0 AndAlso Single_axis_move_speed_max(intChoiceAxisNO) > 0 Then
 						move_direction(intChoiceAxisNO) = 1
 					Else
 						move_direction(intChoiceAxisNO) = -1
@@ -323,6 +325,8 @@ Partial Friend Class Operate74
 					Velocity74.DefInstance.TopMost = True
 					DBoolean2.SetState(0, 0)
 					DBoolean2.SetState(1, 0)
+					DBoolean2go = False
+					DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
 
 				End If
 				
