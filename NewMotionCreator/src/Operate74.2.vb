@@ -119,10 +119,10 @@ Partial Friend Class Operate74
         Dim TmpValue As String
         Dim Cur174 As Windows.Forms.Cursor
 
-        ' The cursor is restored only at the end of the method. Without a Try/Finally, a
-        ' conversion that throws leaves the wait cursor showing.
+        ' The cursor is restored at the end of the method, also when a conversion throws.
         Cur174 = Me.Cursor
         Me.Cursor = Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\8174.ini"
         s = New String(Microsoft.VisualBasic.ChrW(0), 255)
@@ -252,9 +252,11 @@ Partial Friend Class Operate74
                     ret = GetPrivateProfileString(Item, "SD_Latch", "0", s, 255 + 1, DesFile)
                     sd_latch(j) = CInt(s)
 
+                    s = New String(Microsoft.VisualBasic.ChrW(0), 255)
                     ret = GetPrivateProfileString(Item, "SVON_logic", "0", s, 255 + 1, DesFile)
                     SVON_logic(j) = CInt(s)
 
+                    s = New String(Microsoft.VisualBasic.ChrW(0), 255)
                     ret = GetPrivateProfileString(Item, "Limit_mode", "0", s, 255 + 1, DesFile)
                     Limit_mode(j) = CInt(s)
 
@@ -294,6 +296,7 @@ Partial Friend Class Operate74
                     s = New String(Microsoft.VisualBasic.ChrW(0), 255)
                     ret = GetPrivateProfileString(Item, "Speed_range", "0", s, 255 + 1, DesFile)
                     Speed_range(j) = CDbl(s)
+                    If (Speed_range(j)) = 0 Then Speed_range(j) = 100000
 
                     s = New String(Microsoft.VisualBasic.ChrW(0), 255)
                     ret = GetPrivateProfileString(Item, "Fix_speed_flag", "0", s, 255 + 1, DesFile)
@@ -361,8 +364,9 @@ Partial Friend Class Operate74
 
                     s = New String(Microsoft.VisualBasic.ChrW(0), 255)
                     ' Home_mode was already read from 8174.ini above. This read overwrites it, so
-                    ' the 8174MC.ini value is the one applied, and a missing key here makes it 0.
-                    ret = GetPrivateProfileString(Item, "Home_mode", "0", s, 255 + 1, DesFile)
+                    ' the 8174MC.ini value is the one applied; a missing key here keeps the
+                    ' 8174.ini value.
+                    ret = GetPrivateProfileString(Item, "Home_mode", CStr(Home_mode(j)), s, 255 + 1, DesFile)
                     Home_mode(j) = CInt(s)
 
                     ' Hardware is written only here, after both INI files have been read for the
@@ -401,7 +405,9 @@ Partial Friend Class Operate74
             End If
         Next i
 
+        Finally
         Me.Cursor = Cur174
+        End Try
     End Sub
 
 End Class
