@@ -251,9 +251,9 @@ Move_Velocity_Err:
 		If Not DefInstance.IsInitializing Then Exit Sub
 		
 		' This ActiveX event passes the button as a plain number rather than a MouseButtons value.
-		' The value 2097152 is the same as MouseButtons.Right, so this matches the right-click
+		' The value 2 is the legacy right-button code, so this matches the right-click
 		' test in the other handlers.
-		If eventArgs.button = 2097152 Then
+		If eventArgs.button = 2 Then
 			frmhelp_txt("DBoolean3") '設定一般檔案使用說明功能
 		End If
 	End Sub
