@@ -468,6 +468,6 @@ Module Pci_8134
     ''' without touching the export.
     ''' </summary>
     Declare Function B_8134_get_current_speed Lib "8134.dll" Alias "get_current_speed" (ByVal axis As Integer, ByRef Speed As Double) As Integer
-    Declare Function B_8134_link_axis_interrupt Lib "8134.dll" Alias "link_axis_interrupt" (ByVal AxisNo As Integer, ByVal lpCallBackProc As Long) As Integer
+    Declare Function B_8134_link_axis_interrupt Lib "8134.dll" Alias "link_axis_interrupt" (ByVal AxisNo As Integer, ByVal lpCallBackProc As IntPtr) As Integer
 
 End Module
