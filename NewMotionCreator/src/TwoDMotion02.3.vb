@@ -73,10 +73,11 @@ Partial Friend Class TwoDMotion02
         Dim sec As String
         Dim Oldc As System.Windows.Forms.Cursor
 
-        ' The old cursor is put back only when the method reaches its end. An exception from any
-        ' conversion below leaves the wait cursor showing.
+        ' The old cursor is put back when the method ends, also on an exception from a
+        ' conversion below.
         Oldc = Cursor
         Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\8102.ini"
 
@@ -213,6 +214,7 @@ Partial Friend Class TwoDMotion02
                     rc = GetPrivateProfileString(sec, "SD_Latch", "0", tempstr, 256, DesFile)
                     sd_latch(j) = CInt(tempstr)
 
+                    tempstr = New String(Chr(0), 255)
                     rc = GetPrivateProfileString(sec, "Limit_mode", "0", tempstr, 256, DesFile)
                     Limit_mode(j) = CInt(tempstr)
 
@@ -299,6 +301,9 @@ Partial Friend Class TwoDMotion02
                     tempstr = New String(Chr(0), 255)
                     rc = GetPrivateProfileString(sec, "Speed_range", "0", tempstr, 256, DesFile)
                     Speed_range(j) = CDbl(tempstr)
+                    If Speed_range(j) = 0 Then
+                        Speed_range(j) = 100000
+                    End If
 
                     tempstr = New String(Chr(0), 255)
                     rc = GetPrivateProfileString(sec, "Single_axis_move_profile", "0", tempstr, 256, DesFile)
@@ -306,8 +311,8 @@ Partial Friend Class TwoDMotion02
 
                     tempstr = New String(Chr(0), 255)
                     ' This second read of Home_mode replaces the value from 8102.ini. A missing
-                    ' key here resets it to 0 even if 8102.ini had a value.
-                    rc = GetPrivateProfileString(sec, "Home_mode", "0", tempstr, 256, DesFile)
+                    ' key here keeps the 8102.ini value.
+                    rc = GetPrivateProfileString(sec, "Home_mode", CStr(Home_mode(j)), tempstr, 256, DesFile)
                     Home_mode(j) = CInt(tempstr)
 
                     ' Every CShort conversion throws OverflowException for values outside -32768
@@ -353,7 +358,9 @@ Partial Friend Class TwoDMotion02
             End If
         Next
 
+        Finally
         Cursor = Oldc
+        End Try
 
     End Sub
 
