@@ -115,9 +115,9 @@ Partial Friend Class TwoDMotion02
                 ' of 12345 gives 12.345, CInt gives 12, and with rangeX 100 the maximum becomes
                 ' 62.
                 txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Maximum = CInt(CDbl(Command_Position_1.Text) / 1000) + (rangeX / 2)" & Chr(13) & Chr(10)
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Minimum = CInt(CDbl(Command_Position_1.Text) / 1000) - (rangeX / 2) & Chr(10)"
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + (rangeY / 2) & Chr(10)"
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - (rangeY / 2) & Chr(10)"
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Minimum = CInt(CDbl(Command_Position_1.Text) / 1000) - (rangeX / 2)" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + (rangeY / 2)" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - (rangeY / 2)" & Chr(13) & Chr(10)
             Case "Y_Move_UP"
                 txtfrmhelp = ""
                 txtfrmhelp = txtfrmhelp & "'Y_Move_UP                                  " & Chr(13) & Chr(10)
@@ -318,7 +318,7 @@ Partial Friend Class TwoDMotion02
                 txtfrmhelp = txtfrmhelp & "    If (CJog = False) Then B_8102_sv_move(intChoiceAxisNo1, -JogSVel, -JogMVel, JogTacc, JogTacc) " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    CJog = True                                                                                   " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    If JogMVel * i ^ 2 < MaxSpeedLimit Then                                                       " & Chr(13) & Chr(10)
-                txtfrmhelp = txtfrmhelp & "                                                                                                  " & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "        i = i + 1                                                                                 " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    End If                                                                                        " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "End If                                                                                            " & Chr(13) & Chr(10)
             Case "C_XF"
