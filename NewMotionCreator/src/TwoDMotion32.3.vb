@@ -134,6 +134,9 @@ Partial Friend Class TwoDMotion32
 			StartY = CurPosY
 			' A thread is started only in modes 0 and 1; mode 2 is jogging.
 			If OpMode < 2 Then
+				If hInterThread <> 0 Then
+					CloseHandle(hInterThread)
+				End If
 				hInterThread = CreateThread(0, 0, AddressOf InterThread32, 0, 0, iThreadID)
 			End If
 			RunButton = True
@@ -349,9 +352,11 @@ Partial Friend Class TwoDMotion32
 		Timer1.Enabled = False
 		If hJogThread <> 0 Then
 			CloseHandle(hJogThread)
+			hJogThread = 0
 		End If
 		If hInterThread <> 0 Then
 			CloseHandle(hInterThread)
+			hInterThread = 0
 		End If
 		Me.Close()
 	End Sub
@@ -434,6 +439,7 @@ Partial Friend Class TwoDMotion32
 		If OpMode = 2 Then
 			If hJogThread <> 0 Then
 				CloseHandle(hJogThread)
+				hJogThread = 0
 			End If
 			cardNo2 = CInt(T_CardNo.Text)
 			axis_id = 4 * cardNo2 + 2 * Pair
@@ -466,6 +472,7 @@ Partial Friend Class TwoDMotion32
 		If OpMode = 2 Then
 			If hJogThread <> 0 Then
 				CloseHandle(hJogThread)
+				hJogThread = 0
 			End If
 			cardNo2 = CInt(T_CardNo.Text)
 			axis_id = 4 * cardNo2 + 2 * Pair
@@ -495,6 +502,7 @@ Partial Friend Class TwoDMotion32
 		If OpMode = 2 Then
 			If hJogThread <> 0 Then
 				CloseHandle(hJogThread)
+				hJogThread = 0
 			End If
 			cardNo2 = CInt(T_CardNo.Text)
 			' The Y buttons use the pair's second axis.
