@@ -20,6 +20,7 @@ Partial Friend Class TwoDMotion54
         ' the wait cursor.
         Dim temp_cursor As Cursor = Me.Cursor
         Me.Cursor = Cursors.WaitCursor
+        Try
 
 		'load MC file
 		DesFile = WinDir & "\8154.ini"
@@ -228,11 +229,13 @@ Partial Friend Class TwoDMotion54
                     retval = GetPrivateProfileString(AxisName, KeyName1, [Default], strbuff, 256, DesFile)
                     sd_latch(sNo) = CInt(strbuff)
 
+                    strbuff = New String(Chr(0), 255)
                     KeyName1 = "SVON_logic"
                     [Default] = "0"
                     retval = GetPrivateProfileString(AxisName, KeyName1, [Default], strbuff, 256, DesFile)
                     SVON_logic(sNo) = CInt(strbuff)
 
+                    strbuff = New String(Chr(0), 255)
                     KeyName1 = "Limit_mode"
                     [Default] = "0"
                     retval = GetPrivateProfileString(AxisName, KeyName1, [Default], strbuff, 256, DesFile)
@@ -350,6 +353,7 @@ Partial Friend Class TwoDMotion54
                     [Default] = "0"
                     retval = GetPrivateProfileString(AxisName, KeyName1, [Default], strbuff, 256, DesFile)
                     Speed_range(sNo) = CDbl(strbuff)
+                    If Speed_range(sNo) = 0 Then Speed_range(sNo) = 100000
 
                     strbuff = New String(Chr(0), 255)
                     KeyName1 = "Single_axis_move_profile"
@@ -359,10 +363,10 @@ Partial Friend Class TwoDMotion54
 
                     strbuff = New String(Chr(0), 255)
                     ' Home_mode was already read from 8154.ini in the first pass. This read from
-                    ' 8154MC.ini replaces it, and if the key is missing here the value falls back
-                    ' to 0, whatever 8154.ini held.
+                    ' 8154MC.ini replaces it, and if the key is missing here the 8154.ini value
+                    ' stays.
                     KeyName1 = "Home_mode"
-                    [Default] = "0"
+                    [Default] = CStr(Home_mode(sNo))
                     retval = GetPrivateProfileString(AxisName, KeyName1, [Default], strbuff, 256, DesFile)
                     Home_mode(sNo) = CInt(strbuff)
 
@@ -411,6 +415,8 @@ Partial Friend Class TwoDMotion54
             End If
         Next Card_No
 
-        Me.Cursor = temp_cursor
+        Finally
+            Me.Cursor = temp_cursor
+        End Try
     End Sub
 End Class
