@@ -26,8 +26,8 @@ Partial Friend Class TwoDMotion54
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
 
         DesFile = WinDir & "\8154.ini"
-        ' Versions are read once, from the card in intChoiceCardNo. The same Fw_Ver value is then
-        ' written as FIRMWARE_Ver under every card's section.
+        ' The System section's versions are read from the card in intChoiceCardNo. Each card's
+        ' Fw_Ver is read from that card and written as FIRMWARE_Ver under its section.
         PCI_8154.B_8154_get_version(intChoiceCardNo, Fw_Ver, DRIVER_Ver, Dll_Ver)
 
         SectionName = "System"
@@ -39,6 +39,7 @@ Partial Friend Class TwoDMotion54
         For j = 0 To MAX_CARDS_PCI_8154 - 1
             If CARDS_PCI_8154_Status(j) = True Then
                 SectionName = "Card" & CStr(j)
+                PCI_8154.B_8154_get_version(j, Fw_Ver, DRIVER_Ver, Dll_Ver)
                 temp_str = CStr(Fw_Ver)
                 Success = WritePrivateProfileString(SectionName, "FIRMWARE_Ver", temp_str, DesFile)
                 ' Axis numbers run four per card, and only the first two axes of each card are
