@@ -296,7 +296,7 @@ Partial Friend Class TwoDMotion54
                 txtfrmhelp = txtfrmhelp & "    If (CJog = False) Then B_8154_sv_move(intChoiceAxisNo1, -JogSVel, -JogMVel, JogTacc, JogTacc) " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    CJog = True                                                                                   " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    If JogMVel * i ^ 2 < MaxSpeedLimit Then                                                       " & Chr(13) & Chr(10)
-                txtfrmhelp = txtfrmhelp & "                                                                                                  " & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "        i = i + 1                                                                                 " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    End If                                                                                        " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "End If                                                                                            " & Chr(13) & Chr(10)
             Case "C_XF"
@@ -349,7 +349,7 @@ Partial Friend Class TwoDMotion54
                 txtfrmhelp = txtfrmhelp & "        i = i + 1                                                                                 " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "    End If                                                                                        " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "End If                                                                                            " & Chr(13) & Chr(10)
-            Case "C_XBYF"
+            Case "C_XFYF"
                 txtfrmhelp = ""
                 txtfrmhelp = txtfrmhelp & "Jog = 1                                                                                           " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "                                                                                                  " & Chr(13) & Chr(10)
