@@ -127,6 +127,7 @@ Partial Class TwoDMotion58
         ' Keeps the current cursor so it can be restored at the end in place of the wait cursor.
         Dim temp_cursor As System.Windows.Forms.Cursor = Me.Cursor
         Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
         ' This file holds the per-axis signal settings. The circular-move and enable settings come
         ' from 8158MC.ini further down.
         DesFile = WinDir & "\8158.ini"
@@ -242,8 +243,10 @@ Partial Class TwoDMotion58
                     tempstring = New String(Chr(0), 255)
                     temp = GetPrivateProfileString(DesSection_Axis, "SD_Latch", "0", tempstring, 256, DesFile)
                     sd_latch(i) = CInt(tempstring)
+                    tempstring = New String(Chr(0), 255)
                     temp = GetPrivateProfileString(DesSection_Axis, "SVON_logic", "0", tempstring, 256, DesFile)
                     SVON_logic(i) = CInt(tempstring)
+                    tempstring = New String(Chr(0), 255)
                     temp = GetPrivateProfileString(DesSection_Axis, "Limit_mode", "0", tempstring, 256, DesFile)
                     Limit_mode(i) = CInt(tempstring)
                     ' A missing Move_Ratio key reads as 0. It is replaced by 1 so that the ratio
@@ -335,6 +338,9 @@ Partial Class TwoDMotion58
                     tempstring = New String(Chr(0), 255)
                     temp = GetPrivateProfileString(DesSection_Axis, "Speed_range", "0", tempstring, 256, DesFile)
                     Speed_range(i) = CDbl(tempstring)
+                    If Speed_range(i) = 0.0 Then
+                        Speed_range(i) = 100000
+                    End If
                     'profile mode
                     tempstring = New String(Chr(0), 255)
                     temp = GetPrivateProfileString(DesSection_Axis, "Single_axis_move_profile", "0", tempstring, 256, DesFile)
@@ -342,8 +348,8 @@ Partial Class TwoDMotion58
                     tempstring = New String(Chr(0), 255)
                     ' This read overwrites the Home_mode value loaded from 8158.ini, so the value
                     ' from 8158MC.ini is the one passed to B_8158_set_home_config. A missing key
-                    ' here resets it to 0.
-                    temp = GetPrivateProfileString(DesSection_Axis, "Home_mode", "0", tempstring, 256, DesFile)
+                    ' here keeps the 8158.ini value.
+                    temp = GetPrivateProfileString(DesSection_Axis, "Home_mode", CStr(Home_mode(i)), tempstring, 256, DesFile)
                     Home_mode(i) = CInt(tempstring)
                     'set limit logic
                     PCI_8158.B_8158_set_limit_logic(i, LIMIT_Logic(i))
@@ -414,8 +420,10 @@ Partial Class TwoDMotion58
                 PCI_8158.B_8158_int_control(j, INT_enable(2 * j))
             End If
         Next j
-        ' The saved cursor is restored only when both loops finish.
+        Finally
+        ' The saved cursor is restored when loading ends, also when a read fails.
         Cursor = temp_cursor
+        End Try
     End Sub
 
 End Class
