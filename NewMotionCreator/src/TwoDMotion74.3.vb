@@ -118,9 +118,9 @@ Partial Class TwoDMotion74
                 ' number, so the centre always lands on a whole unit. For example, a command
                 ' position of 25000 and rangeX 100 give X from -25 to 75.
                 txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Maximum = CInt(CDbl(Command_Position_1.Text) / 1000) + (rangeX / 2)" & vbCr & vbLf
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Minimum = CInt(CDbl(Command_Position_1.Text) / 1000) - (rangeX / 2) & Chr(10)"
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + (rangeY / 2) & Chr(10)"
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - (rangeY / 2) & Chr(10)"
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Minimum = CInt(CDbl(Command_Position_1.Text) / 1000) - (rangeX / 2)" & vbCr & vbLf
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + (rangeY / 2)" & vbCr & vbLf
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - (rangeY / 2)" & vbCr & vbLf
             Case "Y_Move_UP"
                 txtfrmhelp = ""
                 txtfrmhelp = txtfrmhelp & "'Y_Move_UP                                  " & vbCr & vbLf
@@ -312,7 +312,7 @@ Partial Class TwoDMotion74
                 txtfrmhelp = txtfrmhelp & "    If (CJog = False) Then B_8174_sv_move(intChoiceAxisNo1, -JogSVel, -JogMVel, JogTacc, JogTacc) " & vbCr & vbLf
                 txtfrmhelp = txtfrmhelp & "    CJog = True                                                                                   " & vbCr & vbLf
                 txtfrmhelp = txtfrmhelp & "    If JogMVel * i ^ 2 < MaxSpeedLimit Then                                                       " & vbCr & vbLf
-                txtfrmhelp = txtfrmhelp & "                                                                                                  " & vbCr & vbLf
+                txtfrmhelp = txtfrmhelp & "        i = i + 1                                                                                 " & vbCr & vbLf
                 txtfrmhelp = txtfrmhelp & "    End If                                                                                        " & vbCr & vbLf
                 txtfrmhelp = txtfrmhelp & "End If                                                                                            " & vbCr & vbLf
             Case "C_XF"
