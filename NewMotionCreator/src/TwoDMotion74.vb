@@ -75,6 +75,7 @@ Partial Friend Class TwoDMotion74
         ' The cursor in use on entry is kept so it can be put back after loading.
         Dim Cur As System.Windows.Forms.Cursor = Cursor
         Cursor = Windows.Forms.Cursors.WaitCursor
+        Try
 
 
         ' First file: version keys, per-card firmware key, and most per-axis logic, mode and limit
@@ -318,6 +319,7 @@ Partial Friend Class TwoDMotion74
                     sd_latch(j) = CInt(Inbuf)
 
                     'servo on logic
+                    Inbuf = New String(Chr(0), 255)
                     LoadbyteBuf = "SVON_logic"
                     Tag = "0"
                     retval = GetPrivateProfileString(Secname, LoadbyteBuf, Tag, Inbuf, 256, DesFile)
@@ -325,6 +327,7 @@ Partial Friend Class TwoDMotion74
 
 
                     'Limit Event 
+                    Inbuf = New String(Chr(0), 255)
                     LoadbyteBuf = "Limit_mode"
                     Tag = "0"
                     retval = GetPrivateProfileString(Secname, LoadbyteBuf, Tag, Inbuf, 256, DesFile)
@@ -463,6 +466,9 @@ Partial Friend Class TwoDMotion74
                     Tag = "0"
                     retval = GetPrivateProfileString(Secname, LoadbyteBuf, Tag, Inbuf, 256, DesFile)
                     Speed_range(j) = CDbl(Inbuf)
+                    If Speed_range(j) = 0 Then
+                        Speed_range(j) = 100000 'default is 100000
+                    End If
 
                     'Single_axis_move_profile
                     Inbuf = New String(Chr(0), 255)
@@ -474,10 +480,10 @@ Partial Friend Class TwoDMotion74
                     'Home_mode
                     Inbuf = New String(Chr(0), 255)
                     LoadbyteBuf = "Home_mode"
-                    Tag = "0"
+                    Tag = CStr(Home_mode(j))
                     retval = GetPrivateProfileString(Secname, LoadbyteBuf, Tag, Inbuf, 256, DesFile)
-                    ' This value overrides the Home_mode read from 8174.ini and is the one passed
-                    ' to B_8174_set_home_config.
+                    ' This value overrides the Home_mode read from 8174.ini, unless the key is
+                    ' missing here, and is the one passed to B_8174_set_home_config.
                     Home_mode(j) = CInt(Inbuf)
 
 
@@ -531,9 +537,11 @@ Partial Friend Class TwoDMotion74
             End If
         Next i
 
-        ' The cursor saved on entry is put back once every installed card has been read and
-        ' programmed.
+        Finally
+        ' The cursor saved on entry is put back once loading ends, including when a read
+        ' fails.
         Cursor = Cur
+        End Try
 	End Sub
 
 End Class
