@@ -385,11 +385,15 @@ Partial Friend Class XYInterpolation02
             intChoiceAxisNo = intChoiceAxisNo1
             Dim Operation_Mode1 As Integer
             Operation_Mode1 = Me.cbo_Operation_Mode_1.SelectedIndex
-            ' CDbl raises InvalidCastException on empty or non-numeric text. stratmove has no
-            ' handler, so the exception reaches the Go click handler after the controls are
-            ' already disabled.
-            dblCenterX = CDbl(Me.Pos_Center_X.Text)
-            dblCenterY = CDbl(Me.Pos_Center_Y.Text)
+            ' CDbl raises InvalidCastException on empty or non-numeric text. It is caught here,
+            ' a message is shown and nothing is started, so the controls stay disabled until Stop.
+            Try
+                dblCenterX = CDbl(Me.Pos_Center_X.Text)
+                dblCenterY = CDbl(Me.Pos_Center_Y.Text)
+            Catch ex As InvalidCastException
+                MsgBox("Float Number required ")
+                Exit Sub
+            End Try
 
             ' A checked CW box sends 0, anything else sends 1. dblCenterX, dblCenterY and srtDIR
             ' are not local, so they keep the last arc's values after the call.
@@ -512,7 +516,7 @@ Partial Friend Class XYInterpolation02
                             End If
                         Case 1
                             If Single_axis_move_profile(intChoiceAxisNo) = 0 Then 'profile = T
-                                B_8102_start_tr_arc_xy(intChoiceCardNo, dblCenterX, dblCenterY, Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), srtDIR, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
+                                B_8102_start_tr_arc_xy(intChoiceCardNo, -dblCenterX, -dblCenterY, -Single_axis_move_position_rel(intChoiceAxisNo1), -Single_axis_move_position_rel(intChoiceAxisNo2), srtDIR, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
 
                                 If Single_axis_move_position_rel(intChoiceAxisNo1) > 0 Then _
                                     Me.move_direction(intChoiceAxisNo1) = -1 Else Me.move_direction(intChoiceAxisNo1) = 1
@@ -520,7 +524,7 @@ Partial Friend Class XYInterpolation02
                                 If Single_axis_move_position_rel(intChoiceAxisNo2) > 0 Then _
                                 Me.move_direction(intChoiceAxisNo2) = -1 Else Me.move_direction(intChoiceAxisNo2) = 1
                             Else
-                                B_8102_start_sr_arc_xy(intChoiceCardNo, dblCenterX, dblCenterY, Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), srtDIR, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
+                                B_8102_start_sr_arc_xy(intChoiceCardNo, -dblCenterX, -dblCenterY, -Single_axis_move_position_rel(intChoiceAxisNo1), -Single_axis_move_position_rel(intChoiceAxisNo2), srtDIR, Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
 
                                 If Single_axis_move_position_rel(intChoiceAxisNo1) > 0 Then move_direction(intChoiceAxisNo1) = -1 _
                                     Else Me.move_direction(intChoiceAxisNo1) = 1
