@@ -296,10 +296,15 @@ Partial Friend Class XYInterpolation64
             intChoiceAxisNo = intChoiceAxisNo1
             Operation_Mode1 = cbo_Operation_Mode_1.SelectedIndex
             ' The centre is parsed from the text boxes at start time, after the readiness checks
-            ' and before any start call. A centre that CDbl cannot convert therefore raises here,
-            ' and no arc is commanded. Nothing stores the centre between starts.
-            dblCenterX = CDbl(Pos_Center_X.Text)
-            dblCenterY = CDbl(Pos_Center_Y.Text)
+            ' and before any start call. A centre that CDbl cannot convert shows the message, and
+            ' no arc is commanded. Nothing stores the centre between starts.
+            Try
+                dblCenterX = CDbl(Pos_Center_X.Text)
+                dblCenterY = CDbl(Pos_Center_Y.Text)
+            Catch ex As InvalidCastException
+                MsgBox("Float Number required ")
+                Exit Sub
+            End Try
 
             ' The arc direction is re-read from DIR_CW on every start instead of being taken from
             ' srtDIR as the radio handlers left it. This keeps it matching the screen even when
@@ -494,9 +499,9 @@ Partial Friend Class XYInterpolation64
             ElseIf (Operation_Mode1 = 1) Then
                 If (Single_axis_move_profile(intChoiceAxisNo) = 0) Then
 
-                    B_8164_start_tr_arc_xy(intChoiceCardNo, dblCenterX, dblCenterY, _
-                                           Single_axis_move_position_rel(intChoiceAxisNo1), _
-                                           Single_axis_move_position_rel(intChoiceAxisNo2), _
+                    B_8164_start_tr_arc_xy(intChoiceCardNo, -1 * dblCenterX, -1 * dblCenterY, _
+                                           -1 * Single_axis_move_position_rel(intChoiceAxisNo1), _
+                                           -1 * Single_axis_move_position_rel(intChoiceAxisNo2), _
                                             srtDIR, _
                                              Single_axis_move_speed_min(intChoiceAxisNo), _
                                              Single_axis_move_speed_max(intChoiceAxisNo), _
@@ -517,9 +522,9 @@ Partial Friend Class XYInterpolation64
 
                 Else
 
-                    B_8164_start_sr_arc_xy(intChoiceCardNo, dblCenterX, dblCenterY, _
-                                            Single_axis_move_position_rel(intChoiceAxisNo1), _
-                                          Single_axis_move_position_rel(intChoiceAxisNo2), _
+                    B_8164_start_sr_arc_xy(intChoiceCardNo, -1 * dblCenterX, -1 * dblCenterY, _
+                                            -1 * Single_axis_move_position_rel(intChoiceAxisNo1), _
+                                          -1 * Single_axis_move_position_rel(intChoiceAxisNo2), _
                                             srtDIR, _
                                              Single_axis_move_speed_min(intChoiceAxisNo), _
                                              Single_axis_move_speed_max(intChoiceAxisNo), _
