@@ -1,5 +1,6 @@
 Option Strict Off
 Option Explicit On
+Imports System.Collections.Generic
 Partial Friend Class fouraxisoperate34
 	Inherits System.Windows.Forms.Form
 
@@ -93,8 +94,10 @@ Partial Friend Class fouraxisoperate34
 		Frame6.Enabled = True
 		cmd_GO_UP_1.Enabled = True
 		cmd_GO_DOWN_1.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
 	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
@@ -138,8 +141,10 @@ Partial Friend Class fouraxisoperate34
 		Frame8.Enabled = True
 		cmd_GO_UP_2.Enabled = True
 		cmd_GO_DOWN_2.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
 	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
@@ -202,6 +207,7 @@ Partial Friend Class fouraxisoperate34
 			' this fixed order. Changing the order on either the reading or the writing side
 			' shifts every later value. 12 cards × 4 axes fill indexes 0 to 47.
 			FileOpen(2, DesFile, OpenMode.Input, OpenAccess.Read)
+			Try
 			For i = 0 To 11
 				Input(2, Pos_Err_Range(i * 4 + 0))
 				Input(2, Pos_Err_Range(i * 4 + 1))
@@ -270,7 +276,9 @@ Partial Friend Class fouraxisoperate34
 				Input(2, MP_Delay(i * 4 + 2))
 				Input(2, MP_Delay(i * 4 + 3))
 			Next i
-			FileClose(2)
+			Finally
+				FileClose(2)
+			End Try
 		Else
 			' With no saved file, every axis gets zero parameters and servo state 1, which
 			' ConfigurateData turns into servo on. Motion and interrupt status are cleared only in
@@ -349,8 +357,11 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo1, 0)
 		End If
-		enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
+		If m_encScaledAxes.Add(intChoiceAxisNo1) Then enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
 	End Sub
+
+	' Axes whose encoder ratio this form has already scaled.
+	Private m_encScaledAxes As New HashSet(Of Integer)
 
 	Private Sub ConfigurateData2()
 		Pci_8134.set_cnt_src(intChoiceAxisNo2, CNT_src_340(intChoiceAxisNo2))
@@ -368,7 +379,7 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo2, 0)
 		End If
-		enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
+		If m_encScaledAxes.Add(intChoiceAxisNo2) Then enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
 	End Sub
 
 	Private Sub ConfigurateData3()
@@ -387,7 +398,7 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo3, 0)
 		End If
-		enc_ratio34(intChoiceAxisNo3) = enc_ratio34(intChoiceAxisNo3) * SCALING_factor_ratio_340(intChoiceAxisNo3)
+		If m_encScaledAxes.Add(intChoiceAxisNo3) Then enc_ratio34(intChoiceAxisNo3) = enc_ratio34(intChoiceAxisNo3) * SCALING_factor_ratio_340(intChoiceAxisNo3)
 	End Sub
 
 	Private Sub ConfigurateData4()
@@ -406,6 +417,6 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo4, 0)
 		End If
-		enc_ratio34(intChoiceAxisNo4) = enc_ratio34(intChoiceAxisNo4) * SCALING_factor_ratio_340(intChoiceAxisNo4)
+		If m_encScaledAxes.Add(intChoiceAxisNo4) Then enc_ratio34(intChoiceAxisNo4) = enc_ratio34(intChoiceAxisNo4) * SCALING_factor_ratio_340(intChoiceAxisNo4)
 	End Sub
 End Class
