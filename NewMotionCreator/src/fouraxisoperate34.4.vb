@@ -170,9 +170,8 @@ Partial Friend Class fouraxisoperate34
                                 move_direction(intChoiceAxisNoa(Index)) = -1
                             End If
                         Else
-                            ' This call passes the acceleration and deceleration as stored, not
-                            ' through Abs.
-                            Call Pci_8134.start_t_move(intChoiceAxisNoa(Index), OM_Distance(intChoiceAxisNoa(Index)) * 1.0, MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), MP_Acceleration(intChoiceAxisNoa(Index)), MP_Deceleration(intChoiceAxisNoa(Index)))
+                            ' This call passes the acceleration and deceleration through Abs.
+                            Call Pci_8134.start_t_move(intChoiceAxisNoa(Index), OM_Distance(intChoiceAxisNoa(Index)) * 1.0, MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), System.Math.Abs(MP_Acceleration(intChoiceAxisNoa(Index))), System.Math.Abs(MP_Deceleration(intChoiceAxisNoa(Index))))
                             If OM_Distance(intChoiceAxisNoa(Index)) > 0 Then
                                 move_direction(intChoiceAxisNoa(Index)) = 1
                             Else
@@ -305,8 +304,8 @@ Partial Friend Class fouraxisoperate34
                                 move_direction(intChoiceAxisNoa(Index)) = 1
                             End If
                         Else
-                            ' Here too the rates reach start_t_move as stored, not through Abs.
-                            Call Pci_8134.start_t_move(intChoiceAxisNoa(Index), OM_Distance(intChoiceAxisNoa(Index)) * -1.0, MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), MP_Acceleration(intChoiceAxisNoa(Index)), MP_Deceleration(intChoiceAxisNoa(Index)))
+                            ' Here too the rates reach start_t_move through Abs.
+                            Call Pci_8134.start_t_move(intChoiceAxisNoa(Index), OM_Distance(intChoiceAxisNoa(Index)) * -1.0, MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), System.Math.Abs(MP_Acceleration(intChoiceAxisNoa(Index))), System.Math.Abs(MP_Deceleration(intChoiceAxisNoa(Index))))
                             If OM_Distance(intChoiceAxisNoa(Index)) > 0 Then
                                 move_direction(intChoiceAxisNoa(Index)) = -1
                             Else
@@ -396,15 +395,15 @@ Partial Friend Class fouraxisoperate34
                     ' All four entries are plotted as one sample, so velcityarray must be filled
                     ' for every panel first.
                     DChart1.PlotCharts(velcityarray, 4, System.Reflection.Missing.Value)
-                    ' The position is read into an Integer here. Str puts a leading space before
-                    ' non-negative values.
-                    Call Pci_8134.get_position(intChoiceAxisNo1, i)
+                    ' The command position is read into an Integer here. Str puts a leading space
+                    ' before non-negative values.
+                    Call Pci_8134.get_command(intChoiceAxisNo1, i)
                     Command_Position_1.Text = Str(i)
-                    Call Pci_8134.get_position(intChoiceAxisNo2, i)
+                    Call Pci_8134.get_command(intChoiceAxisNo2, i)
                     Command_Position_2.Text = Str(i)
-                    Call Pci_8134.get_position(intChoiceAxisNo3, i)
+                    Call Pci_8134.get_command(intChoiceAxisNo3, i)
                     Command_Position_3.Text = Str(i)
-                    Call Pci_8134.get_position(intChoiceAxisNo4, i)
+                    Call Pci_8134.get_command(intChoiceAxisNo4, i)
                     Command_Position_4.Text = Str(i)
                     ' Controls come back only when repeat is off for the panel. Testing Not
                     ' Frame6.Enabled makes the re-enable run once per finished move. Because And
@@ -417,9 +416,11 @@ Partial Friend Class fouraxisoperate34
                             cmd_GO_UP_1.Enabled = True
                             cmd_GO_DOWN_1.Enabled = True
                             ' Save_Config and Close_Renamed are shared by all panels and are
-                            ' re-enabled as soon as any one panel's axis finishes.
-                            Save_Config.Enabled = True
-                            Close_Renamed.Enabled = True
+                            ' re-enabled only once no panel's axis moves.
+                            If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                                Save_Config.Enabled = True
+                                Close_Renamed.Enabled = True
+                            End If
                         End If
                     End If
                     ' The same rule applies for the second panel, keyed on Frame8.
@@ -430,8 +431,10 @@ Partial Friend Class fouraxisoperate34
                             Frame8.Enabled = True
                             cmd_GO_UP_2.Enabled = True
                             cmd_GO_DOWN_2.Enabled = True
-                            Save_Config.Enabled = True
-                            Close_Renamed.Enabled = True
+                            If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                                Save_Config.Enabled = True
+                                Close_Renamed.Enabled = True
+                            End If
                         End If
                     End If
                     ' The same rule applies for the third panel, keyed on Frame10.
@@ -442,8 +445,10 @@ Partial Friend Class fouraxisoperate34
                             Frame10.Enabled = True
                             cmd_GO_UP_3.Enabled = True
                             cmd_GO_DOWN_3.Enabled = True
-                            Save_Config.Enabled = True
-                            Close_Renamed.Enabled = True
+                            If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                                Save_Config.Enabled = True
+                                Close_Renamed.Enabled = True
+                            End If
                         End If
                     End If
                     ' The same rule applies for the fourth panel, keyed on Frame12.
@@ -454,8 +459,10 @@ Partial Friend Class fouraxisoperate34
                             Frame12.Enabled = True
                             cmd_GO_UP_4.Enabled = True
                             cmd_GO_DOWN_4.Enabled = True
-                            Save_Config.Enabled = True
-                            Close_Renamed.Enabled = True
+                            If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                                Save_Config.Enabled = True
+                                Close_Renamed.Enabled = True
+                            End If
                         End If
                     End If
                     ' On the normal path the flag is cleared here; on the error path it is cleared
