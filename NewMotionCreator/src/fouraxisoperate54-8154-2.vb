@@ -34,6 +34,7 @@ Partial Friend Class fouraxisoperate54
         For Cardid = 0 To MAX_CARDS_PCI_8154 - 1
             If CARDS_PCI_8154_Status(Cardid) Then
                 DriverName = "Card" & CStr(Cardid)
+                PCI_8154.B_8154_get_version(Cardid, Length, DriverVersion, DLLVersion)
                 ret = WritePrivateProfileString(DriverName, "FIRMWARE_Ver", CStr(Length), DesFile)
                 ' Axis numbers are global across cards, so card n owns axes 4n to 4n+3 (card 2
                 ' writes Axis8 to Axis11). Every per-axis array is indexed this way, so each needs
