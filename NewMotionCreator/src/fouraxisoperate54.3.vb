@@ -116,9 +116,10 @@ Here:
         Dim k As Integer
 
         Dim oldCursor As System.Windows.Forms.Cursor = Me.Cursor
-        ' The wait cursor stays on for all file reads and card calls. It is restored only at the
-        ' end.
+        ' The wait cursor stays on for all file reads and card calls. It is restored at the end,
+        ' also when one of them fails.
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\8154.ini"
 
@@ -332,11 +333,13 @@ Here:
                     sd_latch(k) = CInt(retStr)
 
 
+                    retStr = New String(Chr(0), 255)
                     ent = "SVON_logic"
                     def = "0"
                     ret = GetPrivateProfileString(sec, ent, def, retStr, 256, DesFile)
                     SVON_logic(k) = CInt(retStr)
 
+                    retStr = New String(Chr(0), 255)
                     ent = "Limit_mode"
                     def = "0"
                     ret = GetPrivateProfileString(sec, ent, def, retStr, 256, DesFile)
@@ -399,6 +402,9 @@ Here:
                     def = "0"
                     ret = GetPrivateProfileString(sec, ent, def, retStr, 256, DesFile)
                     Speed_range(k) = CDbl(retStr)
+                    If Speed_range(k) = 0 Then
+                        Speed_range(k) = 100000
+                    End If
 
                     retStr = New String(Chr(0), 255)
                     ent = "Fix_speed_flag"
@@ -486,9 +492,9 @@ Here:
 
                     retStr = New String(Chr(0), 255)
                     ent = "Home_mode"
-                    def = "0"
+                    def = CStr(Home_mode(k))
                     ret = GetPrivateProfileString(sec, ent, def, retStr, 256, DesFile)
-                    ' Replaces the Home_mode read from 8154.ini for this axis.
+                    ' Replaces the Home_mode read from 8154.ini for this axis, if the key is here.
                     Home_mode(k) = CInt(retStr)
 
                     ' Every CShort here needs a value in -32768 to 32767. A larger INI value
@@ -534,8 +540,10 @@ Here:
             End If
         Next no
 
-        ' Restores the cursor saved at entry. An exception earlier in the method skips this line.
+        Finally
+        ' Restores the cursor saved at entry.
         Me.Cursor = oldCursor
+        End Try
     End Sub
 
 End Class
