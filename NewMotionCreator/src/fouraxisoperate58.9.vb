@@ -104,12 +104,11 @@ Partial Friend Class fouraxisoperate58
                                 ' State 3 means the dwell is done and the next leg may start. A
                                 ' profile other than 0 or 1 leaves in_move at 3, so the loop spins
                                 ' without moving.
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    ' Set to 1 before the start call so the next poll waits for
-                                    ' this leg to finish before dwelling again.
-                                    in_move(j) = 1
+                                    ' The test above set in_move to 1 before the start call, so the
+                                    ' next poll waits for this leg to finish before dwelling again.
                                     PCI_8158.B_8158_start_ta_move(intChoiceAxisNoa(j), Single_axis_move_position_abs1(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
                                     ' Read after the start call so the target is this leg's, not
                                     ' the previous one. The position is taken right after start,
@@ -120,10 +119,9 @@ Partial Friend Class fouraxisoperate58
                                     ' equal positions it records -1.
                                     If tar_pos > cur_pos Then move_direction(intChoiceAxisNoa(j)) = 1 Else move_direction(intChoiceAxisNoa(j)) = -1
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sa_move(intChoiceAxisNoa(j), Single_axis_move_position_abs1(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
@@ -146,19 +144,17 @@ Partial Friend Class fouraxisoperate58
 
                                 ' With both legs alternating, the axis shuttles abs1, abs2, abs1,
                                 ' and so on until stopped.
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_ta_move(intChoiceAxisNoa(j), Single_axis_move_position_abs2(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
                                     If tar_pos > cur_pos Then move_direction(intChoiceAxisNoa(j)) = 1 Else move_direction(intChoiceAxisNoa(j)) = -1
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sa_move(intChoiceAxisNoa(j), Single_axis_move_position_abs2(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
@@ -188,10 +184,9 @@ Partial Friend Class fouraxisoperate58
                                 End If
 
 
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     ' The relative distance is measured from wherever the previous
                                     ' leg ended.
                                     PCI_8158.B_8158_start_tr_move(intChoiceAxisNoa(j), Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
@@ -203,10 +198,9 @@ Partial Friend Class fouraxisoperate58
                                         move_direction(intChoiceAxisNoa(j)) = -1
                                     End If
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sr_move(intChoiceAxisNoa(j), Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     If Single_axis_move_position_rel(intChoiceAxisNoa(j)) > 0 Then
                                         move_direction(intChoiceAxisNoa(j)) = 1
@@ -226,10 +220,9 @@ Partial Friend Class fouraxisoperate58
                                 End If
 
 
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     ' The return leg negates the distance, e.g. rel = 200 moves
                                     ' -200.
                                     PCI_8158.B_8158_start_tr_move(intChoiceAxisNoa(j), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
@@ -241,10 +234,9 @@ Partial Friend Class fouraxisoperate58
                                         move_direction(intChoiceAxisNoa(j)) = 1
                                     End If
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sr_move(intChoiceAxisNoa(j), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     If Single_axis_move_position_rel(intChoiceAxisNoa(j)) > 0 Then
                                         move_direction(intChoiceAxisNoa(j)) = -1
@@ -280,19 +272,17 @@ Partial Friend Class fouraxisoperate58
                                 End If
 
 
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_ta_move(intChoiceAxisNoa(j), Single_axis_move_position_abs1(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
                                     If tar_pos > cur_pos Then move_direction(intChoiceAxisNoa(j)) = 1 Else move_direction(intChoiceAxisNoa(j)) = -1
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sa_move(intChoiceAxisNoa(j), Single_axis_move_position_abs1(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
@@ -311,19 +301,17 @@ Partial Friend Class fouraxisoperate58
                                 End If
 
 
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_ta_move(intChoiceAxisNoa(j), Single_axis_move_position_abs2(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
                                     If tar_pos > cur_pos Then move_direction(intChoiceAxisNoa(j)) = 1 Else move_direction(intChoiceAxisNoa(j)) = -1
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sa_move(intChoiceAxisNoa(j), Single_axis_move_position_abs2(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     PCI_8158.B_8158_get_target_pos(intChoiceAxisNoa(j), tar_pos)
                                     PCI_8158.B_8158_get_position(intChoiceAxisNoa(j), cur_pos)
@@ -350,10 +338,9 @@ Partial Friend Class fouraxisoperate58
                                 End If
 
 
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_tr_move(intChoiceAxisNoa(j), Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
                                     If Single_axis_move_position_rel(intChoiceAxisNoa(j)) > 0 Then
                                         move_direction(intChoiceAxisNoa(j)) = 1
@@ -361,10 +348,9 @@ Partial Friend Class fouraxisoperate58
                                         move_direction(intChoiceAxisNoa(j)) = -1
                                     End If
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 1   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sr_move(intChoiceAxisNoa(j), Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     If Single_axis_move_position_rel(intChoiceAxisNoa(j)) > 0 Then
                                         move_direction(intChoiceAxisNoa(j)) = 1
@@ -384,10 +370,9 @@ Partial Friend Class fouraxisoperate58
                                 End If
 
 
-                                If in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 Then
+                                If Single_axis_move_profile(intChoiceAxisNoa(j)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用梯形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_tr_move(intChoiceAxisNoa(j), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)))
                                     If Single_axis_move_position_rel(intChoiceAxisNoa(j)) > 0 Then
                                         move_direction(intChoiceAxisNoa(j)) = -1
@@ -395,10 +380,9 @@ Partial Friend Class fouraxisoperate58
                                         move_direction(intChoiceAxisNoa(j)) = 1
                                     End If
 
-                                ElseIf in_move(j) = 3 And Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 Then
+                                ElseIf Single_axis_move_profile(intChoiceAxisNoa(j)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(j), 1, 3) = 3 Then
                                     '采用S形加速的运动方式
                                     cm = 2   '方向标识cm=2, 表示下一个运动是往正向运动，反之 
-                                    in_move(j) = 1
                                     PCI_8158.B_8158_start_sr_move(intChoiceAxisNoa(j), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(j)), Single_axis_move_speed_min(intChoiceAxisNoa(j)), Single_axis_move_speed_max(intChoiceAxisNoa(j)), Single_axis_move_time_acc(intChoiceAxisNoa(j)), Single_axis_move_time_dec(intChoiceAxisNoa(j)), Single_axis_move_s_vsacc(intChoiceAxisNoa(j)), Single_axis_move_s_vsdec(intChoiceAxisNoa(j)))
                                     If Single_axis_move_position_rel(intChoiceAxisNoa(j)) > 0 Then
                                         move_direction(intChoiceAxisNoa(j)) = -1
