@@ -89,8 +89,10 @@ Partial Friend Class fouraxisoperate64
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
 
     End Sub
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
@@ -125,13 +127,17 @@ Partial Friend Class fouraxisoperate64
             Call B_8164_sd_stop(intChoiceAxisNo2, Single_axis_move_time_dec(intChoiceAxisNo2))
         End If
         Next_Card_2.Enabled = True
-        Next_Axis_2.Enabled = True
+        If cbo_Operation_Mode.SelectedIndex = 0 Then
+            Next_Axis_2.Enabled = True
+        End If
         Frame8.Enabled = True
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
     Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
         Next_Card_2.Enabled = False
