@@ -304,7 +304,7 @@ Partial Friend Class fouraxisoperate64
 					
 					If Single_axis_move_profile(intChoiceAxisNo) = 0 Then
 						
-						PCI_8164.B_8164_start_ta_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
+						PCI_8164.B_8164_start_ta_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_abs1(intChoiceAxisNo1), Single_axis_move_position_abs1(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
 						
 						PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNo1), targetPosition)
 						PCI_8164.B_8164_get_position(CShort(intChoiceAxisNo1), currentPosition)
@@ -325,7 +325,7 @@ Partial Friend Class fouraxisoperate64
 						End If
 						
 					Else
-						PCI_8164.B_8164_start_sa_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
+						PCI_8164.B_8164_start_sa_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_abs1(intChoiceAxisNo1), Single_axis_move_position_abs1(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
 						
 						PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNo1), targetPosition)
 						PCI_8164.B_8164_get_position(CShort(intChoiceAxisNo1), currentPosition)
@@ -392,7 +392,7 @@ Partial Friend Class fouraxisoperate64
 					
 					If Single_axis_move_profile(intChoiceAxisNo) = 0 Then
 						
-						PCI_8164.B_8164_start_ta_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
+						PCI_8164.B_8164_start_ta_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_abs2(intChoiceAxisNo1), Single_axis_move_position_abs2(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
 						
 						PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNo1), targetPosition)
 						PCI_8164.B_8164_get_position(CShort(intChoiceAxisNo1), currentPosition)
@@ -411,7 +411,7 @@ Partial Friend Class fouraxisoperate64
 						End If
 						
 					Else
-						PCI_8164.B_8164_start_sa_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
+						PCI_8164.B_8164_start_sa_move_xy(CShort(intChoiceCardNo), Single_axis_move_position_abs2(intChoiceAxisNo1), Single_axis_move_position_abs2(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
 						
 						PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNo1), targetPosition)
 						PCI_8164.B_8164_get_position(CShort(intChoiceAxisNo1), currentPosition)
