@@ -507,9 +507,9 @@ Partial Friend Class fouraxisoperate64
 		
         'Define H/W parameters for PCI-8164/8(s)
         For k = 0 To [Global].MAX_CARDS_PCI_8164 - 1
-            For m = 0 To 1
+            For m = 0 To 3
                 ' Axis number is m + 4 * k, four axis slots per card. For example, card 2 with m =
-                ' 1 gives axis 9. With m running 0 to 1, only the first two slots of each card are
+                ' 1 gives axis 9. With m running 0 to 3, all four slots of each card are
                 ' configured here.
                 PCI_8164.B_8164_set_el(CShort(m + 4 * k), CShort(el_mode(m + 4 * k)))
                 PCI_8164.B_8164_set_home_config(CShort(m + 4 * k), CShort(home_move_mode(m + 4 * k)), CShort(org_logic(m + 4 * k)), CShort(ez_logic(m + 4 * k)), CShort(ez_count(m + 4 * k)), CShort(ERC_output(m + 4 * k)))
