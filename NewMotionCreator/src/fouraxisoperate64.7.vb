@@ -254,9 +254,15 @@ Partial Friend Class fouraxisoperate64
     Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         ' bolInRWData stays True only while both files are being written.
         bolInRWData = True
-        Save_Config64()
-        MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
-        bolInRWData = False
+        Try
+            Save_Config64()
+            MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
+        Catch ex As Exception
+            FileClose(3, 1)
+            MsgBox("Save failed: " & ex.Message)
+        Finally
+            bolInRWData = False
+        End Try
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
@@ -374,8 +380,8 @@ ChkErr:
 
             intChoiceCardNo2 = MAX_CARDS_PCI_8164 - 1
             intChoiceAxisNo2 = (MAX_CARDS_PCI_8164 - 1) * 4 + 1
-            ' Locks axis 2's own controls and every axis and card picker, so the fixed pair cannot
-            ' be changed while paired mode is on.
+            ' Locks axis 2's own controls and every picker but panel 1's card picker, whose step
+            ' panel 2 follows, so the pair stays fixed while paired mode is on.
             GroupBox2.Enabled = False
             _Frame5_0.Enabled = False
             _Frame5_1.Enabled = False
@@ -444,6 +450,11 @@ ChkErr:
         ' Only the final, non-clashing choice is stored as panel 1's card and axis.
         intChoiceCardNo1 = intChoiceCardNo
         intChoiceAxisNo1 = intChoiceAxisNo
+        ' In paired mode panel 2 follows onto the same card at the next axis number.
+        If cbo_Operation_Mode.SelectedIndex <> 0 Then
+            intChoiceCardNo2 = intChoiceCardNo
+            intChoiceAxisNo2 = intChoiceAxisNo + 1
+        End If
         DisplayData()
         para_flag = 0
     End Sub
