@@ -33,6 +33,7 @@ Partial Friend Class twoaxisoperate02
         For i = 0 To MAX_CARDS_PCI_8102 - 1
             If CARDS_PCI_8102_Status(i) = True Then
                 section = "Card" & CStr(i)
+                Call B_8102_get_version(i, FirmwareValue, NameValue, LngValue)
                 crs = WritePrivateProfileString(section, "FIRMWARE_Ver", CStr(FirmwareValue), DesFile)
                 ' Card i owns axes 2i and 2i+1. For example, card 1 writes Axis2 and Axis3.
                 For j = (2 * i) To (2 * i + 1)
