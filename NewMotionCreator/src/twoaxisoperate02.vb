@@ -71,6 +71,7 @@ Partial Friend Class twoaxisoperate02
         OldCursor = Me.Cursor
         ' The wait cursor stays up for both file passes and all card writes.
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
         Dim ReturnCode As Long
         Dim axis, i As Integer
         Dim str1, str2 As String
@@ -151,7 +152,7 @@ Partial Friend Class twoaxisoperate02
                     Feedback_Src(axis) = CInt(temp_str)
                     temp_str = New String(Chr(0), 255)
                     ' This Home_mode is replaced by the one read from 8102MC.ini before it reaches
-                    ' the card. If that file lacks the key, 0 is used.
+                    ' the card. If that file lacks the key, this one is used.
                     ReturnCode = GetPrivateProfileString(str2, "Home_mode", "0", temp_str, 256, DesFile)
                     Home_mode(axis) = CInt(temp_str)
                     temp_str = New String(Chr(0), 255)
@@ -187,8 +188,10 @@ Partial Friend Class twoaxisoperate02
                     ReturnCode = GetPrivateProfileString(str2, "SD_Latch", "0", temp_str, 256, DesFile)
                     sd_latch(axis) = CInt(temp_str)
 
+                    temp_str = New String(Chr(0), 255)
                     ReturnCode = GetPrivateProfileString(str2, "SVON_logic", "0", temp_str, 256, DesFile)
                     SVON_logic(axis) = CInt(temp_str)
+                    temp_str = New String(Chr(0), 255)
                     ReturnCode = GetPrivateProfileString(str2, "Limit_mode", "0", temp_str, 256, DesFile)
                     Limit_mode(axis) = CInt(temp_str)
 
@@ -233,6 +236,9 @@ Partial Friend Class twoaxisoperate02
                     ReturnCode = GetPrivateProfileString(str2, "Speed_range", "0", temp_str, 256, DesFile)
                     ' Speed_range is parsed as a Double.
                     Speed_range(axis) = CDbl(temp_str)
+                    If Speed_range(axis) = 0 Then
+                        Speed_range(axis) = 100000
+                    End If
                     temp_str = New String(Chr(0), 255)
                     ReturnCode = GetPrivateProfileString(str2, "Fix_speed_flag", "0", temp_str, 256, DesFile)
                     Fix_speed_flag(axis) = CInt(temp_str)
@@ -282,9 +288,9 @@ Partial Friend Class twoaxisoperate02
                     Single_axis_move_delay(axis) = CDbl(temp_str)
                     'home mode parameter
                     temp_str = New String(Chr(0), 255)
-                    ' This value supersedes the Home_mode from 8102.ini and is the one passed to
-                    ' B_8102_set_home_config.
-                    ReturnCode = GetPrivateProfileString(str2, "Home_mode", "0", temp_str, 256, DesFile)
+                    ' This value, where 8102MC.ini has one, supersedes the Home_mode from 8102.ini
+                    ' and is the one passed to B_8102_set_home_config.
+                    ReturnCode = GetPrivateProfileString(str2, "Home_mode", CStr(Home_mode(axis)), temp_str, 256, DesFile)
                     Home_mode(axis) = CInt(temp_str)
                     'End parameter loading for each axis
 
@@ -333,8 +339,10 @@ Partial Friend Class twoaxisoperate02
                 HSL_Motion.B_8102_int_control(i, INT_enable(2 * i))
             End If
         Next i
-        ' The cursor is restored only when the method ends normally.
+        Finally
+        ' The cursor is restored when the method ends, also on an exception.
         Me.Cursor = OldCursor
+        End Try
     End Sub
 
 End Class
