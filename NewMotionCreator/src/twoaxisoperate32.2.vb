@@ -77,6 +77,7 @@ Partial Friend Class twoaxisoperate32
     Dim switch3 As Boolean
     Dim switch4 As Boolean
     Public enc_ratio32() As Double
+    Private enc_ratio_base As New System.Collections.Generic.Dictionary(Of Integer, Double)
     Private m_IsInitializing As Boolean
     Dim timer1go As Boolean
     Dim velcityarray(1) As Double
@@ -180,8 +181,10 @@ Partial Friend Class twoaxisoperate32
         Frame6.Enabled = True
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame8.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
 
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
@@ -221,8 +224,10 @@ Partial Friend Class twoaxisoperate32
         Frame8.Enabled = True
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame6.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
 
     Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
@@ -268,6 +273,7 @@ Partial Friend Class twoaxisoperate32
         DesFile = WinDir & "\8132.par"
         If Dir(DesFile, FileAttribute.Normal) <> "" Then
             FileOpen(2, DesFile, OpenMode.Input, OpenAccess.Read)
+            Try
             Dim i As Byte
             i = 0
             ' The file is read strictly in sequence: 12 passes, each reading 15 fields as a pair
@@ -311,7 +317,9 @@ Partial Friend Class twoaxisoperate32
                 Input(2, MP_Delay(i * 2 + 1))
                 i = i + 1
             Loop While (i < 12)
-            FileClose(2)
+            Finally
+                FileClose(2)
+            End Try
         Else
             Dim i, j As Byte
             For i = 0 To 11
@@ -382,7 +390,7 @@ Partial Friend Class twoaxisoperate32
         Else
             B_8132_Set_SVON(intChoiceAxisNo1, 0)
         End If
-        enc_ratio32(intChoiceAxisNo1) = enc_ratio32(intChoiceAxisNo1) * SCALING_factor_ratio_320(intChoiceAxisNo1)
+        ApplyEncRatio(intChoiceAxisNo1)
     End Sub
     Private Sub ConfigurateData2()
         B_8132_set_cnt_src(intChoiceAxisNo2, CNT_src_320(intChoiceAxisNo2))
@@ -400,6 +408,11 @@ Partial Friend Class twoaxisoperate32
         Else
             B_8132_Set_SVON(intChoiceAxisNo2, 0)
         End If
-        enc_ratio32(intChoiceAxisNo2) = enc_ratio32(intChoiceAxisNo2) * SCALING_factor_ratio_320(intChoiceAxisNo2)
+        ApplyEncRatio(intChoiceAxisNo2)
+    End Sub
+    Private Sub ApplyEncRatio(ByVal axis As Integer)
+        ' The unscaled ratio is kept on first use so that configuring an axis again does not compound.
+        If Not enc_ratio_base.ContainsKey(axis) Then enc_ratio_base.Add(axis, enc_ratio32(axis))
+        enc_ratio32(axis) = enc_ratio_base(axis) * SCALING_factor_ratio_320(axis)
     End Sub
 End Class
