@@ -137,8 +137,8 @@ Partial Friend Class twoaxisoperate32
                                                      OM_Distance(intChoiceAxisNoa(Index))*1,
                                                      MP_Start_vel(intChoiceAxisNoa(Index)),
                                                      MP_Max_vel(intChoiceAxisNoa(Index)),
-                                                     MP_Acceleration(intChoiceAxisNoa(Index)),
-                                                     MP_Deceleration(intChoiceAxisNoa(Index)))
+                                                     Math.Abs(MP_Acceleration(intChoiceAxisNoa(Index))),
+                                                     Math.Abs(MP_Deceleration(intChoiceAxisNoa(Index))))
                             If OM_Distance(intChoiceAxisNoa(Index)) > 0 Then
                                 move_direction(intChoiceAxisNoa(Index)) = 1
                             Else
@@ -267,8 +267,8 @@ Partial Friend Class twoaxisoperate32
                                                      OM_Distance(intChoiceAxisNoa(Index))*-1,
                                                      MP_Start_vel(intChoiceAxisNoa(Index)),
                                                      MP_Max_vel(intChoiceAxisNoa(Index)),
-                                                     MP_Acceleration(intChoiceAxisNoa(Index)),
-                                                     MP_Deceleration(intChoiceAxisNoa(Index)))
+                                                     Math.Abs(MP_Acceleration(intChoiceAxisNoa(Index))),
+                                                     Math.Abs(MP_Deceleration(intChoiceAxisNoa(Index))))
                             If OM_Distance(intChoiceAxisNoa(Index)) > 0 Then
                                 move_direction(intChoiceAxisNoa(Index)) = -1
                             Else
@@ -343,9 +343,9 @@ Partial Friend Class twoaxisoperate32
         chart_velocity = velcityarray
         DChart1.PlotCharts(chart_velocity, 2)
 
-        Call B_8132_get_position(intChoiceAxisNo1, current_position2)
+        Call B_8132_get_command(intChoiceAxisNo1, current_position2)
         Command_Position_1.Text = Str(current_position2)
-        Call B_8132_get_position(intChoiceAxisNo2, current_position2)
+        Call B_8132_get_command(intChoiceAxisNo2, current_position2)
         Command_Position_2.Text = Str(current_position2) 'Axis Command Position
         If Repeat_Mode_OFF_11.Checked Then
             ' The re-enable runs only when the move is done and Frame6 is still disabled. Because
@@ -357,13 +357,15 @@ Partial Friend Class twoaxisoperate32
                 Frame6.Enabled = True
                 cmd_GO_UP_1.Enabled = True
                 cmd_GO_DOWN_1.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame8.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
         End If
 
         ' Same one-shot re-enable for the second axis, keyed on Frame8. Save_Config and
-        ' Close_Renamed are shared, so whichever axis finishes first enables them.
+        ' Close_Renamed are shared, so they come back only once neither axis moves.
         If Repeat_Mode_OFF_2.Checked Then
             If B_8132_motion_done(intChoiceAxisNo2) <> 0 And Frame8.Enabled = False Then 'if motion done
                 Next_Card_2.Enabled = True
@@ -371,8 +373,10 @@ Partial Friend Class twoaxisoperate32
                 Frame8.Enabled = True
                 cmd_GO_UP_2.Enabled = True
                 cmd_GO_DOWN_2.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
         End If
         timer1go = False
