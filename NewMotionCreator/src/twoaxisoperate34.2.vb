@@ -10,6 +10,7 @@ Partial Friend Class twoaxisoperate34
 	''' </summary>
 	Private Shared m_vb6FormDefInstance As twoaxisoperate34
 	Private Shared m_InitializingDefInstance As Boolean
+	Private enc_scaled_axes As New System.Collections.Generic.List(Of Integer)
 	
 	
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
@@ -116,8 +117,10 @@ Partial Friend Class twoaxisoperate34
         Frame6.Enabled = True
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If cmd_GO_UP_2.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
 	End Sub
 	
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
@@ -166,8 +169,10 @@ Partial Friend Class twoaxisoperate34
         Frame8.Enabled = True
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If cmd_GO_UP_1.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
 	End Sub
 	
 	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
@@ -224,6 +229,7 @@ Partial Friend Class twoaxisoperate34
         ' runs instead.
         If Dir(DesFile) <> "" Then
             FileOpen(2, DesFile, OpenMode.Input, OpenAccess.Read)
+            Try
             ' The file holds 12 groups of 4 axes, 48 entries in all. Within a group, each field is
             ' listed for all four axes before the next field begins. Group i = 2 fills indices 8
             ' to 11. A file that is shorter or in a different field order makes Input throw or
@@ -296,7 +302,9 @@ Partial Friend Class twoaxisoperate34
                 Input(2, MP_Delay(i * 4 + 2))
                 Input(2, MP_Delay(i * 4 + 3))
             Next i
-            FileClose(2)
+            Finally
+                FileClose(2)
+            End Try
         Else
             ' Every default is zero except SVON_State = 1, so ConfigurateData turns the servo on
             ' when no file exists.
@@ -370,7 +378,10 @@ Partial Friend Class twoaxisoperate34
         Else
             W_8134_Set_SVON(intChoiceAxisNo1, 0)
         End If
-        enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
+        If Not enc_scaled_axes.Contains(intChoiceAxisNo1) Then
+            enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
+            enc_scaled_axes.Add(intChoiceAxisNo1)
+        End If
     End Sub
     ''' <summary>
     ''' Same sequence as ConfigurateData1, for panel 2's axis.
@@ -391,6 +402,9 @@ Partial Friend Class twoaxisoperate34
         Else
             W_8134_Set_SVON(intChoiceAxisNo2, 0)
         End If
-        enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
+        If Not enc_scaled_axes.Contains(intChoiceAxisNo2) Then
+            enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
+            enc_scaled_axes.Add(intChoiceAxisNo2)
+        End If
     End Sub
 End Class
