@@ -66,6 +66,7 @@ Inputerr:
 		If Dir(DesFile) <> "" Then
 			'Open the file
 			FileOpen(1, DesFile, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
+			Try
 			For Axis = 0 To 47
 				Input(1, PLS_outmode_340(Axis))
 			Next
@@ -117,7 +118,9 @@ Inputerr:
 			For Axis = 0 To 47
 				Input(1, SCALING_factor_ratio_340(Axis))
 			Next
-			FileClose(1)
+			Finally
+				FileClose(1)
+			End Try
 		Else
 			For Card_init = 0 To 11
 				For Axis = 0 To 3
@@ -182,10 +185,16 @@ Inputerr:
 		'Saving the current configuration parameters
 		'loop prevention when reading data
 		bolInRWData = True
-		Call Save_Config34()
-		MsgBox("Save to " & WinDir & "\8134.par")
-		'loop prevention when reading data
-		bolInRWData = False
+		Try
+			Call Save_Config34()
+			MsgBox("Save to " & WinDir & "\8134.par")
+		Catch ex As Exception
+			FileClose(2)
+			MsgBox("Save failed: " & ex.Message)
+		Finally
+			'loop prevention when reading data
+			bolInRWData = False
+		End Try
 	End Sub
 	Private Sub Close_Renamed_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Close_Renamed.Click
 		' Clearing IsInitializing before Close keeps the handlers from acting on events raised
