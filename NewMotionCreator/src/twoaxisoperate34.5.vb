@@ -174,10 +174,10 @@ Partial Friend Class twoaxisoperate34
                 txtfrmhelp = "Single_axis_move_profile(intChoiceAxisNo1) = 1"
             Case "Position1_1"
                 txtfrmhelp = ""
-                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs1(intChoiceAxisNo1) = CDbl(Distance1.Text)" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs1(intChoiceAxisNo1) = CDbl(Position1_1.Text)" & Chr(13) & Chr(10)
             Case "Position1_2"
                 txtfrmhelp = ""
-                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs2(intChoiceAxisNo1) = CDbl(Distance1.Text)" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs2(intChoiceAxisNo1) = CDbl(Position1_2.Text)" & Chr(13) & Chr(10)
             Case "Start_Velocity_2"
                 txtfrmhelp = "Single_axis_move_speed_min(intChoiceAxisNo2) = CDbl(Start_Velocity_2.Text)"
             Case "Maximum_Velocity_2"
@@ -209,10 +209,10 @@ Partial Friend Class twoaxisoperate34
                 txtfrmhelp = "Single_axis_move_profile(intChoiceAxisNo2) = 1"
             Case "Position2_1"
                 txtfrmhelp = ""
-                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs1(intChoiceAxisNo2) = CDbl(Distance2.Text)" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs1(intChoiceAxisNo2) = CDbl(Position2_1.Text)" & Chr(13) & Chr(10)
             Case "Position2_2"
                 txtfrmhelp = ""
-                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs2(intChoiceAxisNo2) = CDbl(Distance2.Text)" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "Single_axis_move_position_abs2(intChoiceAxisNo2) = CDbl(Position2_2.Text)" & Chr(13) & Chr(10)
             ' The _11 radio buttons belong to side 1 and map to Repeat_Mode of intChoiceAxisNo1.
             ' The _2 repeat buttons map to Single_axis_move_repeat_mode instead.
             Case "Repeat_Mode_OFF_11"
