@@ -56,6 +56,7 @@ Partial Friend Class twoaxisoperate54
         ' The previous cursor is kept so it can be put back once loading ends.
         CursorX = Cursor
         Cursor = Cursors.WaitCursor
+        Try
 
         '==========================================================
         '   8154.ini
@@ -172,8 +173,10 @@ Partial Friend Class twoaxisoperate54
 
                     '----------------------
                     '**************************
+                    Get_string = New String(Chr(0), 255)
                     t = GetPrivateProfileString(iitem, "SVON_logic", "0", Get_string, 256, DesFile)
                     SVON_logic(j) = CInt(Get_string)
+                    Get_string = New String(Chr(0), 255)
                     t = GetPrivateProfileString(iitem, "Limit_mode", "0", Get_string, 256, DesFile)
                     Limit_mode(j) = CInt(Get_string)
                     '*******************************
@@ -215,6 +218,7 @@ Partial Friend Class twoaxisoperate54
                     Get_string = New String(Chr(0), 255)
                     t = GetPrivateProfileString(iitem, "Speed_range", "0", Get_string, 256, DesFile)
                     Speed_range(j) = CDbl(Get_string)
+                    If Speed_range(j) = 0 Then Speed_range(j) = 100000
                     '-----
                     Get_string = New String(Chr(0), 255)
                     t = GetPrivateProfileString(iitem, "Fix_speed_flag", "0", Get_string, 256, DesFile)
@@ -269,10 +273,9 @@ Partial Friend Class twoaxisoperate54
                     '-----------
 
                     Get_string = New String(Chr(0), 255)
-                    ' This value from 8154MC.ini replaces the Home_mode read from 8154.ini, and a
-                    ' missing key here sets it back to 0, so the home configuration sent below
-                    ' always follows 8154MC.ini.
-                    t = GetPrivateProfileString(iitem, "Home_mode", "0", Get_string, 256, DesFile)
+                    ' This value from 8154MC.ini replaces the Home_mode read from 8154.ini; a
+                    ' missing key here keeps the 8154.ini value.
+                    t = GetPrivateProfileString(iitem, "Home_mode", CStr(Home_mode(j)), Get_string, 256, DesFile)
                     Home_mode(j) = CInt(Get_string)
                     ' All hardware calls for this axis come here, after both files are read, so
                     ' settings from 8154.ini and 8154MC.ini reach the card together. Each value is
@@ -319,7 +322,9 @@ Partial Friend Class twoaxisoperate54
 
             End If
         Next i
+        Finally
         Cursor = CursorX
+        End Try
     End Sub
 
 End Class
