@@ -40,8 +40,8 @@ Partial Friend Class twoaxisoperate54
 		For intTmpA = 0 To MAX_CARDS_PCI_8154 - 1
 			If CARDS_PCI_8154_Status(intTmpA) Then
 				strTmp1 = "Card" & CStr(intTmpA)
-				' Every present card gets the firmware value that was read above for
-				' intChoiceCardNo.
+				' Each present card gets the firmware value read from that card.
+				PCI_8154.B_8154_get_version(intTmpA, intTmpD, intTmpB, intTmpC)
 				lngBytes = WritePrivateProfileString(strTmp1, "FIRMWARE_Ver", CStr(intTmpD), DesFile)
 				' Each card owns four consecutive axis numbers. Card 2, for example, writes
 				' sections Axis8 to Axis11, so the arrays must hold 4 * MAX_CARDS_PCI_8154
