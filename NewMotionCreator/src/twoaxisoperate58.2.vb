@@ -14,8 +14,8 @@ Partial Friend Class twoaxisoperate58
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         DesFile = WinDir & "\8158.ini"
 
-        ' The three version values are filled in by this call for the selected card only. The same
-        ' firmware value is then written to the section of every active card below.
+        ' The three version values are filled in by this call for the selected card only. The
+        ' firmware value of each active card is read again below and written to its own section.
         PCI_8158.B_8158_get_version(intChoiceCardNo, firmware_ver, required_firmware_on_8158, DLL_Distribution_File_Ver) 'Get the firmware version
 
         result = WritePrivateProfileString("System", "MOTIONCREATOR_Ver", MOTIONCREATOR_Ver, DesFile)
@@ -31,6 +31,7 @@ Partial Friend Class twoaxisoperate58
         For card_number = 0 To MAX_CARDS_PCI_8158 - 1
             If CARDS_PCI_8158_Status(card_number) = True Then
                 Card_Name = "Card" & CStr(card_number)
+                PCI_8158.B_8158_get_version(card_number, firmware_ver, required_firmware_on_8158, DLL_Distribution_File_Ver)
                 result = WritePrivateProfileString(Card_Name, "FIRMWARE_Ver", CStr(firmware_ver), DesFile)
 
                 '-- change every axis
