@@ -85,11 +85,10 @@ Thread_repeat_mode_0L19:
 						' Profile 0 starts with ta/tr calls. Profile 1 uses sa/sr, which also take
 						' s_vsacc and s_vsdec. Any other profile value leaves in_move at 3 and
 						' never starts a leg.
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							' i and in_move are set before the start call. If the start call
 							' throws, the state already shows this leg as running.
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_ta_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs1(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							' The direction compares the commanded target with the position read
 							' right after the start call. For example, with abs1 = 0 and the axis
@@ -102,9 +101,8 @@ Thread_repeat_mode_0L19:
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_sa_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs1(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -123,9 +121,8 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_ta_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs2(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -134,9 +131,8 @@ Thread_repeat_mode_0L19:
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_sa_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs2(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -162,9 +158,8 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_tr_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							' The direction comes from the sign of rel, not from positions read
 							' back. A rel of 0 records -1 here and 1 on the return leg.
@@ -173,9 +168,8 @@ Thread_repeat_mode_0L19:
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_sr_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							If Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)) > 0 Then
 								move_direction(intChoiceAxisNoa(int_move_start)) = 1
@@ -192,9 +186,8 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 2
-							in_move(int_move_start) = 1
 							' The return leg negates rel, so two legs always sum to zero distance
 							' commanded.
 							B_8158_start_tr_move(CShort(intChoiceAxisNoa(int_move_start)), - Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
@@ -204,9 +197,8 @@ Thread_repeat_mode_0L19:
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = 1
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_sr_move(CShort(intChoiceAxisNoa(int_move_start)), - Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							If Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)) > 0 Then
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
@@ -233,9 +225,8 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_ta_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs1(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -244,9 +235,8 @@ Thread_repeat_mode_0L19:
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_sa_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs1(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -265,9 +255,8 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_ta_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs2(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -276,9 +265,8 @@ Thread_repeat_mode_0L19:
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_sa_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_abs2(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							B_8158_get_target_pos(CShort(intChoiceAxisNoa(int_move_start)), double_cmd_pos)
 							B_8158_get_position(CShort(intChoiceAxisNoa(int_move_start)), double_actual_pos)
@@ -304,18 +292,16 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_tr_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							If Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)) > 0 Then
 								move_direction(intChoiceAxisNoa(int_move_start)) = 1
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 1
-							in_move(int_move_start) = 1
 							B_8158_start_sr_move(CShort(intChoiceAxisNoa(int_move_start)), Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							If Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)) > 0 Then
 								move_direction(intChoiceAxisNoa(int_move_start)) = 1
@@ -332,18 +318,16 @@ Thread_repeat_mode_0L19:
 						ElseIf in_move(int_move_start) = 1 And Single_axis_move_delay(intChoiceAxisNoa(int_move_start)) = 0 Then 
 							in_move(int_move_start) = 3
 						End If
-						If in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 Then
+						If Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_tr_move(CShort(intChoiceAxisNoa(int_move_start)), - Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)))
 							If Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)) > 0 Then
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
 							Else
 								move_direction(intChoiceAxisNoa(int_move_start)) = 1
 							End If
-						ElseIf in_move(int_move_start) = 3 And Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 Then 
+						ElseIf Single_axis_move_profile(intChoiceAxisNoa(int_move_start)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(int_move_start), 1, 3) = 3 Then 
 							i = 2
-							in_move(int_move_start) = 1
 							B_8158_start_sr_move(CShort(intChoiceAxisNoa(int_move_start)), - Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_min(intChoiceAxisNoa(int_move_start)), Single_axis_move_speed_max(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_acc(intChoiceAxisNoa(int_move_start)), Single_axis_move_time_dec(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsacc(intChoiceAxisNoa(int_move_start)), Single_axis_move_s_vsdec(intChoiceAxisNoa(int_move_start)))
 							If Single_axis_move_position_rel(intChoiceAxisNoa(int_move_start)) > 0 Then
 								move_direction(intChoiceAxisNoa(int_move_start)) = (-1)
