@@ -116,6 +116,7 @@ Partial Friend Class twoaxisoperate58
         ' Each axis needs dozens of synchronous file reads, so the wait cursor is shown.
         ' previousCursor keeps the caller's cursor so it can be put back at the end.
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         DesFile = WinDir & "\" & "8158.ini"
         lpFileInfo = New String(Chr(0), 255)
@@ -353,6 +354,7 @@ Partial Friend Class twoaxisoperate58
                     default_ = "0"
                     temp = GetPrivateProfileString(Tempstr, BUF, default_, lpFileInfo, 256, DesFile)
                     Speed_range(j) = CDbl(lpFileInfo)
+                    If Speed_range(j) = 0 Then Speed_range(j) = 100000
 
                     lpFileInfo = New String(Chr(0), 255)
                     BUF = "Fix_speed_flag"
@@ -435,11 +437,11 @@ Partial Friend Class twoaxisoperate58
 
                     lpFileInfo = New String(Chr(0), 255)
                     BUF = "Home_mode"
-                    default_ = "0"
+                    default_ = CStr(Home_mode(j))
                     temp = GetPrivateProfileString(Tempstr, BUF, default_, lpFileInfo, 256, DesFile)
                     ' This second read of Home_mode from 8158MC.ini replaces the value read from
                     ' 8158.ini, so only this one reaches B_8158_set_home_config. If the key is
-                    ' missing here, the mode resets to 0 even when the first file set it.
+                    ' missing here, the mode read from the first file stays.
                     Home_mode(j) = CInt(lpFileInfo)
 
 
@@ -489,8 +491,9 @@ Partial Friend Class twoaxisoperate58
 
             End If
         Next
-        ' This puts back the cursor saved on entry. It is reached only when every read and
-        ' conversion succeeded.
+        Finally
+        ' This puts back the cursor saved on entry, also when a read or conversion fails.
         Me.Cursor = previousCursor
+        End Try
     End Sub
 End Class
