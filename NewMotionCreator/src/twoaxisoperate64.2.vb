@@ -132,14 +132,16 @@ Partial Friend Class twoaxisoperate64
             B_8164_sd_stop(intChoiceAxisNo1, Single_axis_move_time_dec(intChoiceAxisNo1))
         End If
         Next_Card_1.Enabled = True
-        ' Next_Axis_1 is re-enabled only in single-axis mode, unlike Next_Axis_2 in STOP 2.
+        ' Next_Axis_1 is re-enabled only in single-axis mode, as Next_Axis_2 is in STOP 2.
         If cbo_Operation_Mode.SelectedIndex = 0 Then Next_Axis_1.Enabled = True
         Frame6.Enabled = True
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame8.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
 
     End Sub
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_DOWN_1.Click
@@ -178,13 +180,15 @@ Partial Friend Class twoaxisoperate64
             B_8164_sd_stop(intChoiceAxisNo2, Single_axis_move_time_dec(intChoiceAxisNo2))
         End If
         Next_Card_2.Enabled = True
-        Next_Axis_2.Enabled = True
+        If cbo_Operation_Mode.SelectedIndex = 0 Then Next_Axis_2.Enabled = True
         Frame8.Enabled = True
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame6.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
 
     End Sub
     Private Sub cmd_GO_UP_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_UP_2.Click
@@ -466,7 +470,7 @@ Partial Friend Class twoaxisoperate64
                     If Single_axis_move_profile(intChoiceAxisNo) = 0 Then
                         ' Both axes are started by one call on axis 1's card, and then each axis's
                         ' direction is set from its own target and position.
-                        B_8164_start_ta_move_xy(intChoiceCardNo, Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
+                        B_8164_start_ta_move_xy(intChoiceCardNo, Single_axis_move_position_abs1(intChoiceAxisNo1), Single_axis_move_position_abs1(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
                         Call B_8164_get_target_pos(intChoiceAxisNo1, abc)
                         Call B_8164_get_position(intChoiceAxisNo1, neg_pos)
                         If abc > neg_pos Then
@@ -483,7 +487,7 @@ Partial Friend Class twoaxisoperate64
                         End If
 
                     Else
-                        B_8164_start_sa_move_xy(intChoiceCardNo, Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
+                        B_8164_start_sa_move_xy(intChoiceCardNo, Single_axis_move_position_abs1(intChoiceAxisNo1), Single_axis_move_position_abs1(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
                         Call B_8164_get_target_pos(intChoiceAxisNo1, abc)
                         Call B_8164_get_position(intChoiceAxisNo1, neg_pos)
                         If abc > neg_pos Then
@@ -534,7 +538,7 @@ Partial Friend Class twoaxisoperate64
             Else  ' plus =0
                 If reg = 0 Then
                     If Single_axis_move_profile(intChoiceAxisNo) = 0 Then
-                        B_8164_start_ta_move_xy(intChoiceCardNo, Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
+                        B_8164_start_ta_move_xy(intChoiceCardNo, Single_axis_move_position_abs2(intChoiceAxisNo1), Single_axis_move_position_abs2(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo))
                         Call B_8164_get_target_pos(intChoiceAxisNo1, abc)
                         Call B_8164_get_position(intChoiceAxisNo1, neg_pos)
                         If abc > neg_pos Then
@@ -550,7 +554,7 @@ Partial Friend Class twoaxisoperate64
                             move_direction(intChoiceAxisNo2) = -1  '速度向 n
                         End If
                     Else
-                        B_8164_start_sa_move_xy(intChoiceCardNo, Single_axis_move_position_rel(intChoiceAxisNo1), Single_axis_move_position_rel(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
+                        B_8164_start_sa_move_xy(intChoiceCardNo, Single_axis_move_position_abs2(intChoiceAxisNo1), Single_axis_move_position_abs2(intChoiceAxisNo2), Single_axis_move_speed_min(intChoiceAxisNo), Single_axis_move_speed_max(intChoiceAxisNo), Single_axis_move_time_acc(intChoiceAxisNo), Single_axis_move_time_dec(intChoiceAxisNo), Single_axis_move_s_vsacc(intChoiceAxisNo), Single_axis_move_s_vsdec(intChoiceAxisNo))
                         Call B_8164_get_target_pos(intChoiceAxisNo1, abc)
                         Call B_8164_get_position(intChoiceAxisNo1, neg_pos)
                         If abc > neg_pos Then
