@@ -72,7 +72,6 @@ Partial Friend Class twoaxisoperate64
             Dim ioStatus As Integer
             Dim i As Integer
             Dim AxisVelocity As Double
-            Dim Op_mode As Integer
             ' timer1go guards against a tick starting while the previous one is still running. It
             ' is set before polling and cleared at the end.
             If Not (timer1go) Then
@@ -86,9 +85,7 @@ Partial Friend Class twoaxisoperate64
                 DBoolean5.SetState([tagDBoolean].INP_ORG, ioStatus And &H10)
                 DBoolean5.SetState([tagDBoolean].INP_SD, ioStatus And &H100)
                 DBoolean5.SetState([tagDBoolean].INP_INP, ioStatus And &H200)
-                If (Op_mode > 1) Then
-                    DBoolean5.SetState([tagDBoolean].INP_ERC, ioStatus And &H800)
-                End If
+                DBoolean5.SetState([tagDBoolean].INP_ERC, ioStatus And &H800)
                 DBoolean5.SetState([tagDBoolean].EXP_RDY, ioStatus And &H1000)
 
                 PCI_8164.B_8164_get_io_status(intChoiceAxisNo2, ioStatus)
@@ -98,9 +95,7 @@ Partial Friend Class twoaxisoperate64
                 DBoolean8.SetState([tagDBoolean].INP_ORG, ioStatus And &H10)
                 DBoolean8.SetState([tagDBoolean].INP_SD, ioStatus And &H100)
                 DBoolean8.SetState([tagDBoolean].INP_INP, ioStatus And &H200)
-                If (Op_mode > 1) Then
-                    DBoolean8.SetState([tagDBoolean].INP_ERC, ioStatus And &H800)
-                End If
+                DBoolean8.SetState([tagDBoolean].INP_ERC, ioStatus And &H800)
                 DBoolean8.SetState([tagDBoolean].EXP_RDY, ioStatus And &H1000)
 
                 PCI_8164.B_8164_get_current_speed(intChoiceAxisNo1, AxisVelocity)
