@@ -292,7 +292,7 @@ Partial Class DB8152EcamTab58
         ' goes in separately as the last argument, read for the same intChoiceCardNo as the
         ' points. The tables must be completely filled before this call, which is why it comes
         ' after both blocks.
-        B_8158_db52_build_ecam_table(0, TableMaster, TableSlave, DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+        B_8158_db52_build_ecam_table(intChoiceCardNo, TableMaster, TableSlave, DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo))
 
     End Sub
 
