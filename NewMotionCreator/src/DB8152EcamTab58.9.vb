@@ -651,8 +651,8 @@ Partial Friend Class DB8152EcamTab58
     End Sub
 
     ''' <summary>
-    ''' Sets the slave value of an existing master position, or inserts a new master/slave pair in
-    ''' master order, then redraws the table and the graph.
+    ''' Sets the slave value of an existing master position, or, while the table has fewer than 128
+    ''' rows, inserts a new master/slave pair in master order, then redraws the table and the graph.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' -1 marks that no row from 1 upward has exactly the entered master value.
@@ -681,7 +681,8 @@ Partial Friend Class DB8152EcamTab58
         If Table_No >= 0 Then
             ' On an exact master match only the slave value changes, and the count stays the same.
             DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No) = CInt(Set_Slave_axis.Text)
-        Else
+        ElseIf DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) < 128 Then
+            Dim New_Slave As Integer = CInt(Set_Slave_axis.Text)
             ' The count is raised before shifting so that the shift loop's upper bound already
             ' covers the new last slot.
             DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) += 1
@@ -698,7 +699,7 @@ Partial Friend Class DB8152EcamTab58
             ' The new pair goes right after the last row whose master is below the entry, which
             ' keeps rows in ascending master order if they already were.
             DB8152Operate58a.DB8152_Ecam_Table_Master(intChoiceCardNo, Table_No_Search + 1) = CInt(Set_Master_axis.Text)
-            DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No_Search + 1) = CInt(Set_Slave_axis.Text)
+            DB8152Operate58a.DB8152_Ecam_Table_Slave(intChoiceCardNo, Table_No_Search + 1) = New_Slave
         End If
 
         ' Refreshes the 128 rows and the profile so they show the changed table.
