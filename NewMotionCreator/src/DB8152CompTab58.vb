@@ -233,6 +233,13 @@ Friend Class DB8152CompTab58
     ''' Copies every control into the arrays, then writes the enabled comparators to the card.
     ''' </summary>
     Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Set.Click
+        If Not (IsNumeric(rcmpa0.Text) AndAlso IsNumeric(rcmpa1.Text) AndAlso IsNumeric(rcmpa2.Text) AndAlso IsNumeric(rcmpa3.Text) AndAlso _
+                IsNumeric(rcmpa4.Text) AndAlso IsNumeric(rcmpa5.Text) AndAlso IsNumeric(rcmpa6.Text) AndAlso IsNumeric(rcmpa7.Text) AndAlso _
+                IsNumeric(rcmpb0.Text) AndAlso IsNumeric(rcmpb1.Text) AndAlso IsNumeric(rcmpb2.Text) AndAlso IsNumeric(rcmpb3.Text) AndAlso _
+                IsNumeric(rcmpb4.Text) AndAlso IsNumeric(rcmpb5.Text) AndAlso IsNumeric(rcmpb6.Text) AndAlso IsNumeric(rcmpb7.Text)) Then
+            MsgBox("Compare values must be numeric.")
+            Exit Sub
+        End If
         If Me.chk_cmp0.CheckState = System.Windows.Forms.CheckState.Checked Then
             DB8152Operate58a.DB8152_cmp_enable(intChoiceCardNo, 0) = 1
         Else
@@ -281,9 +288,9 @@ Friend Class DB8152CompTab58
             DB8152Operate58a.DB8152_cmp_enable(intChoiceCardNo, 7) = 0
         End If
 
-        ' CInt throws on empty or non-numeric text. By this point the enable flags are already
-        ' stored, so a failure leaves the arrays partly updated and nothing is sent to the card.
-        ' CInt also rounds decimals, e.g. "12.5" becomes 12.
+        ' Empty or non-numeric text is turned away at the top of this handler, before the enable
+        ' flags above are stored or anything is sent to the card. CInt rounds decimals, e.g.
+        ' "12.5" becomes 12.
         DB8152Operate58a.DB8152_rcmpa(intChoiceCardNo, 0) = CInt(rcmpa0.Text)
         DB8152Operate58a.DB8152_rcmpa(intChoiceCardNo, 1) = CInt(rcmpa1.Text)
         DB8152Operate58a.DB8152_rcmpa(intChoiceCardNo, 2) = CInt(rcmpa2.Text)
