@@ -215,8 +215,8 @@ Public Class FamilyDB8152Tests
         Dim k = Array.IndexOf(Column(DB8152Operate54a.DB8152_Ecam_Table_Master, n), 37)
         Assert.Equal(4444, DB8152Operate54a.DB8152_Ecam_Table_Slave(intChoiceCardNo, k))
         t.Btn_Set.PerformClick()
-        Assert.Equal(CDbl(n), nmc_get("B_8154_db52_build_ecam_table", 0, 4))
-        Assert.Equal(360.0, nmc_get("B_8154_db52_build_ecam_table", 0, 2))
+        Assert.Equal(CDbl(n), Card("B_8154_db52_build_ecam_table", 4))
+        Assert.Equal(360.0, Card("B_8154_db52_build_ecam_table", 2))
     End Sub
 
     <Fact>
@@ -230,7 +230,7 @@ Public Class FamilyDB8152Tests
         t.Btn_Load_files.PerformClick()
         Assert.Equal(before, Column(DB8152Operate58a.DB8152_Ecam_Table_Slave, 128))
         t.Btn_Set.PerformClick()
-        Assert.Equal(CDbl(DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo)), nmc_get("B_8158_db52_build_ecam_table", 0, 4))
+        Assert.Equal(CDbl(DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo)), Card("B_8158_db52_build_ecam_table", 4))
     End Sub
 
     ' A table file that is not there is refused with the code's message.
