@@ -163,6 +163,32 @@ Public Class FamilyDB8152Tests
         Assert.Equal(800, CInt(f.Velocity.Text))
     End Sub
 
+    ' A velocity past the Integer range fails the start; a later start with a good one still moves.
+    <Fact>
+    Public Sub Operate54_StartAfterOversizeVelocity()
+        Dim f = OpenOperate54()
+        Press(f, f.DBoolean6, "DBoolean6_ButtonClick", 0, 1)          ' slave run mode
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)          ' velocity move
+        f.Velocity.Text = "3000000000"
+        Assert.ThrowsAny(Of Exception)(Sub() Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1))
+        f.Velocity.Text = "1200"
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Equal(1200.0, Card("B_8154_db52_slave_v_move", 2))
+    End Sub
+
+    <Fact>
+    Public Sub Operate58_StartAfterOversizeVelocity()
+        Dim f = OpenOperate58()
+        Press(f, f.DBoolean6, "DBoolean6_ButtonClick", 0, 1)
+        Press(f, f.DBoolean1, "DBoolean1_ButtonClick", 2, 1)
+        f.Velocity.Text = "3000000000"
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.True(f.Setup_Config.Enabled)
+        f.Velocity.Text = "1200"
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Assert.Equal(1200.0, Card("B_8158_db52_slave_v_move", 2))
+    End Sub
+
     ' Save Config writes the E-cam settings to 8154MC.ini; Load reads them back.
     <Fact>
     Public Sub Operate54_SaveConfigWritesIni()
@@ -233,6 +259,53 @@ Public Class FamilyDB8152Tests
         Assert.Equal(CDbl(DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo)), Card("B_8158_db52_build_ecam_table", 4))
     End Sub
 
+    ' A new point with an empty slave box, or past 128 rows, leaves the table as it was.
+    <Fact>
+    Public Sub EcamTab54_AddPointRefusedKeepsTable()
+        OpenOperate54()
+        Dim t = Opens(DB8152EcamTab54.DefInstance)
+        t.Btn_Default.PerformClick()
+        Dim before = Column(DB8152Operate54a.DB8152_Ecam_Table_Master, 128)
+        t.Set_Master_axis.Text = "37"
+        t.Set_Slave_axis.Text = ""
+        Assert.Throws(Of InvalidCastException)(Sub() t.Button1.PerformClick())
+        Assert.Equal(120, DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+        Assert.Equal(before, Column(DB8152Operate54a.DB8152_Ecam_Table_Master, 128))
+        DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) = 128
+        t.Set_Slave_axis.Text = "4444"
+        t.Button1.PerformClick()
+        Assert.Equal(128, DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+    End Sub
+
+    <Fact>
+    Public Sub EcamTab58_AddPointRefusedKeepsTable()
+        OpenOperate58()
+        Dim t = Opens(DB8152EcamTab58.DefInstance)
+        t.Btn_Default.PerformClick()
+        Dim before = Column(DB8152Operate58a.DB8152_Ecam_Table_Master, 128)
+        t.Set_Master_axis.Text = "37"
+        t.Set_Slave_axis.Text = ""
+        Assert.Throws(Of InvalidCastException)(Sub() t.Button1.PerformClick())
+        Assert.Equal(120, DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+        Assert.Equal(before, Column(DB8152Operate58a.DB8152_Ecam_Table_Master, 128))
+        DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) = 128
+        t.Set_Slave_axis.Text = "4444"
+        t.Button1.PerformClick()
+        Assert.Equal(128, DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+    End Sub
+
+    ' Two pairs of equal masters in a loaded table: one point of each pair goes, the last point stays.
+    <Fact>
+    Public Sub EcamTab54_LoadDropsOnlyDuplicates()
+        OpenOperate54()
+        Dim t = Opens(DB8152EcamTab54.DefInstance)
+        t.txtFileName.Text = System.IO.Path.Combine(SysDir, "dup.txt")
+        System.IO.File.WriteAllLines(t.txtFileName.Text, {"5", "360", "1", "10", "2", "10", "3", "20", "4", "20", "5"})
+        t.Btn_Load_files.PerformClick()
+        Assert.Equal(3, DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+        Assert.Equal({360, 10, 20}, Column(DB8152Operate54a.DB8152_Ecam_Table_Master, 3))
+    End Sub
+
     ' A table file that is not there is refused with the code's message.
     <Fact>
     Public Sub EcamTab54_MissingFileRefused()
@@ -254,6 +327,18 @@ Public Class FamilyDB8152Tests
         c.Btn_Set.PerformClick()
         Assert.Equal(1.0, Card("B_8154_db52_set_comparator_do", 3))
         Assert.Equal(CDbl(DB8152Operate54a.DB8152_rcmpb(intChoiceCardNo, 2)), Card("B_8154_db52_set_comparator_data", 4))
+    End Sub
+
+    ' An empty compare value is refused before any setting is stored.
+    <Fact>
+    Public Sub CompTab54_EmptyValueRefused()
+        OpenOperate54()
+        Dim c = Opens(DB8152CompTab54.DefInstance)
+        Dim before = DB8152Operate54a.DB8152_cmp_enable(intChoiceCardNo, 6)
+        c.chk_cmp6.Checked = (before <> 1)
+        c.rcmpa6.Text = ""
+        c.Btn_Set.PerformClick()
+        Assert.Equal(before, DB8152Operate54a.DB8152_cmp_enable(intChoiceCardNo, 6))
     End Sub
 
     <Fact>
