@@ -801,7 +801,7 @@ Partial Friend Class Config54
 				
 				txtfrmhelp = txtfrmhelp & "FA_Speed(intChoiceAxisNo) = CDbl(Set_FA_Speed.Text)               " & vbCrLf
 				txtfrmhelp = txtfrmhelp & "                                                                  " & vbCrLf
-				txtfrmhelp = txtfrmhelp & "B_8154_set_fa_speed(intChoiceAxisNo, strFA_Speed(intChoiceAxisNo))" & vbCrLf
+				txtfrmhelp = txtfrmhelp & "B_8154_set_fa_speed(intChoiceAxisNo, FA_Speed(intChoiceAxisNo))" & vbCrLf
 
 			Case "pin23_input"
 				
