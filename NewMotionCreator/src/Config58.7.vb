@@ -648,7 +648,7 @@ Partial Friend Class Config58
                 txtfrmhelp = ""
                 txtfrmhelp = txtfrmhelp & "FA_Speed(intChoiceAxisNo) = CDbl(Set_FA_Speed.Text)               " & Chr(13) & Chr(10)
                 txtfrmhelp = txtfrmhelp & "                                                                  " & Chr(13) & Chr(10)
-                txtfrmhelp = txtfrmhelp & "B_8158_set_fa_speed(intChoiceAxisNo, strFA_Speed(intChoiceAxisNo))" & Chr(13) & Chr(10)
+                txtfrmhelp = txtfrmhelp & "B_8158_set_fa_speed(intChoiceAxisNo, FA_Speed(intChoiceAxisNo))" & Chr(13) & Chr(10)
 
             Case "pin23_input"
                 'Change PIN23 input Value =====
