@@ -364,7 +364,7 @@ Partial Friend Class Config74
 				txtfrmhelp = ""
 				txtfrmhelp = txtfrmhelp + "FA_Speed(intChoiceAxisNo) = CDbl(Set_FA_Speed.Text)               " & vbCrLf
 				txtfrmhelp = txtfrmhelp + "                                                                  " & vbCrLf
-				txtfrmhelp = txtfrmhelp + "B_8174_set_fa_speed(intChoiceAxisNo, strFA_Speed(intChoiceAxisNo))" & vbCrLf
+				txtfrmhelp = txtfrmhelp + "B_8174_set_fa_speed(intChoiceAxisNo, FA_Speed(intChoiceAxisNo))" & vbCrLf
 			' The pin23 and pin57 inputs are indexed by intChoiceCardNo rather than
 			' intChoiceAxisNo, and their driver calls take the card number.
 			Case "pin23_input"
