@@ -112,9 +112,9 @@ Partial Friend Class TwoDMotion58
                 ' example, 12500 becomes 12.5, which becomes 12, and 13500 becomes 13.5, which
                 ' becomes 14.
                 txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Maximum = CInt(CDbl(Command_Position_1.Text) / 1000) + (rangeX / 2)" & vbCrLf
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Minimum = CInt(CDbl(Command_Position_1.Text) / 1000) - (rangeX / 2) & Chr(10)"
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + (rangeY / 2) & Chr(10)"
-                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - (rangeY / 2) & Chr(10)"
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.XAxis.Minimum = CInt(CDbl(Command_Position_1.Text) / 1000) - (rangeX / 2)" & vbCrLf
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Maximum = CInt(CDbl(Command_Position_2.Text) / 1000) + (rangeY / 2)" & vbCrLf
+                txtfrmhelp = txtfrmhelp & "DXYGraph1.YAxis.Minimum = CInt(CDbl(Command_Position_2.Text) / 1000) - (rangeY / 2)" & vbCrLf
 
             ' Both Y limits move up by a quarter of the span and the span is kept. For example, Y
             ' from 0 to 100 becomes 25 to 125. The centre values are computed in the text but
@@ -298,7 +298,7 @@ Partial Friend Class TwoDMotion58
                 txtfrmhelp = txtfrmhelp & "    If (CJog = False) Then B_8158_sv_move(intChoiceAxisNo1, -JogSVel, -JogMVel, JogTacc, JogTacc) " & vbCrLf
                 txtfrmhelp = txtfrmhelp & "    CJog = True                                                                                   " & vbCrLf
                 txtfrmhelp = txtfrmhelp & "    If JogMVel * i ^ 2 < MaxSpeedLimit Then                                                       " & vbCrLf
-                txtfrmhelp = txtfrmhelp & "                                                                                                  " & vbCrLf
+                txtfrmhelp = txtfrmhelp & "        i = i + 1                                                                                 " & vbCrLf
                 txtfrmhelp = txtfrmhelp & "    End If                                                                                        " & vbCrLf
                 txtfrmhelp = txtfrmhelp & "End If                                                                                            " & vbCrLf
             Case "C_XF" ''jog_xF
