@@ -236,6 +236,21 @@ Public Class Family54Tests
         Assert.Equal(2.0, nmc_get("B_8154_set_pulser_iptmode", intChoiceAxisNo, 2))
     End Sub
 
+    ' A count above 32767 in the Home Mode dialog is refused with the message; a mode button then
+    ' still reaches the card, with the count kept before.
+    <Fact>
+    Public Sub HomeMove54_CountAbove32767RefusedModeButtonStillApplies()
+        Operate54a = Opens(New Operate54())
+        HomeMove54.DefInstance = Nothing                                ' a new dialog, loaded afresh
+        Dim h = Opens(HomeMove54.DefInstance)
+        h.Text1.Text = "5"
+        h.Text1.Text = "40000"
+        Assert.Contains("Positive Integer Number required ", Messages)
+        Press(h, h.DBoolean1, "DBoolean1_ButtonClick", 3, 1)
+        Assert.Equal(9.0, nmc_get("B_8154_set_home_config", intChoiceAxisNo, 2))    ' button 3 is mode 12 - 3
+        Assert.Equal(5.0, nmc_get("B_8154_set_home_config", intChoiceAxisNo, 5))
+    End Sub
+
     ' Once Close or the window's close box has shut the modal Home Mode dialog,
     ' its timer no longer reads Home_mode, so a later selection of an axis the family lacks (another
     ' family's higher axis) does no harm.

@@ -169,6 +169,26 @@ Public Class Family74Tests
         Assert.Equal(2.0, nmc_get("B_8174_set_pulser_iptmode", 4, 2))
     End Sub
 
+    ' A count above 32767 in the Home Mode dialog is refused; a mode button then still reaches the
+    ' card, with the count kept before.
+    <Fact>
+    Public Sub HomeMove74_CountAbove32767RefusedModeButtonStillApplies()
+        Operate74a = Opens(New Operate74())
+        HomeMove74.DefInstance = Nothing                                ' a new dialog, loaded afresh
+        Dim h = HomeMove74.DefInstance
+        h.Show()
+        Try
+            h.Text1.Text = "5"
+            h.Text1.Text = "40000"
+            Press(h, h.DBoolean1, "DBoolean1_ButtonClick", 3, 1)
+            Assert.Equal(9.0, nmc_get("B_8174_set_home_config", 4, 2))    ' button 3 is mode 12 - 3
+            Assert.Equal(5.0, nmc_get("B_8174_set_home_config", 4, 5))
+        Finally
+            h.Close()
+            HomeMove74.DefInstance = Nothing                            ' no disposed default left behind
+        End Try
+    End Sub
+
     ' The Home Mode dialog, shown by Operate74 and closed with its Close button or
     ' its window's close box, stops acting, so a later selection of an axis this family has not
     ' (DB8152-ECAM's Next Card leaves -8) does not end the program from its timer.
