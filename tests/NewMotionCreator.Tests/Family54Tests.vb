@@ -359,6 +359,17 @@ Public Class Family54Tests
         Assert.True(inter.Join(3000))
     End Sub
 
+    ' A right click on a diagonal jog button shows that button's sample: +X+Y is Jog 1, -X+Y Jog 2.
+    <Fact>
+    Public Sub TwoDMotion54_DiagonalJogHelpShowsItsOwnSample()
+        TwoDMotion54a = Opens(New TwoDMotion54())
+        Dim f = TwoDMotion54a
+        PressOn(f.C_XFYF, MouseButtons.Right)
+        Assert.StartsWith("Jog = 1 ", frmhelpa.TextBox1.Text)
+        PressOn(f.C_XBYF, MouseButtons.Right)
+        Assert.StartsWith("Jog = 2 ", frmhelpa.TextBox1.Text)
+    End Sub
+
     ' The speed profile window shows the opener's speeds and times; closing it resets
     ' the opener's caption.
     <Fact>
