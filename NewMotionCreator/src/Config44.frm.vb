@@ -69,6 +69,7 @@ Partial Friend Class Config44
 		
 		CurCur = Me.Cursor
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+		Try
 		
 		
         ' 8144.ini holds the per-axis signal settings. A missing key falls back to the default
@@ -151,7 +152,9 @@ Partial Friend Class Config44
 			
 		Next i
 		
+		Finally
 		Me.Cursor = CurCur
+		End Try
 		
 		
 	End Sub
@@ -198,8 +201,8 @@ Partial Friend Class Config44
 			If CARDS_PCI_8144_Status(i) = True Then
 				
 				section = "Card" & i
-				' j is not touched by the loops, so it still holds the firmware value from
-				' B_8144_get_version. That same value goes to every active card's section.
+				' Each active card's section gets the firmware value read from that card.
+				PCI_8144.B_8144_get_version(i, l, m, j, k)
 				tempstr = CStr(j)
 				Rtn = WritePrivateProfileString(section, "FIRMWARE_Ver", tempstr, DesFile)
 				
