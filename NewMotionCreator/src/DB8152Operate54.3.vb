@@ -24,6 +24,7 @@ Partial Friend Class DB8152Operate54
         ' The current cursor is saved here so it can be put back after the reads.
         pCur = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         ' Signal logic and input/output modes come from this file, and the remaining settings come
         ' from 8154MC.ini further down.
@@ -277,7 +278,9 @@ Partial Friend Class DB8152Operate54
             End If
         Next I
 
+        Finally
         Me.Cursor = pCur
+        End Try
 
     End Sub
 
