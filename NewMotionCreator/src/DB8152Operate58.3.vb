@@ -17,10 +17,11 @@ Partial Friend Class DB8152Operate58
         Dim i As Integer
         Dim oldCursor As System.Windows.Forms.Cursor
 
-        ' The wait cursor is restored only at the end. CInt throws on a value that is not a
-        ' number, which skips that restore.
+        ' The wait cursor is restored at the end, also when CInt throws on a value that is not
+        ' a number.
         oldCursor = Me.Cursor
         Me.Cursor = Cursors.WaitCursor
+        Try
 
 
         ' DesFile is not local, so each method leaves it pointing at 8158MC.ini when it returns.
@@ -214,8 +215,9 @@ Partial Friend Class DB8152Operate58
         Next
 
 
-        ' Reached only if every conversion above succeeded.
+        Finally
         Me.Cursor = oldCursor
+        End Try
     End Sub
 
     ''' <summary>
