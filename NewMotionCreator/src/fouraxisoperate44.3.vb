@@ -19,6 +19,7 @@ Partial Friend Class fouraxisoperate44
         ' Kept so the caller's cursor returns after the wait cursor.
         Cursor_State = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         'Load stations' configuration
         DesFile = WinDir & "\8144.ini"
@@ -120,9 +121,9 @@ Partial Friend Class fouraxisoperate44
                 Next Crystal
             End If
         Next CardID
-        ' Reached only if every value converts. A value that fails CInt or CDbl raises before this
-        ' line, and the wait cursor is not restored here.
+        Finally
         Me.Cursor = Cursor_State
+        End Try
 
     End Sub
     
@@ -145,7 +146,7 @@ Partial Friend Class fouraxisoperate44
 
         DesFile = WinDir & "\8144.ini"
 
-        ' Version numbers come from the card in intChoiceCardNo only. DO_Temp is saved as
+        ' The System section's versions come from the card in intChoiceCardNo. DO_Temp is saved as
         ' DRVIER_Ver, strVersion1 as DLL_Ver, strVersion2 as DLL_Ver2 and strWrite as
         ' FIRMWARE_Ver.
         B_8144_get_version(CShort(intChoiceCardNo), strVersion1, strVersion2, strWrite, DO_Temp)
@@ -177,8 +178,8 @@ Partial Friend Class fouraxisoperate44
         For CardID = 0 To MAX_CARDS_PCI_8144 - 1
             If CARDS_PCI_8144_Status(CardID) Then
                 CardName = "Card" & CStr(CardID)
-                ' The same strWrite value from that one card is written as FIRMWARE_Ver under
-                ' every active card's section.
+                ' Each active card's section gets the FIRMWARE_Ver read from that card.
+                B_8144_get_version(CShort(CardID), strVersion1, strVersion2, strWrite, DO_Temp)
                 ModuleStr = CStr(strWrite) 'convert Interger to string
                 sSection = CardName
                 sKey = "FIRMWARE_Ver"
