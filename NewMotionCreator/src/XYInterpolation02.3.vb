@@ -11,9 +11,11 @@ Partial Friend Class XYInterpolation02
 
     Dim myCursor As Cursor
 
-    ' The current cursor is kept here so it can be put back after all cards are configured.
+    ' The current cursor is kept here so it can be put back when loading ends, also when a read
+    ' fails.
     myCursor = Cursor
     Cursor = Cursors.WaitCursor
+    Try
 
     ' The first pass reads the signal logic, homing, limit and pulse settings from this file. The
     ' motion profiles come from a second file further down.
@@ -198,8 +200,8 @@ Partial Friend Class XYInterpolation02
           keyname = "Home_mode"
           keyvalue = "0"
           len = GetPrivateProfileString(aHeader, keyname, keyvalue, data, 256, DesFile)
-          ' This value does not reach the card. The Home_mode key of 8102MC.ini is read into the
-          ' same entry before B_8102_set_home_config is called.
+          ' This value reaches the card only if 8102MC.ini lacks the key. The Home_mode key of
+          ' 8102MC.ini is read into the same entry before B_8102_set_home_config is called.
           Home_mode(j) = data
 
           'Home_tv_Org_logic
@@ -516,6 +518,7 @@ Partial Friend Class XYInterpolation02
           keyvalue = "0"
           len = GetPrivateProfileString(aHeader, keyname, keyvalue, data, 256, DesFile)
           Speed_range(j) = data
+          If Speed_range(j) = 0 Then Speed_range(j) = 100000
 
           data = New String(vbNullChar, 255)
           aHeader = "Axis" + j.ToString
@@ -632,10 +635,10 @@ Partial Friend Class XYInterpolation02
           data = New String(vbNullChar, 255)
           aHeader = "Axis" + j.ToString
           keyname = "Home_mode"
-          keyvalue = "0"
+          keyvalue = CStr(Home_mode(j))
           len = GetPrivateProfileString(aHeader, keyname, keyvalue, data, 256, DesFile)
-          ' This read overrides the Home_mode taken from 8102.ini, so this file decides the homing
-          ' mode that is sent to the card.
+          ' This read overrides the Home_mode taken from 8102.ini, so this file, where it has the
+          ' key, decides the homing mode that is sent to the card.
           Home_mode(j) = data
           '==================================================================
 
@@ -688,8 +691,10 @@ Partial Friend Class XYInterpolation02
 
     Next
 
+    Finally
     ' The cursor saved at the start is put back here, at the end of the method.
     Cursor = myCursor
+    End Try
 
   End Sub
 
