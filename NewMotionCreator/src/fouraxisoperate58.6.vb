@@ -146,6 +146,7 @@ MsgBoxErr:
         ' The wait cursor covers the whole load. The saved cursor is put back at the end.
         OldCursor = Me.Cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
 
         '8158.ini
         'SYSTEM
@@ -318,10 +319,12 @@ MsgBoxErr:
                     myTemp = GetPrivateProfileString(AxisName, i, j, buffer, 256, DesFile)
                     sd_latch(k) = CInt(buffer)
 
+                    buffer = New String(Chr(0), 255)
                     i = "SVON_logic" : j = "0"
                     myTemp = GetPrivateProfileString(AxisName, i, j, buffer, 256, DesFile)
                     SVON_logic(k) = CInt(buffer)
 
+                    buffer = New String(Chr(0), 255)
                     i = "Limit_mode" : j = "0"
                     myTemp = GetPrivateProfileString(AxisName, i, j, buffer, 256, DesFile)
                     Limit_mode(k) = CInt(buffer)
@@ -379,6 +382,7 @@ MsgBoxErr:
                     i = "Speed_range" : j = "0"
                     myTemp = GetPrivateProfileString(AxisName, i, j, buffer, 256, DesFile)
                     Speed_range(k) = CDbl(buffer)
+                    If Speed_range(k) = 0 Then Speed_range(k) = 100000
 
 					buffer = New String(Chr(0), 255)
 					i = "Fix_speed_flag" : j = "0"
@@ -451,9 +455,9 @@ MsgBoxErr:
 					Single_axis_move_delay(k) = CDbl(buffer)
 
 					buffer = New String(Chr(0), 255)
-					' This Home_mode replaces the one read from 8158.ini, so the 8158MC.ini value
-					' is the one passed to B_8158_set_home_config.
-					i = "Home_mode" : j = "0"
+					' This Home_mode replaces the one read from 8158.ini, so the 8158MC.ini value,
+					' where that file has one, is the one passed to B_8158_set_home_config.
+					i = "Home_mode" : j = CStr(Home_mode(k))
 					myTemp = GetPrivateProfileString(AxisName, i, j, buffer, 256, DesFile)
 					Home_mode(k) = CInt(buffer)
 
@@ -511,9 +515,10 @@ MsgBoxErr:
 
         Next ic
 
-        ' The cursor is restored only after both files have been read for every card and all card
-        ' calls are done.
+        Finally
+        ' The cursor is restored when loading ends, also when a read fails.
         Me.Cursor = OldCursor
+        End Try
 
     End Sub
 End Class
