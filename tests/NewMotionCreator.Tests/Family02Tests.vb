@@ -171,6 +171,19 @@ Public Class Family02Tests
         Assert.Equal(800.0, nmc_get("B_8102_start_ta_move", intChoiceAxisNo, 2))
     End Sub
 
+    ' An axis that 8102MC.ini holds no Home_mode or Speed_range for keeps the home mode of
+    ' 8102.ini and gets the speed range 100000.
+    <Fact>
+    Public Sub Operate02_KeysMissingFromMCFile()
+        WritePrivateProfileString("Axis1", "Home_mode", "3", WinDir & "\8102.ini")
+        WritePrivateProfileString("Axis1", "Home_mode", 0, WinDir & "\8102MC.ini")
+        WritePrivateProfileString("Axis1", "Speed_range", 0, WinDir & "\8102MC.ini")
+        Operate02a = Opens(New Operate02())
+        Assert.Equal(3.0, nmc_get("B_8102_set_home_config", 1, 2))
+        Raise(Operate02a, "Save_Config_Click", Operate02a, EventArgs.Empty)
+        Assert.Equal("100000", Ini("8102MC.ini", "Axis1", "Speed_range"))
+    End Sub
+
     ' The home and pulser setup dialogs send their mode to the card.
     <Fact>
     Public Sub HomeAndPulserDialogsApplyMode()
