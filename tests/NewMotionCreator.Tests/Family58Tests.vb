@@ -219,6 +219,15 @@ Public Class Family58Tests
         Assert.Equal("321", g.Distance.Text.Trim())
     End Sub
 
+    ' An axis that 8158MC.ini holds no Speed_range for gets the range 100000, which Save writes.
+    <Fact>
+    Public Sub Operate58_MissingSpeedRangeBecomes100000()
+        WritePrivateProfileString("Axis9", "Speed_range", 0, WinDir & "\8158MC.ini")
+        Dim f = OpenOperate()
+        Raise(f, "Save_Config_Click", f, EventArgs.Empty)
+        Assert.Equal("100000", Ini("8158MC.ini", "Axis9", "Speed_range"))
+    End Sub
+
     ' The speed profile and velocity windows open and close from their buttons.
     <Fact>
     Public Sub Operate58_SpeedProfileAndVelocityWindows()
