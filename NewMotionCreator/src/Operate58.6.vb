@@ -257,7 +257,9 @@ Partial Friend Class Operate58
 				If (e.buttonNo = 1) Then dir = 1 Else dir = -1
 				B_8158_home_search(intChoiceAxisNo, Single_axis_move_speed_min(intChoiceAxisNo), dir * System.Math.Abs(Single_axis_move_speed_max(intChoiceAxisNo)), Single_axis_move_time_acc(intChoiceAxisNo), CDbl(HomeMove58.DefInstance.Text3.Text))
 			End If
-			If (Single_axis_move_speed_max(intChoiceAxisNo) > 0) Then
+			If (Check1.CheckState <> 0) Then
+				move_direction(intChoiceAxisNo) = dir
+			ElseIf (Single_axis_move_speed_max(intChoiceAxisNo) > 0) Then
 				move_direction(intChoiceAxisNo) = 1
 			Else
 				move_direction(intChoiceAxisNo) = -1
@@ -268,6 +270,8 @@ Partial Friend Class Operate58
 			Velocity58.DefInstance.TopMost = True
 			DBoolean2.SetState(0, 0)
 			DBoolean2.SetState(1, 0)
+			DBoolean2go = False
+			DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
 		End If
 		DBoolean2go = False
 	End Sub
