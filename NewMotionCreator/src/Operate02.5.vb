@@ -129,6 +129,8 @@ Partial Friend Class Operate02
             MsgBox("Press 'Operation Mode' Button First")
             DBoolean2.SetState(0, 0)
             DBoolean2.SetState(1, 0)
+            DBoolean2go = False
+            DBoolean2_ButtonClick(DBoolean2, New AxBelbeLia._DDBooleanEvents_ButtonClickEvent(e.buttonNo, 0))
         Else
             Call Start_Move(e.buttonNo)
         End If
@@ -179,7 +181,7 @@ Partial Friend Class Operate02
                 Else
                     Para_OK = B_8102_home_search(ax, Single_axis_move_speed_min(ax), sign * System.Math.Abs(Single_axis_move_speed_max(ax)), Single_axis_move_time_acc(ax), CDbl(HomeMove02.DefInstance.Text3.Text))
                 End If
-                If (Single_axis_move_speed_max(ax) > 0) Then move_direction(ax) = 1 Else move_direction(ax) = -1
+                If (IIf(Check1.CheckState = 0, Single_axis_move_speed_max(ax), sign) > 0) Then move_direction(ax) = 1 Else move_direction(ax) = -1
         End Select
     End Sub
 
