@@ -86,6 +86,8 @@ Partial Friend Class Config02
         ' Soft-limit mode choices are greyed out while soft limits are off for this axis.
         If (Soft_Limit_enable(intChoiceAxisNo) = 0) Then
             grp_set_Soft_Limit_mode.Enabled = False
+        Else
+            grp_set_Soft_Limit_mode.Enabled = True
         End If
 
         ' These are cleared for the same reason as the ERC widths: a mode outside 0 to 5 shows no
