@@ -91,10 +91,12 @@ Partial Friend Class Config54
         set_Hardware_Limit_mode_1.Checked = Limit_mode(intChoiceAxisNo)
         set_Hardware_Limit_mode_0.Checked = Not CBool(Limit_mode(intChoiceAxisNo))
 
-        ' The soft limit mode group is disabled when soft limits are off. This method holds no
-        ' branch that enables it.
+        ' The soft limit mode group is disabled when soft limits are off and enabled when they
+        ' are on.
         If Soft_Limit_enable(intChoiceAxisNo) = 0 Then
             grp_set_Soft_Limit_mode.Enabled = False
+        Else
+            grp_set_Soft_Limit_mode.Enabled = True
         End If
 
         grp_sd_logic_1.Checked = sd_logic(intChoiceAxisNo)
