@@ -5,55 +5,61 @@ Partial Friend Class Config54
         ' Handlers go on only while DefInstance.IsInitializing is True; otherwise they return
         ' without touching the arrays or the card.
         If Not DefInstance.IsInitializing Then Exit Sub
-        ' An error from the card call jumps to the label and is swallowed, but the function code
-        ' already stored for the axis is kept.
+        ' An error from the card call jumps to the label, which shows it. PIN23 is set only after
+        ' the call succeeds.
         On Error GoTo Err_input_function0
-        PIN23(intChoiceAxisNo) = 0
         ' The call always sends both the function and the logic stored for the axis, so changing
         ' one re-sends the other.
-        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
+        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 0, gpio_logic(intChoiceAxisNo))
+        PIN23(intChoiceAxisNo) = 0
         Exit Sub
 Err_input_function0:
+        MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_1.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_input_function1
+        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 1, gpio_logic(intChoiceAxisNo))
         PIN23(intChoiceAxisNo) = 1
-        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 Err_input_function1:
+        MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_2.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_input_function2
+        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 2, gpio_logic(intChoiceAxisNo))
         PIN23(intChoiceAxisNo) = 2
-        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 Err_input_function2:
+        MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_3.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_input_function3
+        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 3, gpio_logic(intChoiceAxisNo))
         PIN23(intChoiceAxisNo) = 3
-        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 Err_input_function3:
+        MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_4.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_input_function4
+        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 4, gpio_logic(intChoiceAxisNo))
         PIN23(intChoiceAxisNo) = 4
-        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 Err_input_function4:
+        MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_5.CheckedChanged
         If Not DefInstance.IsInitializing Then Exit Sub
         On Error GoTo Err_input_function5
+        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 5, gpio_logic(intChoiceAxisNo))
         PIN23(intChoiceAxisNo) = 5
-        B_8154_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
         Exit Sub
 Err_input_function5:
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_gpio_logic_0.CheckedChanged
