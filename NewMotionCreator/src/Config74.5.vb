@@ -16,60 +16,66 @@ Partial Friend Class Config74
 		' Every handler in this form acts only while DefInstance.IsInitializing is True and does
 		' nothing otherwise.
 		If Not DefInstance.IsInitializing Then Exit Sub
-		' Any runtime error in the next two lines, such as an axis index beyond the arrays, ends
-		' the sub with no message.
+		' Any runtime error in the card call, such as an axis index beyond the arrays, is shown,
+		' and PIN23 is set only after the call succeeds.
 		On Error GoTo ErrorHandler
-		PIN23(intChoiceAxisNo) = 0
 		' The pin number sent equals the digit in the control name, 0 to 5.
-		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
+		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 0, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
+		PIN23(intChoiceAxisNo) = 0
 		
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_1.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo ErrorHandler
+		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 1, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 1
-		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_2.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo ErrorHandler
+		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 2, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 2
-		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_3.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo ErrorHandler
+		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 3, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 3
-		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_4.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo ErrorHandler
+		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 4, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 4
-		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_5.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
 		On Error GoTo ErrorHandler
+		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 5, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 5
-		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		
 		Exit Sub
 ErrorHandler: 
+		MsgBox(Err.Description)
     End Sub
     Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_gpio_logic_0.CheckedChanged
 		If Not DefInstance.IsInitializing Then Exit Sub
