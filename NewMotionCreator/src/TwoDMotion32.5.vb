@@ -136,6 +136,7 @@ Partial Friend Class TwoDMotion32
 		If OpMode = 2 Then
 			If hJogThread <> 0 Then
 				CloseHandle(hJogThread)
+				hJogThread = 0
 			End If
 			' Y+ uses the pair's second axis, as C_YB does for Y-.
 			axis_id = 4 * CInt(T_CardNo.Text) + 2 * Pair + 1
@@ -162,6 +163,7 @@ Partial Friend Class TwoDMotion32
 			Case System.Windows.Forms.Keys.X : Jog = 8
 			Case Else : Exit Sub
 		End Select
+		If hJogThread <> 0 Then CloseHandle(hJogThread)
 		hJogThread = CreateThread(0, 0, AddressOf JogThread32, 0, 0, hThreadID)
 	End Sub
 
