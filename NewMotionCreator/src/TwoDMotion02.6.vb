@@ -756,6 +756,7 @@ L0:
     Public Sub JogThread32()
         Dim Jog_speed, Jog_ori_speed, Jog_acc As Double
         Dim Is_Vmoving As Boolean
+        Dim Jog_step As Double
         Do
 
             DoEventsOnUIThread(Me)
@@ -765,12 +766,10 @@ L0:
                 JogStart = True
                 Is_Vmoving = False
                 ' Speeds, acceleration and step are reread on each outer pass, not while a key is
-                ' held. Empty or non-numeric text makes CDbl throw out of this method.
-                Jog_speed = CDbl(T_JogSVel.Text)
-                Jog_ori_speed = CDbl(T_JogMVel.Text)
-                Jog_acc = CDbl(T_JogTacc.Text)
+                ' held. Empty or non-numeric text skips jogging on that pass.
+                If Double.TryParse(T_JogSVel.Text, Jog_speed) And Double.TryParse(T_JogMVel.Text, Jog_ori_speed) And Double.TryParse(T_JogTacc.Text, Jog_acc) And Double.TryParse(T_Step.Text, Jog_step) Then
 
-                StepSize = CDbl(T_Step.Text)
+                StepSize = Jog_step
                 While (Jog <> 0)
                     If Jog < 5 Then
                         Select Case Jog
@@ -856,6 +855,7 @@ L0:
                     ' Sets the repeat period while a jog key stays active.
                     Threading.Thread.Sleep(200)
                 End While
+                End If
                 JogStart = False
             End If
             Threading.Thread.Sleep(100)
@@ -872,8 +872,8 @@ L0:
             DoEventsOnUIThread(Me)
 
             If bolInRWData = False Then
-                ' RunButton is cleared only on the failed checks below. After a successful start,
-                ' it is the next 100 ms pass, finding the axes busy, that clears it.
+                ' RunButton is cleared on the failed checks below and, after a successful start,
+                ' at err_exit, so each request starts at most one move.
                 If RunButton = True Then
 
                     InterStart = True
@@ -1023,8 +1023,9 @@ L0:
                     End If
 
 
-' Also reached after a successful start, so InterStart is cleared on every path.
+' Also reached after a successful start, so InterStart and RunButton are cleared on every path.
 err_exit:
+                    RunButton = False
                     InterStart = False
                 End If
             End If
