@@ -385,7 +385,7 @@ ErrorHandler:
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("DBoolean3")
+        If eventArgs.button = 2 Then frmHelp_txt("DBoolean3")
 
     End Sub
 
