@@ -316,10 +316,9 @@ vError:
     Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
 
         If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
-        ' The ActiveX event carries the button as a plain number. 2097152 is &H200000, the value
-        ' of MouseButtons.Right in Windows Forms, so this matches the right-button test used by
-        ' the other handlers.
-        If eventArgs.button = 2097152 Then
+        ' The ActiveX event carries the button as a plain number. 2 is its right button, so this
+        ' matches the right-button test used by the other handlers.
+        If eventArgs.button = 2 Then
             frmhelp_txt("DBoolean3")
         End If
 
