@@ -235,7 +235,7 @@ Err1:
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If e.button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("DBoolean3")
+        If e.button = 2 Then frmhelp_txt("DBoolean3")
     End Sub
 
     Private Sub Label15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
