@@ -112,7 +112,7 @@ Partial Friend Class Operate34
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If DefInstance.IsInitializing = False Then Exit Sub
 
-        If e.button = MouseButtons.Right Then frmhelp_txt("DBoolean3")
+        If e.button = 2 Then frmhelp_txt("DBoolean3")
     End Sub
     Private Sub Int_Occur_Lab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Int_Occur_Lab.MouseDown
         If DefInstance.IsInitializing = False Then Exit Sub
