@@ -66,6 +66,7 @@ Partial Friend Class Operate44
             If CARDS_PCI_8144_Status(lCardNo) Then
 
                 str_section = "Card" + CStr(lCardNo)
+                PCI_8144.B_8144_get_version(lCardNo, i_Ver, f_Ver, fw_Ver, drv_Ver)
                 SaveData = CStr(fw_Ver)
                 str_key = "FIRMWARE_Ver"
                 lRet = WritePrivateProfileString(str_section, str_key, SaveData, DesFile)
@@ -369,7 +370,7 @@ Move_Delay_err1:
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then
+        If eventArgs.button = 2 Then
             frmhelp_txt("DBoolean3")
         End If
 
