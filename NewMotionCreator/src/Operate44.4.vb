@@ -212,22 +212,22 @@ Partial Friend Class Operate44
 
     Private Sub DBoolean4_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean4.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("DBoolean4")
+        If eventArgs.button = 2 Then frmhelp_txt("DBoolean4")
     End Sub
 
     Private Sub DBoolean5_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean5.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("DBoolean5")
+        If eventArgs.button = 2 Then frmhelp_txt("DBoolean5")
     End Sub
 
     Private Sub DI_B_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DI_B.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("DI_B")
+        If eventArgs.button = 2 Then frmhelp_txt("DI_B")
     End Sub
 
     Private Sub DO_B_Set_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DO_B_Set.MouseDownEvent
         If Not DefInstance.IsInitializing Then Exit Sub
-        If eventArgs.button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("DO_B_Set")
+        If eventArgs.button = 2 Then frmhelp_txt("DO_B_Set")
     End Sub
 
     Private Sub Remain_Pulses_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Remain_Pulses.MouseDown
