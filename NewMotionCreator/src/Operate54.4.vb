@@ -322,7 +322,7 @@ NaNinput:
             Exit Sub
         End If
 
-        If e.button = System.Windows.Forms.MouseButtons.Right Then
+        If e.button = 2 Then
             frmhelp_txt("DBoolean3")
         End If
     End Sub
