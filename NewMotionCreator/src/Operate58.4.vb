@@ -273,10 +273,9 @@ e:
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If DefInstance.IsInitializing = False Then Exit Sub
 
-        ' The ActiveX control reports the button as a plain number; 2097152 is the value of
-        ' System.Windows.Forms.MouseButtons.Right, so this matches a right click like the other
-        ' help handlers.
-        If e.button = 2097152 Then
+        ' The ActiveX control reports the button as a plain number; 2 is its right button, so
+        ' this matches a right click like the other help handlers.
+        If e.button = 2 Then
             frmhelp_txt("DBoolean3")
         End If
 	End Sub
