@@ -224,7 +224,7 @@ Partial Friend Class Operate64
 	''' </summary>
 	Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
         If Not DefInstance.IsInitializing Then Return
-        If e.button = System.Windows.Forms.MouseButtons.Right Then
+        If e.button = 2 Then
             Call frmhelp_txt("DBoolean3")
         End If
 	End Sub
