@@ -172,6 +172,28 @@ Public Class Family64Tests
         Assert.Equal(750, CInt(f.Text5_1.Text))
     End Sub
 
+    ' Rule: a start with no operation mode, and Set Position with a position that is not a
+    ' number, are refused with a message; the screen stays usable.
+    <Fact>
+    Public Sub Operate64_StartWithoutModeAndBadPositionRefused()
+        Open("Functions\1-Axes Operate")
+        Dim f = Operate64a
+        Dim ax As Integer = intChoiceAxisNo
+        f.grp_Single_axis_move_repeat_mode_1.Checked = True
+        For i As Short = 0 To 4
+            f.DBoolean1.SetState(i, 0)
+        Next
+        Press(f, f.DBoolean2, "DBoolean2_ButtonClick", 1, 1)
+        Click(f, "Timer1_Tick")
+        Assert.Contains("Press 'Operation Mode' Button First", Messages)
+        Assert.True(f.Next_Card.Enabled)
+        Assert.True(f.Close_Renamed.Enabled)
+        Dim before As Double = nmc_get("B_8164_set_position", ax, 2)
+        f.Text6.Text = "12x"
+        Click(f, "Set_Position_Bn_Click")
+        Assert.Equal(before, nmc_get("B_8164_set_position", ax, 2))
+    End Sub
+
     ' Error-counter check on and off, velocity chart and speed profile windows.
     <Fact>
     Public Sub Operate64_ErrorCheck_VelocityChart_SpeedProfile()
