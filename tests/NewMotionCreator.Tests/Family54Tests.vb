@@ -370,6 +370,28 @@ Public Class Family54Tests
         Assert.StartsWith("Jog = 2 ", frmhelpa.TextBox1.Text)
     End Sub
 
+    ' Rule: a held Run button starts its move once, also when the move ends before the next poll.
+    <Fact>
+    Public Sub TwoDMotion54_HeldRunStartsOneMove()
+        TwoDMotion54a = Opens(New TwoDMotion54())
+        Dim f = TwoDMotion54a
+        f.O_Mode0.Checked = True                                     ' relative line
+        f.cbo_Operation_Mode.SelectedIndex = 1
+        f.Distance1.Text = "2000"
+        f.Distance2.Text = "1000"
+        Tick(f)
+        Dim x0 As Integer = CInt(f.T_CmdX.Text)
+        Raise(f, "DBoolean1_MouseDownEvent", f.DBoolean1, New _DDBooleanEvents_MouseDownEvent(1, 0, 0, 0))
+        Dim until As Date = Now.AddMilliseconds(600)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Raise(f, "DBoolean1_MouseUpEvent", f.DBoolean1, New _DDBooleanEvents_MouseUpEvent(1, 0, 0, 0))
+        Tick(f)
+        Assert.Equal(x0 + 2000, CInt(f.T_CmdX.Text))
+    End Sub
+
     ' The speed profile window shows the opener's speeds and times; closing it resets
     ' the opener's caption.
     <Fact>
