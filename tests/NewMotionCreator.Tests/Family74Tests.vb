@@ -217,6 +217,15 @@ Public Class Family74Tests
         Assert.Equal(800.0, nmc_get("B_8174_start_ta_move", 4, 2))
     End Sub
 
+    ' A right click on the Stop button shows its help, as on the other controls.
+    <Fact>
+    Public Sub Operate74_RightClickOnStopShowsItsHelp()
+        Operate74a = Opens(New Operate74())
+        frmhelpa.TextBox1.Text = ""
+        PressOn(Operate74a.DBoolean3, MouseButtons.Right)
+        Assert.Contains("B_8174_sd_stop", frmhelpa.TextBox1.Text)
+    End Sub
+
     ' Jog, line to a point, arc, home; the XY plot shows the path.
     <Fact>
     Public Sub TwoDMotion74_JogLineArcHome()
