@@ -116,7 +116,7 @@ Partial Friend Class twoaxisoperate34
                                 move_direction(intChoiceAxisNoa(Index)) = -1
                             End If
                         Else
-                            PCI_8134.start_t_move(intChoiceAxisNoa(Index), (OM_Distance(intChoiceAxisNoa(Index)) * 1), MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), (MP_Acceleration(intChoiceAxisNoa(Index))), (MP_Deceleration(intChoiceAxisNoa(Index))))
+                            PCI_8134.start_t_move(intChoiceAxisNoa(Index), (OM_Distance(intChoiceAxisNoa(Index)) * 1), MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), Abs(MP_Acceleration(intChoiceAxisNoa(Index))), Abs(MP_Deceleration(intChoiceAxisNoa(Index))))
                             If OM_Distance(intChoiceAxisNoa(Index)) > 0 Then
                                 move_direction(intChoiceAxisNoa(Index)) = 1
                             Else
@@ -218,7 +218,7 @@ Partial Friend Class twoaxisoperate34
                                 move_direction(intChoiceAxisNoa(Index)) = 1
                             End If
                         Else
-                            PCI_8134.start_t_move(intChoiceAxisNoa(Index), (OM_Distance(intChoiceAxisNoa(Index)) * -1), MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), (MP_Acceleration(intChoiceAxisNoa(Index))), (MP_Deceleration(intChoiceAxisNoa(Index))))
+                            PCI_8134.start_t_move(intChoiceAxisNoa(Index), (OM_Distance(intChoiceAxisNoa(Index)) * -1), MP_Start_vel(intChoiceAxisNoa(Index)), MP_Max_vel(intChoiceAxisNoa(Index)), Abs(MP_Acceleration(intChoiceAxisNoa(Index))), Abs(MP_Deceleration(intChoiceAxisNoa(Index))))
                             If OM_Distance(intChoiceAxisNoa(Index)) > 0 Then
                                 move_direction(intChoiceAxisNoa(Index)) = -1
                             Else
@@ -291,9 +291,9 @@ Partial Friend Class twoaxisoperate34
                     DChart1.PlotCharts(velcity_array, 2)
 
 
-                    PCI_8134.get_position(intChoiceAxisNo1, value)
+                    PCI_8134.get_command(intChoiceAxisNo1, value)
                     Command_Position_1.Text = Str(value)
-                    PCI_8134.get_position(intChoiceAxisNo2, value)
+                    PCI_8134.get_command(intChoiceAxisNo2, value)
                     Command_Position_2.Text = Str(value)
 
 
@@ -307,13 +307,15 @@ Partial Friend Class twoaxisoperate34
                             Frame6.Enabled = True
                             cmd_GO_UP_1.Enabled = True
                             cmd_GO_DOWN_1.Enabled = True
-                            Save_Config.Enabled = True
-                            Close_Renamed.Enabled = True
+                            If cmd_GO_UP_2.Enabled Then
+                                Save_Config.Enabled = True
+                                Close_Renamed.Enabled = True
+                            End If
                         End If
                     End If
 
                     ' Same as for the first panel, keyed on Frame8. Save_Config and Close_Renamed
-                    ' are shared, so a finished move on either axis enables them.
+                    ' are shared, so they come back only once neither axis moves.
                     If Repeat_Mode_OFF_2.Checked Then
                         If PCI_8134.motion_done(intChoiceAxisNo2) <> 0 And Frame8.Enabled = False Then
                             Next_Card_2.Enabled = True
@@ -321,8 +323,10 @@ Partial Friend Class twoaxisoperate34
                             Frame8.Enabled = True
                             cmd_GO_UP_2.Enabled = True
                             cmd_GO_DOWN_2.Enabled = True
-                            Save_Config.Enabled = True
-                            Close_Renamed.Enabled = True
+                            If cmd_GO_UP_1.Enabled Then
+                                Save_Config.Enabled = True
+                                Close_Renamed.Enabled = True
+                            End If
                         End If
                     End If
 
