@@ -155,10 +155,10 @@ Partial Friend Class twoaxisoperate58
         DChart1.PlotCharts(velcityarray, 2)
 
         ' Str puts a leading space before non-negative numbers, so 1500 shows as " 1500".
-        PCI_8158.B_8158_get_position(intChoiceAxisNo1, I)
+        PCI_8158.B_8158_get_command(intChoiceAxisNo1, I)
         Command_Position_1.Text = Str(I)
 
-        PCI_8158.B_8158_get_position(intChoiceAxisNo2, I)
+        PCI_8158.B_8158_get_command(intChoiceAxisNo2, I)
         Command_Position_2.Text = Str(I)
 
 
@@ -174,10 +174,12 @@ Partial Friend Class twoaxisoperate58
             Frame6.Enabled = True
             cmd_GO_UP_1.Enabled = True
             cmd_GO_DOWN_1.Enabled = True
-            ' Save_Config and Close_Renamed are shared by all four slots. The first slot that
-            ' finishes enables them, even if another slot is still moving.
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            ' Save_Config and Close_Renamed are shared by both slots, so they come back only once
+            ' neither slot moves.
+            If Frame8.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
 
         If Repeat_Mode_OFF_2.Checked = True And PCI_8158.B_8158_motion_done(intChoiceAxisNo2) = 0 And Frame8.Enabled = False Then
@@ -186,8 +188,10 @@ Partial Friend Class twoaxisoperate58
             Frame8.Enabled = True
             cmd_GO_UP_2.Enabled = True
             cmd_GO_DOWN_2.Enabled = True
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            If Frame6.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
         ' Clear the guard so the next tick can run.
         timer1go = False
@@ -437,8 +441,10 @@ err_Timer1_Tick:
 		Frame6.Enabled = True
 		cmd_GO_UP_1.Enabled = True
 		cmd_GO_DOWN_1.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame8.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
 	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
@@ -480,8 +486,10 @@ err_Timer1_Tick:
 		Frame8.Enabled = True
 		cmd_GO_UP_2.Enabled = True
 		cmd_GO_DOWN_2.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
@@ -899,12 +907,11 @@ MsgBoxErr:
                                     End If
                                     ' A profile other than 0 or 1 leaves in_move at 3 and starts
                                     ' nothing, so the loop keeps polling without moving the axis.
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
                                         ' State and target are switched before the start call. The
                                         ' next pass then waits for another 0 from
                                         ' B_8158_motion_done before any dwell.
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         ' The target is compared with the value from
                                         ' B_8158_get_position read right after the start call. For
@@ -917,9 +924,8 @@ MsgBoxErr:
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         ' S-curve variant of the stroke to abs1. It takes the
                                         ' extra s_vsacc and s_vsdec values and otherwise follows
                                         ' the same state rules.
@@ -941,9 +947,8 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -952,9 +957,8 @@ MsgBoxErr:
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sa_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -982,9 +986,8 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         ' A relative stroke moves by position_rel from wherever
                                         ' the axis stands. The outbound and return strokes cancel,
                                         ' so the axis swings about its start point.
@@ -998,9 +1001,8 @@ MsgBoxErr:
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = 1
@@ -1017,9 +1019,8 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         ' The return stroke uses the negated distance. If rel were
                                         ' not negated, the axis would keep walking in one
                                         ' direction.
@@ -1031,9 +1032,8 @@ MsgBoxErr:
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = 1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = -1
@@ -1061,9 +1061,8 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -1072,9 +1071,8 @@ MsgBoxErr:
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_sa_move(intChoiceAxisNoa(i), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -1093,9 +1091,8 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -1104,9 +1101,8 @@ MsgBoxErr:
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sa_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -1133,18 +1129,16 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_tr_move(intChoiceAxisNoa(i), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = 1
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = 1
@@ -1161,18 +1155,16 @@ MsgBoxErr:
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_tr_move(intChoiceAxisNoa(i), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = 1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = -1
