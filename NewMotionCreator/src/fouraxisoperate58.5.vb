@@ -180,16 +180,16 @@ Partial Friend Class fouraxisoperate58
         DChart1.PlotCharts(velcityarray, 4)
 
         ' Str puts a leading space before non-negative numbers, so 1500 shows as " 1500".
-        PCI_8158.B_8158_get_position(intChoiceAxisNo1, I)
+        PCI_8158.B_8158_get_command(intChoiceAxisNo1, I)
         Command_Position_1.Text = Str(I)
 
-        PCI_8158.B_8158_get_position(intChoiceAxisNo2, I)
+        PCI_8158.B_8158_get_command(intChoiceAxisNo2, I)
         Command_Position_2.Text = Str(I)
 
-        PCI_8158.B_8158_get_position(intChoiceAxisNo3, I)
+        PCI_8158.B_8158_get_command(intChoiceAxisNo3, I)
         Command_Position_3.Text = Str(I)
 
-        PCI_8158.B_8158_get_position(intChoiceAxisNo4, I)
+        PCI_8158.B_8158_get_command(intChoiceAxisNo4, I)
         Command_Position_4.Text = Str(I)
 
 
@@ -203,10 +203,12 @@ Partial Friend Class fouraxisoperate58
             Frame6.Enabled = True
             cmd_GO_UP_1.Enabled = True
             cmd_GO_DOWN_1.Enabled = True
-            ' Save_Config and Close_Renamed are shared by all four slots. The first slot that
-            ' finishes enables them, even if another slot is still moving.
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            ' Save_Config and Close_Renamed are shared by all four slots, so they come back only
+            ' once no slot moves.
+            If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
 
         If Repeat_Mode_OFF_2.Checked = True And PCI_8158.B_8158_motion_done(intChoiceAxisNo2) = 0 And Frame8.Enabled = False Then
@@ -215,8 +217,10 @@ Partial Friend Class fouraxisoperate58
             Frame8.Enabled = True
             cmd_GO_UP_2.Enabled = True
             cmd_GO_DOWN_2.Enabled = True
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
         If Repeat_Mode_OFF_3.Checked = True And PCI_8158.B_8158_motion_done(intChoiceAxisNo3) = 0 And Frame10.Enabled = False Then
             Next_Card_3.Enabled = True
@@ -224,8 +228,10 @@ Partial Friend Class fouraxisoperate58
             Frame10.Enabled = True
             cmd_GO_UP_3.Enabled = True
             cmd_GO_DOWN_3.Enabled = True
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
         If Repeat_Mode_OFF_4.Checked = True And PCI_8158.B_8158_motion_done(intChoiceAxisNo4) = 0 And Frame12.Enabled = False Then
             Next_Card_4.Enabled = True
@@ -233,8 +239,10 @@ Partial Friend Class fouraxisoperate58
             Frame12.Enabled = True
             cmd_GO_UP_4.Enabled = True
             cmd_GO_DOWN_4.Enabled = True
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
         ' Clear the guard so the next tick can run.
         timer1go = False
