@@ -60,9 +60,8 @@ clockwise_single_repeat_0:
 					End If
 					' cw is flipped and in_move set to 1 before the start call, so the next pass
 					' waits on motion_done instead of starting a second move.
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_ta_move(intChoiceAxisNoa(y), Single_axis_move_position_abs1(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -76,9 +75,8 @@ clockwise_single_repeat_0:
 						Else
 							move_direction(intChoiceAxisNoa(y)) = -1
 						End If
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sa_move(intChoiceAxisNoa(y), Single_axis_move_position_abs1(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -102,9 +100,8 @@ clockwise_single_repeat_0:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_ta_move(intChoiceAxisNoa(y), Single_axis_move_position_abs2(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -115,9 +112,8 @@ clockwise_single_repeat_0:
 						Else
 							move_direction(intChoiceAxisNoa(y)) = -1
 						End If
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sa_move(intChoiceAxisNoa(y), Single_axis_move_position_abs2(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -155,9 +151,8 @@ Counter_clockwise_single_repeat_0:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_tr_move(intChoiceAxisNoa(y), Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						' Direction comes from the sign of rel, not from positions. A rel of 0
 						' records -1 here.
@@ -167,9 +162,8 @@ Counter_clockwise_single_repeat_0:
 							move_direction(intChoiceAxisNoa(y)) = -1
 						End If
 						
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sr_move(intChoiceAxisNoa(y), Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						If Single_axis_move_position_rel(intChoiceAxisNoa(y)) > 0 Then
 							move_direction(intChoiceAxisNoa(y)) = 1
@@ -187,9 +181,8 @@ Counter_clockwise_single_repeat_0:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						' The step is negated, so the recorded direction is the opposite of the
 						' sign of rel. A rel of 0 records 1 here.
 						PCI_8154.B_8154_start_tr_move(intChoiceAxisNoa(y), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
@@ -199,9 +192,8 @@ Counter_clockwise_single_repeat_0:
 							move_direction(intChoiceAxisNoa(y)) = 1
 						End If
 						
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sr_move(intChoiceAxisNoa(y), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						If Single_axis_move_position_rel(intChoiceAxisNoa(y)) > 0 Then
 							move_direction(intChoiceAxisNoa(y)) = -1
@@ -239,9 +231,8 @@ Counter_clockwise_single_repeat0:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_ta_move(intChoiceAxisNoa(y), Single_axis_move_position_abs1(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -252,9 +243,8 @@ Counter_clockwise_single_repeat0:
 						Else
 							move_direction(intChoiceAxisNoa(y)) = -1
 						End If
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sa_move(intChoiceAxisNoa(y), Single_axis_move_position_abs1(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -275,9 +265,8 @@ Counter_clockwise_single_repeat0:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_ta_move(intChoiceAxisNoa(y), Single_axis_move_position_abs2(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -288,9 +277,8 @@ Counter_clockwise_single_repeat0:
 						Else
 							move_direction(intChoiceAxisNoa(y)) = -1
 						End If
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sa_move(intChoiceAxisNoa(y), Single_axis_move_position_abs2(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						Dim temp_position_old As Double
 						Dim temp_position_new As Double
@@ -326,18 +314,16 @@ Counter_clockwise_single_repeat1:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_tr_move(intChoiceAxisNoa(y), Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						If Single_axis_move_position_rel(intChoiceAxisNoa(y)) > 0 Then
 							move_direction(intChoiceAxisNoa(y)) = 1
 						Else
 							move_direction(intChoiceAxisNoa(y)) = -1
 						End If
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 1
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sr_move(intChoiceAxisNoa(y), Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						If Single_axis_move_position_rel(intChoiceAxisNoa(y)) > 0 Then
 							move_direction(intChoiceAxisNoa(y)) = 1
@@ -355,9 +341,8 @@ Counter_clockwise_single_repeat1:
 					ElseIf in_move(y) = 1 And Single_axis_move_delay(intChoiceAxisNoa(y)) = 0 Then
 						in_move(y) = 3
 					End If
-					If in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 Then
+					If Single_axis_move_profile(intChoiceAxisNoa(y)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_tr_move(intChoiceAxisNoa(y), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)))
 						If Single_axis_move_position_rel(intChoiceAxisNoa(y)) > 0 Then
 							move_direction(intChoiceAxisNoa(y)) = -1
@@ -365,9 +350,8 @@ Counter_clockwise_single_repeat1:
 							move_direction(intChoiceAxisNoa(y)) = 1
 						End If
 						
-					ElseIf in_move(y) = 3 And Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 Then
+					ElseIf Single_axis_move_profile(intChoiceAxisNoa(y)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(y), 1, 3) = 3 Then
 						cw = 2
-						in_move(y) = 1
 						PCI_8154.B_8154_start_sr_move(intChoiceAxisNoa(y), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(y)), Single_axis_move_speed_min(intChoiceAxisNoa(y)), Single_axis_move_speed_max(intChoiceAxisNoa(y)), Single_axis_move_time_acc(intChoiceAxisNoa(y)), Single_axis_move_time_dec(intChoiceAxisNoa(y)), Single_axis_move_s_vsacc(intChoiceAxisNoa(y)), Single_axis_move_s_vsdec(intChoiceAxisNoa(y)))
 						If Single_axis_move_position_rel(intChoiceAxisNoa(y)) > 0 Then
 							move_direction(intChoiceAxisNoa(y)) = -1
