@@ -71,11 +71,10 @@ Partial Friend Class fouraxisoperate58
 									' the extra s_vsacc and s_vsdec values. Any other profile
 									' leaves in_move at 3 with nothing started, so the loop polls
 									' without moving.
-									If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+									If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 1
 										' in_move is set back to 1 before the card call, so one
 										' finished leg starts exactly one new leg.
-										in_move(axis_index) = 1
 										B_8158_start_ta_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs1(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 										' Direction is read after the start. Target 1000 from
 										' position 0 gives 1, and target 0 from position 1000
@@ -87,9 +86,8 @@ Partial Friend Class fouraxisoperate58
 										Else
 											move_direction(intChoiceAxisNoa(axis_index)) = - 1
 										End If
-									ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 1
-										in_move(axis_index) = 1
 										B_8158_start_sa_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs1(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 										B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 										B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -110,9 +108,8 @@ Partial Friend Class fouraxisoperate58
 									ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 										in_move(axis_index) = 3
 									End If
-									If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+									If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 2
-										in_move(axis_index) = 1
 										B_8158_start_ta_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs2(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 										B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 										B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -121,9 +118,8 @@ Partial Friend Class fouraxisoperate58
 										Else
 											move_direction(intChoiceAxisNoa(axis_index)) = - 1
 										End If
-									ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 2
-										in_move(axis_index) = 1
 										B_8158_start_sa_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs2(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 										B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 										B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -151,9 +147,8 @@ Partial Friend Class fouraxisoperate58
 									ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 										in_move(axis_index) = 3
 									End If
-									If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+									If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 1
-										in_move(axis_index) = 1
 										B_8158_start_tr_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 										' Relative legs take their direction from the sign of the
 										' distance. A distance of 0 gives -1.
@@ -162,9 +157,8 @@ Partial Friend Class fouraxisoperate58
 										Else
 											move_direction(intChoiceAxisNoa(axis_index)) = - 1
 										End If
-									ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 1
-										in_move(axis_index) = 1
 										B_8158_start_sr_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 										If Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)) > 0 Then
 											move_direction(intChoiceAxisNoa(axis_index)) = 1
@@ -183,9 +177,8 @@ Partial Friend Class fouraxisoperate58
 									ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 										in_move(axis_index) = 3
 									End If
-									If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+									If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 2
-										in_move(axis_index) = 1
 										' The return leg negates the distance, so rel = 500 runs
 										' +500 and then -500, and the axis ends each cycle where
 										' it began. move_direction is inverted to match.
@@ -195,9 +188,8 @@ Partial Friend Class fouraxisoperate58
 										Else
 											move_direction(intChoiceAxisNoa(axis_index)) = 1
 										End If
-									ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 										cp = 2
-										in_move(axis_index) = 1
 										B_8158_start_sr_move(CShort(intChoiceAxisNoa(axis_index)), (- 1 * Single_axis_move_position_rel(intChoiceAxisNoa(axis_index))), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 										If Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)) > 0 Then
 											move_direction(intChoiceAxisNoa(axis_index)) = - 1
@@ -226,9 +218,8 @@ Partial Friend Class fouraxisoperate58
 								ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 									in_move(axis_index) = 3
 								End If
-								If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+								If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 1
-									in_move(axis_index) = 1
 									B_8158_start_ta_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs1(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 									B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 									B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -237,9 +228,8 @@ Partial Friend Class fouraxisoperate58
 									Else
 										move_direction(intChoiceAxisNoa(axis_index)) = - 1
 									End If
-								ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 1
-									in_move(axis_index) = 1
 									B_8158_start_sa_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs1(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 									B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 									B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -260,9 +250,8 @@ Partial Friend Class fouraxisoperate58
 								ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 									in_move(axis_index) = 3
 								End If
-								If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+								If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 2
-									in_move(axis_index) = 1
 									B_8158_start_ta_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs2(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 									B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 									B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -271,9 +260,8 @@ Partial Friend Class fouraxisoperate58
 									Else
 										move_direction(intChoiceAxisNoa(axis_index)) = - 1
 									End If
-								ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 2
-									in_move(axis_index) = 1
 									B_8158_start_sa_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_abs2(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 									B_8158_get_target_pos(CShort(intChoiceAxisNoa(axis_index)), p)
 									B_8158_get_position(CShort(intChoiceAxisNoa(axis_index)), k)
@@ -303,18 +291,16 @@ Partial Friend Class fouraxisoperate58
 								ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 									in_move(axis_index) = 3
 								End If
-								If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+								If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 1
-									in_move(axis_index) = 1
 									B_8158_start_tr_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)) > 0 Then
 										move_direction(intChoiceAxisNoa(axis_index)) = 1
 									Else
 										move_direction(intChoiceAxisNoa(axis_index)) = - 1
 									End If
-								ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 1
-									in_move(axis_index) = 1
 									B_8158_start_sr_move(CShort(intChoiceAxisNoa(axis_index)), Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)) > 0 Then
 										move_direction(intChoiceAxisNoa(axis_index)) = 1
@@ -333,18 +319,16 @@ Partial Friend Class fouraxisoperate58
 								ElseIf in_move(axis_index) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis_index)) = 0 Then 
 									in_move(axis_index) = 3
 								End If
-								If in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 Then 
+								If Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 2
-									in_move(axis_index) = 1
 									B_8158_start_tr_move(CShort(intChoiceAxisNoa(axis_index)), (- 1 * Single_axis_move_position_rel(intChoiceAxisNoa(axis_index))), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)) > 0 Then
 										move_direction(intChoiceAxisNoa(axis_index)) = - 1
 									Else
 										move_direction(intChoiceAxisNoa(axis_index)) = 1
 									End If
-								ElseIf in_move(axis_index) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis_index)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis_index), 1, 3) = 3 Then 
 									cp = 2
-									in_move(axis_index) = 1
 									B_8158_start_sr_move(CShort(intChoiceAxisNoa(axis_index)), (- 1 * Single_axis_move_position_rel(intChoiceAxisNoa(axis_index))), Single_axis_move_speed_min(intChoiceAxisNoa(axis_index)), Single_axis_move_speed_max(intChoiceAxisNoa(axis_index)), Single_axis_move_time_acc(intChoiceAxisNoa(axis_index)), Single_axis_move_time_dec(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis_index)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis_index)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(axis_index)) > 0 Then
 										move_direction(intChoiceAxisNoa(axis_index)) = - 1
