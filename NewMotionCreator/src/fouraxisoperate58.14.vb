@@ -80,12 +80,11 @@ Partial Friend Class fouraxisoperate58
                                     End If
                                     ' A profile other than 0 or 1 leaves in_move at 3 and starts
                                     ' nothing, so the loop keeps polling without moving the axis.
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
                                         ' State and target are switched before the start call. The
                                         ' next pass then waits for another 0 from
                                         ' B_8158_motion_done before any dwell.
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         ' The target is compared with the value from
                                         ' B_8158_get_position read right after the start call. For
@@ -98,9 +97,8 @@ Partial Friend Class fouraxisoperate58
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         ' S-curve variant of the stroke to abs1. It takes the
                                         ' extra s_vsacc and s_vsdec values and otherwise follows
                                         ' the same state rules.
@@ -122,9 +120,8 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -133,9 +130,8 @@ Partial Friend Class fouraxisoperate58
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sa_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -163,9 +159,8 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         ' A relative stroke moves by position_rel from wherever
                                         ' the axis stands. The outbound and return strokes cancel,
                                         ' so the axis swings about its start point.
@@ -179,9 +174,8 @@ Partial Friend Class fouraxisoperate58
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = 1
@@ -198,9 +192,8 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         ' The return stroke uses the negated distance. If rel were
                                         ' not negated, the axis would keep walking in one
                                         ' direction.
@@ -212,9 +205,8 @@ Partial Friend Class fouraxisoperate58
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = 1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = -1
@@ -242,9 +234,8 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -253,9 +244,8 @@ Partial Friend Class fouraxisoperate58
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_sa_move(intChoiceAxisNoa(i), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -274,9 +264,8 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_ta_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -285,9 +274,8 @@ Partial Friend Class fouraxisoperate58
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sa_move(intChoiceAxisNoa(i), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         B_8158_get_target_pos(intChoiceAxisNoa(i), pos_count)
                                         B_8158_get_position(intChoiceAxisNoa(i), vel_count)
@@ -314,18 +302,16 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_tr_move(intChoiceAxisNoa(i), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = 1
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 1
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = 1
@@ -342,18 +328,16 @@ Partial Friend Class fouraxisoperate58
                                     ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then
                                         in_move(i) = 3
                                     End If
-                                    If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_tr_move(intChoiceAxisNoa(i), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = -1
                                         Else
                                             move_direction(intChoiceAxisNoa(i)) = 1
                                         End If
-                                    ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
                                         con_cou = 2
-                                        in_move(i) = 1
                                         B_8158_start_sr_move(intChoiceAxisNoa(i), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
                                             move_direction(intChoiceAxisNoa(i)) = -1
