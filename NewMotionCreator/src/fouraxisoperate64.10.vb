@@ -79,11 +79,10 @@ Partial Friend Class fouraxisoperate64
 									' cd flips before the move call, so the following leg targets
 									' the other end. Profile 0 uses the ta call, and profile 1
 									' uses the sa call with the extra S-curve values.
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										' Going back to 1 means the next completion runs the dwell
-										' again before the opposite leg.
-										in_move(i) = 1
+										' in_move went back to 1 in the test above, so the next
+										' completion runs the dwell again before the opposite leg.
 										PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs1(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -103,9 +102,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = -1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs1(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -134,9 +132,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs2(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -152,9 +149,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = -1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs2(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -192,9 +188,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -211,9 +206,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = -1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -239,9 +233,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										' The return leg moves by the negated distance. With a
 										' distance of 500 the axis goes +500 then -500 and ends
 										' where it began.
@@ -260,9 +253,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = 1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), _
 											-1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -304,9 +296,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs1(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -323,9 +314,8 @@ Partial Friend Class fouraxisoperate64
 										End If
 
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs1(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -355,9 +345,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs2(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -373,9 +362,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = -1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_abs2(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -415,9 +403,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -431,9 +418,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = -1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 1
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), _
 											Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -459,9 +445,8 @@ Partial Friend Class fouraxisoperate64
 										in_move(i) = 3
 									End If
 
-									If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+									If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), _
 											-1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
@@ -475,9 +460,8 @@ Partial Friend Class fouraxisoperate64
 											move_direction(intChoiceAxisNoa(i)) = 1
 										End If
 
-									ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then
+									ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 										cd = 2
-										in_move(i) = 1
 										PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), _
 											-1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), _
 											Single_axis_move_speed_min(intChoiceAxisNoa(i)), _
