@@ -68,12 +68,11 @@ Partial Friend Class fouraxisoperate64
                                     ' If in_move was already 3 on entry, the first leg starts with
                                     ' no dwell. A profile value other than 0 or 1 starts nothing
                                     ' and leaves in_move at 3.
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         ' The direction flag and in_move = 1 are set before the
                                         ' move starts, so later polls wait for this leg and then
                                         ' take the other branch.
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         ' Direction comes from target against current position,
                                         ' read right after the start call. When the axis already
@@ -85,9 +84,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -108,9 +106,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -119,9 +116,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -149,9 +145,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         ' Direction follows the sign of rel. A rel of 0 gives -1
@@ -161,9 +156,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -183,9 +177,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         ' The return leg negates rel, and the direction flag is
                                         ' inverted to match. A rel of 0 gives +1 here.
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
@@ -195,9 +188,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = 1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -228,9 +220,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -239,9 +230,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -262,9 +252,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -273,9 +262,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -303,9 +291,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -313,9 +300,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -335,9 +321,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -345,9 +330,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = 1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
