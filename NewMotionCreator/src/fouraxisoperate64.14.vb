@@ -30,9 +30,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -41,9 +40,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -64,9 +62,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -75,9 +72,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -104,9 +100,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -114,9 +109,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -136,9 +130,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -146,9 +139,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = 1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -176,9 +168,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -187,9 +178,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs1(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -210,9 +200,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -221,9 +210,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(axis), Single_axis_move_position_abs2(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
                                         Call PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(axis), p1)
                                         Call PCI_8164.B_8164_get_position(intChoiceAxisNoa(axis), p0)
@@ -250,9 +238,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -260,9 +247,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = -1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 1
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -282,9 +268,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(axis) = 1 And Single_axis_move_delay(intChoiceAxisNoa(axis)) = 0 Then
                                         in_move(axis) = 3
                                     End If
-                                    If in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(axis)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
@@ -292,9 +277,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(axis)) = 1
                                         End If
-                                    ElseIf in_move(axis) = 3 And Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(axis)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(axis), 1, 3) = 3 Then
                                         enablereverse_buttonend = 2
-                                        in_move(axis) = 1
                                         Call PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(axis), (-1) * Single_axis_move_position_rel(intChoiceAxisNoa(axis)), Single_axis_move_speed_min(intChoiceAxisNoa(axis)), Single_axis_move_speed_max(intChoiceAxisNoa(axis)), Single_axis_move_time_acc(intChoiceAxisNoa(axis)), Single_axis_move_time_dec(intChoiceAxisNoa(axis)), Single_axis_move_s_vsacc(intChoiceAxisNoa(axis)), Single_axis_move_s_vsdec(intChoiceAxisNoa(axis)))
 
                                         If (Single_axis_move_position_rel(intChoiceAxisNoa(axis)) > 0) Then
