@@ -69,9 +69,8 @@ Partial Friend Class fouraxisoperate64
                                     ' cc is switched and in_move is set to 1 before the move
                                     ' starts. This way the next pass waits for this move and then
                                     ' takes the other leg.
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs1(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)))
                                         ' The direction of an absolute move depends on where the
                                         ' axis starts, so target and position are read just after
@@ -85,9 +84,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs1(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -110,9 +108,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs2(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -121,9 +118,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs2(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -154,9 +150,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         ' Forward leg. For example, with rel = 100 the axis moves
                                         ' +100 and direction is 1; with rel = -50 it moves -50 and
                                         ' direction is -1.
@@ -168,9 +163,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(ii0), Single_axis_move_position_rel(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(ii0)) > 0 Then
                                             move_direction(intChoiceAxisNoa(ii0)) = 1
@@ -189,9 +183,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         ' Return leg. The distance is negated, so rel = 100 gives
                                         ' a -100 move that brings the axis back to where the
                                         ' forward leg began.
@@ -203,9 +196,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = 1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(ii0), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(ii0)) > 0 Then
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
@@ -236,9 +228,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs1(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -247,9 +238,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs1(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -270,9 +260,8 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_ta_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs2(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -281,9 +270,8 @@ Partial Friend Class fouraxisoperate64
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sa_move(intChoiceAxisNoa(ii0), Single_axis_move_position_abs2(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         PCI_8164.B_8164_get_target_pos(intChoiceAxisNoa(ii0), m_TargetPosition)
                                         PCI_8164.B_8164_get_position(intChoiceAxisNoa(ii0), m_CurrPosition)
@@ -314,18 +302,16 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(ii0), Single_axis_move_position_rel(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(ii0)) > 0 Then
                                             move_direction(intChoiceAxisNoa(ii0)) = 1
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 1
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(ii0), Single_axis_move_position_rel(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(ii0)) > 0 Then
                                             move_direction(intChoiceAxisNoa(ii0)) = 1
@@ -344,18 +330,16 @@ Partial Friend Class fouraxisoperate64
                                     ElseIf in_move(ii0) = 1 And Single_axis_move_delay(intChoiceAxisNoa(ii0)) = 0 Then
                                         in_move(ii0) = 3
                                     End If
-                                    If in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 Then
+                                    If Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_tr_move(intChoiceAxisNoa(ii0), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(ii0)) > 0 Then
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
                                         Else
                                             move_direction(intChoiceAxisNoa(ii0)) = 1
                                         End If
-                                    ElseIf in_move(ii0) = 3 And Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 Then
+                                    ElseIf Single_axis_move_profile(intChoiceAxisNoa(ii0)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(ii0), 1, 3) = 3 Then
                                         cc = 2
-                                        in_move(ii0) = 1
                                         PCI_8164.B_8164_start_sr_move(intChoiceAxisNoa(ii0), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(ii0)), Single_axis_move_speed_min(intChoiceAxisNoa(ii0)), Single_axis_move_speed_max(intChoiceAxisNoa(ii0)), Single_axis_move_time_acc(intChoiceAxisNoa(ii0)), Single_axis_move_time_dec(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsacc(intChoiceAxisNoa(ii0)), Single_axis_move_s_vsdec(intChoiceAxisNoa(ii0)))
                                         If Single_axis_move_position_rel(intChoiceAxisNoa(ii0)) > 0 Then
                                             move_direction(intChoiceAxisNoa(ii0)) = -1
