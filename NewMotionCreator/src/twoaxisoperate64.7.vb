@@ -74,11 +74,10 @@ Partial Friend Class twoaxisoperate64
 								' Profile 0 issues a trapezoid move and profile 1 an S-curve move.
 								' Any other value leaves in_move at 3, so no move is issued and
 								' the loop keeps polling.
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									' Flip to the other end before issuing the move, so the next
 									' completed move goes back toward the opposite target.
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									' Target and current position are read right after the move
 									' starts, and their difference gives the direction. With abs1
@@ -91,9 +90,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -115,9 +113,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -126,9 +123,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -158,9 +154,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									' For relative moves the direction comes from the sign of the
 									' distance alone. A distance of 0 records -1.
@@ -169,9 +164,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
@@ -191,9 +185,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									' The return leg moves by the negated distance. With rel = 50
 									' the axis goes +50 and then -50, so it stays between its
 									' start point and start + 50.
@@ -205,9 +198,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = 1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
@@ -240,9 +232,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -251,9 +242,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -275,9 +265,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -286,9 +275,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -319,18 +307,16 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
@@ -350,18 +336,16 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
 									Else
 										move_direction(intChoiceAxisNoa(i)) = 1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
