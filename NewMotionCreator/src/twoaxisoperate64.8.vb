@@ -36,9 +36,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -47,9 +46,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -71,9 +69,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -82,9 +79,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -113,18 +109,16 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
@@ -144,18 +138,16 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
 									Else
 										move_direction(intChoiceAxisNoa(i)) = 1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
@@ -185,9 +177,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -196,9 +187,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs1(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -220,9 +210,8 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_ta_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -231,9 +220,8 @@ Partial Friend Class twoaxisoperate64
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sa_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_abs2(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									PCI_8164.B_8164_get_target_pos(CShort(intChoiceAxisNoa(i)), a_cmd_position)
 									PCI_8164.B_8164_get_position(CShort(intChoiceAxisNoa(i)), curr_pos_d)
@@ -261,18 +249,16 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
 									Else
 										move_direction(intChoiceAxisNoa(i)) = -1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 1
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = 1
@@ -292,18 +278,16 @@ Partial Friend Class twoaxisoperate64
 								ElseIf in_move(i) = 1 And Single_axis_move_delay(intChoiceAxisNoa(i)) = 0 Then 
 									in_move(i) = 3
 								End If
-								If in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 Then
+								If Single_axis_move_profile(intChoiceAxisNoa(i)) = 0 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_tr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
 									Else
 										move_direction(intChoiceAxisNoa(i)) = 1
 									End If
-								ElseIf in_move(i) = 3 And Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 Then 
+								ElseIf Single_axis_move_profile(intChoiceAxisNoa(i)) = 1 AndAlso System.Threading.Interlocked.CompareExchange(in_move(i), 1, 3) = 3 Then 
 									profile_type = 2
-									in_move(i) = 1
 									PCI_8164.B_8164_start_sr_move(CShort(intChoiceAxisNoa(i)), -1 * Single_axis_move_position_rel(intChoiceAxisNoa(i)), Single_axis_move_speed_min(intChoiceAxisNoa(i)), Single_axis_move_speed_max(intChoiceAxisNoa(i)), Single_axis_move_time_acc(intChoiceAxisNoa(i)), Single_axis_move_time_dec(intChoiceAxisNoa(i)), Single_axis_move_s_vsacc(intChoiceAxisNoa(i)), Single_axis_move_s_vsdec(intChoiceAxisNoa(i)))
 									If Single_axis_move_position_rel(intChoiceAxisNoa(i)) > 0 Then
 										move_direction(intChoiceAxisNoa(i)) = -1
