@@ -8,7 +8,6 @@ Partial Friend Class fouraxisoperate64
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 
         Dim status As Integer
-        Dim temp As Integer
         Dim pulse As Integer
         Dim Current_Vel As Double
 
@@ -42,9 +41,7 @@ Partial Friend Class fouraxisoperate64
             DBoolean5.SetState(5, status And &H10)
             DBoolean5.SetState(1, status And &H100)
             DBoolean5.SetState(0, status And &H200)
-            If temp > 1 Then
-                DBoolean5.SetState(4, status And &H800)
-            End If
+            DBoolean5.SetState(4, status And &H800)
             DBoolean5.SetState(9, status And &H1000)
 
             ' The same status variable and the same bit-to-lamp mapping are reused for each of the
@@ -56,9 +53,7 @@ Partial Friend Class fouraxisoperate64
             DBoolean8.SetState(5, status And &H10)
             DBoolean8.SetState(1, status And &H100)
             DBoolean8.SetState(0, status And &H200)
-            If temp > 1 Then
-                DBoolean8.SetState(4, status And &H800)
-            End If
+            DBoolean8.SetState(4, status And &H800)
             DBoolean8.SetState(9, status And &H1000)
 
             B_8164_get_io_status(intChoiceAxisNo3, status)
@@ -68,9 +63,7 @@ Partial Friend Class fouraxisoperate64
             DBoolean9.SetState(5, status And &H10)
             DBoolean9.SetState(1, status And &H100)
             DBoolean9.SetState(0, status And &H200)
-            If temp > 1 Then
-                DBoolean9.SetState(4, status And &H800)
-            End If
+            DBoolean9.SetState(4, status And &H800)
             DBoolean9.SetState(9, status And &H1000)
 
             B_8164_get_io_status(intChoiceAxisNo4, status)
@@ -80,9 +73,7 @@ Partial Friend Class fouraxisoperate64
             DBoolean10.SetState(5, status And &H10)
             DBoolean10.SetState(1, status And &H100)
             DBoolean10.SetState(0, status And &H200)
-            If temp > 1 Then
-                DBoolean10.SetState(4, status And &H800)
-            End If
+            DBoolean10.SetState(4, status And &H800)
             DBoolean10.SetState(9, status And &H1000)
 
             B_8164_get_current_speed(intChoiceAxisNo1, Current_Vel)
@@ -137,11 +128,13 @@ Partial Friend Class fouraxisoperate64
                 Frame6.Enabled = True
                 cmd_GO_UP_1.Enabled = True
                 cmd_GO_DOWN_1.Enabled = True
-                ' These shared controls come back as soon as any one axis with repeat off
-                ' finishes, whether or not the other axes are still moving.
+                ' cbo_Operation_Mode comes back as soon as any one axis with repeat off finishes;
+                ' Save_Config and Close_Renamed only once no other axis moves.
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
 
             If Repeat_Mode_OFF_2.Checked = True AndAlso (B_8164_motion_done(intChoiceAxisNo2) = 0 And Frame8.Enabled = False) Then
@@ -151,8 +144,10 @@ Partial Friend Class fouraxisoperate64
                 cmd_GO_UP_2.Enabled = True
                 cmd_GO_DOWN_2.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
 
             If Repeat_Mode_OFF_3.Checked = True AndAlso (B_8164_motion_done(intChoiceAxisNo3) = 0 And Frame10.Enabled = False) Then
@@ -162,8 +157,10 @@ Partial Friend Class fouraxisoperate64
                 cmd_GO_UP_3.Enabled = True
                 cmd_GO_DOWN_3.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
 
             If Repeat_Mode_OFF_4.Checked = True AndAlso (B_8164_motion_done(intChoiceAxisNo4) = 0 And Frame12.Enabled = False) Then
@@ -173,8 +170,10 @@ Partial Friend Class fouraxisoperate64
                 cmd_GO_UP_4.Enabled = True
                 cmd_GO_DOWN_4.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
 
             timer1go = False
