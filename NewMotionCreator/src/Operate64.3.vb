@@ -54,7 +54,7 @@ Partial Friend Class Operate64
 
             B_8164_get_io_status(intChoiceAxisNo, io_status)
             ' I/O bits map to lamps in reverse order. Bits 0 to 4 go to lamps 9 to 5, bits 8 and 9
-            ' go to lamps 4 and 3, and bits 12 and 13 go to lamps 1 and 0.
+            ' go to lamps 4 and 3, bit 11 to lamp 2, and bits 12 and 13 go to lamps 1 and 0.
             DBoolean4.SetState(9, (io_status And &H1))
             DBoolean4.SetState(8, (io_status And &H2))
             DBoolean4.SetState(7, (io_status And &H4))
@@ -63,11 +63,7 @@ Partial Friend Class Operate64
             DBoolean4.SetState(4, (io_status And &H100))
             DBoolean4.SetState(3, (io_status And &H200))
 
-            ' Lamp 2 (bit 11) is updated only when ChoiceAxisNum is above 1; otherwise it keeps
-            ' its last state.
-            If (ChoiceAxisNum > 1) Then
-                DBoolean4.SetState(2, (io_status And &H800))
-            End If
+            DBoolean4.SetState(2, (io_status And &H800))
 
             DBoolean4.SetState(1, (io_status And &H1000))
             DBoolean4.SetState(0, (io_status And &H2000))
@@ -205,12 +201,17 @@ err_:
 
     Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
         bolInRWData = True
+        Try
+            Save_Config64()
 
-        Save_Config64()
-
-        ' bolInRWData stays True until this message box is dismissed.
-        MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
-        bolInRWData = False
+            ' bolInRWData stays True until this message box is dismissed.
+            MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
+        Catch ex As Exception
+            FileClose(3, 1)
+            MsgBox("Save failed: " & ex.Message)
+        Finally
+            bolInRWData = False
+        End Try
 
     End Sub
 

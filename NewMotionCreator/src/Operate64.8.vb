@@ -4,7 +4,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class Operate64
     Inherits System.Windows.Forms.Form
 
-    Dim ChoiceAxisNum As Integer
     Dim intCards_AxisNum(16) As Integer
 
 	Sub Thread_repeat_mode_0()
