@@ -824,12 +824,12 @@ Partial Friend Class twoaxisoperate64
         ' card in the loop below.
         FileClose(1)
 
-        ' Axis number is j + 4 * CardSeq. Each card uses four slots, and only slots 0 and 1 are
+        ' Axis number is j + 4 * CardSeq. Each card uses four slots, and all four are
         ' configured. For example, CardSeq 2 with j = 1 gives axis 9. The highest index is 4 *
-        ' (MAX_CARDS_PCI_8164 - 1) + 1, which stays within 0 to 47 only while MAX_CARDS_PCI_8164
+        ' (MAX_CARDS_PCI_8164 - 1) + 3, which stays within 0 to 47 only while MAX_CARDS_PCI_8164
         ' is at most 12.
         For CardSeq = 0 To MAX_CARDS_PCI_8164 - 1
-            For j = 0 To 1
+            For j = 0 To 3
                 PCI_8164.B_8164_set_el(j + 4 * CardSeq, el_mode(j + 4 * CardSeq))
 
                 ' Every home_move_mode value used here comes from 8164MC.ini, not from 8164.ini.
