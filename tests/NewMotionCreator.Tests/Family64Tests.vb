@@ -241,6 +241,29 @@ Public Class Family64Tests
         Assert.Equal(0, CInt(f.DBoolean5.GetState(twoaxisoperate64.tagDBoolean.INP_PEL)))
     End Sub
 
+    ' Opening the four-axis screen sets all four axes of each card from the saved settings, the
+    ' latch logic of axes 2 and 3 included, whatever the card held before.
+    <Fact>
+    Public Sub FourAxis64_LoadConfiguresAllFourAxesOfEachCard()
+        PCI_8164.B_8164_set_el(6, 5)
+        PCI_8164.B_8164_set_ltc_logic(7, 5)
+        Open("Functions\4-Axes Operate")
+        Dim f = fouraxisoperate64a
+        Assert.Equal(CDbl(f.el_mode(6)), nmc_get("B_8164_set_el", 6, 2))
+        Assert.Equal(CDbl(f.ltc_logic(7)), nmc_get("B_8164_set_ltc_logic", 7, 2))
+    End Sub
+
+    ' The two-axis screen's ERC lamp shows the ERC bit (bit 11) of its axis.
+    <Fact>
+    Public Sub TwoAxis64_ErcLampShowsTheErcBit()
+        Open("Functions\2-Axes Operate")
+        Dim f = twoaxisoperate64a
+        nmc_set_io(8164, 1, 0, &H800)                 ' ERC of axis 4
+        Click(f, "Timer1_Tick")
+        nmc_set_io(8164, 1, 0, 0)
+        Assert.NotEqual(0, CInt(f.DBoolean5.GetState(twoaxisoperate64.tagDBoolean.INP_ERC)))
+    End Sub
+
     Private Shared Function intChoiceAxisNo1Of(ByVal f As Object) As Integer
         Return CInt(f.GetType().GetField("intChoiceAxisNo1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
     End Function
