@@ -298,6 +298,31 @@ Public Class Family02Tests
         Assert.False(bolXYInterpolation02a)
     End Sub
 
+    ' Going back (GO DOWN) along a relative arc sends its centre and end negated, as the line's
+    ' way back negates its distances; an empty centre box is refused with the screen's message.
+    ' (On card 0: TwoDMotion02's arc test reads card 1's last arc.)
+    <Fact>
+    Public Sub XYInterpolation02_RelativeArcBackAndEmptyCentre()
+        XYInterpolation02a = Opens(New XYInterpolation02())
+        Dim f = XYInterpolation02a
+        Raise(f, "Next_Card_Click", f, EventArgs.Empty)
+        f.Vel_T_Curve.Checked = True
+        f.cbo_Operation_Mode.SelectedIndex = 1                      ' arc
+        f.cbo_Operation_Mode_1.SelectedIndex = 1                    ' relative
+        f.Pos_Center_X.Text = "300"
+        f.Pos_Center_Y.Text = "0"
+        f.Distance1.Text = "600"
+        f.Distance2.Text = "0"
+        Raise(f, "cmd_GO_DOWN_Click", f, EventArgs.Empty)
+        Assert.Equal(-300.0, nmc_get("B_8102_start_tr_arc_xy", intChoiceCardNo, 2))
+        Assert.Equal(-600.0, nmc_get("B_8102_start_tr_arc_xy", intChoiceCardNo, 4))
+        Raise(f, "cmd_STOP_Click", f, EventArgs.Empty)
+        f.Pos_Center_X.Text = ""
+        Messages.Clear()
+        Raise(f, "cmd_GO_UP_Click", f, EventArgs.Empty)
+        Assert.Contains("Float Number required ", Messages)
+    End Sub
+
     ' The stored T-curve is shown as T when Next Card comes back to the axis.
     <Fact>
     Public Sub XYInterpolation02_NextCard_ShowsTheStoredCurve()

@@ -311,6 +311,29 @@ Public Class Family64Tests
         Assert.Equal(12.0, f.DXYGraph1.XAxis.Maximum)
     End Sub
 
+    ' Going back (GO DOWN) along a relative arc sends its centre and end negated, as the line's
+    ' way back negates its distances; an empty centre box is refused with the screen's message.
+    <Fact>
+    Public Sub XYInterpolation64_RelativeArcBackAndEmptyCentre()
+        Open("Functions\XY-Interpolation")
+        Dim f = XYInterpolation64a
+        f.Vel_T_Curve.Checked = True
+        f.cbo_Operation_Mode.SelectedIndex = 1                      ' arc
+        f.cbo_Operation_Mode_1.SelectedIndex = 1                    ' relative
+        f.Pos_Center_X.Text = "3000"
+        f.Pos_Center_Y.Text = "0"
+        f.Distance1.Text = "6000"
+        f.Distance2.Text = "0"
+        Click(f, "cmd_GO_DOWN_Click")
+        Assert.Equal(-3000.0, nmc_get("B_8164_start_tr_arc_xy", 1, 2))
+        Assert.Equal(-6000.0, nmc_get("B_8164_start_tr_arc_xy", 1, 4))
+        Click(f, "cmd_STOP_Click")
+        f.Pos_Center_X.Text = ""
+        Messages.Clear()
+        Click(f, "cmd_GO_UP_Click")
+        Assert.Contains("Float Number required ", Messages)
+    End Sub
+
     ' Rule: every 8164 screen reads the binary file the configuration screen writes.
     <Fact>
     Public Sub TwoAxisScreenReadsTheSettingsConfigSaved()
