@@ -28,8 +28,8 @@ Partial Friend Class Operate02
         ' The settings go to the Windows directory. DesFile still points at 8102MC.ini after this
         ' method returns.
         DesFile = WinDir & "\8102.ini"
-        ' The version is read once, from the selected card only. The first output becomes
-        ' FIRMWARE_Ver, the second DRVIER_Ver and the third DLL_Ver.
+        ' The versions of the selected card: the first output becomes FIRMWARE_Ver, the second
+        ' DRVIER_Ver and the third DLL_Ver.
         HSL_Motion.B_8102_get_version(intChoiceCardNo, TempInt7, TempInt3, TempInt4)
         '-----------------------------------------------------------------------------------
         TempStr1 = "System"
@@ -54,8 +54,8 @@ Partial Friend Class Operate02
             ' they are.
             If CARDS_PCI_8102_Status(Device) Then
                 TempStr1 = "Card" & CStr(Device)
-                ' Every installed card's section gets the same firmware value, the one read from
-                ' intChoiceCardNo above.
+                ' Every installed card's section gets the firmware value read from that card.
+                HSL_Motion.B_8102_get_version(Device, TempInt7, TempInt3, TempInt4)
                 ValueStr = TempInt7
                 TempStr2 = "FIRMWARE_Ver"
                 TempInt1 = WritePrivateProfileString(TempStr1, TempStr2, ValueStr, DesFile)
