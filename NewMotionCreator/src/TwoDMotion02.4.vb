@@ -49,8 +49,8 @@ Partial Friend Class TwoDMotion02
             ' left as they were.
             If CARDS_PCI_8102_Status(CardNo) = True Then
                 TmpSection = "Card" & CStr(CardNo)
-                ' FW_Version comes from the single get_version call for intChoiceCardNo, so every
-                ' installed card section receives that same value.
+                ' Each installed card section receives the firmware version of that card.
+                HSL_Motion.B_8102_get_version(CShort(CardNo), FW_Version, Driver_Version, DLL_Version)
                 tmpStr = CStr(FW_Version)
                 TmpKey = "FIRMWARE_Ver"
                 ret = WritePrivateProfileString(TmpSection, TmpKey, tmpStr, DesFile)
