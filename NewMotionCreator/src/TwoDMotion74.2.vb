@@ -22,8 +22,8 @@ Partial Friend Class TwoDMotion74
         'show the hourglass cursor
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         DesFile = WinDir & "\8174.ini"
-        ' The versions come from card intChoiceCardNo only, so every active card's FIRMWARE_Ver
-        ' below gets the firmware value of that one card.
+        ' The System section's versions come from card intChoiceCardNo. Each active card's
+        ' FIRMWARE_Ver below is read from that card.
         Call PCI_8174.B_8174_get_version(intChoiceCardNo, VerForFirmware, VerForDev, VerForDll)
         code_key = "MOTIONCREATOR_Ver"
         code_title = "System"
@@ -44,6 +44,7 @@ Partial Friend Class TwoDMotion74
         For C_No = 0 To MAX_CARDS_PCI_8174 - 1
             If CARDS_PCI_8174_Status(C_No) Then
                 code_title = "Card" & CStr(C_No)
+                Call PCI_8174.B_8174_get_version(C_No, VerForFirmware, VerForDev, VerForDll)
                 code_funStr = CStr(VerForFirmware)
                 code_key = "FIRMWARE_Ver"
                 code_len = WritePrivateProfileString(code_title, code_key, code_funStr, DesFile)
