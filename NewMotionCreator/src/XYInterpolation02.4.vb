@@ -32,7 +32,7 @@ Partial Friend Class XYInterpolation02
         ' returns.
         DesFile = WinDir & "\8102.ini"
 
-        ' All three version values come from the card in intChoiceCardNo only. RetVal is never
+        ' The System section's versions come from the card in intChoiceCardNo. RetVal is never
         ' read. The locals start at 0, so 0 is written unless the call sets them.
         RetVal = B_8102_get_version(intChoiceCardNo, Firmware_Ver1, Driver_Ver1, DLL_Ver1)
 
@@ -65,8 +65,8 @@ Partial Friend Class XYInterpolation02
             If CARDS_PCI_8102_Status(K) = True Then 'Add 20110322
                 'Add 20120309
                 msg = "Card" & CStr(K)
-                ' Firmware_Ver1 was read once from the chosen card, so every installed card's section gets
-                ' that same firmware value.
+                ' Every installed card's section gets the firmware value read from that card.
+                RetVal = B_8102_get_version(K, Firmware_Ver1, Driver_Ver1, DLL_Ver1)
                 TmpFile = "FIRMWARE_Ver"
                 Key = CStr(Firmware_Ver1)
                 wStr = WritePrivateProfileString(msg, TmpFile, Key, DesFile)
