@@ -35,8 +35,8 @@ Partial Friend Class Operate58
 		DesFile = WinDir & "\8158.ini"
 
 		cardno = intChoiceCardNo
-		' The versions come from the card chosen in intChoiceCardNo. The firmware value written
-		' below under every active card is this one.
+		' The System section's versions come from the card chosen in intChoiceCardNo. The
+		' firmware value written below under each active card is read from that card.
 		PCI_8158.B_8158_get_version(cardno, F_version, D_version, A_version)
 
 		lreturn = WritePrivateProfileString("System", "MOTIONCREATOR_Ver", MOTIONCREATOR_Ver, DesFile)
@@ -54,6 +54,7 @@ Partial Friend Class Operate58
 
 				strAxisID_Selected = "Card" & intCardNo
 
+				PCI_8158.B_8158_get_version(intCardNo, F_version, D_version, A_version)
 				str = CStr(F_version)
 				lreturn = WritePrivateProfileString(strAxisID_Selected, "FIRMWARE_Ver", str, DesFile)
 
