@@ -32,6 +32,7 @@ Partial Class Operate74
             ' the file from earlier saves are left in place.
             If CARDS_PCI_8174_Status(ipulse) Then
                 Scanidx = "Card" + CStr(ipulse)
+                B_8174_get_version(ipulse, Fmver, Drvier_Ver, DLL_Ver)
                 res = WritePrivateProfileString(Scanidx, "FIRMWARE_Ver", CStr(Fmver), DesFile)
 
                 'save each axis data   to the key worded  by axis+number, save to Axis0 ...Axis23
