@@ -42,6 +42,7 @@ Partial Friend Class TwoDMotion58
 		For CardNo = 0 To MAX_CARDS_PCI_8158 - 1 Step 1
 			If CARDS_PCI_8158_Status(CardNo) = True Then
 				sec = "Card" & CStr(CardNo)
+				PCI_8158.B_8158_get_version(CardNo, FirmwareVer_integer, DriverVer_integer, DllVer_integer)
 				sValue = CStr(FirmwareVer_integer)
 				sKey = "FIRMWARE_Ver"
 				Rtn = WritePrivateProfileString(sec, sKey, sValue, DesFile)
