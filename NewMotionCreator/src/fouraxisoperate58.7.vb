@@ -37,6 +37,7 @@ Partial Friend Class fouraxisoperate58
             If CARDS_PCI_8158_Status(CardNo) Then
                 strSession = "Card" & CStr(CardNo)
                 strKey = "FIRMWARE_Ver"
+                B_8158_get_version(CardNo, Total_Cards, intDriverVer, intDllVer)
                 strTemp = CStr(Total_Cards)
                 Ret_Code = WritePrivateProfileString(strSession, strKey, strTemp, DesFile)
                 ' Axis sections are numbered across all cards, not per card. With eight axes per
