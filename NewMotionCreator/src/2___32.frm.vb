@@ -65,6 +65,7 @@ error01:
         ' Dir returns an empty string when the file does not exist.
         If Dir(DesFile) <> "" Then
             FileOpen(1, DesFile, OpenMode.Input, OpenAccess.Read)
+            Try
             ' The file is read field by field, all 24 axes of one field before the next field. A
             ' file with values grouped by axis would load into the wrong arrays.
             For AxisNo = 0 To 23
@@ -120,7 +121,9 @@ error01:
             Next AxisNo
             ' Save_Config32 writes 8132.par, not this file, so this loader never reads what that
             ' method saves.
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         Else
             ' AxisNo * 2 + i covers indices 0 to 23, e.g. AxisNo 5, i 1 gives 11. Every default is
             ' 0 except PLS_iptmode_320 = 2 and SCALING_factor_ratio_320 = 1.
@@ -189,8 +192,14 @@ error01:
     Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
         'System Configuration
         bolInRWData = True
-        Save_Config32()
-        bolInRWData = False
+        Try
+            Save_Config32()
+        Catch ex As Exception
+            FileClose(2)
+            MsgBox("Save failed: " & ex.Message)
+        Finally
+            bolInRWData = False
+        End Try
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
