@@ -32,6 +32,7 @@ Partial Friend Class Config34
         DesFile = WinDir & "\8134.cfg"
         If Dir(DesFile) <> "" Then
             FileOpen(1, DesFile, OpenMode.Input, OpenAccess.Read)
+            Try
             For Each fld As Array In Config_Fields()
                 For a = 0 To 48 - 1
                     Dim v As Double
@@ -39,7 +40,9 @@ Partial Friend Class Config34
                     fld.SetValue(Convert.ChangeType(v, fld.GetType.GetElementType), a)
                 Next a
             Next fld
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         Else
             For i = 0 To 48 - 1
                 Default_Config(i)
