@@ -36,6 +36,7 @@ Partial Friend Class DB8152EcamTab54
             MsgBox("Read Error!!!")
         Else
             FileOpen(1, DesFile, OpenMode.Input, OpenAccess.Read, OpenShare.Default, -1)
+            Try
             Input(1, DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo))
             If DB8152Operate54a.DB8152_Ecam_Table_Count(intChoiceCardNo) > 0 Then
                 ' Slots past the count are zeroed so points from an earlier table do not remain.
@@ -63,7 +64,9 @@ Partial Friend Class DB8152EcamTab54
                 DB8152Operate54a.DB8152_Ecam_Table_Slave(intChoiceCardNo, 0) = 20000
                 MsgBox("Data Error!!!")
             End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
             DataCompositor()
             DisplayData()
         End If
