@@ -46,6 +46,7 @@ Partial Friend Class Operate34
         DesFile = WinDir & "\8134.par"
         If Dir(DesFile) <> "" Then
             FileOpen(2, DesFile, OpenMode.Input, OpenAccess.Read)
+            Try
             For c = 0 To 11
                 For a = 0 To 4 - 1 : Input(2, Pos_Err_Range(c * 4 + a)) : Next
                 For a = 0 To 4 - 1 : Input(2, Move_Mode(c * 4 + a)) : Move_Mode(c * 4 + a) = 0 : Next
@@ -63,7 +64,9 @@ Partial Friend Class Operate34
                 For a = 0 To 4 - 1 : Input(2, MP_S_Deceleration(c * 4 + a)) : Next
                 For a = 0 To 4 - 1 : Input(2, MP_Delay(c * 4 + a)) : Next
             Next c
-            FileClose(2)
+            Finally
+                FileClose(2)
+            End Try
         Else
             ' With no parameter file every axis starts with servo on and zero values.
             For i = 0 To 48 - 1
