@@ -343,6 +343,7 @@ Start_tLimit_err:
 		If Dir(DesFile) <> "" Then
 			' Input reads from file number 1. That number stays in use until FileClose below.
 			FileOpen(1, DesFile, OpenMode.Input, OpenAccess.Read)
+			Try
 			' Each loop fills indexes 0 to 47, the same range the default branch covers.
 			For i = 0 To 47
 				Input(1, PLS_outmode_340(i))
@@ -395,7 +396,9 @@ Start_tLimit_err:
 			For i = 0 To 47
 				Input(1, SCALING_factor_ratio_340(i))
 			Next i
-			FileClose(1)
+			Finally
+				FileClose(1)
+			End Try
 
 		Else
 			' With no file, all 48 entries (12 groups of 4, index i * 4 + j) get defaults.
