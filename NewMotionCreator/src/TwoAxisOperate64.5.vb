@@ -326,14 +326,19 @@ Partial Friend Class twoaxisoperate64
 
     End Sub
     Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click
-        ' bolInRWData is set only for the duration of the save. An exception from Save_Config64
-        ' skips the reset below and leaves it set.
+        ' bolInRWData is set only for the duration of the save.
         bolInRWData = True
-        Save_Config64()
+        Try
+            Save_Config64()
 
 
-        MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
-        bolInRWData = False
+            MsgBox("Save to " & WinDir & "\8164.ini & 8164MC.ini")
+        Catch ex As Exception
+            FileClose(3, 1)
+            MsgBox("Save failed: " & ex.Message)
+        Finally
+            bolInRWData = False
+        End Try
 
     End Sub
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
