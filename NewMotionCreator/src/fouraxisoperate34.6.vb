@@ -66,12 +66,17 @@ Partial Friend Class fouraxisoperate34
     Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click
         ' bolInRWData is True only while the parameter file is being written.
         bolInRWData = True
+        Try
+            Save_Config34()
 
-        Save_Config34()
-
-        ' The path shown is built the same way as in Save_Config34, so both must change together.
-        MsgBox("Save to " & WinDir & "\8134.par")
-        bolInRWData = False
+            ' The path shown is built the same way as in Save_Config34, so both must change together.
+            MsgBox("Save to " & WinDir & "\8134.par")
+        Catch ex As Exception
+            FileClose(2)
+            MsgBox("Save failed: " & ex.Message)
+        Finally
+            bolInRWData = False
+        End Try
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
