@@ -346,4 +346,25 @@ Public Class Family3234Tests
         Assert.Equal(300.0, nmc_get("start_t_move", 1, 2))
         f.Close()
     End Sub
+
+    ' With both panels moving, a Stop on one panel leaves Save and Close off until the other
+    ' panel stops too.
+    <Fact>
+    Public Sub TwoAxisOperate34_StopOnOnePanel_SaveAndCloseWaitForTheOther()
+        Choose("PCI-8134", 4, 1, 4)
+        twoaxisoperate34a = New twoaxisoperate34()
+        Dim f As twoaxisoperate34 = twoaxisoperate34a
+        f.Show()
+        For Each order In {({f.cmd_STOP_2, f.cmd_STOP_1}), ({f.cmd_STOP_1, f.cmd_STOP_2})}
+            f.cmd_GO_UP_1.PerformClick()
+            f.cmd_GO_UP_2.PerformClick()
+            order(0).PerformClick()
+            Assert.False(f.Save_Config.Enabled)
+            Assert.False(f.Close_Renamed.Enabled)
+            order(1).PerformClick()
+            Assert.True(f.Save_Config.Enabled)
+            Assert.True(f.Close_Renamed.Enabled)
+        Next
+        f.Close()
+    End Sub
 End Class
