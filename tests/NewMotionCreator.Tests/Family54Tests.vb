@@ -423,4 +423,23 @@ Public Class Family54Tests
         Assert.Equal(0, CInt(fouraxisoperate54a.DBoolean5.GetState(0)))
         nmc_set_io(8154, MAX_CARDS_PCI_8154 - 1, 0, 0)
     End Sub
+
+    ' Save writes each card's own firmware version under its CardN section.
+    <Fact>
+    Public Sub OperateScreensSaveEachCardsOwnFirmware()
+        Operate54a = Opens(New Operate54())
+        twoaxisoperate54a = Opens(New twoaxisoperate54())
+        fouraxisoperate54a = Opens(New fouraxisoperate54())
+        For Each f As Form In {Operate54a, twoaxisoperate54a, fouraxisoperate54a}
+            For card As Integer = 0 To 1
+                WritePrivateProfileString("Card" & card, "FIRMWARE_Ver", "-", WinDir & "\8154.ini")
+            Next
+            Raise(f, "Save_Config_Click", f, EventArgs.Empty)
+            For card As Integer = 0 To 1
+                Dim fw, drv, dll As Integer
+                B_8154_get_version(card, fw, drv, dll)
+                Assert.Equal(CStr(fw), Ini("8154.ini", "Card" & card, "FIRMWARE_Ver"))
+            Next
+        Next
+    End Sub
 End Class

@@ -461,4 +461,16 @@ Public Class Family58Tests
         f.O_Mode0.Checked = True
         Assert.Equal({"Position X :", "Position Y :"}, {f.labDistance1.Text, f.labDistance2.Text})
     End Sub
+
+    ' Save writes each card's own firmware version under its CardN section.
+    <Fact>
+    Public Sub TwoAxis58_SaveWritesEachCardsOwnFirmware()
+        Dim f = Opens(New twoaxisoperate58())
+        Raise(f, "Save_Config_Click", f, EventArgs.Empty)
+        For card As Integer = 0 To 1
+            Dim fw, drv, dll As Integer
+            B_8158_get_version(card, fw, drv, dll)
+            Assert.Equal(CStr(fw), Ini("8158.ini", "Card" & card, "FIRMWARE_Ver"))
+        Next
+    End Sub
 End Class
