@@ -351,4 +351,20 @@ Public Class FamilyDB8152Tests
         Assert.Equal(5.0, Card("B_8158_db52_set_comparator_do", 2))
         Assert.Equal(1.0, Card("B_8158_db52_set_comparator_do", 3))
     End Sub
+
+    ' A table file cut short fails to load but leaves no file open: a save and load follow.
+    <Fact>
+    Public Sub EcamTab58_ShortFileLeavesNoFileOpen()
+        OpenOperate58()
+        Dim t = Opens(DB8152EcamTab58.DefInstance)
+        t.txtFileName.Text = System.IO.Path.Combine(SysDir, "short.txt")
+        System.IO.File.WriteAllText(t.txtFileName.Text, "3" & vbCrLf & "360" & vbCrLf)
+        Assert.ThrowsAny(Of Exception)(Sub() t.Btn_Load_files.PerformClick())
+        t.Btn_Default.PerformClick()
+        Dim n = DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo)
+        t.Btn_Save_files.PerformClick()
+        DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo) = 1
+        t.Btn_Load_files.PerformClick()
+        Assert.Equal(n, DB8152Operate58a.DB8152_Ecam_Table_Count(intChoiceCardNo))
+    End Sub
 End Class
