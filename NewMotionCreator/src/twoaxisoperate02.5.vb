@@ -145,8 +145,10 @@ Partial Friend Class twoaxisoperate02
         Frame6.Enabled = True
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame8.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
 
     Private Sub Start_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_1.TextChanged
@@ -260,8 +262,10 @@ Partial Friend Class twoaxisoperate02
         Frame8.Enabled = True
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame6.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
 
     Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_2.TextChanged
@@ -405,8 +409,10 @@ Partial Friend Class twoaxisoperate02
             Frame6.Enabled = True
             cmd_GO_UP_1.Enabled = True
             cmd_GO_DOWN_1.Enabled = True
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            If Frame8.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
         If in_move(1) = 0 And B_8102_motion_done(intChoiceAxisNo2) = 0 And Not Frame8.Enabled Then
             Next_Card_2.Enabled = True
@@ -414,8 +420,10 @@ Partial Friend Class twoaxisoperate02
             Frame8.Enabled = True
             cmd_GO_UP_2.Enabled = True
             cmd_GO_DOWN_2.Enabled = True
-            Save_Config.Enabled = True
-            Close_Renamed.Enabled = True
+            If Frame6.Enabled Then
+                Save_Config.Enabled = True
+                Close_Renamed.Enabled = True
+            End If
         End If
         timer1go = False
         Exit Sub
