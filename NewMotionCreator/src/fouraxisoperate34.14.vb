@@ -23,10 +23,12 @@ Partial Friend Class fouraxisoperate34
         Frame10.Enabled = True
         cmd_GO_UP_3.Enabled = True
         cmd_GO_DOWN_3.Enabled = True
-        ' Save_Config and Close_Renamed are shared with axis 4, so stopping axis 3 unlocks them
-        ' whatever axis 4 is doing.
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        ' Save_Config and Close_Renamed are shared by all four panels, so they come back only once
+        ' no panel moves.
+        If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
 
         Exit Sub
     End Sub
@@ -49,8 +51,10 @@ Partial Friend Class fouraxisoperate34
         Frame12.Enabled = True
         cmd_GO_UP_4.Enabled = True
         cmd_GO_DOWN_4.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
         Exit Sub
     End Sub
 
