@@ -58,8 +58,10 @@ Partial Friend Class fouraxisoperate44
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
         Next_Card_1.Enabled = False
@@ -93,8 +95,10 @@ Partial Friend Class fouraxisoperate44
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        Save_Config.Enabled = True
-        Close_Renamed.Enabled = True
+        If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+            Save_Config.Enabled = True
+            Close_Renamed.Enabled = True
+        End If
     End Sub
     Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
         Next_Card_2.Enabled = False
@@ -347,8 +351,10 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_1.Enabled = True
                 cmd_GO_DOWN_1.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
             da = B_8144_motion_done(intChoiceAxisNo2, mdd)
             If Repeat_Mode_OFF_2.Checked = True AndAlso (mdd = 0 And Frame8.Enabled = False) Then
@@ -358,8 +364,10 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_2.Enabled = True
                 cmd_GO_DOWN_2.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
             da = B_8144_motion_done(intChoiceAxisNo3, mdd)
             If Repeat_Mode_OFF_3.Checked = True AndAlso (mdd = 0 And Frame10.Enabled = False) Then
@@ -369,8 +377,10 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_3.Enabled = True
                 cmd_GO_DOWN_3.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
             da = B_8144_motion_done(intChoiceAxisNo4, mdd)
             If Repeat_Mode_OFF_4.Checked = True AndAlso (mdd = 0 And Frame12.Enabled = False) Then
@@ -380,8 +390,10 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_4.Enabled = True
                 cmd_GO_DOWN_4.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                Save_Config.Enabled = True
-                Close_Renamed.Enabled = True
+                If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                    Save_Config.Enabled = True
+                    Close_Renamed.Enabled = True
+                End If
             End If
             Call B_8144_get_remaining_pulse(intChoiceAxisNo1, remainpulse)
             RemainingPulse0.Text = remainpulse
