@@ -385,8 +385,10 @@ err_Renamed:
 		cmd_GO_UP_3.Enabled = True
 		cmd_GO_DOWN_3.Enabled = True
 		cbo_Operation_Mode.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 	
 	Private Sub cmd_STOP_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_4.Click
@@ -405,8 +407,10 @@ err_Renamed:
 		cmd_GO_UP_4.Enabled = True
 		cmd_GO_DOWN_4.Enabled = True
 		cbo_Operation_Mode.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 	
 	Private Sub cmd_GO_UP_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_3.Click
