@@ -232,8 +232,8 @@ Partial Friend Class fouraxisoperate54
 		frames(panel - 1).Enabled = Not go
 		P("cmd_GO_UP_", panel).Enabled = Not go
 		P("cmd_GO_DOWN_", panel).Enabled = Not go
-		Save_Config.Enabled = Not go
-		Close_Renamed.Enabled = Not go
+		Save_Config.Enabled = Frame6.Enabled And Frame8.Enabled And Frame10.Enabled And Frame12.Enabled
+		Close_Renamed.Enabled = Frame6.Enabled And Frame8.Enabled And Frame10.Enabled And Frame12.Enabled
 	End Sub
 
 	Private Sub StopPanel(ByVal panel As Integer)
