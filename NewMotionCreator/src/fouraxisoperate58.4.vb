@@ -117,8 +117,10 @@ Partial Friend Class fouraxisoperate58
 		Frame6.Enabled = True
 		cmd_GO_UP_1.Enabled = True
 		cmd_GO_DOWN_1.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
 	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
@@ -160,8 +162,10 @@ Partial Friend Class fouraxisoperate58
 		Frame8.Enabled = True
 		cmd_GO_UP_2.Enabled = True
 		cmd_GO_DOWN_2.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
 	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
