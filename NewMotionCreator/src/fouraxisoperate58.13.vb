@@ -175,8 +175,10 @@ Partial Friend Class fouraxisoperate58
 		
 		'In the excute data
 		
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 	
 	Private Sub cmd_STOP_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_STOP_4.Click
@@ -196,8 +198,10 @@ Partial Friend Class fouraxisoperate58
 		
 		'In the excute data
 		
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 	
 	'-----------------------------------------
