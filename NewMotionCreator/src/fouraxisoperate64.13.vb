@@ -161,8 +161,10 @@ Partial Friend Class fouraxisoperate64
 		cmd_GO_UP_3.Enabled = True
 		cmd_GO_DOWN_3.Enabled = True
 		cbo_Operation_Mode.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
     Private Sub cmd_STOP_4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_STOP_4.Click
@@ -181,8 +183,10 @@ Partial Friend Class fouraxisoperate64
 		cmd_GO_UP_4.Enabled = True
 		cmd_GO_DOWN_4.Enabled = True
 		cbo_Operation_Mode.Enabled = True
-		Save_Config.Enabled = True
-		Close_Renamed.Enabled = True
+		If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+			Save_Config.Enabled = True
+			Close_Renamed.Enabled = True
+		End If
 	End Sub
 
     Private Sub cmd_GO_UP_3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_GO_UP_3.Click
