@@ -367,4 +367,24 @@ Public Class Family3234Tests
         Next
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub FourAxisOperate34_StopOnOnePanel_SaveAndCloseWaitForTheOthers()
+        Choose("PCI-8134", 4, 1, 4)
+        fouraxisoperate34a = New fouraxisoperate34()
+        Dim f As fouraxisoperate34 = fouraxisoperate34a
+        f.Show()
+        For Each go In {f.cmd_GO_UP_1, f.cmd_GO_UP_2, f.cmd_GO_UP_3, f.cmd_GO_UP_4}
+            go.PerformClick()
+        Next
+        For Each stp In {f.cmd_STOP_3, f.cmd_STOP_1, f.cmd_STOP_4}
+            stp.PerformClick()
+            Assert.False(f.Save_Config.Enabled)
+            Assert.False(f.Close_Renamed.Enabled)
+        Next
+        f.cmd_STOP_2.PerformClick()
+        Assert.True(f.Save_Config.Enabled)
+        Assert.True(f.Close_Renamed.Enabled)
+        f.Close()
+    End Sub
 End Class
