@@ -2,11 +2,11 @@ Partial Friend Class twoaxisoperate32
 	Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Every handler here does nothing unless DefInstance.IsInitializing is True; Close clears it
+    ''' Every handler here does nothing unless DefInstance.IsLoaded is True; Close clears it
     ''' so that events raised during teardown write nothing.
     ''' </summary>
     Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         ' para_flag is 1 while a card or axis switch is in progress, so text changes made then are
         ' not stored against the half-switched axis.
@@ -27,7 +27,7 @@ error01:
     End Sub
 
     Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Deceleration_2.Text) Then
@@ -42,14 +42,14 @@ error01:
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Only the button that became checked writes the mode, so the partner's unchecking event
         ' changes nothing.
         If sender.Checked Then Repeat_Mode(intChoiceAxisNo2) = 0
     End Sub
 
     Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then Repeat_Mode(intChoiceAxisNo2) = 1
     End Sub
 
@@ -205,7 +205,7 @@ error01:
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         'System Configuration
         boltwoaxisoperate32a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Close()
         'To stop moving in page Manual Move
         in_move(0) = 0
@@ -214,7 +214,7 @@ error01:
     End Sub
 
     Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Distance1.Text) Then
@@ -231,7 +231,7 @@ error01:
     End Sub
 
     Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Distance2.Text) Then
@@ -271,7 +271,7 @@ error01:
     End Sub
 
     Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Acceleration_1.Text) Then
@@ -286,7 +286,7 @@ error01:
     End Sub
 
     Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Deceleration_1.Text) Then
@@ -301,7 +301,7 @@ error01:
     End Sub
 
     Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Acceleration_2.Text) Then
@@ -316,7 +316,7 @@ error01:
     End Sub
 
     Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Deceleration_2.Text) Then
@@ -331,7 +331,7 @@ error01:
     End Sub
 
     Private Sub Move_Delay_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Move_Delay_1.Text) Then
@@ -349,7 +349,7 @@ error01:
     End Sub
 
     Private Sub Move_Delay_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error01
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Move_Delay_2.Text) Then
@@ -364,7 +364,7 @@ error01:
     End Sub
 
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Only the newly checked button acts. Curve mode 0 disables the S-curve fields and mode 1
         ' enables them.
         If sender.Checked Then
@@ -380,7 +380,7 @@ error01:
     End Sub
 
     Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Curve_Mode(intChoiceAxisNo2) = 0
             If Curve_Mode(intChoiceAxisNo2) = 0 Then
@@ -398,7 +398,7 @@ error01:
     ''' Curve mode 1 enables the S-curve acceleration and deceleration boxes so they can be edited.
     ''' </summary>
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Curve_Mode(intChoiceAxisNo1) = 1
             If Curve_Mode(intChoiceAxisNo1) = 0 Then
@@ -412,7 +412,7 @@ error01:
     End Sub
 
     Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Curve_Mode(intChoiceAxisNo2) = 1
             If Curve_Mode(intChoiceAxisNo2) = 0 Then
@@ -426,7 +426,7 @@ error01:
     End Sub
 
     Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' para_flag stays 1 through ConfigurateData1 and DisplayData and is reset only at the end.
         ' Any TextChanged raised in between returns before writing into the parameter arrays.
         para_flag = 1
@@ -445,7 +445,7 @@ error01:
     End Sub
 
     Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis_1.Click
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo1
         intChoiceAxisNo = intChoiceAxisNo1
@@ -462,105 +462,105 @@ error01:
     End Sub
 
     Private Sub Start_Velocity_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Only the right button opens help. The string passed is the control's own name, which
         ' serves as the help key.
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Start_Velocity_1")
     End Sub
 
     Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Maximum_Velocity_1")
     End Sub
 
     Private Sub Move_Delay_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Move_Delay_1")
     End Sub
 
     Private Sub T_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Acceleration_1")
     End Sub
 
     Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Deceleration_1")
     End Sub
 
     Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Acceleration_1")
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Deceleration_1")
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Distance1")
     End Sub
 
     Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Next_Card_1")
     End Sub
 
     Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Next_Axis_1")
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Vel_T_Curve_1")
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Vel_S_Curve_1")
     End Sub
 
 
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Start_Velocity_2")
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Maximum_Velocity_2")
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Move_Delay_2")
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Acceleration_2")
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("T_Deceleration_2")
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Acceleration_2")
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("S_Deceleration_2")
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then Call frmhelp_txt("Distance2")
     End Sub
 

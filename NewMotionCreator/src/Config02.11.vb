@@ -9,8 +9,8 @@ Partial Friend Class Config02
 	Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 		Dim Input As Integer
 		If ChoiceCardType = "PCI-8102" Then
-			' This handler does nothing unless DefInstance.IsInitializing is True.
-			If DefInstance.IsInitializing = False Then Exit Sub
+			' This handler does nothing unless DefInstance.IsLoaded is True.
+			If DefInstance.IsLoaded = False Then Exit Sub
 			B_8102_get_io_status(intChoiceAxisNo, Input)
 			' Bit 0 drives indicator 14 and bit 14 drives indicator 0, so the order is reversed.
 			' Bits above 14 are not shown. For example, Input = 6 sets indicators 13 and 12.
@@ -32,7 +32,7 @@ Partial Friend Class Config02
 		End If
 	End Sub
 	Private Sub set_Hardware_Limit_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles set_Hardware_Limit_mode_0.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' CheckedChanged fires on both the button being cleared and the one being set. Only the
 		' set one sends, so each switch makes one card call.
 		If sender.Checked Then
@@ -41,7 +41,7 @@ Partial Friend Class Config02
 		End If
 	End Sub
 	Private Sub set_Hardware_Limit_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles set_Hardware_Limit_mode_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If sender.Checked Then
 			Limit_mode(intChoiceAxisNo) = 1
 			B_8102_set_limit_mode(intChoiceAxisNo, Limit_mode(intChoiceAxisNo))

@@ -47,7 +47,7 @@ Partial Friend Class Config02
 	''' </summary>
 	Dim PIN23(16) As Integer
 	Dim PIN57(16) As Integer
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
 #Region "Windows 窗體設計工具產生的程式碼"
 	Public Sub New()

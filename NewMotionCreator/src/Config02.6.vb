@@ -22,12 +22,12 @@ Partial Friend Class Config02
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 #End Region
@@ -243,7 +243,7 @@ Partial Friend Class Config02
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         bolConfig02a = False
 
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
 

@@ -297,11 +297,11 @@ Partial Friend Class Config02
         ' The change handlers below return at once while this flag is False, and it only turns
         ' True here, after DisplayData. Setting it earlier would make the Checked assignments made
         ' while filling the form send every setting to the card on load.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub grp_alm_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' CheckedChanged fires both for the button being cleared and for the one being selected.
         ' Testing Checked means only the newly selected button writes, so the card gets one call
         ' per change rather than two.
@@ -316,7 +316,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_alm_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ALM logic of the axis
             alm_logic(intChoiceAxisNo) = 1
@@ -325,7 +325,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_alm_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_mode_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ALM mode of the axis
             alm_mode(intChoiceAxisNo) = 0
@@ -334,7 +334,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_alm_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_mode_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ALM mode of the axis
             alm_mode(intChoiceAxisNo) = 1
@@ -343,7 +343,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_inp_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the INP logic of the axis
             inp_logic(intChoiceAxisNo) = 0
@@ -354,7 +354,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_inp_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the INP logic of the axis
             inp_logic(intChoiceAxisNo) = 1
@@ -363,7 +363,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_inp_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the INP enable mode of the axis
             inp_enable(intChoiceAxisNo) = 0
@@ -372,7 +372,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_inp_enable_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the INP enable mode of the axis
             inp_enable(intChoiceAxisNo) = 1
@@ -381,7 +381,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC logic of the axis
             erc_logic(intChoiceAxisNo) = 0
@@ -392,7 +392,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC logic of the axis
             erc_logic(intChoiceAxisNo) = 1
@@ -401,7 +401,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 0
@@ -412,7 +412,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 1
@@ -421,7 +421,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 2
@@ -430,7 +430,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 3
@@ -439,7 +439,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 4
@@ -448,7 +448,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 5
@@ -457,7 +457,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ERC Pulse Width of the axis
             ERC_Pulse_Width(intChoiceAxisNo) = 6
@@ -466,7 +466,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_LIMIT_Logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_LIMIT_Logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the limit logic of the axis
             LIMIT_Logic(intChoiceAxisNo) = CShort(0)
@@ -477,7 +477,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_LIMIT_Logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_LIMIT_Logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the limit logic of the axis
             LIMIT_Logic(intChoiceAxisNo) = CShort(1)
@@ -486,7 +486,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_org_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_org_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ORG logic of the axis
             org_logic(intChoiceAxisNo) = CShort(0)
@@ -498,7 +498,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_org_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_org_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the ORG logic of the axis
             org_logic(intChoiceAxisNo) = CShort(1)
@@ -507,7 +507,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_EZ_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_EZ_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the EZ logic of the axis
             ez_logic(intChoiceAxisNo) = CShort(0)
@@ -518,7 +518,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_EZ_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_EZ_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the EZ logic of the axis
             ez_logic(intChoiceAxisNo) = 1
@@ -527,7 +527,7 @@ Partial Friend Class Config02
     End Sub
 
     Private Sub grp_sd_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_sd_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' set the SD logic of the axis
             sd_logic(intChoiceAxisNo) = CShort(0)

@@ -5,9 +5,9 @@ Partial Friend Class Config02
     '   Description   : SD limit Signal Logic Choice High
     '-------------------------------------------------------------------------
     Private Sub grp_sd_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_logic_1.CheckedChanged
-        ' Handlers here act only while DefInstance.IsInitializing is True. When it is False they
+        ' Handlers here act only while DefInstance.IsLoaded is True. When it is False they
         ' return before touching the stored settings or the card.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' CheckedChanged fires for the button being cleared as well as the one being set. Acting
         ' only when Checked keeps the group to one store and one card call per change. sender is
         ' an Object, so Checked is resolved at run time.
@@ -27,7 +27,7 @@ Partial Friend Class Config02
     '   Description   : SD Action Mode : No Action
     '-------------------------------------------------------------------------
     Private Sub grp_sd_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ' Mode is sent together with the current sd_logic and sd_latch for the same axis.
             sd_mode(intChoiceAxisNo) = 0
@@ -40,7 +40,7 @@ Partial Friend Class Config02
     '   Description   : SD Action Mode : STOP ACTION
     '-------------------------------------------------------------------------
     Private Sub grp_sd_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_mode(intChoiceAxisNo) = 1
             Call B_8102_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -52,7 +52,7 @@ Partial Friend Class Config02
     '   Description   : SD Latch Mode
     '-------------------------------------------------------------------------
     Private Sub grp_sd_latch_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_latch_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ' Latch is sent together with the current sd_logic and sd_mode for the same axis.
             sd_latch(intChoiceAxisNo) = 0
@@ -65,7 +65,7 @@ Partial Friend Class Config02
     '   Description   : SD Latch Mode
     '-------------------------------------------------------------------------
     Private Sub grp_sd_latch_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_latch_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_latch(intChoiceAxisNo) = 1
             Call B_8102_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -76,7 +76,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_PLS_outmode_0_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_outmode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ' The stored number is the button's position in its group, 0 to 5, and is passed to
             ' the card as is.
@@ -89,7 +89,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_PLS_outmode_1_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_outmode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 1
             Call B_8102_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -100,7 +100,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_PLS_outmode_2_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_outmode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 2
             Call B_8102_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -111,7 +111,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_PLS_outmode_3_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_outmode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 3
             Call B_8102_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -122,7 +122,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_PLS_outmode_4_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_outmode_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 4
             Call B_8102_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -133,7 +133,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_PLS_outmode_5_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_outmode_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 5
             Call B_8102_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -144,7 +144,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_Feedback_Src_0_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_Feedback_Src_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Feedback_Src_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ' Only 0 and 1 are ever stored here, one per button.
             Feedback_Src(intChoiceAxisNo) = 0
@@ -156,7 +156,7 @@ Partial Friend Class Config02
     '   Event  Name   : grp_Feedback_Src_1_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_Feedback_Src_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Feedback_Src_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Feedback_Src(intChoiceAxisNo) = 1
             Call B_8102_set_feedback_src(intChoiceAxisNo, Feedback_Src(intChoiceAxisNo))
@@ -168,9 +168,9 @@ Partial Friend Class Config02
     '   Description   : Move Ratio Data Save
     '-------------------------------------------------------------------------
     Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_move_ratio.TextChanged
-        ' Same gate as the option buttons. Text typed while IsInitializing is False is neither
+        ' Same gate as the option buttons. Text typed while IsLoaded is False is neither
         ' stored nor sent.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Any run-time error below jumps to CNT_ERR, whether it comes from CDbl, Format, CShort or
         ' the card call. Move_ratio may already hold the new value when the error comes from the
         ' card call.
@@ -206,7 +206,7 @@ CNT_ERR:
     '   Event  Name   : grp_PLS_Iptmode_0_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_Iptmode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 0
             ' Input mode and input logic travel in one call, so each change also resends the other
@@ -219,7 +219,7 @@ CNT_ERR:
     '   Event  Name   : grp_PLS_Iptmode_1_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_Iptmode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 1
             Call B_8102_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -230,7 +230,7 @@ CNT_ERR:
     '   Event  Name   : grp_PLS_Iptmode_2_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_Iptmode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 2
             Call B_8102_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -241,7 +241,7 @@ CNT_ERR:
     '   Event  Name   : grp_PLS_Iptmode_3_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_Iptmode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 3
             Call B_8102_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -252,7 +252,7 @@ CNT_ERR:
     '   Event  Name   : grp_PLS_logic_0_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ' Logic is sent together with the current PLS_Iptmode for the same axis.
             PLS_logic(intChoiceAxisNo) = 0
@@ -264,7 +264,7 @@ CNT_ERR:
     '   Event  Name   : grp_PLS_logic_1_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_PLS_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_logic(intChoiceAxisNo) = 1
             Call B_8102_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -275,7 +275,7 @@ CNT_ERR:
     '   Event  Name   : grp_ltc_logic_0_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_ltc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 0
             ' Only 0 and 1 are stored, one per button, and passed to the card as is.
@@ -287,7 +287,7 @@ CNT_ERR:
     '   Event  Name   : grp_ltc_logic_1_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_ltc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 1
             Call B_8102_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
@@ -298,7 +298,7 @@ CNT_ERR:
     '   Event  Name   : grp_ltc_src_0_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_ltc_src_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_src_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_src(intChoiceAxisNo) = 0
             ' Latch source is stored per axis and sent alone. It does not depend on ltc_logic.
@@ -310,7 +310,7 @@ CNT_ERR:
     '   Event  Name   : grp_ltc_src_1_CheckedChanged
     '-------------------------------------------------------------------------
     Private Sub grp_ltc_src_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_src_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_src(intChoiceAxisNo) = 1
             Call B_8102_set_latch_source(intChoiceAxisNo, ltc_src(intChoiceAxisNo))
@@ -325,7 +325,7 @@ CNT_ERR:
         ' the full mask is sent every time.
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' While check1_flag is 1, box changes neither alter the mask nor reach the card. This lets
         ' the boxes be set from code without resending.
         If check1_flag = 1 Then Exit Sub
@@ -353,7 +353,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_1.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Bit 1, value 2.
         Value = 2 ^ (1)
@@ -371,7 +371,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_2.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Bit 2, value 4.
         Value = 2 ^ (2)
@@ -389,7 +389,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_3.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 3 maps to bit 4 (value 16), not bit 3. Bit 3 is never set or cleared by this form.
         ' Box numbers and bit numbers differ from here on.
@@ -408,7 +408,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_4.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 4 maps to bit 5, value 32.
         Value = 2 ^ (5)
@@ -426,7 +426,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_5.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 5 maps to bit 6, value 64.
         Value = 2 ^ (6)
@@ -444,7 +444,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_6.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 6 maps to bit 7, value 128.
         Value = 2 ^ (7)
@@ -462,7 +462,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_7.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 7 maps to bit 10 (value 1024). Bits 8 and 9 are skipped.
         Value = 2 ^ (10)
@@ -480,7 +480,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_8.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 8 maps to bit 11, value 2048.
         Value = 2 ^ (11)
@@ -498,7 +498,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_9.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 9 maps to bit 12, value 4096.
         Value = 2 ^ (12)
@@ -516,7 +516,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_10.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 10 maps to bit 14 (value 16384). Bit 13 is skipped.
         Value = 2 ^ (14)
@@ -534,7 +534,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_11.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 11 maps to bit 15, value 32768.
         Value = 2 ^ (15)
@@ -552,7 +552,7 @@ CNT_ERR:
     Private Sub grp_chk_int_factor_12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_12.CheckedChanged
         Dim Value As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Box 12 maps to bit 16 (value 65536). This is past 16 bits, so the mask needs a full
         ' Integer.
@@ -579,8 +579,8 @@ CNT_ERR:
     ''' control's normal handling.
     ''' </summary>
     Private Sub grp_alm_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_0.MouseDown
-        ' Help is shown under the same IsInitializing gate as the settings handlers.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        ' Help is shown under the same IsLoaded gate as the settings handlers.
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             ' The key passed is the control's own name as a literal string. It does not follow a
             ' rename of the control.
@@ -589,7 +589,7 @@ CNT_ERR:
     End Sub
 
     Private Sub grp_alm_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_alm_logic_1")
         End If
@@ -599,14 +599,14 @@ CNT_ERR:
     ''' Same pattern as the alm logic help: a right click sends this control's name as the help key.
     ''' </summary>
     Private Sub grp_alm_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_alm_mode_0")
         End If
     End Sub
 
     Private Sub grp_alm_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_alm_mode_1")
         End If
@@ -616,28 +616,28 @@ CNT_ERR:
     ''' Same right-click help pattern. The key is the literal control name.
     ''' </summary>
     Private Sub grp_inp_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_inp_logic_0")
         End If
     End Sub
 
     Private Sub grp_inp_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_inp_logic_1")
         End If
     End Sub
 
     Private Sub grp_inp_enable_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_inp_enable_0")
         End If
     End Sub
 
     Private Sub grp_inp_enable_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_inp_enable_1")
         End If
@@ -647,14 +647,14 @@ CNT_ERR:
     ''' Same right-click help pattern. The key is the literal control name.
     ''' </summary>
     Private Sub grp_erc_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_erc_logic_0")
         End If
     End Sub
 
     Private Sub grp_erc_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_erc_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("grp_erc_logic_1")
         End If

@@ -4,7 +4,7 @@ Partial Friend Class Config32
     Inherits System.Windows.Forms.Form
     Private Shared m_vb6FormDefInstance As Config32
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
     ' Runs before InitializeComponent: an instance the default-instance getter is building is the
     ' default at once, so change events raised while the controls are set up find it.
     Private m_DefInstanceSet As Boolean = SetDefInstance()
@@ -25,12 +25,12 @@ Partial Friend Class Config32
             m_vb6FormDefInstance = value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
     ''' <summary>
@@ -229,10 +229,10 @@ Partial Friend Class Config32
     End Sub
 
     Private Sub Config32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        ' Clearing IsInitializing makes Timer1_Tick return at once. The timer itself is not
+        ' Clearing IsLoaded makes Timer1_Tick return at once. The timer itself is not
         ' stopped here.
         bolConfig32a = False
-        Config32.DefInstance.IsInitializing = False
+        Config32.DefInstance.IsLoaded = False
     End Sub
 
     ''' <summary>
@@ -346,7 +346,7 @@ Partial Friend Class Config32
     End Sub
 
     ''' <summary>
-    ''' Acts only for a PCI-8132 card and only while IsInitializing is True. The close handler
+    ''' Acts only for a PCI-8132 card and only while IsLoaded is True. The close handler
     ''' clears that flag, so the card is no longer written once the window is shut.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -356,7 +356,7 @@ Partial Friend Class Config32
         If Not Me Is m_vb6FormDefInstance Then Exit Sub
         Select Case ChoiceCardType
             Case "PCI-8132"
-                If (Config32.DefInstance.IsInitializing = False) Then Exit Sub
+                If (Config32.DefInstance.IsLoaded = False) Then Exit Sub
                 ' Every tick rewrites the whole configuration of the selected axis before reading
                 ' its inputs. A changed setting therefore reaches the card within one timer
                 ' period, and the indicators reflect the logic and enable settings just sent.

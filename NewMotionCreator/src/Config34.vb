@@ -3,7 +3,7 @@ Partial Friend Class Config34
 	'PCI-8134
     Private Shared m_vb6FormDefInstance As Config34
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
     ' Runs before InitializeComponent: an instance the default-instance getter is building is the
     ' default at once, so change events raised while the controls are set up find it.
     Private m_DefInstanceSet As Boolean = SetDefInstance()
@@ -24,12 +24,12 @@ Partial Friend Class Config34
             m_vb6FormDefInstance = value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 	
@@ -251,12 +251,12 @@ Partial Friend Class Config34
     End Sub
 	
 	''' <summary>
-	''' Clearing IsInitializing makes Timer1_Tick exit at once, so the closed form stops writing
+	''' Clearing IsLoaded makes Timer1_Tick exit at once, so the closed form stops writing
 	''' settings to the card.
 	''' </summary>
 	Private Sub Config34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		bolConfig34a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 	
 	
@@ -283,7 +283,7 @@ Partial Friend Class Config34
     End Sub
 	
 	''' <summary>
-	''' Ticks act only for a PCI-8134 card and only while IsInitializing is True. Each tick writes
+	''' Ticks act only for a PCI-8134 card and only while IsLoaded is True. Each tick writes
 	''' all settings again, then reads and shows the status of the same axis.
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -293,7 +293,7 @@ Partial Friend Class Config34
 		If (ChoiceCardType = "PCI-8134") Then
 			' Settings are applied only while this flag is True, and closing the form sets it to
 			' False.
-			If (DefInstance.IsInitializing = False) Then Exit Sub
+			If (DefInstance.IsLoaded = False) Then Exit Sub
 
             Call ConfigurateData()
             Call Pci_8134.get_io_status(intChoiceAxisNo, io_sts)

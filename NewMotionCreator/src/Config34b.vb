@@ -20,7 +20,7 @@ Partial Friend Class Config34
         ' The screen stands for the default instance, which the timer and the handlers read.
         DefInstance = Me
         DisplayData()
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     ''' <summary>
@@ -78,20 +78,20 @@ Partial Friend Class Config34
     End Sub
 
     Private Sub Load_Default_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Load_Default.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         Default_Config(intChoiceAxisNo)
         DisplayData()
     End Sub
 
     Private Sub Next_Axis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         NextCoiceAxisNo(CARDS_PCI_8134_Status)
         DisplayData()
         DisplayCardInfo()
     End Sub
 
     Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         NextChoiceCardNo(CARDS_PCI_8134_Status)
         DisplayData()
         DisplayCardInfo()
@@ -140,7 +140,7 @@ Partial Friend Class Config34
     ''' timer sends the settings to the card.
     ''' </summary>
     Private Sub Option_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles POMA_B_Phase_Mode.CheckedChanged, POM_CWCCW_Mode.CheckedChanged, PIA_Disable.CheckedChanged, PIA_Enable.CheckedChanged, PIM_1X_Phase_Mode.CheckedChanged, PIM_2X_Phase_Mode.CheckedChanged, PIM_4x_Phase_Mode.CheckedChanged, PIM_CWCCW_Mode.CheckedChanged, ORG_Active_Low.CheckedChanged, ORG_Active_High.CheckedChanged, ORG_Donot_Latch.CheckedChanged, ORG_Latch.CheckedChanged, IS_Active_Low.CheckedChanged, IS_Active_High.CheckedChanged, SD_Disable.CheckedChanged, SD_Enable.CheckedChanged, SD_Active_Low.CheckedChanged, SD_Active_High.CheckedChanged, ALM_Active_Low.CheckedChanged, ALM_Active_High.CheckedChanged, ALM_Immed_Stop.CheckedChanged, ALM_Decel_Then_Stop.CheckedChanged, INP_Disable.CheckedChanged, INP_Enable.CheckedChanged, INP_Active_Low.CheckedChanged, INP_Active_High.CheckedChanged, MPIM_1X_AB_Phase_Mode.CheckedChanged, MPIM_2X_AB_Phase_Mode.CheckedChanged, MPIM_4X_AB_Phase_Mode.CheckedChanged, MPIM_CWCCW_Mode.CheckedChanged, HM_ORG.CheckedChanged, HM_ORG_IHS.CheckedChanged, HM_ORG_ILS.CheckedChanged
-        If IsInitializing = False Or para_flag = 1 Then Exit Sub
+        If IsLoaded = False Or para_flag = 1 Then Exit Sub
         If Not eventSender.Checked Then Exit Sub
         Dim ax As Integer = intChoiceAxisNo
         Select Case eventSender.Name
@@ -183,7 +183,7 @@ Partial Friend Class Config34
     ' The interrupt factor is the sum of the checked boxes' values (IEL 3, ALM 4, HMF 32, OMF 64,
     ' RDY 8388608).
     Private Sub INT_Factor_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles INT_Factor_IEL.CheckStateChanged, INT_Factor_ALM.CheckStateChanged, INT_Factor_HMF.CheckStateChanged, INT_Factor_OMF.CheckStateChanged, INT_Factor_RDY.CheckStateChanged
-        If IsInitializing = False Or para_flag = 1 Then Exit Sub
+        If IsLoaded = False Or para_flag = 1 Then Exit Sub
         Dim f As Integer = 0
         If (INT_Factor_IEL.CheckState = 1) Then f = f + 3
         If (INT_Factor_ALM.CheckState = 1) Then f = f + 4
@@ -195,7 +195,7 @@ Partial Friend Class Config34
 
     ' A scaling factor that is not a number is refused and the stored one shown again.
     Private Sub Scaling_Factor_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Scaling_Factor.TextChanged
-        If IsInitializing = False Or para_flag = 1 Then Exit Sub
+        If IsLoaded = False Or para_flag = 1 Then Exit Sub
         If IsNumeric(Scaling_Factor.Text) Then
             SCALING_factor_ratio_340(intChoiceAxisNo) = CDbl(Scaling_Factor.Text)
         Else
@@ -208,7 +208,7 @@ Partial Friend Class Config34
 
     ' A right-button press on a setting shows its help text.
     Private Sub Help_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles POMA_B_Phase_Mode.MouseDown, POM_CWCCW_Mode.MouseDown, PIA_Disable.MouseDown, PIA_Enable.MouseDown, PIM_1X_Phase_Mode.MouseDown, PIM_2X_Phase_Mode.MouseDown, PIM_4x_Phase_Mode.MouseDown, PIM_CWCCW_Mode.MouseDown, ORG_Active_Low.MouseDown, ORG_Active_High.MouseDown, ORG_Donot_Latch.MouseDown, ORG_Latch.MouseDown, IS_Active_Low.MouseDown, IS_Active_High.MouseDown, SD_Disable.MouseDown, SD_Enable.MouseDown, SD_Active_Low.MouseDown, SD_Active_High.MouseDown, ALM_Active_Low.MouseDown, ALM_Active_High.MouseDown, ALM_Immed_Stop.MouseDown, ALM_Decel_Then_Stop.MouseDown, INP_Disable.MouseDown, INP_Enable.MouseDown, INP_Active_Low.MouseDown, INP_Active_High.MouseDown, MPIM_1X_AB_Phase_Mode.MouseDown, MPIM_2X_AB_Phase_Mode.MouseDown, MPIM_4X_AB_Phase_Mode.MouseDown, MPIM_CWCCW_Mode.MouseDown, HM_ORG.MouseDown, HM_ORG_IHS.MouseDown, HM_ORG_ILS.MouseDown, Scaling_Factor.MouseDown, INT_Factor_IEL.MouseDown, INT_Factor_ALM.MouseDown, INT_Factor_HMF.MouseDown, INT_Factor_OMF.MouseDown, INT_Factor_RDY.MouseDown, Next_Card.MouseDown, Next_Axis.MouseDown, Load_Default.MouseDown
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then frmhelp_txt(sender.Name)
     End Sub
 End Class

@@ -6,8 +6,8 @@ Partial Friend Class Config44
 	
 	
     Private Sub grp_di_int_factor_13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_di_int_factor_13.CheckedChanged
-        ' Changes reach the card only while IsInitializing is True and check1_flag is not 1.
-        If DefInstance.IsInitializing = True Then
+        ' Changes reach the card only while IsLoaded is True and check1_flag is not 1.
+        If DefInstance.IsLoaded = True Then
             If check1_flag <> 1 Then
                 ' This is bit 13, matching the check box number. Bits 14 and 15 use &H4000 and
                 ' &H8000.
@@ -28,7 +28,7 @@ Partial Friend Class Config44
     End Sub
 
     Private Sub grp_di_int_factor_14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_di_int_factor_14.CheckedChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             If check1_flag <> 1 Then
                 Dim di_subDelete As Integer = &H4000
                 If grp_di_int_factor_14.CheckState = System.Windows.Forms.CheckState.Unchecked Then  'Unchecked
@@ -42,7 +42,7 @@ Partial Friend Class Config44
     End Sub
 
     Private Sub grp_di_int_factor_15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_di_int_factor_15.CheckedChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             If check1_flag <> 1 Then
                 Dim di_subDelete As Integer = &H8000
                 If grp_di_int_factor_15.CheckState = System.Windows.Forms.CheckState.Unchecked Then  'Unchecked
@@ -56,7 +56,7 @@ Partial Friend Class Config44
     End Sub
 
     Private Sub grp_LIMIT_Logic_1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_LIMIT_Logic_1.CheckedChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             ' Unchecking the other option button also raises CheckedChanged, so only the newly
             ' checked button sends the logic, giving one call per choice.
             If sender.checked Then
@@ -67,7 +67,7 @@ Partial Friend Class Config44
     End Sub
 
     Private Sub grp_LIMIT_Logic_0_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_LIMIT_Logic_0.CheckedChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             If sender.checked Then
                 LIMIT_Logic(intChoiceAxisNo) = 0
                 B_8144_set_limit_logic(intChoiceAxisNo, LIMIT_Logic(intChoiceAxisNo))
@@ -76,7 +76,7 @@ Partial Friend Class Config44
     End Sub
 
     Private Sub grp_chk_int_factor_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_0.CheckedChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             If check1_flag <> 1 Then
                 ' This is bit 0 of the motion interrupt mask, which is kept apart from the
                 ' input-interrupt mask.

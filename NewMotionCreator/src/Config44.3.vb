@@ -32,10 +32,10 @@ Partial Friend Class Config44
     ''' sends 1 for the selected axis.
     ''' </summary>
     Private Sub grp_IO_Sensitivity_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_IO_Sensitivity_0.CheckedChanged
-        ' Every handler in this form first tests DefInstance.IsInitializing. The timer exits when
+        ' Every handler in this form first tests DefInstance.IsLoaded. The timer exits when
         ' that same flag is False, so one flag decides whether any card call or help lookup
         ' happens.
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             ' CheckedChanged fires on both buttons of a group when the selection moves: once for
             ' the one being cleared and once for the one being set. This test makes only the newly
@@ -52,7 +52,7 @@ Partial Friend Class Config44
     ''' Mirror of the _0 handler, sending 1 instead of 0.
     ''' </summary>
     Private Sub grp_IO_Sensitivity_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_IO_Sensitivity_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 io_sensitivity(intChoiceAxisNo) = 1
@@ -65,7 +65,7 @@ Partial Friend Class Config44
     ''' axis, with the same checked-only rule as the other groups.
     ''' </summary>
     Private Sub grp_ORG_Stop_Enable_0_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ORG_Stop_Enable_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
 
             If eventSender.Checked Then
@@ -75,7 +75,7 @@ Partial Friend Class Config44
         End If
 	End Sub
     Private Sub grp_ORG_Stop_Enable_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ORG_Stop_Enable_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
 
             If eventSender.Checked Then
@@ -89,7 +89,7 @@ Partial Friend Class Config44
     ''' control's own name as the help key.
     ''' </summary>
     Private Sub grp_di_int_factor_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             ' Only the right button opens help. Left clicks fall through to the control's normal
             ' behaviour, so checking a box never shows help.
@@ -101,7 +101,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_10_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_10.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_10")
@@ -109,7 +109,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_11.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_11")
@@ -117,7 +117,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_12_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_12.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_12")
@@ -125,7 +125,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_1")
@@ -133,7 +133,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_13_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_13.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_13")
@@ -141,7 +141,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_14_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_14.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_14")
@@ -149,7 +149,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_15_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_15.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_15")
@@ -157,7 +157,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_2")
@@ -165,7 +165,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_3.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_3")
@@ -173,7 +173,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_4.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_4")
@@ -181,7 +181,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_5.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_5")
@@ -189,7 +189,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_6.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_6")
@@ -197,7 +197,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_7.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 frmhelp_txt("grp_di_int_factor_7")
@@ -205,7 +205,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_8_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_8.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_8")
@@ -213,7 +213,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_di_int_factor_9_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_di_int_factor_9.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_di_int_factor_9")
@@ -221,7 +221,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_LIMIT_Logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_LIMIT_Logic_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 frmhelp_txt("grp_LIMIT_Logic_0")
@@ -229,7 +229,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_LIMIT_Logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_LIMIT_Logic_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_LIMIT_Logic_1")
@@ -237,7 +237,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_chk_int_factor_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 frmhelp_txt("grp_chk_int_factor_0")
@@ -245,7 +245,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_chk_int_factor_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_chk_int_factor_1")
@@ -253,7 +253,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_chk_int_factor_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_chk_int_factor_2")
@@ -261,7 +261,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_ORG_Stop_Enable_0_MouseDown1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ORG_Stop_Enable_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_ORG_Stop_Enable_0")
@@ -269,7 +269,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_ORG_Stop_Enable_1_MouseDown1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ORG_Stop_Enable_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_ORG_Stop_Enable_1")
@@ -277,7 +277,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_IO_Sensitivity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_IO_Sensitivity_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_IO_Sensitivity_1")
@@ -285,7 +285,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_IO_Sensitivity_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_IO_Sensitivity_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_IO_Sensitivity_0")
@@ -296,7 +296,7 @@ Partial Friend Class Config44
     ''' Right click here only shows help. Moving to the next card is not done in this handler.
     ''' </summary>
     Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Card")
@@ -307,7 +307,7 @@ Partial Friend Class Config44
     ''' Right click here only shows help. Moving to the next axis is not done in this handler.
     ''' </summary>
     Private Sub Next_Axis_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Axis")
@@ -319,7 +319,7 @@ Partial Friend Class Config44
     ''' B_8144_enable_sd_signal for the current axis.
     ''' </summary>
     Private Sub grp_SD_Singal_Enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SD_Singal_Enable_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 sd_enable(intChoiceAxisNo) = 0
@@ -328,7 +328,7 @@ Partial Friend Class Config44
         End If
 	End Sub
     Private Sub grp_SD_Singal_Enable_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SD_Singal_Enable_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 sd_enable(intChoiceAxisNo) = 1
@@ -337,7 +337,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_PulseLogic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PulseLogic_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_PulseLogic_0")
@@ -345,7 +345,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_PulseLogic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PulseLogic_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_PulseLogic_1")
@@ -353,7 +353,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_SD_Singal_Enable_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SD_Singal_Enable_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_SD_Singal_Enable_0")
@@ -361,7 +361,7 @@ Partial Friend Class Config44
         End If
     End Sub
     Private Sub grp_SD_Singal_Enable_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SD_Singal_Enable_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("grp_SD_Singal_Enable_1")
@@ -380,7 +380,7 @@ Partial Friend Class Config44
             Case "PCI-8144"
                 ' The flag test sits inside the Case, so the card is not read while the flag is
                 ' False.
-                If DefInstance.IsInitializing = False Then Exit Sub
+                If DefInstance.IsLoaded = False Then Exit Sub
                 ' status is filled by the call. Only bits 0 to 6 are used below; higher bits are
                 ' ignored.
                 Call B_8144_get_mio_status(intChoiceAxisNo, status)
@@ -402,7 +402,7 @@ Partial Friend Class Config44
     ''' for the same axis.
     ''' </summary>
     Private Sub grp_PLS_outmode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_PLS_outmode_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 0
@@ -414,7 +414,7 @@ Partial Friend Class Config44
         End If
 	End Sub
     Private Sub grp_PLS_outmode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_PLS_outmode_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 1
@@ -426,7 +426,7 @@ Partial Friend Class Config44
     ''' Pulse logic group. Only the logic value is stored and sent.
     ''' </summary>
     Private Sub grp_PulseLogic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_PulseLogic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 PLS_output_logic(intChoiceAxisNo) = 0
@@ -437,7 +437,7 @@ Partial Friend Class Config44
         End If
 	End Sub
     Private Sub grp_PulseLogic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_PulseLogic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
 
             If eventSender.Checked Then
                 ' Same as the _0 handler with logic 1. The array entry must be written before the

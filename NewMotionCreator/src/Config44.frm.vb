@@ -25,12 +25,12 @@ Partial Friend Class Config44
     ''' The CheckedChanged handlers act only while this is True. Load sets it True after the first
     ''' DisplayData, and both close paths set it back to False.
     ''' </summary>
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
@@ -39,7 +39,7 @@ Partial Friend Class Config44
 		' These are the same resets that Config44_Closed makes. Me.Close raises Closed, so they
 		' run twice on this path.
 		bolConfig44a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Me.Close()
 
 	End Sub
@@ -398,14 +398,14 @@ Partial Friend Class Config44
 		' values to the hardware.
 		Load_Config44()
 		DisplayData()
-		Config44.DefInstance.IsInitializing = True
+		Config44.DefInstance.IsLoaded = True
 		
 	End Sub
 	
 	Private Sub Config44_Closed(ByVal Sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
 		
 		bolConfig44a = False
-		Config44.DefInstance.IsInitializing = False
+		Config44.DefInstance.IsLoaded = False
 		
 	End Sub
 	
@@ -417,7 +417,7 @@ Partial Friend Class Config44
     Private Sub grp_di_int_factor_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_0.CheckedChanged
 
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 1
         If grp_di_int_factor_0.CheckState = 0 Then
@@ -437,7 +437,7 @@ Partial Friend Class Config44
     ''' </summary>
     Private Sub grp_di_int_factor_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_1.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 2
         If grp_di_int_factor_1.CheckState = 0 Then
@@ -451,7 +451,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_2.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 4
         If grp_di_int_factor_2.CheckState = 0 Then
@@ -465,7 +465,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_3.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 8
         If grp_di_int_factor_3.CheckState = 0 Then
@@ -478,7 +478,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_4.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 16
         If grp_di_int_factor_4.CheckState = 0 Then
@@ -491,7 +491,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_5.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 32
         If grp_di_int_factor_5.CheckState = 0 Then
@@ -504,7 +504,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_6.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 64
         If grp_di_int_factor_6.CheckState = 0 Then
@@ -517,7 +517,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_7_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_7.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 128
         If grp_di_int_factor_7.CheckState = 0 Then
@@ -530,7 +530,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_8_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_8.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 256
         If grp_di_int_factor_8.CheckState = 0 Then
@@ -543,7 +543,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_9_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_9.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 512
         If grp_di_int_factor_9.CheckState = 0 Then
@@ -556,7 +556,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_10_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_10.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 1024
         If grp_di_int_factor_10.CheckState = 0 Then
@@ -570,7 +570,7 @@ Partial Friend Class Config44
 
     Private Sub grp_di_int_factor_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_11.CheckedChanged
         Dim tmp As Integer
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 2048
         If grp_di_int_factor_11.CheckState = 0 Then
@@ -584,7 +584,7 @@ Partial Friend Class Config44
     Private Sub grp_di_int_factor_12_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_di_int_factor_12.CheckedChanged
         Dim tmp As Integer
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         tmp = 4096
         If grp_di_int_factor_12.CheckState = 0 Then

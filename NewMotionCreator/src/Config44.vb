@@ -119,5 +119,5 @@ Partial Friend Class Config44
 	Dim di_int_factor(12) As Integer
 	Dim check1_flag As Integer
 	
-	Dim m_IsInitializing As Boolean = False
+	Dim m_IsLoaded As Boolean = False
 End Class

@@ -10,280 +10,280 @@ Partial Friend Class Config54
 	Inherits System.Windows.Forms.Form
 
 	Private Sub grp_EZ_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_EZ_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_EZ_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_EZ_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_EZ_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_EZ_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_LIMIT_Logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_LIMIT_Logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_LIMIT_Logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_LIMIT_Logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_LIMIT_Logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_LIMIT_Logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_0")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_1")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_2")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_3.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_3")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_4.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_4")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_5.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_5")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_6.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_6")
 		End If
 	End Sub
 
 	Private Sub grp_PLS_outmode_7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_PLS_outmode_7.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_PLS_outmode_7")
 		End If
 	End Sub
 
 	Private Sub grp_alm_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_alm_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_alm_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_alm_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_alm_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_alm_mode_0")
 		End If
 	End Sub
 
 	Private Sub grp_alm_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_alm_mode_1")
 		End If
 	End Sub
 
 	Private Sub grp_chk_int_factor_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_chk_int_factor_0")
 		End If
 	End Sub
 
 	Private Sub grp_inp_enable_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_inp_enable_0")
 		End If
 	End Sub
 
 	Private Sub grp_inp_enable_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_inp_enable_1")
 		End If
 	End Sub
 
 	Private Sub grp_inp_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_inp_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_inp_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_inp_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_ltc_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ltc_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_ltc_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_ltc_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ltc_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_ltc_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_ltc_src_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ltc_src_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_ltc_src_0")
 		End If
 	End Sub
 
 	Private Sub grp_ltc_src_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ltc_src_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_ltc_src_1")
 		End If
 	End Sub
 
 	Private Sub grp_org_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_org_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_org_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_org_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_org_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_org_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_pcs_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_pcs_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_pcs_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_pcs_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_pcs_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_pcs_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_sd_enable_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_enable_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_enable_0")
 		End If
 	End Sub
 
 	Private Sub grp_sd_enable_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_enable_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_enable_1")
 		End If
 	End Sub
 
 	Private Sub grp_sd_latch_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_latch_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_latch_0")
 		End If
 	End Sub
 
 	Private Sub grp_sd_latch_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_latch_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_latch_1")
 		End If
 	End Sub
 
 	Private Sub grp_sd_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_logic_0")
 		End If
 	End Sub
 
 	Private Sub grp_sd_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_logic_1")
 		End If
 	End Sub
 
 	Private Sub grp_sd_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_mode_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_mode_0")
 		End If
 	End Sub
 
 	Private Sub grp_sd_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_mode_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_sd_mode_1")
 		End If
 	End Sub
 
 	Private Sub set_soft_NEG_Limit_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles set_soft_NEG_Limit.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("set_soft_NEG_Limit")
 		End If
 	End Sub
 
 	Private Sub set_soft_PLUS_Limit_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles set_soft_PLUS_Limit.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("set_soft_PLUS_Limit")
 		End If
 	End Sub
 
 	Private Sub grp_el_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_el_enable_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Soft_Limit_enable(intChoiceAxisNo) = 0
 			Call B_8154_disable_soft_limit(intChoiceAxisNo)
@@ -291,7 +291,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub grp_el_enable_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_el_enable_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Soft_Limit_enable(intChoiceAxisNo) = 1
 			Call B_8154_enable_soft_limit(intChoiceAxisNo, Soft_Limit_mode(intChoiceAxisNo))
@@ -299,7 +299,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub grp_pcs_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_pcs_logic_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			pcs_logic(intChoiceAxisNo) = 0
 			Call B_8154_set_pcs_logic(intChoiceAxisNo, pcs_logic(intChoiceAxisNo))
@@ -307,7 +307,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub grp_pcs_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_pcs_logic_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			pcs_logic(intChoiceAxisNo) = 1
 			Call B_8154_set_pcs_logic(intChoiceAxisNo, pcs_logic(intChoiceAxisNo))
@@ -315,7 +315,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub grp_sd_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_sd_enable_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			sd_enable(intChoiceAxisNo) = 0
 			Call B_8154_enable_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo))
@@ -323,7 +323,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub grp_sd_enable_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_sd_enable_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			sd_enable(intChoiceAxisNo) = 1
 			Call B_8154_enable_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo))
@@ -331,7 +331,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub set_soft_PLUS_Limit_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles set_soft_PLUS_Limit.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If IsNumeric(set_soft_PLUS_Limit.Text) Then
 			PLUS_Limit(intChoiceAxisNo) = CDbl(set_soft_PLUS_Limit.Text)
 			Call B_8154_set_soft_limit(intChoiceAxisNo, PLUS_Limit(intChoiceAxisNo), NEG_Limit(intChoiceAxisNo))
@@ -342,7 +342,7 @@ Partial Friend Class Config54
 	End Sub
 
 	Private Sub set_soft_NEG_Limit_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles set_soft_NEG_Limit.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If IsNumeric(set_soft_NEG_Limit.Text) Then
 			NEG_Limit(intChoiceAxisNo) = CDbl(set_soft_NEG_Limit.Text)
 			Call B_8154_set_soft_limit(intChoiceAxisNo, PLUS_Limit(intChoiceAxisNo), NEG_Limit(intChoiceAxisNo))

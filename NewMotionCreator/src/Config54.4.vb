@@ -24,12 +24,12 @@ Partial Friend Class Config54
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
@@ -89,13 +89,13 @@ Partial Friend Class Config54
 
         ' This goes through DefInstance rather than Me. If this form is not the default instance,
         ' the flag is set on that one, and one is created if none is alive.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         ' The global flag is cleared before the form closes.
         bolConfig54a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
     Private Sub Save_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Config.Click

@@ -312,10 +312,10 @@ Partial Friend Class Config54
 
     End Sub
     Private Sub grp_alm_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_logic_0.CheckedChanged
-        ' The handler goes on only while DefInstance.IsInitializing is True; when it is False, the
+        ' The handler goes on only while DefInstance.IsLoaded is True; when it is False, the
         ' click is neither stored nor sent to the driver. Every handler below starts with the same
         ' check.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' CheckedChanged fires on both the button being cleared and the one being set. Acting only
         ' on the checked one means each switch makes a single driver call. The Checked lookup on
         ' an Object sender is late-bound.
@@ -328,7 +328,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_alm_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             alm_logic(intChoiceAxisNo) = 1
             B_8154_set_alm(intChoiceAxisNo, alm_logic(intChoiceAxisNo), alm_mode(intChoiceAxisNo))
@@ -337,7 +337,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_alm_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
 
             alm_mode(intChoiceAxisNo) = 0
@@ -348,7 +348,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_alm_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             alm_mode(intChoiceAxisNo) = 1
             B_8154_set_alm(intChoiceAxisNo, alm_logic(intChoiceAxisNo), alm_mode(intChoiceAxisNo))
@@ -356,7 +356,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_inp_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
 
             inp_logic(intChoiceAxisNo) = 0
@@ -367,7 +367,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_inp_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_logic(intChoiceAxisNo) = 1
             B_8154_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
@@ -375,7 +375,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_inp_enable_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_enable_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_enable(intChoiceAxisNo) = 0
             B_8154_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
@@ -383,7 +383,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_inp_enable_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_enable_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_enable(intChoiceAxisNo) = 1
             B_8154_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
@@ -391,7 +391,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_erc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_logic(intChoiceAxisNo) = 0
             ' B_8154_set_erc sends logic, pulse width and mode together. The two fields not being
@@ -401,7 +401,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_erc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_logic(intChoiceAxisNo) = 1
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_Pulse_Width(intChoiceAxisNo), erc_mode(intChoiceAxisNo))
@@ -409,7 +409,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 0
             ' The literal passed equals the value just stored, so array and card stay in step.
@@ -418,7 +418,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 1
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), 1, erc_mode(intChoiceAxisNo))
@@ -426,7 +426,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 2
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), 2, erc_mode(intChoiceAxisNo))
@@ -434,7 +434,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 3
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), 3, erc_mode(intChoiceAxisNo))
@@ -442,7 +442,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 4
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), 4, erc_mode(intChoiceAxisNo))
@@ -450,7 +450,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 5
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), 5, erc_mode(intChoiceAxisNo))
@@ -459,7 +459,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_Pulse_Width(intChoiceAxisNo) = 6
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), 6, erc_mode(intChoiceAxisNo))
@@ -467,7 +467,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_erc_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ' The mode is stored before the call so the call reads the new value, while logic and
             ' width keep their current values.
@@ -477,7 +477,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_erc_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 1
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_Pulse_Width(intChoiceAxisNo), erc_mode(intChoiceAxisNo))
@@ -485,7 +485,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_erc_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 2
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_Pulse_Width(intChoiceAxisNo), erc_mode(intChoiceAxisNo))
@@ -493,7 +493,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_erc_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 3
             B_8154_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_Pulse_Width(intChoiceAxisNo), erc_mode(intChoiceAxisNo))
@@ -502,7 +502,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_LIMIT_Logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_LIMIT_Logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             LIMIT_Logic(intChoiceAxisNo) = 0
             ' Limit logic is sent by itself, with no other field bundled into the call.
@@ -511,7 +511,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_LIMIT_Logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_LIMIT_Logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             LIMIT_Logic(intChoiceAxisNo) = 1
             B_8154_set_limit_logic(intChoiceAxisNo, LIMIT_Logic(intChoiceAxisNo))

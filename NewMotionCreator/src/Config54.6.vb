@@ -19,11 +19,11 @@ Partial Friend Class Config54
 
 
     ''' <summary>
-    ''' Every handler below acts only while DefInstance.IsInitializing is True; at any other time
+    ''' Every handler below acts only while DefInstance.IsLoaded is True; at any other time
     ''' the control changes on screen but nothing is stored or sent.
     ''' </summary>
     Private Sub grp_org_logic_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_org_logic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             ' CheckedChanged fires for the control losing its check as well as the one gaining it;
             ' acting only on the checked one stores and sends once per choice. sender is
             ' late-bound here, which relies on Option Strict Off.
@@ -40,7 +40,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_org_logic_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_org_logic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 org_logic(intChoiceAxisNo) = 1
                 B_8154_set_home_config(intChoiceAxisNo, Home_mode(intChoiceAxisNo), _
@@ -52,7 +52,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_EZ_logic_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_EZ_logic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ez_logic(intChoiceAxisNo) = 0
                 B_8154_set_home_config(intChoiceAxisNo, Home_mode(intChoiceAxisNo), _
@@ -64,7 +64,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_EZ_logic_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_EZ_logic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ez_logic(intChoiceAxisNo) = 1
                 B_8154_set_home_config(intChoiceAxisNo, Home_mode(intChoiceAxisNo), _
@@ -80,7 +80,7 @@ Partial Friend Class Config54
     ''' the other two as stored.
     ''' </summary>
     Private Sub grp_sd_logic_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_sd_logic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 sd_logic(intChoiceAxisNo) = 0
                 B_8154_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -90,7 +90,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_sd_logic_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_sd_logic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 sd_logic(intChoiceAxisNo) = 1
                 B_8154_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -100,7 +100,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_sd_mode_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_sd_mode_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 sd_mode(intChoiceAxisNo) = 0
                 B_8154_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -110,7 +110,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_sd_mode_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_sd_mode_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 sd_mode(intChoiceAxisNo) = 1
                 B_8154_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -120,7 +120,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_sd_latch_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_sd_latch_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 sd_latch(intChoiceAxisNo) = 0
                 B_8154_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -130,7 +130,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_sd_latch_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_sd_latch_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 sd_latch(intChoiceAxisNo) = 1
                 B_8154_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -144,7 +144,7 @@ Partial Friend Class Config54
     ''' applied here.
     ''' </summary>
     Private Sub grp_PLS_outmode_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 0
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -153,7 +153,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_PLS_outmode_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 1
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -162,7 +162,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_PLS_outmode_2_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_2.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 2
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -172,7 +172,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_PLS_outmode_3_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_3.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 3
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -181,7 +181,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_PLS_outmode_4_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_4.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 4
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -190,7 +190,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_PLS_outmode_5_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_5.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 5
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -200,7 +200,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_PLS_outmode_6_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_6.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 6
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -209,7 +209,7 @@ Partial Friend Class Config54
     End Sub
 
     Private Sub grp_PLS_outmode_7_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_outmode_7.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_outmode(intChoiceAxisNo) = 7
                 B_8154_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
@@ -222,7 +222,7 @@ Partial Friend Class Config54
     ''' Feedback source is sent on its own, with no other setting bundled in.
     ''' </summary>
     Private Sub grp_Feedback_Src_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_Feedback_Src_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 Feedback_Src(intChoiceAxisNo) = 0
                 B_8154_set_feedback_src(intChoiceAxisNo, Feedback_Src(intChoiceAxisNo))
@@ -232,7 +232,7 @@ Partial Friend Class Config54
 
 
     Private Sub grp_Feedback_Src_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_Feedback_Src_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 Feedback_Src(intChoiceAxisNo) = 1
                 B_8154_set_feedback_src(intChoiceAxisNo, Feedback_Src(intChoiceAxisNo))
@@ -242,7 +242,7 @@ Partial Friend Class Config54
 
 
     Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_move_ratio.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo ERROR_HANDLER
             ' A lone "-" is what the box holds just after a minus sign is typed; it gets a message
             ' and nothing is stored or sent, so the text is left for the user to keep typing.
@@ -276,7 +276,7 @@ ERROR_HANDLER:
     ''' pair for this axis.
     ''' </summary>
     Private Sub grp_PLS_Iptmode_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_Iptmode_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_Iptmode(intChoiceAxisNo) = 0
                 B_8154_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -286,7 +286,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_PLS_Iptmode_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_Iptmode_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_Iptmode(intChoiceAxisNo) = 1
                 B_8154_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -296,7 +296,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_PLS_Iptmode_2_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_Iptmode_2.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_Iptmode(intChoiceAxisNo) = 2
                 B_8154_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -306,7 +306,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_PLS_Iptmode_3_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_Iptmode_3.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_Iptmode(intChoiceAxisNo) = 3
                 B_8154_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -315,7 +315,7 @@ ERROR_HANDLER:
     End Sub
 
     Private Sub grp_PLS_logic_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_logic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_logic(intChoiceAxisNo) = 0
                 B_8154_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -325,7 +325,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_PLS_logic_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_PLS_logic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 PLS_logic(intChoiceAxisNo) = 1
                 B_8154_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -338,7 +338,7 @@ ERROR_HANDLER:
     ''' Latch logic and latch source each go out in their own call.
     ''' </summary>
     Private Sub grp_ltc_logic_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_ltc_logic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ltc_logic(intChoiceAxisNo) = 0
                 B_8154_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
@@ -348,7 +348,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_ltc_logic_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_ltc_logic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ltc_logic(intChoiceAxisNo) = 1
                 B_8154_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
@@ -358,7 +358,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_ltc_src_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_ltc_src_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ltc_src(intChoiceAxisNo) = 0
                 B_8154_set_latch_source(intChoiceAxisNo, ltc_src(intChoiceAxisNo))
@@ -368,7 +368,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_ltc_src_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_ltc_src_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ltc_src(intChoiceAxisNo) = 1
                 B_8154_set_latch_source(intChoiceAxisNo, ltc_src(intChoiceAxisNo))
@@ -381,7 +381,7 @@ ERROR_HANDLER:
     ''' The int_factor handlers do not test Checked; they act on every change, ticked or cleared.
     ''' </summary>
     Private Sub grp_chk_int_factor_0_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             ' Lets code set the boxes to match a stored mask without each box writing a bit back
             ' and sending it.
             If check1_flag = 1 Then Exit Sub
@@ -407,7 +407,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_1_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 2
             If grp_chk_int_factor_1.CheckState = CheckState.Unchecked Then
@@ -421,7 +421,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_2_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_2.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 4
             If grp_chk_int_factor_2.CheckState = CheckState.Unchecked Then
@@ -435,7 +435,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_3_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_3.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 16
             If grp_chk_int_factor_3.CheckState = CheckState.Unchecked Then
@@ -449,7 +449,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_4_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_4.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 32
             If grp_chk_int_factor_4.CheckState = CheckState.Unchecked Then
@@ -463,7 +463,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_5_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_5.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 64
             If grp_chk_int_factor_5.CheckState = CheckState.Unchecked Then
@@ -477,7 +477,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_6_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_6.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 128
             If grp_chk_int_factor_6.CheckState = CheckState.Unchecked Then
@@ -491,7 +491,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_7_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_7.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 1024
             If grp_chk_int_factor_7.CheckState = CheckState.Unchecked Then
@@ -505,7 +505,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_8_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_8.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 2048
             If grp_chk_int_factor_8.CheckState = CheckState.Unchecked Then
@@ -520,7 +520,7 @@ ERROR_HANDLER:
 
 
     Private Sub grp_chk_int_factor_9_CheckedChanged(sender As Object, e As EventArgs) Handles grp_chk_int_factor_9.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If check1_flag = 1 Then Exit Sub
             Dim tmp As Integer = 4096
             If grp_chk_int_factor_9.CheckState = CheckState.Unchecked Then

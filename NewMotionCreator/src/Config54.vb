@@ -177,6 +177,6 @@ Partial Friend Class Config54
 	''' This is an instance field, unlike the Shared flag above. Each window starts with it set to
 	''' False.
 	''' </summary>
-	Private m_IsInitializing As Boolean
+	Private m_IsLoaded As Boolean
 	
 End Class

@@ -32,7 +32,7 @@ Partial Friend Class Config58
 
     Public Sub New()
         MyBase.New()
-        m_IsInitializing = False
+        m_IsLoaded = False
         ' Only the first form constructed can become the default instance; later instances never
         ' replace it.
         If m_vb6FormDefInstance Is Nothing Then

@@ -27,12 +27,12 @@ Partial Friend Class Config58
 		End Set
 	End Property
 	
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			IsInitializing = m_IsInitializing
+			IsLoaded = m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
@@ -41,10 +41,10 @@ Partial Friend Class Config58
 	End Sub
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         
-        ' Cleared before the form closes, and IsInitializing is reset on the shared instance, not
+        ' Cleared before the form closes, and IsLoaded is reset on the shared instance, not
         ' necessarily on this one.
         bolConfig58a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 
         Close()
 	End Sub

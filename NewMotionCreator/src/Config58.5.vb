@@ -292,11 +292,11 @@ Partial Friend Class Config58
 	Private Sub Config58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Load_Config58()
 		Call DisplayData()
-        ' The handlers below exit while IsInitializing is False. That is why DisplayData during
+        ' The handlers below exit while IsLoaded is False. That is why DisplayData during
         ' load does not send anything to the card. From here on it is True, so each radio button
         ' that DisplayData changes after a Next click fires its handler, and the handler writes
         ' that axis's stored value back to the card.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 	End Sub
 
     ''' <summary>
@@ -304,7 +304,7 @@ Partial Friend Class Config58
     ''' checked. Acting only when Checked is True means each click makes one card call.
     ''' </summary>
     Private Sub grp_alm_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' eventSender is typed Object. Reading .Checked relies on late binding under Option Strict
         ' Off.
         If eventSender.Checked Then
@@ -319,7 +319,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_alm_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             alm_logic(intChoiceAxisNo) = 1
@@ -332,7 +332,7 @@ Partial Friend Class Config58
     ''' current alm_logic.
     ''' </summary>
     Private Sub grp_alm_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_mode_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             alm_mode(intChoiceAxisNo) = 0
@@ -341,7 +341,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_alm_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_mode_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             alm_mode(intChoiceAxisNo) = 1
@@ -355,7 +355,7 @@ Partial Friend Class Config58
     ''' value unchanged.
     ''' </summary>
     Private Sub grp_inp_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             inp_logic(intChoiceAxisNo) = 0
@@ -364,7 +364,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_inp_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             inp_logic(intChoiceAxisNo) = 1
@@ -373,7 +373,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_inp_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             inp_enable(intChoiceAxisNo) = 0
@@ -382,7 +382,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_inp_enable_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             inp_enable(intChoiceAxisNo) = 1
@@ -396,7 +396,7 @@ Partial Friend Class Config58
 	''' and resends the stored width and mode.
 	''' </summary>
 	Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 
 			erc_logic(intChoiceAxisNo) = 0
@@ -405,7 +405,7 @@ Partial Friend Class Config58
 	End Sub
 
 	Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 
 			erc_logic(intChoiceAxisNo) = 1
@@ -418,7 +418,7 @@ Partial Friend Class Config58
     ''' get the same code.
     ''' </summary>
     Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 0
@@ -427,7 +427,7 @@ Partial Friend Class Config58
 	End Sub
 
     Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 1
@@ -436,7 +436,7 @@ Partial Friend Class Config58
 	End Sub
 
     Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 2
@@ -445,7 +445,7 @@ Partial Friend Class Config58
 	End Sub
 
     Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 3
@@ -454,7 +454,7 @@ Partial Friend Class Config58
 	End Sub
 
     Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 4
@@ -463,7 +463,7 @@ Partial Friend Class Config58
 	End Sub
 
     Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 5
@@ -472,7 +472,7 @@ Partial Friend Class Config58
 	End Sub
 
     Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ERC_Pulse_Width(intChoiceAxisNo) = 6
@@ -485,7 +485,7 @@ Partial Friend Class Config58
     ''' Limit logic has its own single-argument call, so no other setting is resent.
     ''' </summary>
     Private Sub grp_LIMIT_Logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_LIMIT_Logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             LIMIT_Logic(intChoiceAxisNo) = 0
@@ -494,7 +494,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_LIMIT_Logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_LIMIT_Logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             LIMIT_Logic(intChoiceAxisNo) = 1
@@ -508,7 +508,7 @@ Partial Friend Class Config58
 	''' ez_logic, ez_count and ERC_Out for the axis.
 	''' </summary>
 	Private Sub grp_org_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_org_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             org_logic(intChoiceAxisNo) = 0
@@ -517,7 +517,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_org_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_org_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             org_logic(intChoiceAxisNo) = 1
@@ -530,7 +530,7 @@ Partial Friend Class Config58
 	''' resent with it.
 	''' </summary>
 	Private Sub grp_EZ_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_EZ_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ez_logic(intChoiceAxisNo) = 0
@@ -539,7 +539,7 @@ Partial Friend Class Config58
     End Sub
 
     Private Sub grp_EZ_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_EZ_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
 
             ez_logic(intChoiceAxisNo) = 1

@@ -5,10 +5,10 @@ Partial Friend Class Config58
 	Inherits System.Windows.Forms.Form
 
 	Private Sub grp_sd_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_logic_0.CheckedChanged
-        ' Handlers act only while DefInstance.IsInitializing is True. When it is False, the change
+        ' Handlers act only while DefInstance.IsLoaded is True. When it is False, the change
         ' is ignored and nothing is sent to the card. Every handler in this form starts with the
         ' same check.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' CheckedChanged fires both for the radio button being cleared and for the one being set.
         ' Only the newly set one writes, so each choice makes one card call.
@@ -23,35 +23,35 @@ Partial Friend Class Config58
         End If
     End Sub
 	Private Sub grp_sd_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_logic(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_sd_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_mode(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_sd_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_mode(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_sd_latch_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_latch_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_latch(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_sd_latch_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_latch_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_latch(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_sd(intChoiceAxisNo, sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
@@ -59,7 +59,7 @@ Partial Friend Class Config58
     End Sub
 
 	Private Sub grp_PLS_outmode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 0
@@ -67,63 +67,63 @@ Partial Friend Class Config58
         End If
     End Sub
 	Private Sub grp_PLS_outmode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_outmode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 2
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_outmode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 3
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_outmode_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 4
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_outmode_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 5
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_outmode_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 6
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_outmode_7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_outmode_7.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_outmode(intChoiceAxisNo) = 7
             PCI_8158.B_8158_set_pls_outmode(intChoiceAxisNo, PLS_outmode(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_Feedback_Src_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Feedback_Src_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Feedback_Src(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_feedback_src(intChoiceAxisNo, Feedback_Src(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_Feedback_Src_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Feedback_Src_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Feedback_Src(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_feedback_src(intChoiceAxisNo, Feedback_Src(intChoiceAxisNo))
@@ -135,7 +135,7 @@ Partial Friend Class Config58
 	''' "0.5" sends 0 after the first key.
 	''' </summary>
 	Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_move_ratio.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ErrHandler
 
         ' A lone "-" shows the message and returns here. The text is not reset, and nothing is
@@ -166,7 +166,7 @@ ErrHandler:
         MsgBox("Float Number required ")
     End Sub
 	Private Sub grp_PLS_Iptmode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 0
@@ -176,21 +176,21 @@ ErrHandler:
         End If
     End Sub
 	Private Sub grp_PLS_Iptmode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_Iptmode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 2
             PCI_8158.B_8158_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_PLS_Iptmode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_Iptmode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_Iptmode(intChoiceAxisNo) = 3
             PCI_8158.B_8158_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
@@ -198,7 +198,7 @@ ErrHandler:
     End Sub
 
 	Private Sub grp_PLS_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If sender.Checked Then
             PLS_logic(intChoiceAxisNo) = 0
@@ -206,35 +206,35 @@ ErrHandler:
         End If
     End Sub
 	Private Sub grp_PLS_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_PLS_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             PLS_logic(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_pls_iptmode(intChoiceAxisNo, PLS_Iptmode(intChoiceAxisNo), PLS_logic(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_ltc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_ltc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_ltc_src_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_src_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_src(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_latch_source(intChoiceAxisNo, ltc_src(intChoiceAxisNo))
         End If
     End Sub
 	Private Sub grp_ltc_src_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_src_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_src(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_latch_source(intChoiceAxisNo, ltc_src(intChoiceAxisNo))
@@ -246,7 +246,7 @@ ErrHandler:
 	''' 512 or 8192, so those bits pass through every call as they were.
 	''' </summary>
 	Private Sub grp_chk_int_factor_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' While check1_flag is 1, a box change neither edits int_factor nor reaches the card.
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 1
@@ -265,7 +265,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 2
         If grp_chk_int_factor_1.CheckState = 0 Then
@@ -276,7 +276,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 4
         If grp_chk_int_factor_2.CheckState = 0 Then
@@ -287,7 +287,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Bit 8 is skipped and this box owns 16.
         Const temp As Integer = 16
@@ -299,7 +299,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 32
         If grp_chk_int_factor_4.CheckState = 0 Then
@@ -310,7 +310,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 64
         If grp_chk_int_factor_5.CheckState = 0 Then
@@ -321,7 +321,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 128
         If grp_chk_int_factor_6.CheckState = 0 Then
@@ -332,7 +332,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_7_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_7.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Bits 256 and 512 are skipped and this box owns 1024.
         Const temp As Integer = 1024
@@ -344,7 +344,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_8_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_8.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 2048
         If grp_chk_int_factor_8.CheckState = 0 Then
@@ -355,7 +355,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_9_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_9.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 4096
         If grp_chk_int_factor_9.CheckState = 0 Then
@@ -366,7 +366,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_10_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_10.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' Bit 8192 is skipped and this box owns 16384.
         Const temp As Integer = 16384
@@ -378,7 +378,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_11.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         Const temp As Integer = 32768
         If grp_chk_int_factor_11.CheckState = 0 Then
@@ -389,7 +389,7 @@ ErrHandler:
         PCI_8158.B_8158_set_motion_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
 	Private Sub grp_chk_int_factor_12_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_chk_int_factor_12.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If check1_flag = 1 Then Exit Sub
         ' 65536 is bit 16, so int_factor's element type must hold more than 16 bits for this box
         ' to set it.
@@ -409,11 +409,11 @@ ErrHandler:
         DisplayData()
     End Sub
 	''' <summary>
-	''' A right-click opens help for this control; other buttons do nothing. The IsInitializing
+	''' A right-click opens help for this control; other buttons do nothing. The IsLoaded
 	''' check applies here too, so help is also unavailable while it is False.
 	''' </summary>
 	Private Sub grp_alm_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Select Case eventArgs.Button
             Case System.Windows.Forms.MouseButtons.Right
                 ' The help key is a literal copy of the control's name; renaming the control does
@@ -422,14 +422,14 @@ ErrHandler:
         End Select
     End Sub
 	Private Sub grp_alm_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Select Case eventArgs.Button
             Case System.Windows.Forms.MouseButtons.Right
                 frmhelp_txt("grp_alm_logic_1")
         End Select
 	End Sub
 	Private Sub grp_alm_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Select Case eventArgs.Button
             Case System.Windows.Forms.MouseButtons.Right
                 frmhelp_txt("grp_alm_mode_0")

@@ -15,9 +15,9 @@ Partial Friend Class Config58
     ''' 必須依設定呼叫相關函式設定 I/O
     ''' </summary>
         Private Sub Set_gpio_input_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_0.CheckedChanged
-            ' Handlers on this form act only while DefInstance.IsInitializing is True; otherwise
+            ' Handlers on this form act only while DefInstance.IsLoaded is True; otherwise
             ' the event is ignored.
-            If DefInstance.IsInitializing Then
+            If DefInstance.IsLoaded Then
         ' An error from the card call jumps to ErrorHandler, which shows it to the user. PIN23
         ' is set only after the call succeeds.
         On Error GoTo ErrorHandler
@@ -32,7 +32,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub Set_gpio_input_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         On Error GoTo ErrorHandler
             PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 1, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 1
@@ -42,7 +42,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub Set_gpio_input_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_2.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         On Error GoTo ErrorHandler
             PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 2, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 2
@@ -52,7 +52,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub Set_gpio_input_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_3.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         On Error GoTo ErrorHandler
             PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 3, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 3
@@ -62,7 +62,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub Set_gpio_input_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_4.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         On Error GoTo ErrorHandler
             PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 4, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 4
@@ -72,7 +72,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub Set_gpio_input_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set_gpio_input_5.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         On Error GoTo ErrorHandler
             PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 5, gpio_logic(intChoiceAxisNo))
             PIN23(intChoiceAxisNo) = 5
@@ -82,7 +82,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_gpio_logic_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         ' Only the button that became checked acts. The one being cleared makes no card call.
         If sender.Checked Then
             ' Reuses the axis's current PIN23, so changing the logic level also re-sends the input
@@ -93,7 +93,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub grp_gpio_logic_1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_gpio_logic_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             gpio_logic(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo))
@@ -101,7 +101,7 @@ ErrorHandler:
     End If
     End Sub
     Private Sub Set_gpio_input_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             ' The literal is the help key. It is not tied to the control, so renaming the control
             ' leaves the key unchanged.
@@ -110,49 +110,49 @@ ErrorHandler:
         End If
     End Sub
     Private Sub Set_gpio_input_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_1")
         End If
         End If
     End Sub
     Private Sub Set_gpio_input_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_2")
         End If
         End If
     End Sub
     Private Sub Set_gpio_input_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_3.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_3")
         End If
         End If
     End Sub
     Private Sub Set_gpio_input_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_4.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_4")
         End If
         End If
     End Sub
     Private Sub Set_gpio_input_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_5.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_gpio_input_5")
         End If
         End If
     End Sub
     Private Sub grp_gpio_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_gpio_logic_0.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_gpio_logic_0")
         End If
         End If
     End Sub
     Private Sub grp_gpio_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_gpio_logic_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_gpio_logic_1")
         End If
@@ -164,7 +164,7 @@ ErrorHandler:
         ' Status is read only when the selected card type is exactly "PCI-8158". With any other
         ' type the lamps keep their last state.
         If ChoiceCardType = "PCI-8158" Then
-            If DefInstance.IsInitializing Then
+            If DefInstance.IsLoaded Then
             ' Only the axis number is passed, and CShort raises OverflowException outside -32768
             ' to 32767.
             PCI_8158.B_8158_get_io_status(CShort(intChoiceAxisNo), io_status)
@@ -192,7 +192,7 @@ ErrorHandler:
     End Sub
 
     Private Sub set_Hardware_Limit_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles set_Hardware_Limit_mode_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             Limit_mode(intChoiceAxisNo) = 0
             ' The mode is stored before it is sent. If the call raises, the array already holds
@@ -203,7 +203,7 @@ ErrorHandler:
     End Sub
 
     Private Sub set_Hardware_Limit_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles set_Hardware_Limit_mode_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             Limit_mode(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_limit_mode(CShort(intChoiceAxisNo), CShort(Limit_mode(intChoiceAxisNo)))
@@ -211,7 +211,7 @@ ErrorHandler:
         End If
     End Sub
     Private Sub grp_erc_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 0
             ' Logic level and pulse width come from the stored per-axis arrays, so they must
@@ -224,7 +224,7 @@ ErrorHandler:
     End Sub
 
     Private Sub grp_erc_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 1
             PCI_8158.B_8158_set_erc(CShort(intChoiceAxisNo), CShort(erc_logic(intChoiceAxisNo)), CShort(ERC_Pulse_Width(intChoiceAxisNo)), 1)
@@ -233,7 +233,7 @@ ErrorHandler:
     End Sub
 
     Private Sub grp_erc_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_2.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 2
             PCI_8158.B_8158_set_erc(CShort(intChoiceAxisNo), CShort(erc_logic(intChoiceAxisNo)), CShort(ERC_Pulse_Width(intChoiceAxisNo)), 2)
@@ -242,7 +242,7 @@ ErrorHandler:
     End Sub
 
     Private Sub grp_erc_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_mode_3.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
         If sender.Checked Then
             erc_mode(intChoiceAxisNo) = 3
             PCI_8158.B_8158_set_erc(CShort(intChoiceAxisNo), CShort(erc_logic(intChoiceAxisNo)), CShort(ERC_Pulse_Width(intChoiceAxisNo)), 3)

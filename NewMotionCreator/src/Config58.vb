@@ -102,6 +102,6 @@ Partial Friend Class Config58
     ''' <summary>
     ''' It starts False like any Boolean field, and each window instance has its own copy.
     ''' </summary>
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
 
 End Class

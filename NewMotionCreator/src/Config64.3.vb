@@ -6,9 +6,9 @@ Partial Class Config64
     ''' sends it to the card at once. When the box is cleared, nothing is stored or sent here.
     ''' </summary>
     Private Sub grp_ltc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_1.CheckedChanged
-        ' Like every handler in this form, it does nothing unless DefInstance.IsInitializing is
+        ' Like every handler in this form, it does nothing unless DefInstance.IsLoaded is
         ' True.
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' sender is typed Object, so Checked is looked up late-bound at run time. This depends on
@@ -26,9 +26,9 @@ Partial Class Config64
     ''' handlers that follow repeat these steps and differ only in the bit held in be%.
     ''' </summary>
     Private Sub grp_chk_int_factor_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_0.CheckedChanged
-        ' Everything below runs only while DefInstance.IsInitializing is True. At any other time
+        ' Everything below runs only while DefInstance.IsLoaded is True. At any other time
         ' the event is dropped, and neither int_factor nor the card is touched.
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 0 (value 1). Box numbers are not bit numbers. The thirteen boxes use bits 0, 1, 2,
@@ -57,7 +57,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 1 (value 2). All other steps are the same as in the bit 0 handler.
@@ -74,7 +74,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 2 (value 4).
@@ -91,7 +91,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 4 (value 16). Bit 3 (value 8) has no box and is skipped.
@@ -108,7 +108,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 5 (value 32).
@@ -125,7 +125,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 6 (value 64).
@@ -142,7 +142,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 7 (value 128).
@@ -159,7 +159,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_7.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 10 (value 1024). Bits 8 and 9 (values 256 and 512) have no box and are skipped.
@@ -176,7 +176,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_8.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 11 (value 2048).
@@ -193,7 +193,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_9.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 12 (value 4096).
@@ -210,7 +210,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_10.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 14 (value 16384). Bit 13 (value 8192) has no box and is skipped.
@@ -227,7 +227,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_11.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 15 (value 32768), the top bit of a 16-bit value.
@@ -246,7 +246,7 @@ Partial Class Config64
         Call B_8164_set_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
     End Sub
     Private Sub grp_chk_int_factor_12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_chk_int_factor_12.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' Bit 16 (value 65536) lies past the 16 bits of a Short. be% is a 32-bit Integer and holds
@@ -272,11 +272,11 @@ Partial Class Config64
     End Sub
     ''' <summary>
     ''' A right-click opens the help text for this setting. Every MouseDown handler below follows
-    ''' the same pattern. Nothing happens unless DefInstance.IsInitializing is True, and only the
+    ''' the same pattern. Nothing happens unless DefInstance.IsLoaded is True, and only the
     ''' right button shows help.
     ''' </summary>
     Private Sub grp_alm_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         ' MouseEventArgs.Button reports the single button that went down, so comparing it for
@@ -290,7 +290,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_alm_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -299,7 +299,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_alm_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -308,7 +308,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_alm_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_alm_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -317,7 +317,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_inp_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -326,7 +326,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_inp_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -335,7 +335,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_inp_enable_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -344,7 +344,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_inp_enable_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_inp_enable_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -353,7 +353,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_erc_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_erc_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -362,7 +362,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_erc_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_erc_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -375,7 +375,7 @@ Partial Class Config64
     ''' new option needs its own handler and key.
     ''' </summary>
     Private Sub grp_ERC_time_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -384,7 +384,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ERC_time_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -393,7 +393,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ERC_time_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_2.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -402,7 +402,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ERC_time_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_3.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -411,7 +411,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ERC_time_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_4.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -420,7 +420,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ERC_time_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_5.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -429,7 +429,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ERC_time_6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ERC_time_6.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -438,7 +438,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_el_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_el_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -447,7 +447,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_el_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_el_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -456,7 +456,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_org_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_org_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -465,7 +465,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_org_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_org_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -474,7 +474,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_EZ_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_EZ_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -483,7 +483,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_EZ_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_EZ_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -492,7 +492,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_enable_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_enable_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -501,7 +501,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_enable_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_enable_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -510,7 +510,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -519,7 +519,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -528,7 +528,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -537,7 +537,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -546,7 +546,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_latch_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_latch_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -555,7 +555,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_sd_latch_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_sd_latch_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -564,7 +564,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ltc_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ltc_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -573,7 +573,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_ltc_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_ltc_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -585,7 +585,7 @@ Partial Class Config64
     ''' This handler only shows help. It does not step to another card or change any setting.
     ''' </summary>
     Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -597,7 +597,7 @@ Partial Class Config64
     ''' This handler only shows help. It does not change intChoiceAxisNo.
     ''' </summary>
     Private Sub Next_Axis_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -610,7 +610,7 @@ Partial Class Config64
     ''' grp_Pulse_output_mode_7.
     ''' </summary>
     Private Sub grp_Pulse_output_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -619,7 +619,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -628,7 +628,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_2.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -637,7 +637,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_3.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -646,7 +646,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_4.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -655,7 +655,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_5.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -664,7 +664,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_6.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -673,7 +673,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_output_mode_7.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -682,7 +682,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_source_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_source_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -691,7 +691,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_source_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_source_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -704,7 +704,7 @@ Partial Class Config64
     ''' does not read or check the text.
     ''' </summary>
     Private Sub txt_move_ratio_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles txt_move_ratio.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -713,7 +713,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -722,7 +722,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -731,7 +731,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_mode_2.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -740,7 +740,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_mode_3.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -749,7 +749,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -758,7 +758,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_Pulse_input_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Pulse_input_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -771,7 +771,7 @@ Partial Class Config64
     ''' shows help and never changes int_factor or writes to the card.
     ''' </summary>
     Private Sub grp_chk_int_factor_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_0.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -780,7 +780,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_1.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -789,7 +789,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_2.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -798,7 +798,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_3.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -807,7 +807,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_4.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -816,7 +816,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_5.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -825,7 +825,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_6.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -834,7 +834,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_7.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -843,7 +843,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_8_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_8.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -852,7 +852,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_9_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_9.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -861,7 +861,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_10_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_10.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -870,7 +870,7 @@ Partial Class Config64
         End If
     End Sub
     Private Sub grp_chk_int_factor_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_11.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button
@@ -883,7 +883,7 @@ Partial Class Config64
     ''' name.
     ''' </summary>
     Private Sub grp_chk_int_factor_12_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_chk_int_factor_12.MouseDown
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
         Dim Button As Integer = eventArgs.Button

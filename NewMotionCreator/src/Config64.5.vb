@@ -7,7 +7,7 @@ Partial Friend Class Config64
 
     Private Sub Config64_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         [Global].bolConfig64a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -21,7 +21,7 @@ Partial Friend Class Config64
 
                 ' Polling runs only while this flag is set. Closing the window clears it, so later
                 ' ticks skip the card read.
-                If (Config64.DefInstance.IsInitializing) Then
+                If (Config64.DefInstance.IsLoaded) Then
 
                     'Task= "Input state"
                     PCI_8164.B_8164_get_io_status([Global].intChoiceAxisNo, lngInput_All)

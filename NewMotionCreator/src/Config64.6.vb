@@ -79,7 +79,7 @@ Partial Friend Class Config64
     Private Sub Config64_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Load_Config64()
         DisplayData()
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Public Sub Save_Config64()
@@ -519,336 +519,336 @@ Partial Friend Class Config64
     End Sub
 
     Private Sub grp_alm_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             alm_logic(intChoiceAxisNo) = 0
             Call B_8164_set_alm(intChoiceAxisNo, alm_logic(intChoiceAxisNo), alm_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_alm_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             alm_logic(intChoiceAxisNo) = 1
             Call B_8164_set_alm(intChoiceAxisNo, alm_logic(intChoiceAxisNo), alm_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_alm_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             alm_mode(intChoiceAxisNo) = 0
             Call B_8164_set_alm(intChoiceAxisNo, alm_logic(intChoiceAxisNo), alm_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_alm_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_alm_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             alm_mode(intChoiceAxisNo) = 1
             Call B_8164_set_alm(intChoiceAxisNo, alm_logic(intChoiceAxisNo), alm_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_inp_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_logic(intChoiceAxisNo) = 0
             Call B_8164_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_inp_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_logic(intChoiceAxisNo) = 1
             Call B_8164_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_inp_enable_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_enable_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_enable(intChoiceAxisNo) = 0
             Call B_8164_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_inp_enable_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_inp_enable_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             inp_enable(intChoiceAxisNo) = 1
             Call B_8164_set_inp(intChoiceAxisNo, inp_enable(intChoiceAxisNo), inp_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_erc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_logic(intChoiceAxisNo) = 0
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_erc_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             erc_logic(intChoiceAxisNo) = 1
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 0
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 1
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 2
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 3
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 4
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 5
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ERC_time_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_time_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ERC_time(intChoiceAxisNo) = 6
             Call B_8164_set_erc(intChoiceAxisNo, erc_logic(intChoiceAxisNo), ERC_time(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_el_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_el_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             el_mode(intChoiceAxisNo) = 0
             Call B_8164_set_el(intChoiceAxisNo, el_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_el_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_el_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             el_mode(intChoiceAxisNo) = 1
             Call B_8164_set_el(intChoiceAxisNo, el_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_org_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_org_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             org_logic(intChoiceAxisNo) = 0
             Call B_8164_set_home_config(intChoiceAxisNo, home_move_mode(intChoiceAxisNo), org_logic(intChoiceAxisNo), ez_logic(intChoiceAxisNo), ez_count(intChoiceAxisNo), ERC_output(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_org_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_org_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             org_logic(intChoiceAxisNo) = 1
             Call B_8164_set_home_config(intChoiceAxisNo, home_move_mode(intChoiceAxisNo), org_logic(intChoiceAxisNo), ez_logic(intChoiceAxisNo), ez_count(intChoiceAxisNo), ERC_output(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_EZ_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_EZ_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ez_logic(intChoiceAxisNo) = 0
             Call B_8164_set_home_config(intChoiceAxisNo, home_move_mode(intChoiceAxisNo), org_logic(intChoiceAxisNo), ez_logic(intChoiceAxisNo), ez_count(intChoiceAxisNo), ERC_output(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_EZ_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_EZ_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ez_logic(intChoiceAxisNo) = 1
             Call B_8164_set_home_config(intChoiceAxisNo, home_move_mode(intChoiceAxisNo), org_logic(intChoiceAxisNo), ez_logic(intChoiceAxisNo), ez_count(intChoiceAxisNo), ERC_output(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_enable_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_enable_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_enable(intChoiceAxisNo) = 0
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_enable_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_enable_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_enable(intChoiceAxisNo) = 1
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_logic(intChoiceAxisNo) = 0
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_logic(intChoiceAxisNo) = 1
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_mode(intChoiceAxisNo) = 0
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_mode(intChoiceAxisNo) = 1
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_latch_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_latch_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_latch(intChoiceAxisNo) = 0
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_sd_latch_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_sd_latch_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             sd_latch(intChoiceAxisNo) = 1
             Call B_8164_set_sd(intChoiceAxisNo, sd_enable(intChoiceAxisNo), sd_logic(intChoiceAxisNo), sd_latch(intChoiceAxisNo), sd_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 0
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 1
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 2
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 3
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 4
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 5
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 6
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_output_mode_7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_output_mode_7.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_output_mode(intChoiceAxisNo) = 7
             Call B_8164_set_pls_outmode(intChoiceAxisNo, Pulse_output_mode(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_source_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_source_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_source(intChoiceAxisNo) = 0
             Call B_8164_set_feedback_src(intChoiceAxisNo, Pulse_input_source(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_source_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_source_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_source(intChoiceAxisNo) = 1
             Call B_8164_set_feedback_src(intChoiceAxisNo, Pulse_input_source(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_mode(intChoiceAxisNo) = 0
             Call B_8164_set_pls_iptmode(intChoiceAxisNo, Pulse_input_mode(intChoiceAxisNo), Pulse_input_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_mode(intChoiceAxisNo) = 1
             Call B_8164_set_pls_iptmode(intChoiceAxisNo, Pulse_input_mode(intChoiceAxisNo), Pulse_input_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_mode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_mode(intChoiceAxisNo) = 2
             Call B_8164_set_pls_iptmode(intChoiceAxisNo, Pulse_input_mode(intChoiceAxisNo), Pulse_input_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_mode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_mode(intChoiceAxisNo) = 3
             Call B_8164_set_pls_iptmode(intChoiceAxisNo, Pulse_input_mode(intChoiceAxisNo), Pulse_input_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_logic(intChoiceAxisNo) = 0
             Call B_8164_set_pls_iptmode(intChoiceAxisNo, Pulse_input_mode(intChoiceAxisNo), Pulse_input_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_Pulse_input_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Pulse_input_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Pulse_input_logic(intChoiceAxisNo) = 1
             Call B_8164_set_pls_iptmode(intChoiceAxisNo, Pulse_input_mode(intChoiceAxisNo), Pulse_input_logic(intChoiceAxisNo))
         End If
     End Sub
     Private Sub grp_ltc_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ltc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             ltc_logic(intChoiceAxisNo) = 0
             Call B_8164_set_ltc_logic(intChoiceAxisNo, ltc_logic(intChoiceAxisNo))
@@ -856,7 +856,7 @@ Partial Friend Class Config64
     End Sub
 
     Private Sub txt_move_ratio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_move_ratio.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo ERROR_HANDLER
             If txt_move_ratio.Text = "-" Then
                 MsgBox("Move Ratio must be grater than '0' ")

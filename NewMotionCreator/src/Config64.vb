@@ -24,13 +24,13 @@ Partial Friend Class Config64
 
 #End Region
 
-    Private m_IsInitializing As Boolean
-    Public Property IsInitializing() As Boolean
+    Private m_IsLoaded As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 	''' <summary>
@@ -42,7 +42,7 @@ Partial Friend Class Config64
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         ' Clear the application's flag marking this window as open before it closes.
         bolConfig64a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
     Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click

@@ -26,12 +26,12 @@ Partial Friend Class Config74
 
 
 #Region "Upgrade Support "
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 #End Region
@@ -46,12 +46,12 @@ Partial Friend Class Config74
         Load_Config74()
         DisplayData()
         ' Set only after loading and display; Close_Renamed_Click clears it again.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolConfig74a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
     Private Sub Save_Config_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Save_Config.Click

@@ -231,11 +231,11 @@ Partial Friend Class Config74
 	
 	
     ''' <summary>
-    ''' This guard exits unless DefInstance.IsInitializing is True, so this handler only writes to
+    ''' This guard exits unless DefInstance.IsLoaded is True, so this handler only writes to
     ''' the card while that flag is set. Every handler below starts with the same guard.
     ''' </summary>
     Private Sub grp_alm_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 		
@@ -254,7 +254,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_alm_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -266,7 +266,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_alm_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -280,7 +280,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_alm_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_alm_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -292,7 +292,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_inp_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -306,7 +306,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_inp_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -317,7 +317,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_inp_enable_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -330,7 +330,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_inp_enable_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_inp_enable_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -341,7 +341,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -355,7 +355,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -368,7 +368,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -383,7 +383,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -394,7 +394,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -405,7 +405,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -416,7 +416,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -427,7 +427,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_5.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -438,7 +438,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_ERC_Pulse_Width_6_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_ERC_Pulse_Width_6.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -450,7 +450,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_erc_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -465,7 +465,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_erc_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -477,7 +477,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_erc_mode_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -489,7 +489,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_erc_mode_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_erc_mode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -501,7 +501,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_LIMIT_Logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_LIMIT_Logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -515,7 +515,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_LIMIT_Logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_LIMIT_Logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -526,7 +526,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_org_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_org_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -542,7 +542,7 @@ Partial Friend Class Config74
 	End Sub
 
 	Private Sub grp_org_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_org_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -555,7 +555,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_EZ_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_EZ_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -570,7 +570,7 @@ Partial Friend Class Config74
 	End Sub
 	
     Private Sub grp_EZ_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_EZ_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         
@@ -582,7 +582,7 @@ Partial Friend Class Config74
     End Sub
 	
     Private Sub grp_sd_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_sd_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 		

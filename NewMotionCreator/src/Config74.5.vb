@@ -13,9 +13,9 @@ Partial Friend Class Config74
     ''' sets both. It reacts to unchecking as well as checking, since Checked is not tested.
     ''' </summary>
     Private Sub Set_gpio_input_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_0.CheckedChanged
-		' Every handler in this form acts only while DefInstance.IsInitializing is True and does
+		' Every handler in this form acts only while DefInstance.IsLoaded is True and does
 		' nothing otherwise.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Any runtime error in the card call, such as an axis index beyond the arrays, is shown,
 		' and PIN23 is set only after the call succeeds.
 		On Error GoTo ErrorHandler
@@ -28,7 +28,7 @@ ErrorHandler:
 		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 1, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 1
@@ -38,7 +38,7 @@ ErrorHandler:
 		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 2, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 2
@@ -48,7 +48,7 @@ ErrorHandler:
 		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 3, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 3
@@ -58,7 +58,7 @@ ErrorHandler:
 		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 4, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 4
@@ -68,7 +68,7 @@ ErrorHandler:
 		MsgBox(Err.Description)
     End Sub
     Private Sub Set_gpio_input_5_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_gpio_input_5.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, 5, gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		PIN23(intChoiceAxisNo) = 5
@@ -78,7 +78,7 @@ ErrorHandler:
 		MsgBox(Err.Description)
     End Sub
     Private Sub grp_gpio_logic_0_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_gpio_logic_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Only the button being checked sends, so switching levels produces one card call, not
 		' two.
 		If eventSender.Checked Then
@@ -89,14 +89,14 @@ ErrorHandler:
 		End If
 	End Sub
     Private Sub grp_gpio_logic_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_gpio_logic_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			gpio_logic(intChoiceAxisNo) = 1
 			B_8174_set_gpio_input_function(intChoiceCardNo, intChoiceAxisNo, PIN23(intChoiceAxisNo), gpio_logic(intChoiceAxisNo)) '輸入腳位選擇回授訊號
 		End If
 	End Sub
     Private Sub Set_gpio_input_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			' The help key is the control's own name. Keep the literal in step if the control is
@@ -105,49 +105,49 @@ ErrorHandler:
 		End If
 	End Sub
     Private Sub Set_gpio_input_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Set_gpio_input_1")
 		End If
 	End Sub
     Private Sub Set_gpio_input_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Set_gpio_input_2")
 		End If
 	End Sub
     Private Sub Set_gpio_input_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_3.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Set_gpio_input_3")
 		End If
 	End Sub
     Private Sub Set_gpio_input_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_4.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Set_gpio_input_4")
 		End If
 	End Sub
     Private Sub Set_gpio_input_5_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_gpio_input_5.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Set_gpio_input_5")
 		End If
 	End Sub
     Private Sub grp_gpio_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_gpio_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_gpio_logic_0")
 		End If
 	End Sub
     Private Sub grp_gpio_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_gpio_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_gpio_logic_1")
@@ -157,7 +157,7 @@ ErrorHandler:
 		Dim bits As Integer
 		' I/O status is polled only when the chosen card type is exactly "PCI-8174".
 		If ChoiceCardType = "PCI-8174" Then
-			If Not DefInstance.IsInitializing Then Exit Sub
+			If Not DefInstance.IsLoaded Then Exit Sub
 			' This call takes only the axis, not the card number.
 			B_8174_get_io_status(CShort(intChoiceAxisNo), bits)
 			' Bit k of bits drives lamp 14 - k, so the display runs in reverse. For example, bits
@@ -183,7 +183,7 @@ ErrorHandler:
 		End If
 	End Sub
     Private Sub set_Hardware_Limit_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles set_Hardware_Limit_mode_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Acting only on the checked button keeps this to one card call per change.
 		If eventSender.Checked Then
 			Limit_mode(intChoiceAxisNo) = 0
@@ -192,7 +192,7 @@ ErrorHandler:
 		End If
 	End Sub
     Private Sub set_Hardware_Limit_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles set_Hardware_Limit_mode_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Limit_mode(intChoiceAxisNo) = 1
 			B_8174_set_limit_mode(CShort(intChoiceAxisNo), CShort(Limit_mode(intChoiceAxisNo)))

@@ -73,7 +73,7 @@ Partial Friend Class Config74
 	Dim PIN23(64) As Integer
     Dim check1_flag As Integer
 
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
 #Region "Windows Form Designer generated code "
 	Public Sub New()

@@ -12,7 +12,7 @@ Friend Class DB8152CompTab54
 #Region "Upgrade Support "
 	Private Shared m_vb6FormDefInstance As DB8152CompTab54
 	Private Shared m_InitializingDefInstance As Boolean
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 	
 	''' <summary>
 	''' Returns the shared form, building a new one when none exists or the last one was disposed.
@@ -33,12 +33,12 @@ Friend Class DB8152CompTab54
 		End Set
 	End Property
 	
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 #End Region 
@@ -48,14 +48,14 @@ Friend Class DB8152CompTab54
 		Me.Close()
 		' This runs after Close. If the shared instance has been disposed by then, DefInstance
 		' builds a new form and the flag is cleared on that one.
-		Me.DefInstance.IsInitializing = False
+		Me.DefInstance.IsLoaded = False
 		
 	End Sub
 	
 	Private Sub DB8152CompTab54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
 		' Stays True while the form is open and is cleared again in Close_Renamed_Click.
-		Me.DefInstance.IsInitializing = True
+		Me.DefInstance.IsLoaded = True
 		' Marks the control changes made by DisplayData as coming from the program rather than the
 		' user.
 		para_flag = 1
@@ -67,14 +67,14 @@ Friend Class DB8152CompTab54
 	
 	
 	Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		If Not Me.DefInstance.IsInitializing Then Exit Sub
+		If Not Me.DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
 			Operate54a.ERC_Out(intChoiceAxisNo) = 1
 			Call PCI_8154.B_8154_set_home_config(intChoiceAxisNo, Operate54a.Home_mode(intChoiceAxisNo), Operate54a.org_logic(intChoiceAxisNo), Operate54a.ez_logic(intChoiceAxisNo), Operate54a.ez_count(intChoiceAxisNo), Operate54a.ERC_Out(intChoiceAxisNo))
 		End If
 	End Sub
 	Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		If Not Me.DefInstance.IsInitializing Then Exit Sub
+		If Not Me.DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
 			Operate54a.ERC_Out(intChoiceAxisNo) = 0
 			Call PCI_8154.B_8154_set_home_config(intChoiceAxisNo, Operate54a.Home_mode(intChoiceAxisNo), Operate54a.org_logic(intChoiceAxisNo), Operate54a.ez_logic(intChoiceAxisNo), Operate54a.ez_count(intChoiceAxisNo), Operate54a.ERC_Out(intChoiceAxisNo))

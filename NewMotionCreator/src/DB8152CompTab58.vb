@@ -13,7 +13,7 @@ Friend Class DB8152CompTab58
 #Region "Upgrade Support "
     Private Shared m_vb6FormDefInstance As DB8152CompTab58
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     ''' <summary>
     ''' Creates the form on first use and again after it is disposed. The flag around New makes the
@@ -33,12 +33,12 @@ Friend Class DB8152CompTab58
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 #End Region
@@ -47,14 +47,14 @@ Friend Class DB8152CompTab58
         Me.Close()
         ' This runs after Close. If the form is disposed by then, DefInstance builds a new
         ' instance, and the flag is cleared on that new one.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
 
     End Sub
 
     Private Sub DB8152CompTab58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' IsInitializing stays True from load until Close. The ERC handlers below act only while
+        ' IsLoaded stays True from load until Close. The ERC handlers below act only while
         ' it is True.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
         para_flag = 1
         Call DisplayData()
         para_flag = 0
@@ -64,7 +64,7 @@ Friend Class DB8152CompTab58
     Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Each handler acts only for the button that became checked, so switching the pair sends
         ' one call, not two.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.ERC_Out(intChoiceAxisNo) = 1
             ' ERC_Out is stored for the current axis first, then the whole home config for that
@@ -75,7 +75,7 @@ Friend Class DB8152CompTab58
     End Sub
 
     Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.ERC_Out(intChoiceAxisNo) = 0
             PCI_8158.B_8158_set_home_config(intChoiceAxisNo, Operate58a.Home_mode(intChoiceAxisNo), Operate58a.org_logic(intChoiceAxisNo), Operate58a.ez_logic(intChoiceAxisNo), Operate58a.ez_count(intChoiceAxisNo), Operate58a.ERC_Out(intChoiceAxisNo))

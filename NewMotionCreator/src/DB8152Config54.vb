@@ -5,7 +5,7 @@
 Friend Class DB8152Config54
     Inherits System.Windows.Forms.Form
     Dim para_flag, load_jpg_flag As Integer
-    Dim m_IsInitializing As Boolean = False
+    Dim m_IsLoaded As Boolean = False
     Private Shared m_vb6FormDefInstance As DB8152Config54
     Private Shared m_InitializingDefInstance As Boolean
 
@@ -50,12 +50,12 @@ Friend Class DB8152Config54
         End Get
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
@@ -63,11 +63,11 @@ Friend Class DB8152Config54
 
         ' The flag is written through DefInstance, not Me, so it reaches this form only when this
         ' form is the default instance.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub DB8152Config54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 
         ' para_flag is 1 only while DisplayData fills the controls from the stored values.
         para_flag = 1

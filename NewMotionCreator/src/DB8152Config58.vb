@@ -32,29 +32,29 @@ Friend Class DB8152Config58
 	''' </summary>
 	Private para_flag As Integer 'SSHMI
 	Private load_jpg_flag As Integer
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     ''' <summary>
     ''' Set True when the form loads and False when the Close button is used.
     ''' </summary>
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
 		Get
-			IsInitializing = m_IsInitializing
+			IsLoaded = m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		Close()
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 	
 	Private Sub DB8152Config58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		' This sets the flag on the shared instance, not on Me. The two are the same only when
 		' this form is DefInstance.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 		para_flag = 1
 		DisplayData()
 		para_flag = 0

@@ -16,24 +16,24 @@ Partial Friend Class DB8152EcamTab54
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
     '*********************************************************************
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
     '*********************************************************************
     Private Sub DB8152EcamTab54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' The ERC handlers act only while this is True; Load sets it and Close clears it.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
         ' Stays 1 only while DisplayData fills the controls.
         para_flag = 1
         DisplayData()
@@ -42,7 +42,7 @@ Partial Friend Class DB8152EcamTab54
     End Sub
     '*********************************************************************
     Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' Unchecking the other option also raises CheckedChanged; only the newly checked one
         ' updates the axis.
@@ -60,7 +60,7 @@ Partial Friend Class DB8152EcamTab54
     '*********************************************************************
     Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
 
         If sender.Checked Then

@@ -3,7 +3,7 @@ Partial Friend Class DB8152EcamTab54
 
     Public Sub New()
         MyBase.New()
-        m_IsInitializing = False
+        m_IsLoaded = False
 
         If m_vb6FormDefInstance Is Nothing Then
             If m_InitializingDefInstance Then

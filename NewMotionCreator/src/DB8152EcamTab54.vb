@@ -30,6 +30,6 @@ Partial Friend Class DB8152EcamTab54
 	''' This is a per-object flag, separate from the Shared m_InitializingDefInstance. Each form
 	''' object has its own copy, starting at False.
 	''' </summary>
-	Dim m_IsInitializing As Boolean
+	Dim m_IsLoaded As Boolean
 
 End Class

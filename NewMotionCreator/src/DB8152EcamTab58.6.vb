@@ -26,26 +26,26 @@ Partial Friend Class DB8152EcamTab58
 	''' Gate for the ERC handlers. They write to the card only while this is True on the default
 	''' instance.
 	''' </summary>
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property	
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Close_Renamed.Click
         ' Clearing the flag makes the ERC handlers ignore any CheckedChanged raised while the form
         ' is being torn down.
-        DB8152EcamTab58.DefInstance.IsInitializing = False
+        DB8152EcamTab58.DefInstance.IsLoaded = False
         Me.Close()
 	End Sub
 	
 	Private Sub DB8152EcamTab58_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
 		' Set before DisplayData so that checking the ERC buttons while showing stored values
 		' passes the gate. The calls then resend the setting already held in ERC_Out.
-		DB8152EcamTab58.DefInstance.IsInitializing = True
+		DB8152EcamTab58.DefInstance.IsLoaded = True
         ' para_flag is 1 only while DisplayData runs from Load.
         para_flag = 1
 		Call DisplayData()
@@ -53,7 +53,7 @@ Partial Friend Class DB8152EcamTab58
 	End Sub
 	
 	Private Sub grp_ERC_output_1_CheckedChanged (ByVal sender As Object, ByVal e As EventArgs)
-        If DB8152EcamTab58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152EcamTab58.DefInstance.IsLoaded = False Then Exit Sub
 		
 		' Switching the pair raises CheckedChanged on both buttons. Only the one becoming checked
 		' writes, so each switch makes one card call.
@@ -69,7 +69,7 @@ Partial Friend Class DB8152EcamTab58
 	End Sub
 	
 	Private Sub grp_ERC_output_0_CheckedChanged (ByVal sender As Object, ByVal e As EventArgs)
-        If DB8152EcamTab58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152EcamTab58.DefInstance.IsLoaded = False Then Exit Sub
 		
 		' Same as the ERC-on handler, so only the newly checked button writes.
 		If sender.Checked Then

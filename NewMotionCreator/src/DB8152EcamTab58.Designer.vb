@@ -5,7 +5,7 @@ Partial Friend Class DB8152EcamTab58
 #Region "Windows Form Designer generated code "
     Public Sub New()
         MyBase.New()
-        m_IsInitializing = False
+        m_IsLoaded = False
         If m_vb6FormDefInstance Is Nothing Then
             If m_InitializingDefInstance Then
                 m_vb6FormDefInstance = Me

@@ -11,7 +11,7 @@ Partial Friend Class DB8152EcamTab58
 	Private Shared m_vb6FormDefInstance As DB8152EcamTab58
 	''' <summary>
 	''' This flag is Shared too, so it is a single value across all instances. It is separate from
-	''' the per-instance m_IsInitializing further down, and the two must not be mixed up. Setting
+	''' the per-instance m_IsLoaded further down, and the two must not be mixed up. Setting
 	''' one never changes the other.
 	''' </summary>
 	Private Shared m_InitializingDefInstance As Boolean
@@ -32,5 +32,5 @@ Partial Friend Class DB8152EcamTab58
 	''' This flag is per instance and starts as False for every new dialog. A second instance of the
 	''' form has its own copy, unlike the Shared m_InitializingDefInstance above.
 	''' </summary>
-	Private m_IsInitializing As Boolean
+	Private m_IsLoaded As Boolean
 End Class

@@ -27,19 +27,19 @@ Partial Friend Class DB8152Operate54
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
     Private Sub DBoolean1_ButtonClick(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-        ' Handlers act only after Load has set IsInitializing to True. Closed and
+        ' Handlers act only after Load has set IsLoaded to True. Closed and
         ' Close_Renamed_Click set it back to False.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Exactly one of the three states picks the mode. Any other combination leaves the stored
         ' mode unchanged.
         Dim i, j, k As Boolean
@@ -65,7 +65,7 @@ Partial Friend Class DB8152Operate54
         End If
     End Sub
     Private Sub DBoolean2_ButtonClick(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If DBoolean2go = False Then
             DBoolean2go = True
             Try
@@ -211,7 +211,7 @@ Partial Friend Class DB8152Operate54
         Thread_normal4_int.Start() ' Normal Command Slave End
         Thread_error_int.Start() ' Error end (NL, SL, ELN, ELP, EMG)
         ' Set last, so timer ticks and button handlers do nothing until setup is complete.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub DB8152Operate54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -226,7 +226,7 @@ Partial Friend Class DB8152Operate54
         Thread_normal4_int.Abort()
         Thread_error_int.Abort()
         bolDB8152Operate54a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -236,7 +236,7 @@ Partial Friend Class DB8152Operate54
         ' every later tick.
         On Error GoTo abc
         If ChoiceCardType = "PCI-8154" Then
-            If DefInstance.IsInitializing = False Then Exit Sub
+            If DefInstance.IsLoaded = False Then Exit Sub
             ' No polling while Save_Config writes the configuration.
             If bolInRWData = True Then
                 Exit Sub
@@ -362,7 +362,7 @@ abc:
     End Sub
 
     Private Sub DBoolean3_ButtonClick_1(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Acts only on press (state 1). The release that follows is ignored.
         If e.state = 1 Then ' Stop Command
             DBoolean6.ControlMode = BelbeLia.enumCtrlMode.dbControl  ' Control Mode
@@ -445,7 +445,7 @@ abc:
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         bolDB8152Operate54a = False
         ' Cleared before Close so that no handler acts during shutdown.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
         in_move = 0
     End Sub

@@ -227,9 +227,9 @@ Partial Friend Class DB8152Operate54
     Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
         Dim TextBoxValue As String
 
-        ' Every handler in this form acts only while DefInstance.IsInitializing is True and
+        ' Every handler in this form acts only while DefInstance.IsLoaded is True and
         ' ignores the event otherwise.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ErrorHandler
 
 
@@ -259,7 +259,7 @@ ErrorHandler:
     End Sub
 
     Private Sub grp_Erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Erc_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' CheckedChanged also fires on the button being cleared. Only the newly checked button
         ' writes, so each switch sends one set_erc call. eventSender is an Object, so .Checked is
         ' late-bound and needs Option Strict Off.
@@ -271,7 +271,7 @@ ErrorHandler:
     End Sub
 
     Private Sub grp_Erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Erc_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             DB8152_ERC_On(intChoiceCardNo) = 1
             Call PCI_8154.B_8154_db52_set_erc(CShort(intChoiceCardNo), CShort(DB8152_ERC_On(intChoiceCardNo)))
@@ -283,13 +283,13 @@ ErrorHandler:
     Private Sub Text5_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
         ' Only a right click asks frmHelp_txt for the topic named by the string. Other buttons do
         ' nothing.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text5_3")
 
     End Sub
 
     Private Sub Text6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text6")
 
     End Sub
@@ -298,50 +298,50 @@ ErrorHandler:
     ''' Serves Set_Master_Position_Bn but asks for the "Set_Position_Bn" topic.
     ''' </summary>
     Private Sub Set_Position_Bn_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_Master_Position_Bn.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Set_Position_Bn")
 
     End Sub
 
     Private Sub Text7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text7")
 
     End Sub
 
     Private Sub Text3_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text3_2")
 
     End Sub
 
     Private Sub Text3_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text3_1")
 
     End Sub
 
     Private Sub Text3_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text3_0")
 
     End Sub
 
 
     Private Sub CMDClearINT_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("CMDClearINT")
 
     End Sub
 
     Private Sub Show_Vel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Show_Vel")
 
     End Sub
 
     Private Sub CMD_Show_Vel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("CMD_Show_Vel")
 
     End Sub
@@ -352,7 +352,7 @@ ErrorHandler:
     ''' does not change the text shown.
     ''' </summary>
     Private Sub grp_SVON_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Erc_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_SVON_logic_0")
 
     End Sub
@@ -361,20 +361,20 @@ ErrorHandler:
     ''' Serves grp_Erc_logic_1 but asks for the "grp_SVON_logic_1" topic.
     ''' </summary>
     Private Sub grp_SVON_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Erc_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_SVON_logic_1")
 
     End Sub
 
 
     Private Sub CMD_P_change_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("CMD_P_change")
 
     End Sub
 
     Private Sub CMD_V_Change_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("CMD_V_Change")
 
     End Sub
@@ -384,160 +384,160 @@ ErrorHandler:
     ''' the Windows Forms Right value.
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.button = 2 Then frmHelp_txt("DBoolean3")
 
     End Sub
 
 
     Private Sub Label15_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Label15")
 
     End Sub
 
     Private Sub Label16_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Label16")
 
     End Sub
 
     Private Sub Label20_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Label20")
 
     End Sub
 
     Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Label21")
 
     End Sub
 
     Private Sub _Label2_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("_Label2_0")
 
     End Sub
 
     Private Sub Position1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Position1")
 
     End Sub
 
     Private Sub Position2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Position2")
 
     End Sub
 
     Private Sub Distance_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Distance")
 
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_Single_axis_move_repeat_mode_0")
 
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_Single_axis_move_repeat_mode_1")
 
     End Sub
 
     Private Sub Check1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Check1")
 
     End Sub
 
     Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_Single_axis_move_profile_0")
 
     End Sub
 
     Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_Single_axis_move_profile_1")
 
     End Sub
 
 
     Private Sub Start_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Start_Velocity")
 
     End Sub
 
     Private Sub Maximum_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Maximum_Velocity")
 
     End Sub
 
     Private Sub T_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("T_Acceleration")
 
     End Sub
 
     Private Sub S_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("S_Acceleration")
 
     End Sub
 
     Private Sub T_Deceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("T_Deceleration")
 
     End Sub
 
     Private Sub S_Deceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("S_Deceleration")
 
     End Sub
 
 
     Private Sub Move_Delay_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Move_Delay")
 
     End Sub
 
     Private Sub grp_Fix_speed_flag_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_Fix_speed_flag_1")
 
     End Sub
 
     Private Sub Text4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Text4")
 
     End Sub
 
     Private Sub grp_Fix_speed_flag_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("grp_Fix_speed_flag_0")
 
     End Sub
 
     Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Next_Card")
 
     End Sub
 
     Private Sub Next_Axis_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmHelp_txt("Next_Axis")
 
     End Sub

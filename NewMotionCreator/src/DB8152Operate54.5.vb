@@ -7,9 +7,9 @@ Partial Friend Class DB8152Operate54
 	Inherits System.Windows.Forms.Form
 	
 	Private Sub txtint_factor1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor1.TextChanged
-        ' The value is handled only while IsInitializing is True; at any other time the event is
+        ' The value is handled only while IsLoaded is True; at any other time the event is
         ' ignored.
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo check_number_1
 		
 		
@@ -34,7 +34,7 @@ check_number_1:
 	End Sub
 	
 	Private Sub txtint_factor2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor2.TextChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo check_number_2
 		
 		
@@ -53,7 +53,7 @@ check_number_2:
 	End Sub
 	
 	Private Sub txtint_factor3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor3.TextChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo check_number_3
 		
 		
@@ -72,7 +72,7 @@ check_number_3:
 	End Sub
 	
 	Private Sub txtint_factor4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor4.TextChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo check_number_4
 		
 		
@@ -108,7 +108,7 @@ check_number_4:
 	
     Private Sub DBoolean5_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean5.ButtonClick
         Dim Button0, Button1, Button2 As Boolean
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
 		' Only buttons 0 to 2 choose a cam mode. Exactly one of them must be on: button 0 sets
 		' mode 2 (EZ), button 1 sets mode 1 (SRST) and button 2 sets mode 0 (Normal). Any other
@@ -134,7 +134,7 @@ check_number_4:
 	
     Private Sub DBoolean6_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean6.ButtonClick
         Dim Button0, Button1 As Boolean
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
 		' Only state 1 carries on to choose master or slave. Any other state greys out DBoolean2
 		' and returns before DB8152_Mode changes.
@@ -190,7 +190,7 @@ check_number_4:
 	End Sub
 	
 	Private Sub chk_int1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int1.CheckedChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		' An Indeterminate check state matches neither branch, so the card's stored flag keeps its
 		' previous value.
 		If chk_int1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
@@ -201,7 +201,7 @@ check_number_4:
 	End Sub
 	
 	Private Sub chk_int2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int2.CheckedChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		If chk_int2.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			DB8152_int2_enable(intChoiceCardNo) = 0
 		ElseIf chk_int2.CheckState = System.Windows.Forms.CheckState.Checked Then 
@@ -210,7 +210,7 @@ check_number_4:
 	End Sub
 	
 	Private Sub chk_int3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int3.CheckedChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		If chk_int3.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			DB8152_int3_enable(intChoiceCardNo) = 0
 		ElseIf chk_int3.CheckState = System.Windows.Forms.CheckState.Checked Then 
@@ -219,7 +219,7 @@ check_number_4:
 	End Sub
 	
 	Private Sub chk_int4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int4.CheckedChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		If chk_int4.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			DB8152_int4_enable(intChoiceCardNo) = 0
 		ElseIf chk_int4.CheckState = System.Windows.Forms.CheckState.Checked Then 
@@ -228,7 +228,7 @@ check_number_4:
 	End Sub
 	
 	Private Sub chk_err_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_err.CheckedChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		If chk_err.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			DB8152_err_enable(intChoiceCardNo) = 0
 		ElseIf chk_err.CheckState = System.Windows.Forms.CheckState.Checked Then 
@@ -241,7 +241,7 @@ check_number_4:
 	''' is not stored per card.
 	''' </summary>
 	Private Sub chk_pulsecontinuous54_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_pulsecontinuous54.CheckedChanged
-        If Not DB8152Operate54.DefInstance.IsInitializing Then Exit Sub
+        If Not DB8152Operate54.DefInstance.IsLoaded Then Exit Sub
 		If chk_pulsecontinuous54.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			bolpulsecontinuous54 = False
 		ElseIf chk_pulsecontinuous54.CheckState = System.Windows.Forms.CheckState.Checked Then 
@@ -262,7 +262,7 @@ check_number_4:
 	''' Distance_TextChanged stores the distance. Non-numeric text is replaced by the stored value.
 	''' </summary>
 	Private Sub SRST_Point_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SRST_Point.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(SRST_Point.Text) Then
@@ -276,7 +276,7 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Velocity.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(Velocity.Text) Then
@@ -294,7 +294,7 @@ ErrorHandler:
 	''' number, as Operate54's Text6 does: non-numeric text is replaced by "0".
 	''' </summary>
 	Private Sub Set_Position_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Master_Position.TextChanged, Set_Slave_Position.TextChanged, Set_Slave_Comm.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		If para_flag = 1 Then Exit Sub
 		If Not IsNumeric(eventSender.Text) Then eventSender.Text = "0"

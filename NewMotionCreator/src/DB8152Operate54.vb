@@ -180,7 +180,7 @@ Partial Friend Class DB8152Operate54
     Private dblTacc As Double
     Private dblTdec As Double
     Private dblTx As Double
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     Public Sub New()
         MyBase.New()

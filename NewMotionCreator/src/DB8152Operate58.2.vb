@@ -29,12 +29,12 @@ Partial Friend Class DB8152Operate58
 		End Set
 	End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return Me.m_IsInitializing
+            Return Me.m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            Me.m_IsInitializing = value
+            Me.m_IsLoaded = value
         End Set
     End Property
 
@@ -44,9 +44,9 @@ Partial Friend Class DB8152Operate58
     ''' combination leaves the stored mode unchanged.
     ''' </summary>
     Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-        ' Every handler does nothing until Load has finished and set IsInitializing to True.
+        ' Every handler does nothing until Load has finished and set IsLoaded to True.
         ' Closed sets it back to False.
-        If Not DB8152Operate58.DefInstance.IsInitializing Then
+        If Not DB8152Operate58.DefInstance.IsLoaded Then
             Exit Sub
         End If
         Dim bol1, bol2, bol3 As Boolean
@@ -81,7 +81,7 @@ Partial Friend Class DB8152Operate58
     ''' DBoolean6 picks the run mode: button 1 is ECAM and button 0 is slave motion.
     ''' </summary>
     Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-        If Not DB8152Operate58.DefInstance.IsInitializing Then
+        If Not DB8152Operate58.DefInstance.IsLoaded Then
             Exit Sub
         End If
         ' DBoolean2go blocks re-entry here and also makes Timer1 skip its poll while a start
@@ -265,7 +265,7 @@ Partial Friend Class DB8152Operate58
         Thread_error_int.Start()
 
         ' Set last so that no handler or tick acts on a half-loaded form.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 
     End Sub
     Private Sub DB8152Operate58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -280,7 +280,7 @@ Partial Friend Class DB8152Operate58
         Thread_error_int.Abort()
 
         bolDB8152Operate58a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 
@@ -289,7 +289,7 @@ Partial Friend Class DB8152Operate58
         If ChoiceCardType <> "PCI-8158" Then
             Exit Sub
         End If
-        If Not DB8152Operate58.DefInstance.IsInitializing Then
+        If Not DB8152Operate58.DefInstance.IsLoaded Then
             Exit Sub
         End If
         Dim retCommand, retPosition, retMasterPosition As Int32
@@ -437,7 +437,7 @@ ErrorHandler:
     ''' Stop handler. It reacts only to a press (state 1), not a release.
     ''' </summary>
     Private Sub DBoolean3_ButtonClick_1(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If Not DB8152Operate58.DefInstance.IsInitializing Then
+        If Not DB8152Operate58.DefInstance.IsLoaded Then
             Exit Sub
         End If
         If e.state <> 1 Then
@@ -531,7 +531,7 @@ ErrorHandler:
 
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         bolDB8152Operate58a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
         in_move = 0
     End Sub

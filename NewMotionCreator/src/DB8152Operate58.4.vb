@@ -127,8 +127,8 @@ Partial Friend Class DB8152Operate58
     ''' </summary>
     Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
-        ' Placed after the initializing check, so the error trap covers only the conversion and
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
+        ' Placed after the IsLoaded check, so the error trap covers only the conversion and
         ' the store.
         On Error GoTo vError
         If para_flag = 1 Then Exit Sub
@@ -156,9 +156,9 @@ vError:
     ''' </summary>
     Private Sub grp_Erc_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Erc_logic_0.CheckedChanged
 
-        ' The handler acts only while the default instance reports IsInitializing as True.
+        ' The handler acts only while the default instance reports IsLoaded as True.
         ' Otherwise a click changes neither the array nor the card.
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' The array is updated before the call so that the card and the stored value agree.
             ' DisplayData then sends the same value again.
@@ -170,7 +170,7 @@ vError:
 
     Private Sub grp_Erc_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Erc_logic_1.CheckedChanged
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventSender.Checked Then
             ' Any earlier nonzero value is stored back as exactly 1 once this button is selected.
             DB8152_ERC_On([Global].intChoiceCardNo) = 1
@@ -182,12 +182,12 @@ vError:
 
     ''' <summary>
     ''' Help handlers open the help text named by the string only on a right-button press. Other
-    ''' buttons do nothing here. The same guard on IsInitializing applies to every handler that
+    ''' buttons do nothing here. The same guard on IsLoaded applies to every handler that
     ''' follows.
     ''' </summary>
     Private Sub Text5_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text5_3")
@@ -197,7 +197,7 @@ vError:
 
     Private Sub Text6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text6")
         End If
@@ -206,7 +206,7 @@ vError:
 
     Private Sub Set_Position_Bn_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_Master_Position_Bn.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_Position_Bn")
         End If
@@ -215,7 +215,7 @@ vError:
 
     Private Sub Text7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text7")
         End If
@@ -224,7 +224,7 @@ vError:
 
     Private Sub Text3_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text3_2")
         End If
@@ -233,7 +233,7 @@ vError:
 
     Private Sub Text3_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text3_1")
         End If
@@ -242,7 +242,7 @@ vError:
 
     Private Sub Text3_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text3_0")
         End If
@@ -251,7 +251,7 @@ vError:
 
     Private Sub CMDClearINT_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMDClearINT")
         End If
@@ -260,7 +260,7 @@ vError:
 
     Private Sub Show_Vel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Show_Vel")
         End If
@@ -269,7 +269,7 @@ vError:
 
     Private Sub CMD_Show_Vel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMD_Show_Vel")
         End If
@@ -278,7 +278,7 @@ vError:
 
     Private Sub grp_SVON_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Erc_logic_0.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_SVON_logic_0")
         End If
@@ -287,7 +287,7 @@ vError:
 
     Private Sub grp_SVON_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Erc_logic_1.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_SVON_logic_1")
         End If
@@ -297,7 +297,7 @@ vError:
 
     Private Sub CMD_P_change_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMD_P_change")
         End If
@@ -306,7 +306,7 @@ vError:
 
     Private Sub CMD_V_Change_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMD_V_Change")
         End If
@@ -315,7 +315,7 @@ vError:
 
     Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         ' The ActiveX event carries the button as a plain number. 2 is its right button, so this
         ' matches the right-button test used by the other handlers.
         If eventArgs.button = 2 Then
@@ -326,7 +326,7 @@ vError:
 
     Private Sub Label15_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label15")
         End If
@@ -335,7 +335,7 @@ vError:
 
     Private Sub Label16_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label16")
         End If
@@ -344,7 +344,7 @@ vError:
 
     Private Sub Label20_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label20")
         End If
@@ -353,7 +353,7 @@ vError:
 
     Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label21")
         End If
@@ -362,7 +362,7 @@ vError:
 
     Private Sub _Label2_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("_Label2_0")
         End If
@@ -371,7 +371,7 @@ vError:
 
     Private Sub Position1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1")
         End If
@@ -380,7 +380,7 @@ vError:
 
     Private Sub Position2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position2")
         End If
@@ -389,7 +389,7 @@ vError:
 
     Private Sub Distance_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance")
         End If
@@ -398,7 +398,7 @@ vError:
 
     Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_repeat_mode_0")
         End If
@@ -407,7 +407,7 @@ vError:
 
     Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_repeat_mode_1")
         End If
@@ -416,7 +416,7 @@ vError:
 
     Private Sub Check1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Check1")
         End If
@@ -425,7 +425,7 @@ vError:
 
     Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_profile_0")
         End If
@@ -434,7 +434,7 @@ vError:
 
     Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_profile_1")
         End If
@@ -443,7 +443,7 @@ vError:
 
     Private Sub Start_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity")
         End If
@@ -452,7 +452,7 @@ vError:
 
     Private Sub Maximum_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity")
         End If
@@ -461,7 +461,7 @@ vError:
 
     Private Sub T_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration")
         End If
@@ -470,7 +470,7 @@ vError:
 
     Private Sub S_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration")
         End If
@@ -479,7 +479,7 @@ vError:
 
     Private Sub T_Deceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Deceleration")
         End If
@@ -488,7 +488,7 @@ vError:
 
     Private Sub S_Deceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration")
         End If
@@ -497,7 +497,7 @@ vError:
 
     Private Sub Move_Delay_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay")
         End If
@@ -506,7 +506,7 @@ vError:
 
     Private Sub grp_Fix_speed_flag_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Fix_speed_flag_1")
         End If
@@ -515,7 +515,7 @@ vError:
 
     Private Sub Text4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text4")
         End If
@@ -524,7 +524,7 @@ vError:
 
     Private Sub grp_Fix_speed_flag_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Fix_speed_flag_0")
         End If
@@ -533,7 +533,7 @@ vError:
 
     Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card")
         End If
@@ -542,7 +542,7 @@ vError:
 
     Private Sub Next_Axis_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If DB8152Operate58.DefInstance.IsInitializing = False Then Exit Sub
+        If DB8152Operate58.DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis")
         End If

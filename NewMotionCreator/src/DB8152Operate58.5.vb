@@ -6,9 +6,9 @@ Partial Friend Class DB8152Operate58
 	Inherits System.Windows.Forms.Form
 
     Private Sub txtint_factor1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor1.TextChanged
-        ' The handler acts only while IsInitializing is True. Otherwise the typed text is not
+        ' The handler acts only while IsLoaded is True. Otherwise the typed text is not
         ' stored.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo errhandle
 
@@ -31,7 +31,7 @@ errhandle:
         MsgBox("Float Number required ")
     End Sub
 	Private Sub txtint_factor2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
@@ -46,7 +46,7 @@ errhandle:
         MsgBox("Float Number required ")
 	End Sub
 	Private Sub txtint_factor3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor3.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
@@ -61,7 +61,7 @@ errhandle:
         MsgBox("Float Number required ")
     End Sub
     Private Sub txtint_factor4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtint_factor4.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
@@ -89,7 +89,7 @@ errhandle:
 
     End Sub
     Private Sub DBoolean5_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean5.ButtonClick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
 
         ' Only buttons 0 to 2 are handled.
@@ -118,7 +118,7 @@ errhandle:
 
     End Sub
     Private Sub DBoolean6_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean6.ButtonClick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
 
         ' When DBoolean6 is off, DBoolean2 is greyed out and the buttons are not read, so
@@ -172,7 +172,7 @@ errhandle:
         DB8152Config58.DefInstance.ShowDialog()
 	End Sub
 	Private Sub chk_int1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' An Indeterminate check state leaves the stored flag unchanged.
         If chk_int1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int1_enable(intChoiceCardNo) = 0
@@ -182,7 +182,7 @@ errhandle:
 
     End Sub
 	Private Sub chk_int2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If chk_int2.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int2_enable(intChoiceCardNo) = 0
         ElseIf chk_int2.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -191,7 +191,7 @@ errhandle:
 
     End Sub
 	Private Sub chk_int3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int3.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If chk_int3.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int3_enable(intChoiceCardNo) = 0
         ElseIf chk_int3.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -200,7 +200,7 @@ errhandle:
 
     End Sub
     Private Sub chk_int4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_int4.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If chk_int4.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_int4_enable(intChoiceCardNo) = 0
         ElseIf chk_int4.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -209,7 +209,7 @@ errhandle:
 
     End Sub
     Private Sub chk_err_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_err.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If chk_err.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             DB8152_err_enable(intChoiceCardNo) = 0
         ElseIf chk_err.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -218,7 +218,7 @@ errhandle:
 
     End Sub
     Private Sub chk_pulsecontinuous58_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chk_pulsecontinuous58.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' This flag is a single value, not indexed by card, so it applies to every card.
         If chk_pulsecontinuous58.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             bolpulsecontinuous58 = False
@@ -241,7 +241,7 @@ errhandle:
 	''' Distance_TextChanged stores the distance. Non-numeric text is replaced by the stored value.
 	''' </summary>
 	Private Sub SRST_Point_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SRST_Point.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(SRST_Point.Text) Then
@@ -255,7 +255,7 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Velocity.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(Velocity.Text) Then
@@ -273,7 +273,7 @@ ErrorHandler:
 	''' number, as Operate58's Text6 does: non-numeric text is replaced by "0".
 	''' </summary>
 	Private Sub Set_Position_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Master_Position.TextChanged, Set_Slave_Position.TextChanged, Set_Slave_Comm.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrorHandler
 		If para_flag = 1 Then Exit Sub
 		If Not IsNumeric(eventSender.Text) Then eventSender.Text = "0"

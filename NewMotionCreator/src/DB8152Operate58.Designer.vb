@@ -149,7 +149,7 @@ Partial Class DB8152Operate58
 	Private dblTacc As Double
 	Private dblTdec As Double
 	Private dblTx As Double
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
 	Public Sub New()
 		MyBase.New()

@@ -10,7 +10,7 @@ Friend Class HomeMove02
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		Me.Close()
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 	
 	
@@ -38,7 +38,7 @@ Friend Class HomeMove02
 	End Sub
 	
 	Private Sub HomeMove02_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 		para_flag = 1
         DBoolean1.InternalTest(144020276)
         DBoolean1.SetState(CShort(12 - Operate02a.Home_mode(intChoiceAxisNo)), 1)
@@ -52,9 +52,9 @@ Friend Class HomeMove02
 	End Sub
 	
 	Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
-        ' Handlers act only after Load sets IsInitializing to True. This skips the control changes
+        ' Handlers act only after Load sets IsLoaded to True. This skips the control changes
         ' made during InitializeComponent.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 		' Empty, non-numeric or out-of-range text jumps to the same message as a negative value.
 		' Every accepted keystroke is sent to the card.
 		On Error GoTo ErrLine
@@ -69,7 +69,7 @@ ErrLine:
 	End Sub
 	
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 		' Polls for Home_mode changes made outside this form. load_jpg_flag holds the mode whose
 		' picture is shown.
 		If load_jpg_flag <> Operate02a.Home_mode(intChoiceAxisNo) Then
@@ -81,7 +81,7 @@ ErrLine:
 	End Sub
 	
 	Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_ERC_output_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 		Dim value As Object = sender.Checked
 		
 		' Unchecking the other button also raises CheckedChanged with False. Only the newly
@@ -93,7 +93,7 @@ ErrLine:
 	End Sub
 	
 	Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_ERC_output_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 		Dim value As Object = sender.Checked
 		
 		If CBool(value) Then
@@ -103,9 +103,9 @@ ErrLine:
 	End Sub
 	
 	Private Sub HomeMove02_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
-    Dim m_IsInitializing As Boolean = False
+    Dim m_IsLoaded As Boolean = False
 
     Public Sub New()
         MyBase.New()
@@ -127,12 +127,12 @@ ErrLine:
         'This call is required by the Windows Form Designer.
         InitializeComponent()
     End Sub
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     Private Shared m_vb6FormDefInstance As HomeMove02

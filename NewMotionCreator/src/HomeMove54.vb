@@ -17,7 +17,7 @@ Friend Class HomeMove54
     Private Shared m_InitializingDefInstance As Boolean
     Dim para_flag As Integer 'used to prevent sevweal activities activated simutaneously
     Dim load_jpg_flag As Integer
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     Public Sub New()
         MyBase.New()
@@ -53,18 +53,18 @@ Friend Class HomeMove54
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            IsInitializing = m_IsInitializing
+            IsLoaded = m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         Me.Close()
-        HomeMove54.DefInstance.IsInitializing = False
+        HomeMove54.DefInstance.IsLoaded = False
     End Sub
 
     Private Sub DBoolean1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
@@ -85,7 +85,7 @@ Friend Class HomeMove54
         End If
     End Sub
 	Private Sub HomeMove54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        HomeMove54.DefInstance.IsInitializing = True
+        HomeMove54.DefInstance.IsLoaded = True
 		' para_flag stays 1 while Load fills the controls, so the mode button and count handlers
 		' skip writing to the card.
 		para_flag = 1
@@ -101,9 +101,9 @@ Friend Class HomeMove54
 
 	
 	Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
-		' m_IsInitializing is set True in Load and False by Close, so text changes outside that
+		' m_IsLoaded is set True in Load and False by Close, so text changes outside that
 		' window are ignored.
-		If m_IsInitializing = False Then Exit Sub
+		If m_IsLoaded = False Then Exit Sub
 		
 		On Error GoTo Error_Handler
         If para_flag = 1 Then Exit Sub
@@ -120,7 +120,7 @@ Error_Handler:
         MsgBox("Positive Integer Number required ")
     End Sub
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' The picture is reloaded only when Home_mode no longer matches the last loaded mode, so
 		' mode changes made elsewhere also update the diagram.
 		If load_jpg_flag <> Operate54a.Home_mode(intChoiceAxisNo) Then
@@ -131,7 +131,7 @@ Error_Handler:
 		End If
 	End Sub
 	Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_output_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' Switching options fires CheckedChanged on both buttons, so only the one becoming checked
 		' writes to the card.
 		If sender.Checked Then
@@ -140,13 +140,13 @@ Error_Handler:
 		End If
 	End Sub
 	Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_output_0.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If sender.Checked Then
 			Operate54a.ERC_Out(intChoiceAxisNo) = 0
 			Call B_8154_set_home_config(CShort(intChoiceAxisNo), CShort(Operate54a.Home_mode(intChoiceAxisNo)), CShort(Operate54a.org_logic(intChoiceAxisNo)), CShort(Operate54a.ez_logic(intChoiceAxisNo)), CShort(Operate54a.ez_count(intChoiceAxisNo)), CShort(Operate54a.ERC_Out(intChoiceAxisNo)))
 		End If
 	End Sub
 	Private Sub HomeMove54_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-		HomeMove54.DefInstance.IsInitializing = False
+		HomeMove54.DefInstance.IsLoaded = False
 	End Sub
 End Class

@@ -8,7 +8,7 @@ Friend Class HomeMove58
 	Private Shared m_InitializingDefInstance As Boolean
 	Dim para_flag As Integer
 	Dim load_jpg_flag As Integer
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
 	Public Sub New()
 		If m_vb6FormDefInstance Is Nothing Then
@@ -41,19 +41,19 @@ Friend Class HomeMove58
 		End Set
 	End Property
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		Me.Close()
-		'UPGRADE_NOTE: DefInst Erleichterungscode default entfehlt alle 'Static Me.DefInstance.IsInitializing = False' setzen
-		DefInstance.IsInitializing = False
+		'UPGRADE_NOTE: DefInst Erleichterungscode default entfehlt alle 'Static Me.DefInstance.IsLoaded = False' setzen
+		DefInstance.IsLoaded = False
 	End Sub
 
 	Private Sub DBoolean1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
@@ -78,8 +78,8 @@ Friend Class HomeMove58
 	End Sub
 
 	Private Sub HomeMove58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		'UPGRADE_NOTE: DefInst Erleichterungscode default entfehlt alle 'Static Me.DefInstance.IsInitializing = True' setzen
-		DefInstance.IsInitializing = True
+		'UPGRADE_NOTE: DefInst Erleichterungscode default entfehlt alle 'Static Me.DefInstance.IsLoaded = True' setzen
+		DefInstance.IsLoaded = True
 		' While para_flag is 1, the Text1 and DBoolean1 handlers ignore the values that Load
 		' writes into the controls.
 		para_flag = 1
@@ -97,9 +97,9 @@ Friend Class HomeMove58
 	End Sub
 
 	Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
-		' IsInitializing is True only between Load and Close. Edits made outside that window are
+		' IsLoaded is True only between Load and Close. Edits made outside that window are
 		' neither stored nor sent.
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -121,7 +121,7 @@ err_:
 	End Sub
 
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' load_jpg_flag holds the mode whose picture is shown. The file is reloaded only when
 		' Home_mode changes, including changes made outside this form.
 		If load_jpg_flag <> Operate58a.Home_mode(intChoiceAxisNo) Then
@@ -133,7 +133,7 @@ err_:
 	End Sub
 
 	Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_ERC_output_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -146,7 +146,7 @@ err_:
 	End Sub
 
 	Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_ERC_output_0.CheckedChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -157,6 +157,6 @@ err_:
 	End Sub
 
 	Private Sub HomeMove58_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 End Class

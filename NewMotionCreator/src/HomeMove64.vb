@@ -25,7 +25,7 @@ Friend Class HomeMove64
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         Me.Close()
-        HomeMove64.DefInstance.IsInitializing = False
+        HomeMove64.DefInstance.IsLoaded = False
     End Sub
 
     Private Sub DBoolean1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
@@ -51,11 +51,11 @@ Friend Class HomeMove64
     End Sub
 
     Private Sub HomeMove64_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        HomeMove64.DefInstance.IsInitializing = True
+        HomeMove64.DefInstance.IsLoaded = True
         para_flag = 1
         DBoolean1.InternalTest(&H8959334)
         DBoolean1.SetState(12 - Operate64a.home_move_mode(intChoiceAxisNo), 1)
-        ' IsInitializing is already True and these radio handlers do not check para_flag. Any
+        ' IsLoaded is already True and these radio handlers do not check para_flag. Any
         ' change to Checked here runs a handler, which resends the stored config to the card.
         grp_ERC_output_1.Checked = CBool(Operate64a.ERC_output(intChoiceAxisNo))
         grp_ERC_output_0.Checked = Not CBool(Operate64a.ERC_output(intChoiceAxisNo))
@@ -68,7 +68,7 @@ Friend Class HomeMove64
     Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
         ' The handlers act only between Load, which sets this flag, and Closed, which clears it
         ' (the Close button and the window's close box alike).
-        If Not HomeMove64.DefInstance.IsInitializing Then Exit Sub
+        If Not HomeMove64.DefInstance.IsLoaded Then Exit Sub
         On Error GoTo errhandle
         If para_flag = 1 Then Exit Sub
         ' Empty or non-numeric text makes CInt raise, which jumps to errhandle. A negative value
@@ -83,7 +83,7 @@ errhandle:
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If Not HomeMove64.DefInstance.IsInitializing Then Exit Sub
+        If Not HomeMove64.DefInstance.IsLoaded Then Exit Sub
         ' Reloads the diagram when home_move_mode changes outside this form. After a click,
         ' load_jpg_flag already matches, so the image is not loaded twice.
         If load_jpg_flag <> Operate64a.home_move_mode(intChoiceAxisNo) Then
@@ -96,7 +96,7 @@ errhandle:
     End Sub
 
     Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_output_1.CheckedChanged
-        If Not HomeMove64.DefInstance.IsInitializing Then Exit Sub
+        If Not HomeMove64.DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.ERC_output(intChoiceAxisNo) = 1
             Call B_8164_set_home_config(intChoiceAxisNo, Operate64a.home_move_mode(intChoiceAxisNo), Operate64a.org_logic(intChoiceAxisNo), Operate64a.ez_logic(intChoiceAxisNo), Operate64a.ez_count(intChoiceAxisNo), Operate64a.ERC_output(intChoiceAxisNo))
@@ -104,7 +104,7 @@ errhandle:
     End Sub
 
     Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_ERC_output_0.CheckedChanged
-        If Not HomeMove64.DefInstance.IsInitializing Then Exit Sub
+        If Not HomeMove64.DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.ERC_output(intChoiceAxisNo) = 0
             Call B_8164_set_home_config(intChoiceAxisNo, Operate64a.home_move_mode(intChoiceAxisNo), Operate64a.org_logic(intChoiceAxisNo), Operate64a.ez_logic(intChoiceAxisNo), Operate64a.ez_count(intChoiceAxisNo), Operate64a.ERC_output(intChoiceAxisNo))
@@ -112,7 +112,7 @@ errhandle:
     End Sub
 
     Private Sub HomeMove64_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        HomeMove64.DefInstance.IsInitializing = False
+        HomeMove64.DefInstance.IsLoaded = False
     End Sub
 #Region "Upgrade Support "
 	Private Shared m_vb6FormDefInstance As HomeMove64
@@ -131,13 +131,13 @@ errhandle:
             m_vb6FormDefInstance = Value
 		End Set
 	End Property
-    Dim m_IsInitializing As Boolean = False
-    Public Property IsInitializing() As Boolean
+    Dim m_IsLoaded As Boolean = False
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 #End Region

@@ -7,7 +7,7 @@ Partial Friend Class HomeMove74
 	Private Shared m_InitializingDefInstance As Boolean
     Dim para_flag As Integer
     Dim load_jpg_flag As Integer
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
 	Public Sub New()
 		MyBase.New()
@@ -42,18 +42,18 @@ Partial Friend Class HomeMove74
 		End Set
 	End Property
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		Me.Close()
-        HomeMove74.DefInstance.IsInitializing = False
+        HomeMove74.DefInstance.IsLoaded = False
     End Sub
 	Private Sub DBoolean1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
         ' SetState in Load raises this event; para_flag keeps that from being sent to the card as
@@ -76,7 +76,7 @@ Partial Friend Class HomeMove74
         End If
     End Sub
 	Private Sub HomeMove74_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        HomeMove74.DefInstance.IsInitializing = True
+        HomeMove74.DefInstance.IsLoaded = True
         para_flag = 1
         DBoolean1.InternalTest(144020276)
         ' Same reversal as in the click handler: mode 12 lights button 0.
@@ -89,9 +89,9 @@ Partial Friend Class HomeMove74
         Image1.Image = System.Drawing.Image.FromFile("mode" & Str(load_jpg_flag) & ".jpg")
     End Sub
     Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
-        ' IsInitializing is True only between Load and Close. Events raised before Load, such as
+        ' IsLoaded is True only between Load and Close. Events raised before Load, such as
         ' the designer setting Text1 to "Text1", are ignored here.
-        If HomeMove74.DefInstance.IsInitializing = False Then
+        If HomeMove74.DefInstance.IsLoaded = False Then
             Return
         End If
         ' Text that CInt cannot convert jumps to the message below. A count above 32767 also
@@ -108,7 +108,7 @@ control_no:
         End If
     End Sub
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If HomeMove74.DefInstance.IsInitializing = False Then Return
+        If HomeMove74.DefInstance.IsLoaded = False Then Return
         ' load_jpg_flag holds the mode now pictured, so the picture follows Home_mode when it
         ' changes elsewhere.
         If load_jpg_flag <> Operate74a.Home_mode(intChoiceAxisNo) Then
@@ -120,7 +120,7 @@ control_no:
     End Sub
 
     Private Sub grp_ERC_output_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_ERC_output_1.CheckedChanged
-        If HomeMove74.DefInstance.IsInitializing = False Then
+        If HomeMove74.DefInstance.IsLoaded = False Then
             Return
         End If
         ' Only the newly checked button writes, so one switch makes one card call.
@@ -131,7 +131,7 @@ control_no:
     End Sub
 
     Private Sub grp_ERC_output_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_ERC_output_0.CheckedChanged
-        If HomeMove74.DefInstance.IsInitializing = False Then
+        If HomeMove74.DefInstance.IsLoaded = False Then
             Return
         End If
         If sender.Checked Then
@@ -140,6 +140,6 @@ control_no:
         End If
     End Sub
     Private Sub HomeMove74_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        HomeMove74.DefInstance.IsInitializing = False
+        HomeMove74.DefInstance.IsLoaded = False
     End Sub
 End Class

@@ -1,6 +1,6 @@
 Friend Class MPconfig02
 	Inherits System.Windows.Forms.Form
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
 #Region "Windows Form Designer generated code "
 	Public Sub New()
@@ -24,12 +24,12 @@ Friend Class MPconfig02
 		InitializeComponent()
 	End Sub
 #End Region 
-Public Property IsInitializing() As Boolean
+Public Property IsLoaded() As Boolean
 	Get
-		Return Me.m_IsInitializing
+		Return Me.m_IsLoaded
 	End Get
 	Set(ByVal Value As Boolean)
-		Me.m_IsInitializing = Value
+		Me.m_IsLoaded = Value
 	End Set
 End Property
 
@@ -55,7 +55,7 @@ End Property
 		'close
 		me.Close()
 		 ' Clearing the flag keeps the handlers idle until the next Load has set the buttons.
-		 DefInstance.IsInitializing = False
+		 DefInstance.IsLoaded = False
 
 	End Sub
 
@@ -82,13 +82,13 @@ End Property
         End If
 		 ' Checking buttons above raises CheckedChanged. The handlers stay idle until this flag is
 		 ' True, so loading never writes back to the card.
-		 DefInstance.IsInitializing = True
+		 DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub grp_Manual_Pulser_move_input_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_0.CheckedChanged
 		' The flag is read from DefInstance, not Me, so the form must be opened through
 		' DefInstance for a change to reach the card.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' CheckedChanged fires on the button being cleared as well as the one being set. Acting
 		' only when Checked is true gives one card call per choice.
 		If sender.Checked Then
@@ -100,7 +100,7 @@ End Property
 	End Sub
 
 	Private Sub grp_Manual_Pulser_move_input_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
             [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 1
             B_8102_set_pulser_iptmode(intChoiceAxisNo, [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo), [Global].Operate02a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -108,7 +108,7 @@ End Property
 	End Sub
 
 	Private Sub grp_Manual_Pulser_move_input_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
             [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 2
             B_8102_set_pulser_iptmode(intChoiceAxisNo, [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo), [Global].Operate02a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -116,7 +116,7 @@ End Property
 	End Sub
 
 	Private Sub grp_Manual_Pulser_move_input_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
             [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 3
             B_8102_set_pulser_iptmode(intChoiceAxisNo, [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo), [Global].Operate02a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -124,7 +124,7 @@ End Property
 	End Sub
 
 	Private Sub grp_Manual_Pulser_move_input_inverse_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
             [Global].Operate02a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 1
             ' The stored mode is sent with the new inverse value, where 1 means the direction is
@@ -134,7 +134,7 @@ End Property
 	End Sub
 
 	Private Sub grp_Manual_Pulser_move_input_inverse_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
             [Global].Operate02a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 0
             B_8102_set_pulser_iptmode(intChoiceAxisNo, [Global].Operate02a.Manual_Pulser_move_input_mode(intChoiceAxisNo), [Global].Operate02a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))

@@ -11,7 +11,7 @@ Friend Class MPconfig54
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         Me.Close()
         ' Clearing the flag stops the handlers from writing until the next Load sets it.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
 	End Sub
 
     Private Sub MPconfig54_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -38,13 +38,13 @@ Friend Class MPconfig54
 
         ' The flag turns True only after the buttons are set from stored values. Until then, the
         ' change handlers return early, so loading never writes to the card.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_0.CheckedChanged
         ' The flag is False while Load sets the buttons, so only user clicks reach the card.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' CheckedChanged fires for both the button being cleared and the one being set. Only the
         ' newly checked one acts.
         If sender.Checked Then
@@ -56,7 +56,7 @@ Friend Class MPconfig54
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 1
             PCI_8154.B_8154_set_pulser_iptmode(intChoiceAxisNo, Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate54a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -64,7 +64,7 @@ Friend Class MPconfig54
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 2
             PCI_8154.B_8154_set_pulser_iptmode(intChoiceAxisNo, Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate54a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -72,7 +72,7 @@ Friend Class MPconfig54
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 3
             PCI_8154.B_8154_set_pulser_iptmode(intChoiceAxisNo, Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate54a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -81,7 +81,7 @@ Friend Class MPconfig54
 
 
     Private Sub grp_Manual_Pulser_move_input_inverse_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate54a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 1
             ' The stored mode is sent again with the new direction.
@@ -90,7 +90,7 @@ Friend Class MPconfig54
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_inverse_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate54a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 0
             PCI_8154.B_8154_set_pulser_iptmode(intChoiceAxisNo, Operate54a.Manual_Pulser_move_input_mode(intChoiceAxisNo), Operate54a.Manual_Pulser_move_input_inverse(intChoiceAxisNo))
@@ -120,14 +120,14 @@ Friend Class MPconfig54
 
 	' The following example is a method that checks to see if the
 	' controls on the form constructor has completed loading.
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
     Public Sub New()

@@ -27,13 +27,13 @@ Friend Class MPconfig58
     ''' Despite the name, True means loading has finished and the radio handlers may write settings
     ''' and send them to the card.
     ''' </summary>
-    Dim m_IsInitializing As Boolean = False
-    Public Property IsInitializing() As Boolean
+    Dim m_IsLoaded As Boolean = False
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 
@@ -41,7 +41,7 @@ Friend Class MPconfig58
         Me.Close()
         ' Cleared so the handlers ignore changes until the next Load has finished filling in the
         ' buttons.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub MPconfig58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -63,14 +63,14 @@ Friend Class MPconfig58
         End If
         ' This must stay after the buttons are set. Otherwise checking them here would run the
         ' handlers and resend the stored values to the card.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_0.CheckedChanged
         ' The flag read here belongs to the default instance, so this form must be that instance
         ' for changes to take effect.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Unchecking the previous button also raises CheckedChanged. Only the newly checked one
         ' acts, so the card gets one call per change.
         If sender.Checked Then
@@ -84,7 +84,7 @@ Friend Class MPconfig58
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 1
 
@@ -94,7 +94,7 @@ Friend Class MPconfig58
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 2
 
@@ -104,7 +104,7 @@ Friend Class MPconfig58
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_3.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 3
 
@@ -114,7 +114,7 @@ Friend Class MPconfig58
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_inverse_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 1
 
@@ -124,7 +124,7 @@ Friend Class MPconfig58
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_inverse_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Operate58a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 0
 

@@ -4,7 +4,7 @@ Friend Class MPconfig64
     Inherits System.Windows.Forms.Form
     Private Shared m_vb6FormDefInstance As MPconfig64
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
 #Region "Windows Form Designer generated code "
 	Public Sub New()
@@ -43,12 +43,12 @@ Friend Class MPconfig64
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 
@@ -56,7 +56,7 @@ Friend Class MPconfig64
         Me.Close()
         ' This goes through DefInstance, so if the closed form was disposed, a new form is built
         ' and the flag is set on it.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub MPconfig64_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -80,14 +80,14 @@ Friend Class MPconfig64
         ' Only after this line may the CheckedChanged handlers write to the card. The Checked
         ' assignments above raise those handlers, and their guard keeps them from sending the
         ' stored settings back during load.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_0.CheckedChanged
         ' Picking a button raises CheckedChanged on both the old and the new button. Only the one
         ' now checked acts, so each click makes one card call. sender.Checked is late bound and
         ' relies on Option Strict Off.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If sender.Checked Then
             Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 0
@@ -99,7 +99,7 @@ Friend Class MPconfig64
 
 
     Private Sub grp_Manual_Pulser_move_input_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 1
             B_8164_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
@@ -107,7 +107,7 @@ Friend Class MPconfig64
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 2
             B_8164_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
@@ -115,7 +115,7 @@ Friend Class MPconfig64
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_mode_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_mode_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo) = 3
             B_8164_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
@@ -123,7 +123,7 @@ Friend Class MPconfig64
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_inverse_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 1
             B_8164_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))
@@ -131,7 +131,7 @@ Friend Class MPconfig64
     End Sub
 
     Private Sub grp_Manual_Pulser_move_input_inverse_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Manual_Pulser_move_input_inverse_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo) = 0
             B_8164_set_pulser_iptmode(CShort(intChoiceAxisNo), CShort(Operate64a.Manual_Pulser_move_input_mode(intChoiceAxisNo)), CShort(Operate64a.Manual_Pulser_move_input_inverse(intChoiceAxisNo)))

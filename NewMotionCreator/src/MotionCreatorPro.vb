@@ -17,13 +17,13 @@ Public Class MotionCreatorPro
 
 #Region "Global variables"
     ' MDI Create Flag
-    Private m_IsInitializing As Boolean = False
-    Public Property IsInitializing() As Boolean
+    Private m_IsLoaded As Boolean = False
+    Public Property IsLoaded() As Boolean
         Get
-            IsInitializing = m_IsInitializing
+            IsLoaded = m_IsLoaded
         End Get
         Set(ByVal NewValue As Boolean)
-            m_IsInitializing = NewValue
+            m_IsLoaded = NewValue
         End Set
     End Property
 

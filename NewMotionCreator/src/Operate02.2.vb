@@ -403,9 +403,9 @@ Partial Friend Class Operate02
     ''' Copies the typed position into Single_axis_move_position_abs1 for the selected axis.
     ''' </summary>
     Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
-        ' The edit is stored only while DefInstance.IsInitializing is True and para_flag is not 1.
+        ' The edit is stored only while DefInstance.IsLoaded is True and para_flag is not 1.
         ' Otherwise the box can show a value that is not in the array.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Position1_Error
         If para_flag = 1 Then Exit Sub
         ' Non-numeric or empty text is replaced by the stored value. That replacement raises this
@@ -425,7 +425,7 @@ Position1_Error:
     End Sub
 
     Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Position2_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Position2.Text) = True) Then
@@ -440,7 +440,7 @@ Position2_Error:
     End Sub
 
     Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Distance_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Distance.Text) = True) Then
@@ -458,7 +458,7 @@ Distance_Error:
     ''' Follows the same pattern as Position1_TextChanged, for the start speed.
     ''' </summary>
     Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Start_Velocity_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Start_Velocity.Text) = True) Then
@@ -473,7 +473,7 @@ Start_Velocity_Error:
     End Sub
 
     Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Maximum_Velocity_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Maximum_Velocity.Text) = True) Then
@@ -488,7 +488,7 @@ Maximum_Velocity_Error:
     End Sub
 
     Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo T_Acceleration_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(T_Acceleration.Text) = True) Then
@@ -503,7 +503,7 @@ T_Acceleration_Error:
     End Sub
 
     Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo T_Deceleration_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(T_Deceleration.Text) = True) Then
@@ -518,7 +518,7 @@ T_Deceleration_Error:
     End Sub
 
     Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo S_Acceleration_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(S_Acceleration.Text) = True) Then
@@ -533,7 +533,7 @@ S_Acceleration_Error:
     End Sub
 
     Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo S_Deceleration_Error
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(S_Deceleration.Text) = True) Then

@@ -49,7 +49,7 @@ Partial Friend Class Operate02
     ''' text is replaced by the last stored value, so the box and the array stay in step.
     ''' </summary>
     Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err1
 		' This check comes before any array access, so a guarded update never touches
 		' Single_axis_move_delay.
@@ -72,7 +72,7 @@ Err1:
     End Sub		
 	
 	Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' CheckedChanged fires on both buttons of the group, on the one losing the check and on
         ' the one gaining it. Only the newly checked button writes, so the array gets exactly one
         ' value per change. eventSender is Object, and reading .Checked relies on late binding
@@ -83,14 +83,14 @@ Err1:
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             Single_axis_move_repeat_mode([Global].intChoiceAxisNo) = 1
         End If
     End Sub
 
     Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Selecting profile 0 turns off the S-curve boxes. Their contents are left as they are;
         ' only editing is blocked.
         If eventSender.Checked Then
@@ -108,7 +108,7 @@ Err1:
 
     End Sub
     Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Selecting profile 1 turns the S-curve boxes back on.
         If eventSender.Checked Then
             Single_axis_move_profile([Global].intChoiceAxisNo) = 1
@@ -124,7 +124,7 @@ Err1:
     End Sub
 	
 	Private Sub grp_SVON_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' The level goes to the card as soon as the button is checked, with no separate apply
         ' step. The array entry is written first because the call passes the array value, not a
         ' literal.
@@ -136,7 +136,7 @@ Err1:
     End Sub
 
     Private Sub grp_SVON_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Same as the level-0 handler: store the level for the selected axis, then send that
         ' stored value straight to the card.
         If eventSender.Checked Then
@@ -153,7 +153,7 @@ Err1:
     ''' leaves its key unchanged. Other mouse buttons do nothing.
     ''' </summary>
     Private Sub Command_Position_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Command_Position")
     End Sub
 	
@@ -162,70 +162,70 @@ Err1:
     ''' elsewhere. The same holds for every handler below that lacks one.
     ''' </summary>
     Private Sub Text5_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text5_1")
     End Sub
     Private Sub Text5_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text5_2")
     End Sub
     Private Sub Text5_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text5_3")
     End Sub
     Private Sub Text6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text6")
     End Sub
     Private Sub Set_Position_Bn_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Set_Position_Bn")
     End Sub
     Private Sub Text7_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text7.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text7")
     End Sub
 
     Private Sub Text3_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text3_2")
     End Sub
     Private Sub Text3_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text3_1")
     End Sub
     Private Sub Text3_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text3_0")
     End Sub
 
     Private Sub CMDClearINT_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("CMDClearINT")
     End Sub
 
     Private Sub Show_Vel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Show_Vel")
     End Sub
     Private Sub CMD_Show_Vel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_Show_Vel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("CMD_Show_Vel")
     End Sub
     Private Sub grp_SVON_logic_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_0")
     End Sub
     Private Sub grp_SVON_logic_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_1")
     End Sub
     Private Sub CMD_P_change_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("CMD_P_change")
     End Sub
     Private Sub CMD_V_Change_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("CMD_V_Change")
     End Sub
 
@@ -234,109 +234,109 @@ Err1:
     ''' event arguments rather than from a Windows Forms MouseEventArgs.
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.button = 2 Then frmhelp_txt("DBoolean3")
     End Sub
 
     Private Sub Label15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label15")
     End Sub
     Private Sub Label16_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label16")
     End Sub
     Private Sub Label20_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label20")
     End Sub
     Private Sub Label21_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Label21")
     End Sub
     Private Sub _Label2_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("_Label2_0")
     End Sub
     Private Sub Position1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Position1")
     End Sub
     Private Sub Position2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Position2")
     End Sub
     Private Sub Distance_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Distance")
     End Sub
     Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Single_axis_move_repeat_mode_0")
     End Sub
     Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Single_axis_move_repeat_mode_1")
     End Sub
     Private Sub Check1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Check1")
     End Sub
     Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Single_axis_move_profile_0")
     End Sub
     Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Single_axis_move_profile_1")
     End Sub
     Private Sub Start_Velocity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Start_Velocity")
     End Sub
     Private Sub Maximum_Velocity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Maximum_Velocity")
     End Sub
     Private Sub T_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Acceleration")
     End Sub
     Private Sub S_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Acceleration")
     End Sub
     Private Sub T_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Deceleration")
     End Sub
     Private Sub S_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Deceleration")
     End Sub
     Private Sub Move_Delay_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Move_Delay")
     End Sub
     Private Sub grp_Fix_speed_flag_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Fix_speed_flag_1")
     End Sub
     Private Sub Text4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Text4")
     End Sub
 
     Private Sub grp_Fix_speed_flag_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_Fix_speed_flag_0")
     End Sub
     Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Card")
     End Sub
     Private Sub Next_Axis_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Axis")
     End Sub
 

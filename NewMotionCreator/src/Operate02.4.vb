@@ -198,7 +198,7 @@ Partial Friend Class Operate02
         ' Any runtime error below lands here and shows the same message. That covers a failed
         ' conversion, an FA_Speed array not yet sized to cover intChoiceAxisNo, a CShort overflow,
         ' and an error raised by the driver call.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 		' An empty box fails IsNumeric and is replaced by the last stored speed, so the box cannot
 		' be left blank.

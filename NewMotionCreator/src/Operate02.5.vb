@@ -10,7 +10,7 @@ Partial Friend Class Operate02
     Dim Thread0_plus As Integer
 
     Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         '** Select operation mode
         If (e.state = 1) Then
@@ -60,7 +60,7 @@ Partial Friend Class Operate02
     End Sub
 
     Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If (DBoolean2go = True) Then Exit Sub
         DBoolean2go = True
         If (e.buttonNo > 1) Then
@@ -213,7 +213,7 @@ Partial Friend Class Operate02
     End Sub
 
     Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Button n drives general output bit n of the card.
         Call B_8102_get_gpio_output(intChoiceCardNo, Do_Data)
         If e.state = 0 Then
@@ -226,7 +226,7 @@ Partial Friend Class Operate02
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Sets the interrupt factor bit typed beside the button for the selected axis.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If IsNumeric(txtint_factor.Text) Then
             int_factor(intChoiceAxisNo) = 2 ^ CInt(txtint_factor.Text)
             Call B_8102_set_gpio_int_factor(intChoiceAxisNo, int_factor(intChoiceAxisNo))
@@ -236,12 +236,12 @@ Partial Friend Class Operate02
     End Sub
 
     Private Sub Button1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Button1_Click")
     End Sub
 
     Private Sub Set_FA_Speed_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_FA_Speed.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Set_FA_Speed")
     End Sub
 End Class

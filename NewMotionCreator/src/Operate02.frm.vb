@@ -76,9 +76,9 @@ Partial Friend Class Operate02
         Thread_normal_int.Start()
         Thread_error_int.Start()
         Thread_gpio_int.Start()
-        ' IsInitializing is set last. The timer and the handlers exit while it is False, so they
+        ' IsLoaded is set last. The timer and the handlers exit while it is False, so they
         ' only act after the configuration is loaded and the threads are running.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
 
@@ -103,7 +103,7 @@ Partial Friend Class Operate02
         Thread_gpio_int.Abort()
         '****
         bolOperate02a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Position_Bn.Click
@@ -122,7 +122,7 @@ Partial Friend Class Operate02
     ''' </summary>
     Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
         Dim old_num As Double
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         On Error GoTo old1
@@ -154,7 +154,7 @@ old1:
         Dim Curr_speed As Double
         On Error GoTo Timer1_Tick_Error
         If ChoiceCardType = "PCI-8102" Then
-            If Not DefInstance.IsInitializing Then
+            If Not DefInstance.IsLoaded Then
                 Exit Sub
             End If
             If Not bolInRWData Then
@@ -298,7 +298,7 @@ Timer1_Tick_Error:
     End Sub
 
     Private Sub DBoolean3_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         ' Acts only on the press (state 1). The 0.1 passed to the slow-down stop is fixed here
@@ -385,7 +385,7 @@ Timer1_Tick_Error:
     ''' </summary>
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolOperate02a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Close()
         in_move = 0
     End Sub
@@ -411,13 +411,13 @@ Timer1_Tick_Error:
         End Set
     End Property
 #End Region
-    Private m_IsInitializing As Boolean
-    Public Property IsInitializing() As Boolean
+    Private m_IsLoaded As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 End Class

@@ -28,12 +28,12 @@ Partial Friend Class Operate32
         para_flag = 1
         DisplayData()
         para_flag = 0
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Operate32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
         bolOperate32a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         If CMD_Show_Vel.Text <> "Show Curve" Then Velocity32.DefInstance.Close()
     End Sub
 
@@ -162,7 +162,7 @@ Partial Friend Class Operate32
     Private Const HOME_MODE As Integer = 4
 
     Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If e.buttonNo > 4 Then Exit Sub
         Move_Mode(intChoiceAxisNo) = 4 - e.buttonNo
@@ -177,7 +177,7 @@ Partial Friend Class Operate32
     ''' moving between the two targets until the stop key is pressed.
     ''' </summary>
     Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If e.buttonNo > 1 Then Exit Sub
         DBoolean2.SetState(e.buttonNo, 0)
         If Move_Mode(intChoiceAxisNo) <> CONTINUOUS_MODE And B_8132_motion_done(intChoiceAxisNo) = 0 Then
@@ -222,7 +222,7 @@ Partial Friend Class Operate32
 
     ' The stop key ends the repeat mode and stops the axis.
     Private Sub DBoolean3_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         DBoolean3.SetState(e.buttonNo, 0)
         ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo) = 0
         B_8132_v_stop(intChoiceAxisNo, System.Math.Abs(MP_Deceleration(intChoiceAxisNo)))
@@ -235,7 +235,7 @@ Partial Friend Class Operate32
     Private Sub Timer_Renamed_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer_Renamed.Tick
         ' Only the window on screen (the default instance) polls the card.
         If Not Me Is m_vb6FormDefInstance Then Exit Sub
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If bolInRWData Then Exit Sub
         Dim cmd_pos, act_pos, error_pos, Speed As Double
         Dim io_sts, axis As Integer
@@ -292,7 +292,7 @@ Partial Friend Class Operate32
     End Sub
 
     Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Position_Bn.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         On Error GoTo error01
         User_define_pos = CDbl(Set_Position_1.Text)
         B_8132_set_position(intChoiceAxisNo, User_define_pos)
@@ -302,7 +302,7 @@ error01:
     End Sub
 
     Private Sub SVON_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SVON_High.CheckedChanged, SVON_Low.CheckedChanged
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If para_flag = 1 Or Not eventSender.Checked Then Exit Sub
         SVON_State(intChoiceAxisNo) = IIf(eventSender Is SVON_High, 1, 0)
         B_8132_Set_SVON(intChoiceAxisNo, SVON_State(intChoiceAxisNo))
@@ -316,7 +316,7 @@ error01:
     End Sub
 
     Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo) = 0
         NextChoiceCardNo(CARDS_PCI_8132_Status)
         para_flag = 1
@@ -326,7 +326,7 @@ error01:
     End Sub
 
     Private Sub Next_Axis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo) = 0
         NextCoiceAxisNo(CARDS_PCI_8132_Status)
         para_flag = 1
@@ -336,7 +336,7 @@ error01:
     End Sub
 
     Private Sub FixSpeed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles FixSpeed.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         On Error GoTo error01
         Dim max_speed As Double
         max_speed = CDbl(WMaxSpeed.Text)
@@ -347,7 +347,7 @@ error01:
     End Sub
 
     Private Sub UnFixSpeed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles UnFixSpeed.Click
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         B_8132_unfix_speed_range(intChoiceAxisNo, 0)
     End Sub
 
@@ -367,7 +367,7 @@ error01:
     End Sub
 
     Private Sub Repeat_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF.CheckedChanged, Repeat_Mode_ON.CheckedChanged, Vel_T_Curve.CheckedChanged, Vel_S_Curve.CheckedChanged
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If para_flag = 1 Or Not eventSender.Checked Then Exit Sub
         If eventSender Is Repeat_Mode_OFF Then
             Repeat_Mode(intChoiceAxisNo) = 0
@@ -387,7 +387,7 @@ error01:
     ''' the stored value is shown again.
     ''' </summary>
     Private Sub Parameter_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged, Position2.TextChanged, Distance.TextChanged, Pos_Err.TextChanged, Start_Velocity.TextChanged, Maximum_Velocity.TextChanged, Acceleration.TextChanged, Deceleration.TextChanged, S_Acceleration.TextChanged, S_Deceleration.TextChanged, Move_Delay.TextChanged
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If para_flag = 1 Then Exit Sub
         Dim arr() As Double
         Select Case eventSender.Name
@@ -415,7 +415,7 @@ error01:
 
     ' A right-button press on a setting shows its help text.
     Private Sub Help_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown, Command_Position.MouseDown, Actual_Position.MouseDown, Error_Position.MouseDown, Set_Position_1.MouseDown, Label15.MouseDown, Label16.MouseDown, Label20.MouseDown, Label21.MouseDown, Label22.MouseDown, Position1.MouseDown, Position2.MouseDown, Distance.MouseDown, Repeat_Mode_OFF.MouseDown, Repeat_Mode_ON.MouseDown, Vel_T_Curve.MouseDown, Vel_S_Curve.MouseDown, Pos_Err.MouseDown, Motion_Done_Status.MouseDown, Int_Status.MouseDown, Clear_INT.MouseDown, Start_Velocity.MouseDown, Maximum_Velocity.MouseDown, Acceleration.MouseDown, S_Acceleration.MouseDown, Deceleration.MouseDown, S_Deceleration.MouseDown, Move_Delay.MouseDown, FixSpeed.MouseDown, UnFixSpeed.MouseDown, CMD_Show_Vel.MouseDown, Show_Vel.MouseDown, CMD_Speed_Profile.MouseDown
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         If e.Button = MouseButtons.Right Then frmhelp_txt(sender.Name)
     End Sub
 End Class

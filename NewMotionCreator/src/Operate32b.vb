@@ -5,7 +5,7 @@ Partial Friend Class Operate32
     Inherits System.Windows.Forms.Form
     Private Shared m_vb6FormDefInstance As Operate32
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
     ' Runs before InitializeComponent: an instance the default-instance getter is building is the
     ' default at once, so change events raised while the controls are set up find it.
     Private m_DefInstanceSet As Boolean = SetDefInstance()
@@ -26,12 +26,12 @@ Partial Friend Class Operate32
             m_vb6FormDefInstance = value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 
@@ -82,25 +82,25 @@ Partial Friend Class Operate32
     ''' help window.
     ''' </summary>
     Private Sub SVON_High_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SVON_High.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("SVON_High")
 
     End Sub
     Private Sub SVON_Low_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SVON_Low.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("SVON_Low")
 
     End Sub
     Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Next_Card")
 
     End Sub
     Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Next_Axis")
 
@@ -110,12 +110,12 @@ Partial Friend Class Operate32
     ''' directly with MouseButtons.Right.
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.button = 2 Then frmhelp_txt("DBoolean3")
     End Sub
     Private Sub Int_Occur_Lab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Int_Occur_Lab.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = MouseButtons.Right Then frmhelp_txt("Int_Occur_Lab")
     End Sub

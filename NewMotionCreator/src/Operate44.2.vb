@@ -17,9 +17,9 @@ Partial Friend Class Operate44
 
     Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
 
-        ' IsInitializing is set True only as the last step of Operate44_Load and False on close.
+        ' IsLoaded is set True only as the last step of Operate44_Load and False on close.
         ' Clicks before loading finishes, or after closing, are ignored.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' para_flag is 1 while DisplayData fills the controls, so state changes made by code do
         ' not rewrite the move mode.
         If para_flag = 1 Then Exit Sub
@@ -56,7 +56,7 @@ Partial Friend Class Operate44
     End Sub
 
     Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         Dim MotionDone As Short
         ' This guard blocks re-entry, and Timer1_Tick also checks it so polling pauses while a
@@ -253,13 +253,13 @@ Partial Friend Class Operate44
         DisplayData()
         para_flag = 0
 
-        ' The threads start before IsInitializing is set, and handlers stay inert until the last
+        ' The threads start before IsLoaded is set, and handlers stay inert until the last
         ' line.
         Thread_0.Start()
         Thread_normal_int.Start()
         Thread_gpio_int.Start()
 
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Operate44_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -273,7 +273,7 @@ Partial Friend Class Operate44
         Thread_gpio_int.Abort()
 
         bolOperate44a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
@@ -286,7 +286,7 @@ Partial Friend Class Operate44
         On Error GoTo goterr1
 
         If ChoiceCardType = "PCI-8144" Then
-            If DefInstance.IsInitializing = False Then Exit Sub
+            If DefInstance.IsLoaded = False Then Exit Sub
             'Check Data in
             If bolInRWData = True Then Exit Sub
 
@@ -372,7 +372,7 @@ goterr1:
 
 
     Private Sub DBoolean3_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' The stop is sent first. Then in_move is cleared so a new press is not refused as a
         ' running repeat.
         If e.state = 1 Then ' Emergency stop clicked
@@ -440,7 +440,7 @@ goterr1:
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         ' The flags are cleared before closing so handlers fired during the close return at once.
         bolOperate44a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
         in_move = 0
     End Sub
@@ -583,18 +583,18 @@ goterr1:
     End Sub
 
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 #Region "Upgrade Support "
     ''' <summary>
     ''' A new form is created whenever none exists or the old one was disposed. A new instance keeps
-    ''' IsInitializing False until its Load runs.
+    ''' IsLoaded False until its Load runs.
     ''' </summary>
     Public Shared Property DefInstance() As Operate44
         Get

@@ -215,12 +215,12 @@ Partial Friend Class Operate44
     End Sub
 
     ''' <summary>
-    ''' These text handlers store a value only while DefInstance.IsInitializing is true and
+    ''' These text handlers store a value only while DefInstance.IsLoaded is true and
     ''' para_flag is not 1. Otherwise the array keeps its old value whatever the box shows.
     ''' </summary>
     Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Distance_err1
 
         If para_flag = 1 Then Exit Sub
@@ -242,7 +242,7 @@ Distance_err1:
 
     Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Start_Velocity_err1
 
         If para_flag = 1 Then Exit Sub
@@ -260,7 +260,7 @@ Start_Velocity_err1:
 
     Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Maximum_Velocity_err1
 
         If para_flag = 1 Then Exit Sub
@@ -278,7 +278,7 @@ Maximum_Velocity_err1:
 
     Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo T_Acceleration_err1
 
         If para_flag = 1 Then Exit Sub
@@ -296,7 +296,7 @@ T_Acceleration_err1:
 
     Private Sub Move_Delay_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay.TextChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Move_Delay_err1
 
         If para_flag = 1 Then Exit Sub
@@ -323,7 +323,7 @@ Move_Delay_err1:
     ''' </summary>
     Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If CBool(eventSender.Checked) Then
             Single_axis_move_repeat_mode(intChoiceAxisNo) = 0
@@ -334,7 +334,7 @@ Move_Delay_err1:
 
     Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If CBool(eventSender.Checked) Then
             Single_axis_move_repeat_mode(intChoiceAxisNo) = 1
@@ -345,7 +345,7 @@ Move_Delay_err1:
 
     Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If CBool(eventSender.Checked) Then
             Single_axis_move_profile(intChoiceAxisNo) = 0
@@ -355,7 +355,7 @@ Move_Delay_err1:
 
 
     Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If CBool(eventSender.Checked) Then
             Single_axis_move_profile(intChoiceAxisNo) = 1
@@ -365,11 +365,11 @@ Move_Delay_err1:
 
 
     ''' <summary>
-    ''' A right-click opens help for the control. The handlers share the same IsInitializing gate as
+    ''' A right-click opens help for the control. The handlers share the same IsLoaded gate as
     ''' the edit handlers.
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.button = 2 Then
             frmhelp_txt("DBoolean3")
         End If
@@ -378,7 +378,7 @@ Move_Delay_err1:
 
     Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label21")
         End If
@@ -386,63 +386,63 @@ Move_Delay_err1:
 
     Private Sub Distance_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance")
         End If
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_repeat_mode_0")
         End If
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_repeat_mode_1")
         End If
     End Sub
 
     Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_profile_0")
         End If
     End Sub
 
     Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_profile_1")
         End If
     End Sub
 
     Private Sub Start_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity")
         End If
     End Sub
 
     Private Sub Maximum_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity")
         End If
     End Sub
 
     Private Sub T_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration")
         End If
     End Sub
 
     Private Sub Move_Delay_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay")
         End If
@@ -450,7 +450,7 @@ Move_Delay_err1:
     End Sub
 
     Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card")
         End If
@@ -458,7 +458,7 @@ Move_Delay_err1:
     End Sub
 
     Private Sub Next_Axis_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis")
         End If

@@ -10,7 +10,7 @@ Partial Friend Class Operate44
     ''' GPIO output: lamp i of DO_B_Set is output bit i of the card, as the help text of DO_B_Set shows.
     ''' </summary>
     Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.state <> 0 Then
             Do_Data = Do_Data Or (2 ^ e.buttonNo)
         Else
@@ -146,7 +146,7 @@ Partial Friend Class Operate44
     End Sub
 
     Private Sub txtint_factor_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtint_factor.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If IsNumeric(txtint_factor.Text) = True Then
             If CInt(txtint_factor.Text) >= 0 And CInt(txtint_factor.Text) <= 15 Then
                 Int_Bit_No = CInt(txtint_factor.Text)
@@ -158,7 +158,7 @@ Partial Friend Class Operate44
     End Sub
 
     Private Sub GPIO_txtint_factor_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GPIO_txtint_factor.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If IsNumeric(GPIO_txtint_factor.Text) = True Then
             If CInt(GPIO_txtint_factor.Text) >= 0 And CInt(GPIO_txtint_factor.Text) <= 15 Then
                 GPIOInt_Bit_No = CInt(GPIO_txtint_factor.Text)
@@ -211,62 +211,62 @@ Partial Friend Class Operate44
     End Sub
 
     Private Sub DBoolean4_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean4.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.button = 2 Then frmhelp_txt("DBoolean4")
     End Sub
 
     Private Sub DBoolean5_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean5.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.button = 2 Then frmhelp_txt("DBoolean5")
     End Sub
 
     Private Sub DI_B_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DI_B.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.button = 2 Then frmhelp_txt("DI_B")
     End Sub
 
     Private Sub DO_B_Set_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DO_B_Set.MouseDownEvent
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.button = 2 Then frmhelp_txt("DO_B_Set")
     End Sub
 
     Private Sub Remain_Pulses_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Remain_Pulses.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Remain_Pulses")
     End Sub
 
     Private Sub Button1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Button1")
     End Sub
 
     Private Sub txtint_factor_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles txtint_factor.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("txtint_factor")
     End Sub
 
     Private Sub IntOccurClear_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles IntOccurClear.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("IntOccurClear")
     End Sub
 
     Private Sub IntCounterClear_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles IntCounterClear.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("IntCounterClear")
     End Sub
 
     Private Sub GPIO_txtint_factor_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles GPIO_txtint_factor.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("GPIO_txtint_factor")
     End Sub
 
     Private Sub GPIOIntOccurClear_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles GPIOIntOccurClear.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("GPIOIntOccurClear")
     End Sub
 
     Private Sub GPIOIntCounterClear_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles GPIOIntCounterClear.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("GPIOIntCounterClear")
     End Sub
 End Class

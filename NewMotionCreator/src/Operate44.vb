@@ -138,5 +138,5 @@ Partial Friend Class Operate44
 	''' each startable once.
 	''' </summary>
 	Private Thread_gpio_int As New System.Threading.Thread(AddressOf Thread_wait_gpio_interrupt)
-	Private m_IsInitializing As Boolean = False
+	Private m_IsLoaded As Boolean = False
 End Class

@@ -398,7 +398,7 @@ Partial Friend Class Operate54
     ''' stored value back into the box.
     ''' </summary>
     Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         ' A conversion error jumps to Handler, which shows a message and leaves the stored value
         ' unchanged.
         On Error GoTo Handler
@@ -428,7 +428,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged, for the second absolute position.
     ''' </summary>
     Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -449,7 +449,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged, for the relative distance.
     ''' </summary>
     Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -470,7 +470,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged, for the start speed.
     ''' </summary>
     Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -492,7 +492,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged, for the maximum speed.
     ''' </summary>
     Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -514,7 +514,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged, for the acceleration time.
     ''' </summary>
     Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -536,7 +536,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged, for the deceleration time.
     ''' </summary>
     Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -558,7 +558,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged. This box is disabled while the profile value is 0.
     ''' </summary>
     Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 
@@ -579,7 +579,7 @@ exitHandler:
     ''' Same handling as Position1_TextChanged. This box is disabled while the profile value is 0.
     ''' </summary>
     Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo Handler
         If para_flag = 1 Then GoTo exitHandler
 

@@ -22,7 +22,7 @@ Partial Friend Class Operate54
     ''' the last stored value back into the box instead.
     ''' </summary>
     Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
 
@@ -56,7 +56,7 @@ NaNinput:
     ''' Stores repeat mode 0 for the chosen axis. The handler below stores 1 in the same way.
     ''' </summary>
     Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' CheckedChanged fires both for the button being cleared and for the one being set.
@@ -68,7 +68,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If sender.Checked Then
@@ -79,7 +79,7 @@ NaNinput:
     '*****************************************************************************************
     '*****************************************************************************************
     Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
 
@@ -101,7 +101,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If sender.Checked Then
@@ -127,7 +127,7 @@ NaNinput:
 
 
     Private Sub grp_SVON_logic_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' The new logic is stored before the card call. If B_8154_set_servo raises, the array
@@ -142,7 +142,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_SVON_logic_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If sender.Checked Then
@@ -159,7 +159,7 @@ NaNinput:
     ''' follow a renamed control.
     ''' </summary>
     Private Sub Command_Position_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -168,7 +168,7 @@ NaNinput:
     End Sub
 
     Private Sub Text5_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -177,7 +177,7 @@ NaNinput:
     End Sub
 
     Private Sub Text5_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -186,7 +186,7 @@ NaNinput:
     End Sub
 
     Private Sub Text5_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -195,7 +195,7 @@ NaNinput:
     End Sub
 
     Private Sub Text6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -204,7 +204,7 @@ NaNinput:
     End Sub
 
     Private Sub Set_Position_Bn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -213,7 +213,7 @@ NaNinput:
     End Sub
 
     Private Sub Text7_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text7.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -223,7 +223,7 @@ NaNinput:
 
 
     Private Sub Text3_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -232,7 +232,7 @@ NaNinput:
     End Sub
 
     Private Sub Text3_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -241,7 +241,7 @@ NaNinput:
     End Sub
 
     Private Sub Text3_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -250,7 +250,7 @@ NaNinput:
     End Sub
 
     Private Sub CMDClearINT_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -259,7 +259,7 @@ NaNinput:
     End Sub
 
     Private Sub Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -268,7 +268,7 @@ NaNinput:
     End Sub
 
     Private Sub CMD_Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_Show_Vel.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -278,7 +278,7 @@ NaNinput:
 
 
     Private Sub grp_SVON_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_0.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -287,7 +287,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_SVON_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_1.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -296,7 +296,7 @@ NaNinput:
     End Sub
 
     Private Sub CMD_P_change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -305,7 +305,7 @@ NaNinput:
     End Sub
 
     Private Sub CMD_V_Change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -318,7 +318,7 @@ NaNinput:
     ''' AxBelbeLia._DDBooleanEvents_MouseDownEvent rather than from a Windows Forms MouseEventArgs.
     ''' </summary>
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
 
@@ -328,7 +328,7 @@ NaNinput:
     End Sub
 
     Private Sub Label15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -337,7 +337,7 @@ NaNinput:
     End Sub
 
     Private Sub Label16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -346,7 +346,7 @@ NaNinput:
     End Sub
 
     Private Sub Label20_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -355,7 +355,7 @@ NaNinput:
     End Sub
 
     Private Sub Label21_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -364,7 +364,7 @@ NaNinput:
     End Sub
 
     Private Sub _Label2_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -374,7 +374,7 @@ NaNinput:
 
 
     Private Sub Position1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -383,7 +383,7 @@ NaNinput:
     End Sub
 
     Private Sub Position2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -392,7 +392,7 @@ NaNinput:
     End Sub
 
     Private Sub Distance_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -401,7 +401,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_0.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -410,7 +410,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -419,7 +419,7 @@ NaNinput:
     End Sub
 
     Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -428,7 +428,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -437,7 +437,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -447,7 +447,7 @@ NaNinput:
 
 
     Private Sub Start_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -456,7 +456,7 @@ NaNinput:
     End Sub
 
     Private Sub Maximum_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -465,7 +465,7 @@ NaNinput:
     End Sub
 
     Private Sub T_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -474,7 +474,7 @@ NaNinput:
     End Sub
 
     Private Sub S_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -483,7 +483,7 @@ NaNinput:
     End Sub
 
     Private Sub T_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -492,7 +492,7 @@ NaNinput:
     End Sub
 
     Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -501,7 +501,7 @@ NaNinput:
     End Sub
 
     Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -510,7 +510,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Fix_speed_flag_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -519,7 +519,7 @@ NaNinput:
     End Sub
 
     Private Sub Text4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -528,7 +528,7 @@ NaNinput:
     End Sub
 
     Private Sub grp_Fix_speed_flag_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -538,7 +538,7 @@ NaNinput:
 
 
     Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -547,7 +547,7 @@ NaNinput:
     End Sub
 
     Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then

@@ -224,7 +224,7 @@ Partial Friend Class Operate54
 	''' accepted value, and that value is still sent to the driver.
 	''' </summary>
 	Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_FA_Speed.TextChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		

@@ -80,11 +80,11 @@ Partial Friend Class Operate54
 		Thread_0.IsBackground = True
 		Thread_0.Start()
 		' Set last, so the handlers ignore the events raised while the form is filled in.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If para_flag = 1 Then Exit Sub
 		'** Select operation mode: buttons 0 to 4 are home, pulser, continuous, relative, absolute
 		If (e.state <> 1) Or (e.buttonNo > 4) Then Exit Sub
@@ -123,7 +123,7 @@ Partial Friend Class Operate54
 	End Sub
 
 	Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim para_temp, target_old, dist As Double
 		Dim Para_OK As Integer
 
@@ -303,7 +303,7 @@ Partial Friend Class Operate54
 	Private Sub Operate54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		in_move = 0
 		If Thread_0 IsNot Nothing Then Thread_0.Abort()
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 
 	Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Show_Vel.Click
@@ -334,7 +334,7 @@ Partial Friend Class Operate54
 	End Sub
 
 	Private Sub txtint_factor_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles txtint_factor.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("txtint_factor")
 		End If

@@ -14,7 +14,7 @@ Partial Friend Class Operate54
 	Public move_direction() As Integer
 	Private Shared m_vb6FormDefInstance As Operate54
 	Private Shared m_InitializingDefInstance As Boolean
-	Private m_IsInitializing As Boolean
+	Private m_IsLoaded As Boolean
 	Public Shared Property DefInstance() As Operate54
 		Get
 			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
@@ -28,12 +28,12 @@ Partial Friend Class Operate54
 			m_vb6FormDefInstance = Value
 		End Set
 	End Property
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
@@ -54,9 +54,9 @@ Partial Friend Class Operate54
 	
 	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
 		Dim Text As Double
-		' Handlers act only while IsInitializing is True. Close clears it, so later events do
+		' Handlers act only while IsLoaded is True. Close clears it, so later events do
 		' nothing.
-		If Not Operate54.DefInstance.IsInitializing Then Exit Sub
+		If Not Operate54.DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		' para_flag is 1 while card or axis data is reloaded, which skips this check.
 		If para_flag = 1 Then Exit Sub
@@ -79,7 +79,7 @@ Err_Renamed:
 		On Error GoTo Error_Renamed
 		
 		If ChoiceCardType = "PCI-8154" Then
-			If Not Operate54.DefInstance.IsInitializing Then Exit Sub
+			If Not Operate54.DefInstance.IsLoaded Then Exit Sub
 			If Not bolInRWData Then
 				' Re-entry guard. A tick that finds timer1go or DBoolean2go set does nothing, so a
 				' slow board read is never overlapped by another tick.
@@ -194,7 +194,7 @@ Error_Renamed:
 	End Sub
 	
 	Private Sub DBoolean3_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-		If Not Operate54.DefInstance.IsInitializing Then Exit Sub
+		If Not Operate54.DefInstance.IsLoaded Then Exit Sub
 		' Only the press (state 1) stops the axis.
 		If e.state = 1 Then
 			' Compares with the text Check_io_sts put in Text7 on the last tick.
@@ -270,7 +270,7 @@ Error_Renamed:
 	
 	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
 		bolOperate54a = False
-		Operate54.DefInstance.IsInitializing = False
+		Operate54.DefInstance.IsLoaded = False
 		Me.Close()
 		in_move = 0
 	End Sub

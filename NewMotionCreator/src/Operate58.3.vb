@@ -427,9 +427,9 @@ Partial Friend Class Operate58
 	''' rules for their own field.
 	''' </summary>
 	Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
-		' The handler does its work only while IsInitializing is True; at any other time typing
+		' The handler does its work only while IsLoaded is True; at any other time typing
 		' leaves the array unchanged.
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		' With para_flag equal to 1 the text is ignored and the stored value stays.
@@ -451,7 +451,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -467,7 +467,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -483,7 +483,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -500,7 +500,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -516,7 +516,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -532,7 +532,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -548,7 +548,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub
@@ -564,7 +564,7 @@ EventExitSub:
 	End Sub
 
 	Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
-		If Not Me.IsInitializing Then Exit Sub
+		If Not Me.IsLoaded Then Exit Sub
 		On Error GoTo ErrHandler
 
 		If para_flag = 1 Then GoTo EventExitSub

@@ -18,9 +18,9 @@ Partial Friend Class Operate58
     Public WithEvents Position2 As System.Windows.Forms.TextBox
 
     Private Sub Move_Delay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay.TextChanged
-        ' Every handler in this form returns at once unless DefInstance.IsInitializing is True, so
+        ' Every handler in this form returns at once unless DefInstance.IsLoaded is True, so
         ' none of them changes a setting or opens help while it is False.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' While para_flag is 1 the box is being filled from the stored arrays, so edits are not
         ' written back and the value being loaded is not overwritten.
@@ -47,7 +47,7 @@ e:
     End Sub
 
     Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' sender is typed Object, so .Checked is late-bound and compiles only because Option
         ' Strict is Off.
@@ -57,7 +57,7 @@ e:
 
     End Sub
     Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If sender.Checked Then
             ' Only the newly checked button of the pair writes the repeat mode, so each change
@@ -68,7 +68,7 @@ e:
     End Sub
 
 	Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' Profile 0 disables S_Acceleration and S_Deceleration; profile 1 enables them again. The
         ' boxes keep their text while disabled.
@@ -87,7 +87,7 @@ e:
         End If
 	End Sub
 	Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' Choosing profile 1 enables S_Acceleration and S_Deceleration again.
         If sender.Checked Then
@@ -104,7 +104,7 @@ e:
 	End Sub
 
 	Private Sub grp_SVON_logic_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' CheckedChanged fires on both buttons of the pair when the choice moves. Only the button
         ' that became checked acts, so the card gets one call per change, not two.
@@ -119,7 +119,7 @@ e:
 
 	End Sub
     Private Sub grp_SVON_logic_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If sender.Checked Then
             ' Same as the handler for value 0: the new value is stored, then sent to the card for
@@ -131,7 +131,7 @@ e:
     End Sub
 	
     Private Sub Command_Position_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' Only the right button opens help, so left clicks still reach the field for normal
         ' editing.
@@ -143,7 +143,7 @@ e:
 	End Sub
 	
     Private Sub Text5_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text5_1")
@@ -151,7 +151,7 @@ e:
 	End Sub
 	
     Private Sub Text5_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text5_2")
@@ -159,7 +159,7 @@ e:
 	End Sub
 	
     Private Sub Text5_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text5_3")
@@ -167,7 +167,7 @@ e:
 	End Sub
 	
 	Private Sub Text6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text6")
@@ -175,7 +175,7 @@ e:
 	End Sub
 	
     Private Sub Set_Position_Bn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Set_Position_Bn")
@@ -183,7 +183,7 @@ e:
 	End Sub
 	
 	Private Sub Text7_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text7.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text7")
@@ -191,7 +191,7 @@ e:
 	End Sub
 	
 	Private Sub Text3_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text3_2")
@@ -199,7 +199,7 @@ e:
 	End Sub
 	
 	Private Sub Text3_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text3_1")
@@ -207,7 +207,7 @@ e:
 	End Sub
 	
 	Private Sub Text3_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text3_0")
@@ -215,7 +215,7 @@ e:
 	End Sub
 	
 	Private Sub CMDClearINT_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMDClearINT")
@@ -223,7 +223,7 @@ e:
 	End Sub
 	
     Private Sub Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Show_Vel")
@@ -231,7 +231,7 @@ e:
 	End Sub
 	
     Private Sub CMD_Show_Vel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMD_Show_Vel.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMD_Show_Vel")
@@ -239,7 +239,7 @@ e:
 	End Sub
 	
     Private Sub grp_SVON_logic_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_0.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_SVON_logic_0")
@@ -247,7 +247,7 @@ e:
 	End Sub
 	
     Private Sub grp_SVON_logic_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_SVON_logic_1")
@@ -255,7 +255,7 @@ e:
 	End Sub
 	
 	Private Sub CMD_P_change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMD_P_change")
@@ -263,7 +263,7 @@ e:
 	End Sub
 	
 	Private Sub CMD_V_Change_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("CMD_V_Change")
@@ -271,7 +271,7 @@ e:
 	End Sub
 	
     Private Sub DBoolean3_MouseDownEvent(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' The ActiveX control reports the button as a plain number; 2 is its right button, so
         ' this matches a right click like the other help handlers.
@@ -281,7 +281,7 @@ e:
 	End Sub
 	
     Private Sub Label15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label15")
@@ -289,7 +289,7 @@ e:
 	End Sub
 	
     Private Sub Label16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label16")
@@ -297,7 +297,7 @@ e:
 	End Sub
 	
     Private Sub Label20_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label20")
@@ -305,7 +305,7 @@ e:
 	End Sub
 	
     Private Sub Label21_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Label21")
@@ -313,7 +313,7 @@ e:
 	End Sub
 	
     Private Sub _Label2_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("_Label2_0")
@@ -321,7 +321,7 @@ e:
 	End Sub
 	
     Private Sub Position1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1")
@@ -329,7 +329,7 @@ e:
 	End Sub
 	
     Private Sub Position2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position2")
@@ -337,7 +337,7 @@ e:
 	End Sub
 	
     Private Sub Distance_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance")
@@ -345,7 +345,7 @@ e:
 	End Sub
 	
     Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_0.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_repeat_mode_0")
@@ -353,7 +353,7 @@ e:
 	End Sub
 	
     Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_repeat_mode_1")
@@ -361,7 +361,7 @@ e:
 	End Sub
 	
     Private Sub Check1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Check1")
@@ -369,7 +369,7 @@ e:
 	End Sub
 	
     Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_profile_0")
@@ -377,7 +377,7 @@ e:
 	End Sub
 	
     Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Single_axis_move_profile_1")
@@ -385,7 +385,7 @@ e:
 	End Sub
 	
     Private Sub Start_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity")
@@ -393,7 +393,7 @@ e:
 	End Sub
 	
     Private Sub Maximum_Velocity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity")
@@ -401,7 +401,7 @@ e:
 	End Sub
 	
     Private Sub T_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration")
@@ -409,7 +409,7 @@ e:
 	End Sub
 	
     Private Sub S_Acceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration")
@@ -417,7 +417,7 @@ e:
 	End Sub
 	
     Private Sub T_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Deceleration")
@@ -425,7 +425,7 @@ e:
 	End Sub
 	
     Private Sub S_Deceleration_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration")
@@ -433,7 +433,7 @@ e:
 	End Sub
 	
     Private Sub Move_Delay_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay")
@@ -441,7 +441,7 @@ e:
 	End Sub
 	
     Private Sub grp_Fix_speed_flag_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Fix_speed_flag_1")
@@ -449,7 +449,7 @@ e:
 	End Sub
 	
     Private Sub Text4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Text4")
@@ -457,7 +457,7 @@ e:
 	End Sub
 	
     Private Sub grp_Fix_speed_flag_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("grp_Fix_speed_flag_0")
@@ -465,7 +465,7 @@ e:
 	End Sub
 	
     Private Sub Next_Card_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card")
@@ -473,7 +473,7 @@ e:
 	End Sub
 	
     Private Sub Next_Axis_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis")

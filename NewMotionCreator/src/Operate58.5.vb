@@ -244,7 +244,7 @@ Partial Friend Class Operate58
     Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_FA_Speed.TextChanged
         ' TextChanged also fires while the designer assigns the initial Text, before FA_Speed is
         ' allocated and before any driver call makes sense, so the handler skips that phase.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Any runtime error in the rest of the handler jumps to the label below and reports the
         ' same message. That includes CDbl overflow, an axis number outside FA_Speed's bounds or
         ' beyond Short range, and a failing driver call.

@@ -13,10 +13,10 @@ Partial Friend Class Operate58
 
 	''' <summary>
 	''' Starts on the first axis of the last card (eight axes per card), sizes the per-axis arrays
-	''' for every card, reads the INI files and fills the panel. IsInitializing is set last.
+	''' for every card, reads the INI files and fills the panel. IsLoaded is set last.
 	''' </summary>
 	Private Sub Operate58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' This window is the one the handlers, the curve window and IsInitializing refer to.
+		' This window is the one the handlers, the curve window and IsLoaded refer to.
 		DefInstance = Me
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
 		intChoiceCardNo = MAX_CARDS_PCI_8158 - 1
@@ -40,7 +40,7 @@ Partial Friend Class Operate58
 		Thread_0 = New System.Threading.Thread(AddressOf Thread_repeat_mode_0)
 		Thread_0.IsBackground = True
 		Thread_0.Start()
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub Operate58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -57,7 +57,7 @@ Partial Friend Class Operate58
 		bolOperate58a = False
 		in_move = 0
 		If Thread_0 IsNot Nothing Then Thread_0.Abort()
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 
 	Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Show_Vel.Click
@@ -94,14 +94,14 @@ Partial Friend Class Operate58
 	End Sub
 
 	Private Sub Set_FA_Speed_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Set_FA_Speed.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Set_FA_Speed")
 		End If
 	End Sub
 
 	Private Sub txtint_factor_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtint_factor.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("txtint_factor")
 		End If
@@ -112,7 +112,7 @@ Partial Friend Class Operate58
 	''' 3 relative, 4 absolute. A mode is taken only when exactly one button is down.
 	''' </summary>
 	Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If para_flag = 1 Then Exit Sub
 		If (e.state = 1) Then
 			DBoolean2.ControlMode = BelbeLia.enumCtrlMode.dbControl
@@ -165,7 +165,7 @@ Partial Friend Class Operate58
 	''' unlocks the panel again.
 	''' </summary>
 	Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim dir As Integer
 		If (DBoolean2go = True) Then Exit Sub
 		DBoolean2go = True
@@ -329,7 +329,7 @@ Partial Friend Class Operate58
 	End Sub
 
 	Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Button n drives general output bit n of the card, as Operate02's does.
 		Dim Do_Data As Integer
 		Call B_8158_get_gpio_output(intChoiceCardNo, Do_Data)

@@ -23,7 +23,7 @@ Partial Friend Class Operate58
     Private components As System.ComponentModel.IContainer
     Private Shared m_vb6FormDefInstance As Operate58
     Private Shared m_InitializingDefInstance As Boolean
-    Dim m_IsInitializing As Boolean = False
+    Dim m_IsLoaded As Boolean = False
     Public move_direction(128) As Integer
 
     Public Shared Property DefInstance() As Operate58
@@ -39,12 +39,12 @@ Partial Friend Class Operate58
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
@@ -70,9 +70,9 @@ Partial Friend Class Operate58
 	''' </summary>
 	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
 		Dim val_double As Double
-        ' IsInitializing is True while the panel is open and is cleared by Close, so handlers
+        ' IsLoaded is True while the panel is open and is cleared by Close, so handlers
         ' return early once the form is closing.
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
 		On Error GoTo ErrHandler 
@@ -106,7 +106,7 @@ ErrHandler:
             Exit Sub
         End If
  
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
 
@@ -248,7 +248,7 @@ errhandle:
 	End Sub
 	
 	Private Sub DBoolean3_ButtonClick_1(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' The stop is sent only on press (state 1).
@@ -324,7 +324,7 @@ errhandle:
 	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         bolOperate58a = False
         ' Cleared before Close so pending handlers return without touching the card.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
 		in_move = 0
 	End Sub

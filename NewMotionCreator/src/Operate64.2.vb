@@ -32,12 +32,12 @@ Partial Friend Class Operate64
 			m_vb6FormDefInstance = Value
 		End Set
 	End Property
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	Private Sub CMD_P_change_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_P_change.Click
@@ -76,9 +76,9 @@ Partial Friend Class Operate64
 		Error_int_factor(intChoiceAxisNo) = 0
 	End Sub
 	Private Sub DBoolean1_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
-		' IsInitializing is True only between the end of Load and Closed, so clicks outside that
+		' IsLoaded is True only between the end of Load and Closed, so clicks outside that
 		' window do nothing.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If para_flag = 1 Then Exit Sub
 		'** Selecet operation mode
 		If (e.state = 1) Then
@@ -130,7 +130,7 @@ Partial Friend Class Operate64
 		End If
 	End Sub
 	Private Sub DBoolean2_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim para_temp, target_old As Double
 		Dim Para_OK, temp As Integer
 
@@ -434,9 +434,9 @@ Partial Friend Class Operate64
 		INT_occur64 = False
 		Call Create_Thread64()
 		IntThread_0.Start()
-		' This is set last, so the handlers that check IsInitializing ignore every event raised
+		' This is set last, so the handlers that check IsLoaded ignore every event raised
 		' while Load_Config64 and DisplayData fill in the form.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 	Private Sub Operate64_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
 		' While the status shows "Wait INP" the axis is stopped at once; otherwise it ramps down
@@ -456,7 +456,7 @@ Partial Friend Class Operate64
 		Call Close_Thread64()
 		IntThread_0.Abort()
 		bolOperate64a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 	Private Sub Set_Position_Bn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_Position_Bn.Click
 		Dim Para_OK As Integer
@@ -477,7 +477,7 @@ ErrorHandler:
 
 	End Sub
 	Private Sub Text4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim Para_OK As Integer
 		On Error GoTo ErrorHandler
 		If (para_flag = 1) Then Exit Sub
@@ -492,7 +492,7 @@ ErrorHandler:
 	End Sub
 	' ===================================================================================
 	Private Sub Text6_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text6.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim para_temp As Double
 		On Error GoTo ErrorHandler
 		If (para_flag = 1) Then Exit Sub

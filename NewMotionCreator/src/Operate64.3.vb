@@ -20,9 +20,9 @@ Partial Friend Class Operate64
         Dim errCount As Short
         Dim act_vel As Double
         If (ChoiceCardType = "PCI-8164") Then
-            ' IsInitializing is cleared on close, so from then on every tick returns before
+            ' IsLoaded is cleared on close, so from then on every tick returns before
             ' touching the card.
-            If Not DefInstance.IsInitializing Then
+            If Not DefInstance.IsLoaded Then
                 Exit Sub
             End If
 
@@ -132,7 +132,7 @@ err_:
     End Sub
 
     Private Sub DBoolean3_ButtonClick_1(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 
@@ -217,8 +217,8 @@ err_:
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         bolOperate64a = False
-        ' Clearing IsInitializing makes Timer1_Tick and the stop-button handler exit from now on.
-        DefInstance.IsInitializing = False
+        ' Clearing IsLoaded makes Timer1_Tick and the stop-button handler exit from now on.
+        DefInstance.IsLoaded = False
         Me.Close()
         in_move = 0
     End Sub

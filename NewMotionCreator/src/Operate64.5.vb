@@ -461,9 +461,9 @@ Partial Friend Class Operate64
         Operate_Axis_Label.Text = "Axis N0 : Axis " & Str(intChoiceAxisNo)
     End Sub
     Private Sub Position1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1.TextChanged
-        ' Edits are stored only while DefInstance.IsInitializing is true and para_flag is not 1.
+        ' Edits are stored only while DefInstance.IsLoaded is true and para_flag is not 1.
         ' Otherwise the text changes but the array keeps its old value.
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         ' Empty or non-numeric text makes CDbl fail. The message is then shown and the stored
         ' value is left unchanged, so clearing the box before retyping also shows it.
         On Error GoTo Position1_Error
@@ -478,7 +478,7 @@ Position1_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Position2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Position2_Error
 
         If para_flag = 1 Then Exit Sub
@@ -491,7 +491,7 @@ Position2_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Distance_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Distance_Error
 
         If para_flag = 1 Then Exit Sub
@@ -504,7 +504,7 @@ Distance_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Start_Velocity_Error
 
         If para_flag = 1 Then Exit Sub
@@ -517,7 +517,7 @@ Start_Velocity_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Maximum_Velocity_Error
 
         If para_flag = 1 Then Exit Sub
@@ -530,7 +530,7 @@ Maximum_Velocity_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo T_Acceleration_Error
         If para_flag = 1 Then Exit Sub
         Single_axis_move_time_acc(intChoiceAxisNo) = CDbl(T_Acceleration.Text)
@@ -542,7 +542,7 @@ T_Acceleration_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo T_Deceleration_Error
         If para_flag = 1 Then Exit Sub
         Single_axis_move_time_dec(intChoiceAxisNo) = CDbl(T_Deceleration.Text)
@@ -554,7 +554,7 @@ T_Deceleration_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo S_Acceleration_Error
         If para_flag = 1 Then Exit Sub
         Single_axis_move_s_vsacc(intChoiceAxisNo) = CDbl(S_Acceleration.Text)
@@ -566,7 +566,7 @@ S_Acceleration_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo S_Deceleration_Error
         If para_flag = 1 Then Exit Sub
         Single_axis_move_s_vsdec(intChoiceAxisNo) = CDbl(S_Deceleration.Text)
@@ -578,7 +578,7 @@ S_Deceleration_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Move_Delay_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Move_Delay_Error
         If para_flag = 1 Then Exit Sub
         ' The shown delay times 1000 gives the stored value: 0.25 becomes 250.
@@ -591,7 +591,7 @@ Move_Delay_Error:
         MsgBox("Float Number required ")
     End Sub
     Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         ' CheckedChanged fires both on the button losing the check and on the one gaining it. Only
         ' the newly checked button writes, so the value is set once. eventSender.Checked is
         ' late-bound under Option Strict Off.
@@ -600,13 +600,13 @@ Move_Delay_Error:
         End If
     End Sub
     Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         If eventSender.Checked Then
             Single_axis_move_repeat_mode(intChoiceAxisNo) = 1
         End If
     End Sub
     Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         ' Only the button that became checked stores its value.
         If eventSender.Checked Then
             Single_axis_move_profile(intChoiceAxisNo) = 0

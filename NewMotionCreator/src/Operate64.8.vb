@@ -348,7 +348,7 @@ next_axis:
     End Sub
 
     Private Sub ErrorDetectSet_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ErrorDetectSet.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ErrorHandler
         Call B_8164_set_error_counter_check(intChoiceAxisNo, CInt(ErrorDetect.Text), 1)
         Exit Sub
@@ -357,7 +357,7 @@ ErrorHandler:
     End Sub
 
     Private Sub ErrorDetectOff_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ErrorDetectOff.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ErrorHandler
         Call B_8164_set_error_counter_check(intChoiceAxisNo, CInt(ErrorDetect.Text), 0)
         Exit Sub
@@ -366,14 +366,14 @@ ErrorHandler:
     End Sub
 
     Private Sub ErrorDetectSet_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ErrorDetectSet.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("ErrorDetectSet")
         End If
     End Sub
 
     Private Sub ErrorDetectOff_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ErrorDetectOff.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("ErrorDetectOff")
         End If

@@ -166,7 +166,7 @@ Partial Friend Class Operate64
     Dim in_move As Integer
     Dim timer1go As Boolean = False
     Dim DBoolean2go As Boolean = False
-    Dim m_IsInitializing As Boolean = False
+    Dim m_IsLoaded As Boolean = False
 
 #Region "Windows 窗体设计器生成的代码 "
 

@@ -8,7 +8,7 @@ Partial Friend Class Operate74
 	''' exactly.
 	''' </summary>
 	Private Sub CMD_Show_Vel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMD_Show_Vel.Click
-		If Not DefInstance.IsInitializing Then Return 
+		If Not DefInstance.IsLoaded Then Return 
 		'check display velocity profile
 		If CMD_Show_Vel.Text = "Show Curve" Then
 			Velocity74.DefInstance.Show()

@@ -7,7 +7,7 @@ Partial Friend Class Operate74
 	
 	Private Sub DBoolean1_ButtonClick(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean1.ButtonClick
         ' Ignores clicks until Load has finished.
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
 		' Skips clicks while DisplayData is filling the controls.
 		If para_flag = 1 Then Exit Sub 
 		'call next page

@@ -7,7 +7,7 @@ Partial Friend Class Operate74
 	
 	Private Sub DBoolean2_ButtonClick(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean2.ButtonClick
         ' Ignores clicks until Load has finished.
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
 		
 		Dim current_pos, target_pos As Double
 		

@@ -26,12 +26,12 @@ Partial Friend Class Operate74
 	''' Load sets this True at its very end and Closed sets it False. Handlers return early while it
 	''' is False.
 	''' </summary>
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 End Class

@@ -23,11 +23,11 @@ Partial Friend Class Operate74
 		DisplayData()
 		para_flag = 0
 		
-		' The thread starts before IsInitializing is set, so the handlers still ignore input at
+		' The thread starts before IsLoaded is set, so the handlers still ignore input at
 		' this point.
 		Thread_0.Start()
 		
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 
     End Sub
 	
@@ -52,6 +52,6 @@ Partial Friend Class Operate74
 		
 		bolOperate74a = False
 		
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 End Class

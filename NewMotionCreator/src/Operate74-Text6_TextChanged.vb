@@ -8,7 +8,7 @@ Partial Friend Class Operate74
 		
 		' Static keeps the last valid number between calls, starting at 0.
 		Static pre_value As Double
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
 
 		On Error GoTo on_error_handle
 		If para_flag = 1 Then Exit Sub

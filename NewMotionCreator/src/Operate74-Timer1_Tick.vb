@@ -13,7 +13,7 @@ Partial Friend Class Operate74
         'timer to update the current position and status of the axis and read DI status
         If ChoiceCardType = "PCI-8174" Then
             'start to update the current position and current speed of the axis
-            If Not DefInstance.IsInitializing Then Return
+            If Not DefInstance.IsLoaded Then Return
             If bolInRWData = False Then
                 ' Skips the tick while a previous tick or a move-button handler is still running.
                 If timer1go = False And DBoolean2go = False Then

@@ -15,9 +15,9 @@ Partial Friend Class Operate74
 	Private Sub DBoolean3_ButtonClick_1(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DBoolean3.ButtonClick
 		Dim state As Short = eventArgs.state
 		
-		' The handler acts only while IsInitializing is True. Close_Renamed_Click sets it False
+		' The handler acts only while IsLoaded is True. Close_Renamed_Click sets it False
 		' before closing, so clicks after that are ignored.
-		If Not Operate74.DefInstance.IsInitializing Then Exit Sub
+		If Not Operate74.DefInstance.IsLoaded Then Exit Sub
 		
 		If state = 1 Then
 			' Only the exact text "Wait INP" selects the emergency stop. Any other text, empty
@@ -105,9 +105,9 @@ Partial Friend Class Operate74
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		bolOperate74a = False
-		' IsInitializing is cleared before Close so that DBoolean3_ButtonClick_1 stops acting on
+		' IsLoaded is cleared before Close so that DBoolean3_ButtonClick_1 stops acting on
 		' this instance.
-		Operate74.DefInstance.IsInitializing = False
+		Operate74.DefInstance.IsLoaded = False
 		Me.Close()
 		in_move = 0
 	End Sub

@@ -249,9 +249,9 @@ Partial Class Operate74
 
 
     Private Sub Position1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1.TextChanged
-        ' Edits are stored only while DefInstance.IsInitializing is True; at any other time the
+        ' Edits are stored only while DefInstance.IsLoaded is True; at any other time the
         ' text change is ignored.
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             ' While para_flag is 1 the text is neither stored nor reverted, so the box can change
             ' without changing the axis value.
@@ -272,7 +272,7 @@ ErrHandler: ' User-defined error handler.
         End If
     End Sub
     Private Sub Position2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(Position2.Text)) Then
@@ -286,7 +286,7 @@ ErrHandler: ' User-defined error handler.
         End If
     End Sub
     Private Sub Distance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(Distance.Text)) Then
@@ -300,7 +300,7 @@ ErrHandler: ' User-defined error handler.
         End If
     End Sub
     Private Sub Start_Velocity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(Start_Velocity.Text)) Then
@@ -314,7 +314,7 @@ ErrHandler: ' User-defined error handler.
         End If
     End Sub
     Private Sub Maximum_Velocity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(Maximum_Velocity.Text)) Then
@@ -328,7 +328,7 @@ ErrHandler: ' User-defined error handler.
         End If
     End Sub
     Private Sub T_Acceleration_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(T_Acceleration.Text)) Then
@@ -343,7 +343,7 @@ ErrHandler: ' User-defined error handler.
     End Sub
 
     Private Sub T_Deceleration_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(T_Deceleration.Text)) Then
@@ -358,7 +358,7 @@ ErrHandler: ' User-defined error handler.
     End Sub
 
     Private Sub S_Acceleration_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(S_Acceleration.Text)) Then
@@ -373,7 +373,7 @@ ErrHandler: ' User-defined error handler.
     End Sub
 
     Private Sub S_Deceleration_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration.TextChanged
-        If DefInstance.IsInitializing = True Then
+        If DefInstance.IsLoaded = True Then
             On Error GoTo ErrHandler
             If (para_flag = 1) Then Exit Sub
             If (IsNumeric(S_Deceleration.Text)) Then

@@ -14,7 +14,7 @@ Partial Friend Class Operate74
 	Public WithEvents Position2 As System.Windows.Forms.TextBox
 
 	Private Sub Move_Delay_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' A runtime error anywhere below, such as an axis index outside the array, ends in the
 		' message box. The stored delay keeps its earlier value if the error comes before the
@@ -38,7 +38,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_repeat_mode_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' CheckedChanged fires on both the button being cleared and the one being set. Testing
 		' Checked keeps only the newly selected option, so the array gets exactly one write per
 		' change.
@@ -49,14 +49,14 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_repeat_mode_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_repeat_mode_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo) = 1
 		End If
 	End Sub
 	
 	Private Sub grp_Single_axis_move_profile_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Choosing profile 0 stores 0 for this axis and disables the S_Acceleration and
 		' S_Deceleration fields.
 		If eventSender.Checked Then
@@ -72,7 +72,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_profile_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_Single_axis_move_profile_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Choosing profile 1 stores 1 for this axis and enables the S_Acceleration and
 		' S_Deceleration fields again.
 		If eventSender.Checked Then
@@ -88,7 +88,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_SVON_logic_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Unlike the profile and repeat settings, which are only stored here, the servo-on logic
 		' is sent to the card as soon as it is chosen. The value sent is the one just stored for
 		' this axis.
@@ -99,7 +99,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_SVON_logic_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' The card is updated at once with logic 1 for the axis in intChoiceAxisNo, so changing
 		' that index first sends the setting to a different axis.
 		If eventSender.Checked Then
@@ -109,7 +109,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Command_Position_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' Only the right button opens help; left clicks go on to the control's normal behaviour.
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -120,7 +120,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text5_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text5_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text5_1") '設定一般檔案使用說明功能
@@ -128,7 +128,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text5_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text5_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text5_2") '設定一般檔案使用說明功能
@@ -136,7 +136,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text5_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text5_3.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text5_3") '設定一般檔案使用說明功能
@@ -144,7 +144,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text6_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text6.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text6") '設定一般檔案使用說明功能
@@ -152,7 +152,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Set_Position_Bn_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Set_Position_Bn.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Set_Position_Bn") '設定一般檔案使用說明功能
@@ -160,7 +160,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text7_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Text7.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text7") '設定一般檔案使用說明功能
@@ -168,7 +168,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text3_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text3_2") '設定一般檔案使用說明功能
@@ -176,7 +176,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text3_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text3_1") '設定一般檔案使用說明功能
@@ -184,7 +184,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text3_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text3_0") '設定一般檔案使用說明功能
@@ -192,7 +192,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub CMDClearINT_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("CMDClearINT") '設定一般檔案使用說明功能
@@ -200,7 +200,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Show_Vel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Show_Vel") '設定一般檔案使用說明功能
@@ -208,7 +208,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub CMD_Show_Vel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles CMD_Show_Vel.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("CMD_Show_Vel") '設定一般檔案使用說明功能
@@ -216,7 +216,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_SVON_logic_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_SVON_logic_0") '設定一般檔案使用說明功能
@@ -224,7 +224,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_SVON_logic_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_SVON_logic_1") '設定一般檔案使用說明功能
@@ -232,7 +232,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub CMD_P_change_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("CMD_P_change") '設定一般檔案使用說明功能
@@ -240,7 +240,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub CMD_V_Change_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("CMD_V_Change") '設定一般檔案使用說明功能
@@ -248,7 +248,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub DBoolean3_MouseDownEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean3.MouseDownEvent
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' This ActiveX event passes the button as a plain number rather than a MouseButtons value.
 		' The value 2 is the legacy right-button code, so this matches the right-click
@@ -259,7 +259,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Label15_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label15.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Label15") '設定一般檔案使用說明功能
@@ -267,7 +267,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Label16_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label16.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Label16") '設定一般檔案使用說明功能
@@ -275,7 +275,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Label20_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Label20") '設定一般檔案使用說明功能
@@ -283,7 +283,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Label21_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Label21") '設定一般檔案使用說明功能
@@ -291,7 +291,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub _Label2_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _Label2_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("_Label2_0") '設定一般檔案使用說明功能
@@ -299,7 +299,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Position1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position1") '設定一般檔案使用說明功能
@@ -307,7 +307,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Position2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position2") '設定一般檔案使用說明功能
@@ -315,7 +315,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Distance_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Distance") '設定一般檔案使用說明功能
@@ -323,7 +323,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_repeat_mode_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_Single_axis_move_repeat_mode_0") '設定一般檔案使用說明功能
@@ -331,7 +331,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_repeat_mode_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_repeat_mode_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_Single_axis_move_repeat_mode_1") '設定一般檔案使用說明功能
@@ -339,7 +339,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Check1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Check1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Check1") '設定一般檔案使用說明功能
@@ -347,7 +347,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_profile_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_Single_axis_move_profile_0") '設定一般檔案使用說明功能
@@ -355,7 +355,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Single_axis_move_profile_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_Single_axis_move_profile_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_Single_axis_move_profile_1") '設定一般檔案使用說明功能
@@ -363,7 +363,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Start_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Start_Velocity") '設定一般檔案使用說明功能
@@ -371,7 +371,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Maximum_Velocity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Maximum_Velocity") '設定一般檔案使用說明功能
@@ -379,7 +379,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub T_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_Acceleration") '設定一般檔案使用說明功能
@@ -387,7 +387,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub S_Acceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("S_Acceleration") '設定一般檔案使用說明功能
@@ -395,7 +395,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub T_Deceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_Deceleration") '設定一般檔案使用說明功能
@@ -403,7 +403,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub S_Deceleration_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("S_Deceleration") '設定一般檔案使用說明功能
@@ -411,7 +411,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Move_Delay_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Move_Delay") '設定一般檔案使用說明功能
@@ -419,7 +419,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Fix_speed_flag_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_Fix_speed_flag_1") '設定一般檔案使用說明功能
@@ -427,7 +427,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Text4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Text4") '設定一般檔案使用說明功能
@@ -435,7 +435,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub grp_Fix_speed_flag_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("grp_Fix_speed_flag_0") '設定一般檔案使用說明功能
@@ -443,7 +443,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Next_Card") '設定一般檔案使用說明功能
@@ -451,7 +451,7 @@ Move_Velocity_Err:
 	End Sub
 	
 	Private Sub Next_Axis_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Next_Axis") '設定一般檔案使用說明功能

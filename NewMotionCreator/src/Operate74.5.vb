@@ -190,9 +190,9 @@ Partial Friend Class Operate74
 	End Sub
 
 	Private Sub Set_FA_Speed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Set_FA_Speed.TextChanged
-		' This handler carries on only while DefInstance.IsInitializing is true; in every other
+		' This handler carries on only while DefInstance.IsLoaded is true; in every other
 		' state it returns before reading the text.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Any run-time error after this line shows the message below and ends the handler. Nothing
 		' that ran before the error is undone.
 		On Error GoTo err1

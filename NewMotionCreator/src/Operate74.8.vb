@@ -8,7 +8,7 @@ Partial Friend Class Operate74
     ''' GPIO output: lamp i of DO_B_Set is output bit i of the card (as Operate44's DO_B_Set).
     ''' </summary>
     Private Sub DO_B_Set_ButtonClick(ByVal sender As System.Object, ByVal e As AxBelbeLia._DDBooleanEvents_ButtonClickEvent) Handles DO_B_Set.ButtonClick
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.state <> 0 Then
             Do_Data = Do_Data Or (2 ^ e.buttonNo)
         Else

@@ -196,7 +196,7 @@ Partial Friend Class Operate74
     Dim dblTacc As Double, dblTdec As Double, dblTx As Double
 #End Region
 
-    Private m_IsInitializing As Boolean = False ' We create a new variable to store the initialization status
+    Private m_IsLoaded As Boolean = False ' We create a new variable to store whether the form is loaded
 
 #Region "New"
     Public Sub New()

@@ -343,10 +343,10 @@ Partial Friend Class twoaxisoperate64
     End Sub
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
 
-        ' The edit handlers act only while IsInitializing is True. Clearing it before Close keeps
+        ' The edit handlers act only while IsLoaded is True. Clearing it before Close keeps
         ' events raised during teardown from writing into the axis arrays.
         boltwoaxisoperate64a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
 
         Me.Close()
 
@@ -354,8 +354,8 @@ Partial Friend Class twoaxisoperate64
     End Sub
     Private Sub Distance1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
 
-        ' Handlers in this form return unless IsInitializing is True.
-        If Not DefInstance.IsInitializing Then
+        ' Handlers in this form return unless IsLoaded is True.
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -373,7 +373,7 @@ errors:
     End Sub
     Private Sub Distance2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -414,7 +414,7 @@ errors:
     End Sub
     Private Sub S_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -428,7 +428,7 @@ errors:
     End Sub
     Private Sub S_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -442,7 +442,7 @@ errors:
     End Sub
     Private Sub S_Acceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -456,7 +456,7 @@ errors:
     End Sub
     Private Sub S_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -470,7 +470,7 @@ errors:
     End Sub
     Private Sub Move_Delay_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -485,7 +485,7 @@ errors:
     End Sub
     Private Sub Move_Delay_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Move_Delay_2.TextChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -499,7 +499,7 @@ errors:
     End Sub
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -521,7 +521,7 @@ errors:
     End Sub
     Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -540,7 +540,7 @@ errors:
     End Sub
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -560,7 +560,7 @@ errors:
     End Sub
     Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -643,7 +643,7 @@ errors:
     End Sub
     Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -678,7 +678,7 @@ errors:
     End Sub
     Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis_1.Click
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -729,7 +729,7 @@ errors:
     End Sub
     Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -741,7 +741,7 @@ errors:
     End Sub
     Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -751,7 +751,7 @@ errors:
     End Sub
     Private Sub Move_Delay_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 
@@ -761,7 +761,7 @@ errors:
     End Sub
     Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Return
         End If
 

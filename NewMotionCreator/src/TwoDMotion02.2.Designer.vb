@@ -14,7 +14,7 @@ Partial Friend Class TwoDMotion02
     Private bolInRWData As Boolean
     Private Shared m_vb6FormDefInstance As TwoDMotion02
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
     Public Shared Property DefInstance() As TwoDMotion02
         Get
             If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
@@ -28,12 +28,12 @@ Partial Friend Class TwoDMotion02
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     Private intChoiceCardNo1 As Integer

@@ -276,9 +276,9 @@ Partial Friend Class TwoDMotion02
 
         Dim TmpValue As Double
 
-        ' The handler acts only while DefInstance.IsInitializing is True. Otherwise the typed text
+        ' The handler acts only while DefInstance.IsLoaded is True. Otherwise the typed text
         ' stays in the box and the array keeps its old value.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Distance1_TextChanged_Error
 
         ' Set to 1 by Next_Card_Click while the fields are being refilled.
@@ -309,7 +309,7 @@ Distance1_TextChanged_Error:
 
         Dim TmpValue As Double
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Distance2_TextChanged_Error
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Distance2.Text) Then
@@ -330,7 +330,7 @@ Distance2_TextChanged_Error:
 
         Dim TmpValue As Double
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Pos_Center_X_TextChanged_Error
 
         If para_flag = 1 Then Exit Sub
@@ -351,7 +351,7 @@ Pos_Center_X_TextChanged_Error:
 
         Dim TmpValue As Double
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Pos_Center_Y_TextChanged_Error
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Pos_Center_Y.Text) Then
@@ -372,7 +372,7 @@ Pos_Center_Y_TextChanged_Error:
 
         Dim TmpValue As Double
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo T_Tdec_TextChanged_Error
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Tdec.Text) Then
@@ -393,7 +393,7 @@ T_Tdec_TextChanged_Error:
 
         Dim TmpValue As Double
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo S_Sacc_TextChanged_Error
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Sacc.Text) Then
@@ -412,7 +412,7 @@ S_Sacc_TextChanged_Error:
 
         Dim TmpValue As Double
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo S_Sdec_TextChanged_Error
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Sdec.Text) Then
@@ -429,7 +429,7 @@ S_Sdec_TextChanged_Error:
 
     '====================================================================================================================
     Private Sub Vel_T_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             ' 實際之 ACC/DEC 曲線控制
             Single_axis_move_profile(intChoiceAxisNo1) = 0 ' T
@@ -445,7 +445,7 @@ S_Sdec_TextChanged_Error:
     End Sub
 
     Private Sub Vel_S_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             ' 實際之 ACC/DEC 曲線控制
             Single_axis_move_profile(intChoiceAxisNo1) = 1 ' S
@@ -461,7 +461,7 @@ S_Sdec_TextChanged_Error:
     End Sub
 
     Private Sub DIR_CW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CW.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             ' srtDIR is 0 for clockwise and 1 for counter-clockwise.
             srtDIR = 0
@@ -469,7 +469,7 @@ S_Sdec_TextChanged_Error:
     End Sub
 
     Private Sub DIR_CCW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CCW.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             srtDIR = 1
         End If
@@ -525,7 +525,7 @@ S_Sdec_TextChanged_Error:
     End Sub
 
     Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' para_flag stays 1 while DisplayData rewrites the fields, so the TextChanged handlers do
         ' not store those programmatic texts into the arrays of the new card.
         para_flag = 1
@@ -570,62 +570,62 @@ S_Sdec_TextChanged_Error:
         Scope.ClearPlots()
     End Sub
     Private Sub Vel_T_Curve_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             ' The help key passed is the control's own name.
             frmhelp_txt("Vel_T_Curve")
         End If
     End Sub
     Private Sub Vel_S_Curve_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve")
         End If
     End Sub
 
     Private Sub DIR_CW_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DIR_CW")
         End If
     End Sub
 
     Private Sub DIR_CCW_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CCW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DIR_CCW")
         End If
     End Sub
 
     Private Sub T_SVel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_SVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_SVel")
         End If
     End Sub
 
     Private Sub T_MVel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_MVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_MVel")
         End If
     End Sub
 
     Private Sub Pos_Center_X_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_X.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Pos_Center_X")
         End If
     End Sub
     Private Sub Pos_Center_Y_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_Y.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Pos_Center_Y")
         End If
     End Sub
 
     Private Sub T_Tacc_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Tacc")
         End If
@@ -633,39 +633,39 @@ S_Sdec_TextChanged_Error:
 
 
     Private Sub T_Tdec_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tdec.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Tdec")
         End If
     End Sub
     Private Sub S_Sacc_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Sacc")
         End If
     End Sub
     Private Sub S_Sdec_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sdec.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Sdec")
         End If
     End Sub
     Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance1")
         End If
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance2")
         End If
     End Sub
 
     Private Sub XY_Enlargement_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("XY_Enlargement")
         End If

@@ -79,10 +79,10 @@ Partial Friend Class TwoDMotion02
     End Sub
 
     Private Sub Home_Forward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Forward.Click
-        ' IsInitializing works as an "active" flag here. It only becomes True at the end of Load
+        ' IsLoaded works as an "active" flag here. It only becomes True at the end of Load
         ' and goes False on close, so clicks and text changes during setup or teardown are
         ' ignored.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Homing starts only when motion_done returns 0 for the selected axis. Adding HomeSel (0
         ' or 1) to the first axis number picks X or Y, which relies on the second axis being the
         ' first plus one, as set in Load.
@@ -95,7 +95,7 @@ Partial Friend Class TwoDMotion02
     End Sub
 
     Private Sub Home_Backward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Backward.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If B_8102_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
             ' Negating both speeds is the only difference from Home_Forward and selects the
             ' backward direction.
@@ -228,9 +228,9 @@ Partial Friend Class TwoDMotion02
         Thread_InterThread32.Start()
         Thread_JogThread32.Start()
 
-        ' Set last, so every handler gated on IsInitializing stays inert until the defaults above
+        ' Set last, so every handler gated on IsLoaded stays inert until the defaults above
         ' are in place.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
 
@@ -244,18 +244,18 @@ Partial Friend Class TwoDMotion02
         Thread_InterThread32.Abort()
         Thread_JogThread32.Abort()
         [Global].bolTwoDMotion02a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub O_HX_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HX.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             HomeSel = 0
         End If
     End Sub
 
     Private Sub O_HY_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HY.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             HomeSel = 1
         End If
@@ -331,7 +331,7 @@ Partial Friend Class TwoDMotion02
     End Sub
 
     Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Page flips on every tab change rather than following SelectedIndex, so it stays in step
         ' with the tab only while each change moves between two tabs.
         Static l As Integer = SSTab1.SelectedIndex
@@ -350,7 +350,7 @@ Partial Friend Class TwoDMotion02
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         ' Close() also raises Closed, which clears these same flags again and stops the axes.
         [Global].bolTwoDMotion02a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
 
     End Sub
@@ -543,9 +543,9 @@ Partial Friend Class TwoDMotion02
 
 
     Private Sub T_MVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_MVel.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
-        ' Besides IsInitializing, para_flag blocks writes while the boxes are being filled
+        ' Besides IsLoaded, para_flag blocks writes while the boxes are being filled
         ' programmatically.
         If para_flag = 1 Then Exit Sub
         If VB.IsNumeric(T_MVel.Text) = True Then
@@ -563,7 +563,7 @@ L0:
     End Sub
 
     Private Sub T_Step_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Step.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If VB.IsNumeric(T_Step.Text) = True Then
             StepSize = CDbl(T_Step.Text)
         Else
@@ -574,7 +574,7 @@ L0:
     End Sub
 
     Private Sub T_SVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_SVel.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         If VB.IsNumeric(T_SVel.Text) = True Then
@@ -588,7 +588,7 @@ L0:
     End Sub
 
     Private Sub T_Tacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tacc.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         If VB.IsNumeric(T_Tacc.Text) = True Then
@@ -620,8 +620,8 @@ L0:
 
         Select Case ChoiceCardType
             Case "PCI-8102"
-                ' The tick returns at once unless DefInstance.IsInitializing is True.
-                If DefInstance.IsInitializing = False Then Exit Sub
+                ' The tick returns at once unless DefInstance.IsLoaded is True.
+                If DefInstance.IsLoaded = False Then Exit Sub
 
                 ' While bolInRWData is set, the display freezes, and the jog and run loops also
                 ' start nothing.

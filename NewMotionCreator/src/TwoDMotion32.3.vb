@@ -22,12 +22,12 @@ Partial Friend Class TwoDMotion32
 		End Set
 	End Property
 	
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			IsInitializing = m_IsInitializing
+			IsLoaded = m_IsLoaded
 		End Get
 		Set(ByVal value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
@@ -222,7 +222,7 @@ Partial Friend Class TwoDMotion32
 		
 		' Set only at the end of Load; the tab and close handlers exit while it is False, so they
 		' do nothing during Load.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 	
 	Private Sub JogWindow_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -324,7 +324,7 @@ Partial Friend Class TwoDMotion32
 	End Sub
 	
 	Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		Static PreviousTab As Integer = SSTab1.SelectedIndex
 		Dim ScopeBuf As Object
@@ -346,7 +346,7 @@ Partial Friend Class TwoDMotion32
 	End Sub
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' Timer ticks stop before the thread handles are released and the form closes.
 		Timer1.Enabled = False

@@ -74,7 +74,7 @@ Partial Friend Class TwoDMotion32
 	''' (PI holds x0, y0, x1, y1, ... and k the number of points) and redraws it on the XY plot.
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim ScopeBuf As Object
 		Dim axis_id As Integer = 4 * cardNo + 2 * Pair
 		Call Pci_8134.get_position(axis_id, CurPosX)
@@ -97,7 +97,7 @@ Partial Friend Class TwoDMotion32
 	End Sub
 
 	Private Sub T_Param_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_MVel.TextChanged, T_SVel.TextChanged, T_Tacc.TextChanged, T_CmdX.TextChanged, T_CmdY.TextChanged, T_ArcDegree.TextChanged, T_DivDegree.TextChanged, T_DivAxis.TextChanged, T_Step.TextChanged, T_Room.TextChanged, T_JogMax.TextChanged, T_CardNo.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' A box that does not hold a number keeps the previous value.
 		If Not IsNumeric(eventSender.Text) Then Exit Sub
 		Select Case eventSender.Name

@@ -108,7 +108,7 @@ Partial Friend Class TwoDMotion32
             Return Me.CreateGraphics()
         End Get
     End Property
-    Dim m_IsInitializing As Boolean = False
+    Dim m_IsLoaded As Boolean = False
 
     Public Sub New()
         MyBase.New()

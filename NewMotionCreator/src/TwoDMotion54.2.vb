@@ -21,12 +21,12 @@ Partial Friend Class TwoDMotion54
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 #End Region
@@ -60,10 +60,10 @@ Partial Friend Class TwoDMotion54
     End Sub
 
     Private Sub Home_Forward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Forward.Click
-        ' IsInitializing works as an "active" flag here. It only becomes True at the end of Load
+        ' IsLoaded works as an "active" flag here. It only becomes True at the end of Load
         ' and goes False on close, so clicks and text changes during setup or teardown are
         ' ignored.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Homing starts only when motion_done returns 0 for the selected axis. Adding HomeSel (0
         ' or 1) to the first axis number picks X or Y, which relies on the second axis being the
         ' first plus one, as set in Load.
@@ -76,7 +76,7 @@ Partial Friend Class TwoDMotion54
     End Sub
 
     Private Sub Home_Backward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Backward.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If PCI_8154.B_8154_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
             ' Negating both speeds is the only difference from Home_Forward and selects the
             ' backward direction.
@@ -209,9 +209,9 @@ Partial Friend Class TwoDMotion54
         Thread_InterThread32.Start()
         Thread_JogThread32.Start()
 
-        ' Set last, so every handler gated on IsInitializing stays inert until the defaults above
+        ' Set last, so every handler gated on IsLoaded stays inert until the defaults above
         ' are in place.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
 
@@ -225,18 +225,18 @@ Partial Friend Class TwoDMotion54
         Thread_InterThread32.Abort()
         Thread_JogThread32.Abort()
         [Global].bolTwoDMotion54a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub O_HX_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HX.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             HomeSel = 0
         End If
     End Sub
 
     Private Sub O_HY_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HY.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             HomeSel = 1
         End If
@@ -313,7 +313,7 @@ Partial Friend Class TwoDMotion54
     End Sub
 
     Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Page flips on every tab change rather than following SelectedIndex, so it stays in step
         ' with the tab only while each change moves between two tabs.
         Static l As Integer = SSTab1.SelectedIndex
@@ -332,7 +332,7 @@ Partial Friend Class TwoDMotion54
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         ' Close() also raises Closed, which clears these same flags again and stops the axes.
         [Global].bolTwoDMotion54a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
 
     End Sub
@@ -525,9 +525,9 @@ Partial Friend Class TwoDMotion54
 
 
     Private Sub T_MVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_MVel.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
-        ' Besides IsInitializing, para_flag blocks writes while the boxes are being filled
+        ' Besides IsLoaded, para_flag blocks writes while the boxes are being filled
         ' programmatically.
         If para_flag = 1 Then Exit Sub
         If VB.IsNumeric(T_MVel.Text) = True Then
@@ -545,7 +545,7 @@ L0:
     End Sub
 
     Private Sub T_Step_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Step.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If VB.IsNumeric(T_Step.Text) = True Then
             StepSize = CDbl(T_Step.Text)
         Else
@@ -556,7 +556,7 @@ L0:
     End Sub
 
     Private Sub T_SVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_SVel.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         If VB.IsNumeric(T_SVel.Text) = True Then
@@ -570,7 +570,7 @@ L0:
     End Sub
 
     Private Sub T_Tacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tacc.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         If VB.IsNumeric(T_Tacc.Text) = True Then

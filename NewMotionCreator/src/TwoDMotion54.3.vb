@@ -19,8 +19,8 @@ Partial Friend Class TwoDMotion54
 
         Select Case ChoiceCardType
             Case "PCI-8154"
-                ' The tick returns at once unless DefInstance.IsInitializing is True.
-                If DefInstance.IsInitializing = False Then Exit Sub
+                ' The tick returns at once unless DefInstance.IsLoaded is True.
+                If DefInstance.IsLoaded = False Then Exit Sub
 
                 ' While bolInRWData is set, the display freezes, and the jog and run loops also
                 ' start nothing.

@@ -161,13 +161,13 @@ Partial Friend Class TwoDMotion54
     End Sub
 
     ''' <summary>
-    ''' This handler stores input only while IsInitializing is True. While Next_Card refills the
+    ''' This handler stores input only while IsLoaded is True. While Next_Card refills the
     ''' boxes, para_flag = 1 keeps the refill from being written back. Non-numeric text is replaced
     ''' by the stored value and a message is shown. Setting Text fires this handler again; that
     ''' second pass sees a number and stores the same value.
     ''' </summary>
     Private Sub Distance1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -188,7 +188,7 @@ keydata_err:
     ''' Next_Card sets both card numbers equal, so both fields land in the same card slot.
     ''' </summary>
     Private Sub Distance2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -208,7 +208,7 @@ keydata_err:
     ''' end-point fields.
     ''' </summary>
     Private Sub Pos_Center_X_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pos_Center_X.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -228,7 +228,7 @@ keydata_err:
     ''' end-point fields.
     ''' </summary>
     Private Sub Pos_Center_Y_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pos_Center_Y.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -247,7 +247,7 @@ keydata_err:
     ''' The deceleration time is stored under the X card number.
     ''' </summary>
     Private Sub T_Tdec_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Tdec.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -267,7 +267,7 @@ keydata_err:
     ''' disabled while the T-curve is selected.
     ''' </summary>
     Private Sub S_Sacc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Sacc.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -286,7 +286,7 @@ keydata_err:
     ''' The S-curve deceleration shape follows the same rules as S_Sacc.
     ''' </summary>
     Private Sub S_Sdec_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles S_Sdec.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo keydata_err
 
         If (para_flag = 1) Then Exit Sub
@@ -306,7 +306,7 @@ keydata_err:
     ''' card. The S-shape boxes are disabled while profile 0 is active.
     ''' </summary>
     Private Sub Vel_T_Curve_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Vel_T_Curve.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' sender is late bound under Option Strict Off. Only the button that becomes checked
         ' writes the profile; the other button's event leaves it alone.
         If sender.Checked Then
@@ -325,7 +325,7 @@ keydata_err:
     ''' Profile 1 is the S-curve. It enables the S-shape boxes.
     ''' </summary>
     Private Sub Vel_S_Curve_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Vel_S_Curve.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then
             Single_axis_move_profile(intChoiceAxisNo1) = 1
             If Single_axis_move_profile(intChoiceAxisNo1) = 0 Then
@@ -342,12 +342,12 @@ keydata_err:
     ''' srtDIR is 0 for CW and 1 for CCW. Only the newly checked button writes it.
     ''' </summary>
     Private Sub DIR_CW_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DIR_CW.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then srtDIR = 0
     End Sub
 
     Private Sub DIR_CCW_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DIR_CCW.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If sender.Checked Then srtDIR = 1
     End Sub
 
@@ -411,7 +411,7 @@ keydata_err:
     ''' choice is loaded into them first.
     ''' </summary>
     Private Sub Next_Card_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Next_Card.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' para_flag = 1 stops the TextChanged handlers from storing values while DisplayData
         ' rewrites the boxes. It is cleared at the end.
         para_flag = 1
@@ -461,7 +461,7 @@ keydata_err:
     ''' known to frmhelp_txt.
     ''' </summary>
     Private Sub Vel_T_Curve_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Vel_T_Curve")
 
@@ -469,7 +469,7 @@ keydata_err:
     End Sub
 
     Private Sub Vel_S_Curve_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Vel_S_Curve")
 
@@ -477,7 +477,7 @@ keydata_err:
     End Sub
 
     Private Sub DIR_CW_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("DIR_CW")
 
@@ -485,7 +485,7 @@ keydata_err:
     End Sub
 
     Private Sub DIR_CCW_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CCW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("DIR_CCW")
 
@@ -493,7 +493,7 @@ keydata_err:
     End Sub
 
     Private Sub T_SVel_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_SVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_SVel")
 
@@ -501,7 +501,7 @@ keydata_err:
     End Sub
 
     Private Sub T_MVel_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_MVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_MVel")
 
@@ -509,7 +509,7 @@ keydata_err:
     End Sub
 
     Private Sub Pos_Center_X_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_X.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Pos_Center_X")
 
@@ -517,7 +517,7 @@ keydata_err:
     End Sub
 
     Private Sub Pos_Center_Y_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_Y.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Pos_Center_Y")
 
@@ -525,7 +525,7 @@ keydata_err:
     End Sub
 
     Private Sub T_Tacc_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_Tacc")
 
@@ -533,7 +533,7 @@ keydata_err:
     End Sub
 
     Private Sub T_Tdec_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tdec.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_Tdec")
 
@@ -541,7 +541,7 @@ keydata_err:
     End Sub
 
     Private Sub S_Sacc_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("S_Sacc")
 
@@ -549,7 +549,7 @@ keydata_err:
     End Sub
 
     Private Sub S_Sdec_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sdec.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("S_Sdec")
 
@@ -557,7 +557,7 @@ keydata_err:
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Distance1")
 
@@ -565,7 +565,7 @@ keydata_err:
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Distance2")
 
@@ -573,7 +573,7 @@ keydata_err:
     End Sub
 
     Private Sub XY_Enlargement_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("XY_Enlargement")
         End If

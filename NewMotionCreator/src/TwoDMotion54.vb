@@ -163,7 +163,7 @@ Partial Friend Class TwoDMotion54
     Private Thread_JogThread32 As Threading.Thread = _
          New Threading.Thread(AddressOf JogThread32)
 
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     Public Sub New()
         MyBase.New()

@@ -12,7 +12,7 @@ Partial Class TwoDMotion58
     Private components As System.ComponentModel.IContainer
     Private Shared m_vb6FormDefInstance As TwoDMotion58
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     Public Shared Property DefInstance() As TwoDMotion58
         Get
@@ -27,12 +27,12 @@ Partial Class TwoDMotion58
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 

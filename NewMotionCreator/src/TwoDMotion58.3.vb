@@ -215,8 +215,8 @@ Partial Friend Class TwoDMotion58
 	''' </summary>
 	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
         Dim Distance1_Text As String
-        ' The handler acts only while DefInstance.IsInitializing is True.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        ' The handler acts only while DefInstance.IsLoaded is True.
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		' para_flag is 1 while DisplayData refills the boxes, so the refill does not write back
 		' into the arrays.
@@ -240,7 +240,7 @@ Err_Renamed:
 	''' </summary>
 	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
         Dim Distance2_Text As String
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		If para_flag = 1 Then Exit Sub
 		Distance2_Text = Distance2.Text
@@ -260,7 +260,7 @@ Err_Renamed:
 	''' </summary>
 	Private Sub Pos_Center_X_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_X.TextChanged
         Dim Pos_Center_X_Text As String
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		If para_flag = 1 Then Exit Sub
 		Pos_Center_X_Text = Pos_Center_X.Text
@@ -280,7 +280,7 @@ Err_Renamed:
 	''' </summary>
 	Private Sub Pos_Center_Y_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_Y.TextChanged
         Dim Pos_Center_Y_Text As String
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		If para_flag = 1 Then Exit Sub
 		Pos_Center_Y_Text = Pos_Center_Y.Text
@@ -300,7 +300,7 @@ Err_Renamed:
 	''' </summary>
 	Private Sub T_Tdec_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tdec.TextChanged
         Dim T_Tdec_Text As String
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		If para_flag = 1 Then Exit Sub
 		T_Tdec_Text = T_Tdec.Text
@@ -321,7 +321,7 @@ Err_Renamed:
 	''' </summary>
 	Private Sub S_Sacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Sacc.TextChanged
         Dim S_Sacc_Text As String
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		If para_flag = 1 Then Exit Sub
 		S_Sacc_Text = S_Sacc.Text
@@ -338,7 +338,7 @@ Err_Renamed:
 	End Sub
 	Private Sub S_Sdec_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Sdec.TextChanged
         Dim S_Sdec_Text As String
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Err_Renamed
 		If para_flag = 1 Then Exit Sub
 		S_Sdec_Text = S_Sdec.Text
@@ -359,7 +359,7 @@ Err_Renamed:
 	''' changes the profile. Profile 0 disables the two S-curve boxes.
 	''' </summary>
 	Private Sub Vel_T_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			' The profile is stored for the X axis only, even though the arc moves both axes.
 			Single_axis_move_profile(intChoiceAxisNo1) = 0
@@ -377,7 +377,7 @@ Err_Renamed:
 	''' Profile 1 enables the S-curve acceleration and deceleration boxes.
 	''' </summary>
 	Private Sub Vel_S_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo1) = 1
 			If Single_axis_move_profile(intChoiceAxisNo1) = 0 Then
@@ -394,14 +394,14 @@ Err_Renamed:
 	''' srtDIR is 0 for clockwise and 1 for counter-clockwise. Only the checked button writes it.
 	''' </summary>
 	Private Sub DIR_CW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CW.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			srtDIR = 0
 		End If
 	End Sub
 	
 	Private Sub DIR_CCW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CCW.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			srtDIR = 1
 		End If
@@ -460,7 +460,7 @@ Err_Renamed:
 	''' Moves the screen to the next present card and makes the pair of axes on it the X and Y axes.
 	''' </summary>
 	Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' This blocks the TextChanged handlers while DisplayData rewrites the boxes. It is cleared
 		' only after the refill.
 		para_flag = 1
@@ -514,105 +514,105 @@ Err_Renamed:
 	''' handlers follow the same rule.
 	''' </summary>
 	Private Sub Vel_T_Curve_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve")
 		End If
 	End Sub
 	
 	Private Sub Vel_S_Curve_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve")
 		End If
 	End Sub
 	
 	Private Sub DIR_CW_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CW.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DIR_CW")
 		End If
 	End Sub
 	
 	Private Sub DIR_CCW_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CCW.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DIR_CCW")
 		End If
 	End Sub
 	
 	Private Sub T_SVel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_SVel.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_SVel")
 		End If
 	End Sub
 	
 	Private Sub T_MVel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_MVel.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_MVel")
 		End If
 	End Sub
 	
 	Private Sub Pos_Center_X_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_X.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Pos_Center_X")
 		End If
 	End Sub
 	
 	Private Sub Pos_Center_Y_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_Y.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Pos_Center_Y")
 		End If
 	End Sub
 	
 	Private Sub T_Tacc_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tacc.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Tacc")
 		End If
 	End Sub
 	
 	Private Sub T_Tdec_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tdec.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Tdec")
 		End If
 	End Sub
 	
 	Private Sub S_Sacc_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sacc.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Sacc")
 		End If
 	End Sub
 	
 	Private Sub S_Sdec_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sdec.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Sdec")
 		End If
 	End Sub
 	
 	Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance1")
 		End If
 	End Sub
 	
 	Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance2")
 		End If
 	End Sub
 	
 	Private Sub XY_Enlargement_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("XY_Enlargement")
 		End If

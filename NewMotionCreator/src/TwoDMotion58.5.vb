@@ -34,19 +34,19 @@ Partial Friend Class TwoDMotion58
 		cbo_Operation_Mode.SelectedIndex = 1
 		If O_Mode0.Checked Then OpMode = 0 Else If O_Mode1.Checked Then OpMode = 1
 		ScopeRange()
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub TwoDMotion58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
 		B_8158_sd_stop(intChoiceAxisNo1, 0.1)
 		B_8158_sd_stop(intChoiceAxisNo2, 0.1)
 		bolTwoDMotion58a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		bolTwoDMotion58a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Me.Close()
 	End Sub
 
@@ -58,7 +58,7 @@ Partial Friend Class TwoDMotion58
 		Dim CmdX, CmdY As Integer
 		Dim CurPosX, CurPosY, speed As Double
 		If ChoiceCardType <> "PCI-8158" Then Exit Sub
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If bolInRWData = True Then Exit Sub
 		B_8158_get_command(intChoiceAxisNo1, CmdX)
 		B_8158_get_command(intChoiceAxisNo2, CmdY)
@@ -104,7 +104,7 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub T_Step_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Step.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If IsNumeric(T_Step.Text) = True Then
 			StepSize = CDbl(T_Step.Text)
 		Else
@@ -129,7 +129,7 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub C_XF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XF.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_XF")
 		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
@@ -138,7 +138,7 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub C_XB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XB.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_XB")
 		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
@@ -147,7 +147,7 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub C_YF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YF.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_YF")
 		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
@@ -156,7 +156,7 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub C_YB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_YB.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_YB")
 		ElseIf e.Button = System.Windows.Forms.MouseButtons.Left Then
@@ -167,7 +167,7 @@ Partial Friend Class TwoDMotion58
 	' The diagonal keys jog X and Y together, each as its single-axis key does; the key's name gives
 	' each axis's direction (C_XFYB: X forward, Y backward).
 	Private Sub C_Diagonal_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_XFYF.MouseDown, C_XBYF.MouseDown, C_XBYB.MouseDown, C_XFYB.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim key As String = sender.Name
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt(key)
@@ -178,112 +178,112 @@ Partial Friend Class TwoDMotion58
 	End Sub
 
 	Private Sub Close_Renamed_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Close_Renamed.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Close_Renamed")
 		End If
 	End Sub
 
 	Private Sub C_Clear_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_Clear.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_Clear")
 		End If
 	End Sub
 
 	Private Sub C_Clear_Command_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C_Clear_Command.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("C_Clear_Command")
 		End If
 	End Sub
 
 	Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Next_Card")
 		End If
 	End Sub
 
 	Private Sub Save_Config_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Save_Config.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Save_Config")
 		End If
 	End Sub
 
 	Private Sub T_CmdX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CmdX.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_CmdX")
 		End If
 	End Sub
 
 	Private Sub T_CurX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CurX.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_CurX")
 		End If
 	End Sub
 
 	Private Sub T_CurY_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_CurY.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_CurY")
 		End If
 	End Sub
 
 	Private Sub T_JogMVel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogMVel.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_JogMVel")
 		End If
 	End Sub
 
 	Private Sub T_JogSVel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogSVel.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_JogSVel")
 		End If
 	End Sub
 
 	Private Sub T_JogTacc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_JogTacc.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("T_JogTacc")
 		End If
 	End Sub
 
 	Private Sub btnClearPlots_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnClearPlots.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("btnClearPlots")
 		End If
 	End Sub
 
 	Private Sub B_CJog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles B_CJog.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("B_CJog")
 		End If
 	End Sub
 
 	Private Sub B_IJog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles B_IJog.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("B_IJog")
 		End If
 	End Sub
 
 	Private Sub Home_Forward_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Home_Forward.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Home_Forward")
 		End If
 	End Sub
 
 	Private Sub Home_Backward_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Home_Backward.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Home_Backward")
 		End If
@@ -345,7 +345,7 @@ Partial Friend Class TwoDMotion58
 		ScopeRange()
 	End Sub
 	Private Sub T_SVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_SVel.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo L0
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(T_SVel.Text) = True Then
@@ -359,7 +359,7 @@ L0:
 	End Sub
 
 	Private Sub T_MVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_MVel.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo L0
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(T_MVel.Text) = True Then
@@ -373,7 +373,7 @@ L0:
 	End Sub
 
 	Private Sub T_Tacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tacc.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo L0
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(T_Tacc.Text) = True Then
@@ -405,7 +405,7 @@ L0:
 	' TwoDMotion32 does); the timer adds the path from there.
 	Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
 		Dim CurPosX, CurPosY As Double
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If SSTab1.SelectedIndex = 1 Then
 			B_8158_get_position(intChoiceAxisNo1, CurPosX)
 			B_8158_get_position(intChoiceAxisNo2, CurPosY)
@@ -480,14 +480,14 @@ L0:
 
 	' Home of the X or Y axis, forward or backward, at the interpolation speeds.
 	Private Sub Home_Forward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Forward.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If B_8158_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
 			B_8158_home_move(intChoiceAxisNo1 + HomeSel, System.Math.Abs(Two_axis_circular_move_speed_min(intChoiceCardNo1)), System.Math.Abs(Two_axis_circular_move_speed_max(intChoiceCardNo1)), Two_axis_circular_move_time_acc(intChoiceCardNo1))
 		End If
 	End Sub
 
 	Private Sub Home_Backward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Backward.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If B_8158_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
 			B_8158_home_move(intChoiceAxisNo1 + HomeSel, -System.Math.Abs(Two_axis_circular_move_speed_min(intChoiceCardNo1)), -System.Math.Abs(Two_axis_circular_move_speed_max(intChoiceCardNo1)), Two_axis_circular_move_time_acc(intChoiceCardNo1))
 		End If
@@ -496,7 +496,7 @@ L0:
 	' Run: the line (mode 0) or arc (mode 1) of the X and Y axes, absolute or relative, T or S curve.
 	Private Sub DBoolean1_MouseDownEvent(ByVal sender As Object, ByVal e As AxBelbeLia._DDBooleanEvents_MouseDownEvent) Handles DBoolean1.MouseDownEvent
 		Dim c As Integer = intChoiceCardNo1
-		If Not DefInstance.IsInitializing Or OpMode = 2 Then Exit Sub
+		If Not DefInstance.IsLoaded Or OpMode = 2 Then Exit Sub
 		If B_8158_motion_done(intChoiceAxisNo1) <> 0 Or B_8158_motion_done(intChoiceAxisNo2) <> 0 Then Exit Sub
 		If OpMode = 0 Then
 			If Single_axis_move_profile(intChoiceAxisNo1) = 0 Then

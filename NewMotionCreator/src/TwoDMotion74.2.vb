@@ -214,13 +214,13 @@ Partial Friend Class TwoDMotion74
 
 #Region "Enlargement_Reduce_Move_Def"
     Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             ' A failing CDbl, such as a number too large for a Double, also ends at the message,
             ' and the stored value is left unchanged.
             On Error GoTo Distance1_VAL_err
             ' para_flag is 1 while DisplayData refills the boxes from the stored arrays, so text
             ' set by code is not parsed and written back. Handlers act only while
-            ' DefInstance.IsInitializing is True.
+            ' DefInstance.IsLoaded is True.
             If para_flag <> 1 Then
                 If IsNumeric(Distance1.Text) Then
                     Two_axis_circular_move_end_pos1(intChoiceCardNo1) = CDbl(Distance1.Text)
@@ -239,7 +239,7 @@ Distance1_VAL_err:
     End Sub
 
     Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo Distance2_VAL_err
             If para_flag <> 1 Then
                 If IsNumeric(Distance2.Text) Then
@@ -259,7 +259,7 @@ Distance2_VAL_err:
     End Sub
 
     Private Sub Pos_Center_X_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_X.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo Pos_Center_X_VAL_err
             If para_flag <> 1 Then
                 If IsNumeric(Pos_Center_X.Text) Then
@@ -276,7 +276,7 @@ Pos_Center_X_VAL_err:
     End Sub
 
     Private Sub Pos_Center_Y_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_Y.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo Pos_Center_Y_VAL_err
             If para_flag <> 1 Then
                 If IsNumeric(Pos_Center_Y.Text) Then
@@ -293,7 +293,7 @@ Pos_Center_Y_VAL_err:
     End Sub
 
     Private Sub T_Tdec_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tdec.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo T_Tdec_VAL_err
             If para_flag <> 1 Then
                 If IsNumeric(T_Tdec.Text) Then
@@ -310,7 +310,7 @@ T_Tdec_VAL_err:
     End Sub
 
     Private Sub S_Sacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Sacc.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo S_Sacc_VAL_err
             If para_flag <> 1 Then
                 If IsNumeric(S_Sacc.Text) Then
@@ -327,7 +327,7 @@ S_Sacc_VAL_err:
     End Sub
 
     Private Sub S_Sdec_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Sdec.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo S_Sdec_VAL_err
             If para_flag <> 1 Then
                 If IsNumeric(S_Sdec.Text) Then
@@ -344,7 +344,7 @@ S_Sdec_VAL_err:
     End Sub
 
     Private Sub Vel_T_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             ' Profile 0 is the T curve, so the S-curve ramp fields S_Sacc and S_Sdec are disabled.
             ' The profile is stored per axis, under the X axis.
             If eventSender.Checked Then
@@ -361,7 +361,7 @@ S_Sdec_VAL_err:
     End Sub
 
     Private Sub Vel_S_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
                 ' Profile 1 is the S curve, so the S-curve ramp fields are enabled again.
                 Single_axis_move_profile(intChoiceAxisNo1) = 1
@@ -377,7 +377,7 @@ S_Sdec_VAL_err:
     End Sub
 
     Private Sub DIR_CW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CW.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
                 ' Direction is 0 for clockwise and 1 for counter-clockwise. Only the button that
                 ' becomes checked writes, so the one being unchecked does not overwrite it.
@@ -387,7 +387,7 @@ S_Sdec_VAL_err:
     End Sub
 
     Private Sub DIR_CCW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CCW.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
                 srtDIR = 1
             End If
@@ -440,7 +440,7 @@ S_Sdec_VAL_err:
     End Sub
 
     Private Sub Next_Card_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             para_flag = 1
             ' The shared selection is loaded with the current X pair before the call, and the
             ' result is read back from the same variables.
@@ -488,92 +488,92 @@ S_Sdec_VAL_err:
 
     Private Sub Vel_T_Curve_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve.MouseDown
         ' A right-click opens the help entry named after the control. Nothing happens unless
-        ' DefInstance.IsInitializing is True.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        ' DefInstance.IsLoaded is True.
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("Vel_T_Curve")
 
     End Sub
 
     Private Sub Vel_S_Curve_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("Vel_S_Curve")
 
     End Sub
 
     Private Sub DIR_CW_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("DIR_CW")
 
     End Sub
 
     Private Sub DIR_CCW_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DIR_CCW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("DIR_CCW")
 
     End Sub
 
     Private Sub T_SVel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_SVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("T_SVel")
 
     End Sub
 
     Private Sub T_MVel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_MVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("T_MVel")
 
     End Sub
 
     Private Sub Pos_Center_X_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_X.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("Pos_Center_X")
 
     End Sub
 
     Private Sub Pos_Center_Y_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_Y.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("Pos_Center_Y")
 
     End Sub
 
     Private Sub T_Tacc_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("T_Tacc")
 
     End Sub
 
     Private Sub T_Tdec_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Tdec.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("T_Tdec")
 
     End Sub
 
     Private Sub S_Sacc_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("S_Sacc")
 
     End Sub
 
     Private Sub S_Sdec_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Sdec.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("S_Sdec")
 
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("Distance1")
 
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("Distance2")
 
     End Sub
 
     Private Sub XY_Enlargement_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then Call frmhelp_txt("XY_Enlargement")
 
     End Sub

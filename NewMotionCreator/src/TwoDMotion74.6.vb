@@ -21,13 +21,13 @@ Partial Friend Class TwoDMotion74
         End Set
     End Property
 #End Region
-    Private m_IsInitializing As Boolean = False
-    Public Property IsInitializing() As Boolean
+    Private m_IsLoaded As Boolean = False
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal value As Boolean)
-            m_IsInitializing = value
+            m_IsLoaded = value
         End Set
     End Property
 

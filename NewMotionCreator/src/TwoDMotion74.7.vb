@@ -20,7 +20,7 @@ Partial Friend Class TwoDMotion74
     End Sub
 
     Private Sub B_CJog_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles B_CJog.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("B_CJog")
         End If
@@ -35,7 +35,7 @@ Partial Friend Class TwoDMotion74
     End Sub
 
     Private Sub B_IJog_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles B_IJog.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("B_IJog")
         End If
@@ -61,14 +61,14 @@ Partial Friend Class TwoDMotion74
     End Sub
 
     Private Sub C_Clear_Command_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles C_Clear_Command.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("C_Clear_Command")
         End If
     End Sub
 
     Private Sub C_Clear_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles C_Clear.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("C_Clear")
         End If
@@ -226,13 +226,13 @@ Partial Friend Class TwoDMotion74
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         ' Close() also raises Closed, which clears these same flags again and stops the axes.
         [Global].bolTwoDMotion74a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
 
     End Sub
 
     Private Sub Close_Renamed_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Close_Renamed.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Close_Renamed")
         End If
@@ -300,7 +300,7 @@ Partial Friend Class TwoDMotion74
     End Sub
 
     Private Sub Home_Backward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Backward.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If PCI_8174.B_8174_motion_done(intChoiceAxisNo1 + HomeSel) = 0 Then
             ' Negating both speeds is the only difference from Home_Forward and selects the
             ' backward direction.
@@ -309,17 +309,17 @@ Partial Friend Class TwoDMotion74
     End Sub
 
     Private Sub Home_Backward_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Home_Backward.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Home_Backward")
         End If
     End Sub
 
     Private Sub Home_Forward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Home_Forward.Click
-        ' IsInitializing works as an "active" flag here. It only becomes True at the end of Load
+        ' IsLoaded works as an "active" flag here. It only becomes True at the end of Load
         ' and goes False on close, so clicks and text changes during setup or teardown are
         ' ignored.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Homing starts only when motion_done returns 0 for the selected axis. Adding HomeSel (0
         ' or 1) to the first axis number picks X or Y, which relies on the second axis being the
         ' first plus one, as set in Load.
@@ -332,7 +332,7 @@ Partial Friend Class TwoDMotion74
     End Sub
 
     Private Sub Home_Forward_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Home_Forward.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Home_Forward")
         End If
@@ -633,7 +633,7 @@ err_exit:
         Thread_InterThread32.Abort()
         Thread_JogThread32.Abort()
         [Global].bolTwoDMotion74a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub JogWindow_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -778,41 +778,41 @@ err_exit:
         Thread_InterThread32.Start()
         Thread_JogThread32.Start()
 
-        ' Set last, so every handler gated on IsInitializing stays inert until the defaults above
+        ' Set last, so every handler gated on IsLoaded stays inert until the defaults above
         ' are in place.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Next_Card_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Next_Card")
         End If
     End Sub
 
     Private Sub O_HX_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HX.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             HomeSel = 0
         End If
     End Sub
 
     Private Sub O_HX_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles O_HX.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("O_HX")
         End If
     End Sub
 
     Private Sub O_HY_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles O_HY.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             HomeSel = 1
         End If
     End Sub
 
     Private Sub O_HY_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles O_HY.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("O_HY")
         End If
@@ -846,7 +846,7 @@ err_exit:
     End Sub
 
     Private Sub O_Mode0_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles O_Mode0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("O_Mode0")
         End If
@@ -880,7 +880,7 @@ err_exit:
     End Sub
 
     Private Sub O_Mode1_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles O_Mode1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("O_Mode1")
         End If
@@ -903,14 +903,14 @@ err_exit:
     End Sub
 
     Private Sub O_Mode2_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles O_Mode2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("O_Mode2")
         End If
     End Sub
 
     Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Page flips on every tab change rather than following SelectedIndex, so it stays in step
         ' with the tab only while each change moves between two tabs.
         Static l As Integer = SSTab1.SelectedIndex
@@ -950,7 +950,7 @@ err_exit:
     End Sub
 
     Private Sub Save_Config_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Save_Config.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Save_Config")
         End If
@@ -966,7 +966,7 @@ err_exit:
     End Sub
 
     Private Sub T_CmdX_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_CmdX.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_CmdX")
         End If
@@ -981,7 +981,7 @@ err_exit:
     End Sub
 
     Private Sub T_CmdY_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_CmdY.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_CmdY")
         End If
@@ -995,44 +995,44 @@ err_exit:
     End Sub
 
     Private Sub T_CurX_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_CurX.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_CurX")
         End If
     End Sub
 
     Private Sub T_CurY_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_CurY.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_CurY")
         End If
     End Sub
 
     Private Sub T_JogMVel_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_JogMVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_JogMVel")
         End If
     End Sub
 
     Private Sub T_JogSVel_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_JogSVel.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_JogSVel")
         End If
     End Sub
 
     Private Sub T_JogTacc_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_JogTacc.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_JogTacc")
         End If
     End Sub
 
     Private Sub T_MVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_MVel.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
-        ' Besides IsInitializing, para_flag blocks writes while the boxes are being filled
+        ' Besides IsLoaded, para_flag blocks writes while the boxes are being filled
         ' programmatically.
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_MVel.Text) = True Then
@@ -1050,7 +1050,7 @@ L0:
     End Sub
 
     Private Sub T_SVel_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_SVel.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_SVel.Text) = True Then
@@ -1064,14 +1064,14 @@ L0:
     End Sub
 
     Private Sub T_Step_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Step.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("T_Step")
         End If
     End Sub
 
     Private Sub T_Step_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Step.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If IsNumeric(T_Step.Text) = True Then
             StepSize = CDbl(T_Step.Text)
         Else
@@ -1082,7 +1082,7 @@ L0:
     End Sub
 
     Private Sub T_Tacc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Tacc.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Tacc.Text) = True Then
@@ -1107,8 +1107,8 @@ L0:
 
         Select Case ChoiceCardType
             Case "PCI-8174"
-                ' The tick returns at once unless DefInstance.IsInitializing is True.
-                If DefInstance.IsInitializing = False Then Exit Sub
+                ' The tick returns at once unless DefInstance.IsLoaded is True.
+                If DefInstance.IsLoaded = False Then Exit Sub
 
                 ' While bolInRWData is set, the display freezes, and the jog and run loops also
                 ' start nothing.
@@ -1235,7 +1235,7 @@ L0:
     End Sub
 
     Private Sub btnClearPlots_MouseDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles btnClearPlots.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("btnClearPlots")
         End If

@@ -21,7 +21,7 @@ Friend Class Velocity02
 		End Set
 	End Property
 #End Region 
-	Dim m_IsInitializing As Boolean = False
+	Dim m_IsLoaded As Boolean = False
 	<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.AsAny)> Public data As Object
 	Public Sub New()
 		MyBase.New()
@@ -43,16 +43,16 @@ Friend Class Velocity02
 		'この呼び出しは、Windows フォーム デザイナで必要です。
 		InitializeComponent()
 	End Sub
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			IsInitializing = m_IsInitializing
+			IsLoaded = m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         AxDChart1.ClearPlots()
         If Operate02a.Fix_speed_flag(intChoiceAxisNo) = 0 Then
             AxDChart1.YAxis.Maximum = Math.Abs(Operate02a.Single_axis_move_speed_max(intChoiceAxisNo))
@@ -77,16 +77,16 @@ Friend Class Velocity02
         DefInstance.Text = "PCI-8102 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
         ' Set only after the range and caption are in place; until then the tick, click and close
         ' handlers return at once, and true here means loading has finished.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 	
 	Private Sub Velocity02_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		Operate02a.CMD_Show_Vel.Text = "Show Curve"
 	End Sub
 	
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' The displayed speed is always positive, so the axis direction gives it a sign: text
         ' "1500" with direction -1 plots -1500. CDbl raises an error if the text is not numeric.
         data = CDbl(Operate02a.Show_Vel.Text) * Operate02a.move_direction(intChoiceAxisNo)

@@ -5,7 +5,7 @@ Public Class Velocity32
 	Inherits System.Windows.Forms.Form
 	Private Shared m_vb6FormDefInstance As Velocity32
 	Private Shared m_InitializingDefInstance As Boolean
-	Dim m_IsInitializing As Boolean = False
+	Dim m_IsLoaded As Boolean = False
 
 	Public Sub New()
 		MyBase.New()
@@ -31,17 +31,17 @@ Public Class Velocity32
 		End Set
 	End Property
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.AsAny)> Public data As Object
 	Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		AxDChart1.ClearPlots()
@@ -57,11 +57,11 @@ Public Class Velocity32
 		DefInstance.Text = "PCI-8132 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
 		' This is set last, so the timer and the Closed handler do nothing until the range and
 		' title are in place.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub Velocity32_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		Operate32a.CMD_Show_Vel.Text = "Show Curve"
@@ -69,7 +69,7 @@ Public Class Velocity32
 	End Sub
 
 	Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		' CDbl throws on empty or non-numeric text. The sign comes from move_direction, e.g. text

@@ -5,7 +5,7 @@ Friend Class Velocity34
 	Inherits System.Windows.Forms.Form
 	Private Shared m_vb6FormDefInstance As Velocity34
 	Private Shared m_InitializingDefInstance As Boolean
-	Dim m_IsInitializing As Boolean = False
+	Dim m_IsLoaded As Boolean = False
 
 	Public Sub New()
 		MyBase.New()
@@ -31,17 +31,17 @@ Friend Class Velocity34
 		End Set
 	End Property
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.AsAny)> Public data As Object
 	Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		AxDChart1.ClearPlots()
@@ -60,18 +60,18 @@ Friend Class Velocity34
 		DefInstance.Text = "PCI-8134 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
 		' Tick and Closed handlers wait for this flag, so nothing is plotted before the axis range
 		' is set.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub Velocity34_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		Operate34a.CMD_Show_Vel.Text = "Show Curve"
 	End Sub
 
 	Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		data = CDbl(Operate34.DefInstance.Show_Vel.Text) * Operate34a.move_direction(intChoiceAxisNo)

@@ -3,7 +3,7 @@ Option Explicit On
 
 Friend Class Velocity54
 	Inherits System.Windows.Forms.Form
-	Dim m_IsInitializing As Boolean = False
+	Dim m_IsLoaded As Boolean = False
 	Private Shared m_vb6FormDefInstance As Velocity54
 	Private Shared m_InitializingDefInstance As Boolean
 
@@ -44,21 +44,21 @@ Friend Class Velocity54
 		End Set
 	End Property
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.AsAny)> Public data As Object
 
 	Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		AxDChart1.ClearPlots()
@@ -87,11 +87,11 @@ Friend Class Velocity54
 		DefInstance.Text = "PCI-8154 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
 		' This is set only after the range and title, so ticks and Closed skip their work until
 		' loading has finished.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	Private Sub Velocity54_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		Operate54a.CMD_Show_Vel.Text = "Show Curve"
@@ -99,7 +99,7 @@ Friend Class Velocity54
 	End Sub
 
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		' CDbl throws on empty or non-numeric text. move_direction sets the sign of the plotted

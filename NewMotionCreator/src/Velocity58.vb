@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Partial Friend Class Velocity58
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
     ''' <summary>
     ''' Default instance behind Velocity58.DefInstance. The getter recreates it once disposed.
     ''' </summary>
@@ -44,18 +44,18 @@ Partial Friend Class Velocity58
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         ' Skipped until Load has scaled the chart and set the title on the default instance.
-        If DefInstance.IsInitializing = False Then Exit Sub
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         AxDChart1.ClearPlots()
 
         ' Flag 0 scales to the axis speed limit. Otherwise the set speed range is used.
@@ -82,17 +82,17 @@ Partial Friend Class Velocity58
         Velocity58.DefInstance.Text = "PCI-8158 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
 
         ' Set last, so timer ticks and closing act only once the chart is ready.
-        Velocity58.DefInstance.IsInitializing = True
+        Velocity58.DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Velocity58_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' The caption is reset only when Load had completed.
         Operate58a.CMD_Show_Vel.Text = "Show Curve"
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' The shown speed is unsigned, and the direction sign is applied here. For example, "500"
         ' with direction -1 plots -500. CDbl throws on non-numeric text.

@@ -8,7 +8,7 @@ Partial Friend Class Velocity64
     ''' </summary>
     Private Shared m_vb6FormDefInstance As Velocity64
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.AsAny)> Public data As Object
 
     Public Sub New()
@@ -45,18 +45,18 @@ Partial Friend Class Velocity64
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
     Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
         ' Ignored until Load has finished on the default instance.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         AxDChart1.ClearPlots()
 
         ' Flag 0 takes the axis speed limit as the scale. Any other value takes the set speed
@@ -85,17 +85,17 @@ Partial Friend Class Velocity64
         Velocity64.DefInstance.Text = "PCI-8164 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
 
         ' Set after the range and title, so the timer plots nothing before the chart is scaled.
-        Velocity64.DefInstance.IsInitializing = True
+        Velocity64.DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Velocity64_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' The button caption is reset only if Load got this far.
         Operate64a.CMD_Show_Vel.Text = "Show Curve"
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' The direction turns the shown magnitude into a signed speed. For example, "800" with
         ' direction -1 plots -800. Non-numeric text makes CDbl throw.

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Partial Friend Class Velocity74
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
     ''' <summary>
     ''' Default instance shared by all code that goes through Velocity74.DefInstance. The getter
     ''' replaces it once the form is disposed.
@@ -44,18 +44,18 @@ Partial Friend Class Velocity74
             m_vb6FormDefInstance = value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     Private Sub AxDChart1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AxDChart1.Click
         ' Does nothing until Load has set the range and title on the default instance.
-        If DefInstance.IsInitializing = False Then Exit Sub
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         AxDChart1.ClearPlots()
 
@@ -83,17 +83,17 @@ Partial Friend Class Velocity74
         Velocity74.DefInstance.Text = "PCI-8174 Card Number = " & Str(intChoiceCardNo) & "      Axis Number = " & Str(intChoiceAxisNo)
 
         ' Set last, so ticks and close handling wait until the range and title are in place.
-        Velocity74.DefInstance.IsInitializing = True
+        Velocity74.DefInstance.IsLoaded = True
     End Sub
 
     Private Sub Velocity74_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' The caption is restored only if Load completed.
         Operate74a.CMD_Show_Vel.Text = "Show Curve"
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' The shown speed is a magnitude, and the direction signs it. For example, "1200" with
         ' direction -1 plots -1200. CDbl throws if the text is not numeric.

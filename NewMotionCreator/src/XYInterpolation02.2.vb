@@ -35,12 +35,12 @@ Partial Friend Class XYInterpolation02
 		End Set
 	End Property
 	
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
@@ -81,12 +81,12 @@ errhandler:
 		para_flag = 0
 		' The TextChanged handlers and the timer do nothing until this is True, so it is set only
 		' after the form's data has been loaded.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 	
 	Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo errhandler
 		' When the text is empty or not a number, CDbl raises and the handler shows a message; the
@@ -102,7 +102,7 @@ errhandler:
 	
 	Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo errhandler
 		If para_flag = 1 Then Exit Sub
@@ -115,7 +115,7 @@ errhandler:
 	
 	Private Sub Pos_Center_X_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_X.TextChanged
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo errhandler
 		If para_flag = 1 Then Exit Sub
@@ -128,7 +128,7 @@ errhandler:
 	
 	Private Sub Pos_Center_Y_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_Y.TextChanged
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo errhandler
 		If para_flag = 1 Then Exit Sub
@@ -141,7 +141,7 @@ errhandler:
 	
 	Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo errhandler
 		If para_flag = 1 Then Exit Sub
@@ -154,7 +154,7 @@ errhandler:
 	
 	Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo errhandler
 		If para_flag = 1 Then Exit Sub
@@ -172,7 +172,7 @@ errhandler:
 		On Error GoTo errhandler
 		If (ChoiceCardType = "PCI-8102") Then
 			
-			If DefInstance.IsInitializing = False Then Exit Sub
+			If DefInstance.IsLoaded = False Then Exit Sub
 			' Skips polling while bolInRWData is set.
 			If bolInRWData = True Then Exit Sub
 			

@@ -98,7 +98,7 @@ Partial Friend Class XYInterpolation02
         ' Close is disabled from Go until Stop, so the form can only close when no move has been
         ' started since the last Stop.
         bolXYInterpolation02a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
 
@@ -541,11 +541,11 @@ Partial Friend Class XYInterpolation02
     End Sub
 
     ''' <summary>
-    ''' Stores an edited S acceleration for axis 1. It writes only when IsInitializing() returns
+    ''' Stores an edited S acceleration for axis 1. It writes only when IsLoaded() returns
     ''' True and para_flag is not 1.
     ''' </summary>
     Private Sub S_Acceleration_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration.TextChanged
-        If Not IsInitializing() Then
+        If Not IsLoaded() Then
             Exit Sub
         End If
         ' Set before the para_flag test so that a failed CDbl below lands in handler instead of

@@ -6,8 +6,8 @@ Partial Friend Class XYInterpolation02
 
     Private Sub S_Deceleration_TextChanged(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles S_Deceleration.TextChanged
         Dim newValue As Object
-        ' Handlers on this form do nothing unless DefInstance.IsInitializing is True.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        ' Handlers on this form do nothing unless DefInstance.IsLoaded is True.
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ERROR_DB
         ' para_flag is 1 while Next_Card_Click refills the fields, so the refill does not write
         ' back into the arrays.
@@ -24,7 +24,7 @@ ERROR_DB:
     End Sub
     Private Sub Distance1_TextChanged(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles Distance1.TextChanged
         Dim newValue As Object
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ERROR_DB
         If para_flag = 1 Then Exit Sub
         newValue = Distance1.Text
@@ -37,7 +37,7 @@ ERROR_DB:
     End Sub
     Private Sub Distance2_TextChanged(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles Distance2.TextChanged
         Dim newValue As Object
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo ERROR_DB
         If para_flag = 1 Then Exit Sub
         newValue = Distance2.Text
@@ -50,7 +50,7 @@ ERROR_DB:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Vel_T_Curve_CheckedChanged(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If (sender.Checked) Then
             ' 根据moving prfile的数值初始化相关的控件
             Single_axis_move_profile(Me.intChoiceAxisNo1) = 0
@@ -64,7 +64,7 @@ ERROR_DB:
         End If
     End Sub
     Private Sub Vel_S_Curve_CheckedChanged(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If (sender.Checked) Then
             ' 根据moving prfile的数值初始化相关的控件
             Single_axis_move_profile(Me.intChoiceAxisNo1) = 1
@@ -78,14 +78,14 @@ ERROR_DB:
         End If
     End Sub
     Private Sub DIR_CW_CheckedChanged(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CW.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If (sender.Checked) Then
             ' 0 means CW and 1 means CCW.
             srtDIR = 0
         End If
     End Sub
     Private Sub DIR_CCW_CheckedChanged(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CCW.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If (sender.Checked) Then
             srtDIR = 1
         End If
@@ -173,7 +173,7 @@ ERROR_DB:
 
     '-----------------Next card ----------------------------------------------
     Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Blocks the TextChanged handlers from storing values while DisplayData fills the fields
         ' for the new axis.
         para_flag = 1
@@ -198,88 +198,88 @@ ERROR_DB:
         para_flag = 0
     End Sub
     Private Sub Vel_T_Curve_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             ' The help key is the control's name.
             frmhelp_txt("Vel_T_Curve")
         End If
     End Sub
     Private Sub Vel_S_Curve_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve")
         End If
     End Sub
     Private Sub DIR_CW_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DIR_CW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DIR_CW")
         End If
     End Sub
     Private Sub DIR_CCW_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DIR_CCW.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("DIR_CCW")
         End If
     End Sub
 
     Private Sub Start_Velocity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity")
         End If
     End Sub
     Private Sub Maximum_Velocity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity")
         End If
     End Sub
     Private Sub Pos_Center_X_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_X.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Pos_Center_X")
         End If
     End Sub
     Private Sub Pos_Center_Y_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pos_Center_Y.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Pos_Center_Y")
         End If
     End Sub
 
     Private Sub T_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration")
         End If
     End Sub
     Private Sub T_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Deceleration")
         End If
     End Sub
     Private Sub S_Acceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration")
         End If
     End Sub
     Private Sub S_Deceleration_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration")
         End If
     End Sub
     Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance1")
         End If
     End Sub
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance2")
         End If

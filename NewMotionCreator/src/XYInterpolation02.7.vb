@@ -215,44 +215,44 @@ Partial Friend Class XYInterpolation02
     Private Sub XYInterpolation02_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
         bolXYInterpolation02a = False
         ' Once this is False, every MouseDown handler below exits at its first line.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub XY_Enlargement_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles XY_Enlargement.MouseDown
-        ' The handler does nothing unless DefInstance.IsInitializing is True. The Closed handler
+        ' The handler does nothing unless DefInstance.IsLoaded is True. The Closed handler
         ' sets it to False, so clicks are ignored after the form closes.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Only a right click fills the help window; other mouse buttons get no handling here.
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("XY_Enlargement")
     End Sub
 
     Private Sub XY_Reduce_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles XY_Reduce.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("XY_Reduce")
     End Sub
 
     Private Sub XY_Move_Def_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles XY_Move_Def.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("XY_Move_Def")
     End Sub
 
     Private Sub X_Move_UP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles X_Move_UP.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("X_Move_UP")
     End Sub
 
     Private Sub X_Move_DOWN_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles X_Move_DOWN.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("X_Move_DOWN")
     End Sub
 
     Private Sub Y_Move_UP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Y_Move_UP.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Y_Move_UP")
     End Sub
 
     Private Sub Y_Move_DOWN_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Y_Move_DOWN.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Y_Move_DOWN")
     End Sub
 

@@ -79,7 +79,7 @@ Partial Friend Class XYInterpolation02
 
     Public bolInRWData As Boolean = False
 
-    Dim m_IsInitializing As Boolean = False
+    Dim m_IsLoaded As Boolean = False
 
     Private posx_c As Double
     Private posy_c As Double

@@ -334,7 +334,7 @@ Partial Friend Class XYInterpolation64
 	Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
 		' The open flag is cleared before Close so the form can be opened again afterwards.
 		bolXYInterpolation64a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Me.Close()
 	End Sub
 	Private Sub cmd_GO_UP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_UP.Click

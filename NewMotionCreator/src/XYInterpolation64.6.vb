@@ -554,13 +554,13 @@ Partial Friend Class XYInterpolation64
 
 	''' <summary>
 	''' Stores the S-curve acceleration value for the first axis. An edit is kept only while
-	''' DefInstance.IsInitializing is True and para_flag is not 1; otherwise the text changes but
+	''' DefInstance.IsLoaded is True and para_flag is not 1; otherwise the text changes but
 	''' the stored value does not. Text that CDbl cannot convert, including an empty box or a lone
 	''' "-", shows the message and leaves the previous value in place. Typing "-5" therefore shows
 	''' the message once on "-" and stores -5 after the "5".
 	''' </summary>
 	Private Sub S_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Hell
 
         If para_flag = 1 Then Exit Sub
@@ -576,7 +576,7 @@ Hell:
 	''' Same rules as S_Acceleration_TextChanged, applied to the S-curve deceleration value.
 	''' </summary>
 	Private Sub S_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Hell
         If para_flag = 1 Then Exit Sub
         Single_axis_move_s_vsdec(intChoiceAxisNo1) = CDbl(S_Deceleration.Text)
@@ -589,7 +589,7 @@ Hell:
 	''' stratmove, its sign decides the recorded direction.
 	''' </summary>
 	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Hell
         If para_flag = 1 Then Exit Sub
         Single_axis_move_position_rel(intChoiceAxisNo1) = CDbl(Distance1.Text)
@@ -602,7 +602,7 @@ Hell:
 	''' the only per-axis value the second axis contributes to a move.
 	''' </summary>
 	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Hell
         If para_flag = 1 Then Exit Sub
         Single_axis_move_position_rel(intChoiceAxisNo2) = CDbl(Distance2.Text)
@@ -613,11 +613,11 @@ Hell:
 	''' <summary>
 	''' Selecting the T-curve sets the first axis's profile to 0. That makes stratmove take the
 	''' ta/tr calls and ignore the S values, so both S boxes are disabled. The handler acts only
-	''' while DefInstance.IsInitializing is True, and only for the button being checked, not the one
+	''' while DefInstance.IsLoaded is True, and only for the button being checked, not the one
 	''' being cleared.
 	''' </summary>
 	Private Sub Vel_T_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
 
                 Single_axis_move_profile(intChoiceAxisNo1) = 0
@@ -638,7 +638,7 @@ Hell:
 	''' sa/sr calls, which take the two S values, so both boxes are enabled.
 	''' </summary>
 	Private Sub Vel_S_Curve_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
 
                 Single_axis_move_profile(intChoiceAxisNo1) = 1
@@ -658,14 +658,14 @@ Hell:
 	''' DIR_CW before every arc, so this value is replaced before any arc starts.
 	''' </summary>
 	Private Sub DIR_CCW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CCW.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
                 srtDIR = 1
             End If
         End If
 	End Sub
 	Private Sub DIR_CW_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DIR_CW.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If eventSender.Checked Then
                 srtDIR = 0
             End If

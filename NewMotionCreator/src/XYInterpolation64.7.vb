@@ -69,7 +69,7 @@ Partial Friend Class XYInterpolation64
     End Sub
 
     Private Sub Next_Card_Click(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         para_flag = 1
         intChoiceCardNo = Me.intChoiceCardNo1
         intChoiceAxisNo = Me.intChoiceAxisNo1
@@ -87,7 +87,7 @@ Partial Friend Class XYInterpolation64
 
     Private Sub XYInterpolation64_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
         bolXYInterpolation64a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
     Private Sub Save_Config_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Save_Config.Click

@@ -204,6 +204,6 @@ Partial Friend Class XYInterpolation64
     ''' </summary>
     Dim velcityarray(1) As Double
 #Region "不要修改"
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 #End Region
 End Class

@@ -19,7 +19,7 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' Only a change to checked is acted on; a change to unchecked leaves both SVON_State and
@@ -33,7 +33,7 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If sender.Checked Then
@@ -44,7 +44,7 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' Same rule as the A pair, for the axis in intChoiceAxisNo2.
@@ -55,7 +55,7 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If sender.Checked Then
@@ -65,7 +65,7 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_11.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' Only a change to checked is acted on, and Repeat_Mode is written for the axis in
@@ -76,7 +76,7 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_11.CheckedChanged
-        If DefInstance.IsInitializing = False Then
+        If DefInstance.IsLoaded = False Then
             Exit Sub
         End If
 

@@ -439,9 +439,9 @@ Partial Friend Class fouraxisoperate34
 	''' keep the two in step if the control is renamed.
 	''' </summary>
 	Private Sub Repeat_Mode_OFF_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_11.MouseDown
-		' The handler goes on only while DefInstance.IsInitializing is True. Otherwise the click
+		' The handler goes on only while DefInstance.IsLoaded is True. Otherwise the click
 		' does nothing. The same guard opens every handler below.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Repeat_Mode_OFF_11")
 		End If
@@ -451,7 +451,7 @@ Partial Friend Class fouraxisoperate34
 	''' Same right-click help pattern, keyed by "Repeat_Mode_ON_11".
 	''' </summary>
 	Private Sub Repeat_Mode_ON_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_11.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Repeat_Mode_ON_11")
 		End If
@@ -461,42 +461,42 @@ Partial Friend Class fouraxisoperate34
 	''' Same right-click help pattern for the SVON logic option controls. Each passes its own name.
 	''' </summary>
 	Private Sub grp_SVON_logic_A_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_A_0")
 		End If
 	End Sub
 	
 	Private Sub grp_SVON_logic_A_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_A_1")
 		End If
 	End Sub
 	
 	Private Sub grp_SVON_logic_B_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_0.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_B_0")
 		End If
 	End Sub
 	
 	Private Sub grp_SVON_logic_B_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_B_1")
 		End If
 	End Sub
 	
 	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("cmd_STOP_1")
 		End If
 	End Sub
 	
 	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("cmd_STOP_2")
 		End If
@@ -506,14 +506,14 @@ Partial Friend Class fouraxisoperate34
 	''' Same right-click help pattern, keyed by the button's name.
 	''' </summary>
 	Private Sub Button1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Button1")
 		End If
 	End Sub
 	
 	Private Sub Button2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Button2")
 		End If
@@ -523,14 +523,14 @@ Partial Friend Class fouraxisoperate34
 	''' Same right-click help pattern, keyed by "Command_Position_1".
 	''' </summary>
 	Private Sub Command_Position_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Command_Position_1")
 		End If
 	End Sub
 	
 	Private Sub Command_Position_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Command_Position_2")
 		End If
@@ -540,14 +540,14 @@ Partial Friend Class fouraxisoperate34
 	''' Same right-click help pattern, keyed by "Show_Vel_1".
 	''' </summary>
 	Private Sub Show_Vel_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Show_Vel_1")
 		End If
 	End Sub
 	
 	Private Sub Show_Vel_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Show_Vel_2")
 		End If
@@ -558,7 +558,7 @@ Partial Friend Class fouraxisoperate34
 	''' MP_S_Acceleration(intChoiceAxisNo1).
 	''' </summary>
 	Private Sub S_Acceleration_1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' A failed conversion jumps to PROC_ERR, which shows a message and leaves the stored value
 		' unchanged.
 		On Error GoTo PROC_ERR
@@ -586,7 +586,7 @@ PROC_ERR:
 	''' Same store-or-restore rule as S_Acceleration_1, for MP_S_Deceleration of the first axis.
 	''' </summary>
 	Private Sub S_Deceleration_1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo PROC_ERR
 		
 		If para_flag = 1 Then Exit Sub
@@ -605,7 +605,7 @@ PROC_ERR:
 	''' Same store-or-restore rule, for MP_S_Acceleration of the second axis.
 	''' </summary>
 	Private Sub S_Acceleration_2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo PROC_ERR
 		
 		If para_flag = 1 Then Exit Sub
@@ -624,7 +624,7 @@ PROC_ERR:
 	''' Same store-or-restore rule, for MP_S_Deceleration of the second axis.
 	''' </summary>
 	Private Sub S_Deceleration_2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo PROC_ERR
 		
 		If para_flag = 1 Then Exit Sub
@@ -643,7 +643,7 @@ PROC_ERR:
 	''' Same store-or-restore rule, for MP_Start_vel of the third axis.
 	''' </summary>
 	Private Sub Start_Velocity_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_3.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo PROC_ERR
 		
 		If para_flag = 1 Then Exit Sub
@@ -662,7 +662,7 @@ PROC_ERR:
 	''' Same store-or-restore rule, for MP_Start_vel of the fourth axis.
 	''' </summary>
 	Private Sub Start_Velocity_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo PROC_ERR
 		
 		If para_flag = 1 Then Exit Sub
@@ -682,7 +682,7 @@ PROC_ERR:
 	''' maximum velocity of the four axes.
 	''' </summary>
 	Private Sub Maximum_Velocity_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_3.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo PROC_ERR
 		
 		If para_flag = 1 Then Exit Sub

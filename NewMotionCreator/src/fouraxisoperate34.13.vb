@@ -10,9 +10,9 @@ Partial Friend Class fouraxisoperate34
 	Private Sub Maximum_Velocity_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_4.TextChanged
 		
         ' Every handler in this form opens with this gate. It acts only while
-        ' DefInstance.IsInitializing is True; otherwise it returns before touching any array or
+        ' DefInstance.IsLoaded is True; otherwise it returns before touching any array or
         ' the driver.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' A failed CDbl lands at ErrHandler, which only shows a message. Values already stored by
         ' this pass stay stored.
@@ -57,7 +57,7 @@ EventExitSub:
 	''' </summary>
 	Private Sub T_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_3.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -77,7 +77,7 @@ EventExitSub:
 	
 	Private Sub T_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_4.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -97,7 +97,7 @@ EventExitSub:
 	
 	Private Sub T_Deceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_3.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -117,7 +117,7 @@ EventExitSub:
 	
 	Private Sub T_Deceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_4.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -137,7 +137,7 @@ EventExitSub:
 	
 	Private Sub Move_Delay_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_3.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -160,7 +160,7 @@ EventExitSub:
 	
 	Private Sub Move_Delay_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_4.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -181,7 +181,7 @@ EventExitSub:
 	
 	Private Sub Distance3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance3.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -201,7 +201,7 @@ EventExitSub:
 	
 	Private Sub Distance4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance4.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -221,7 +221,7 @@ EventExitSub:
 	
 	Private Sub Position3_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position3_1.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -241,7 +241,7 @@ EventExitSub:
 	
 	Private Sub Position4_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position4_1.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -261,7 +261,7 @@ EventExitSub:
 	
 	Private Sub Position3_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position3_2.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -281,7 +281,7 @@ EventExitSub:
 	
 	Private Sub Position4_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position4_2.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -301,7 +301,7 @@ EventExitSub:
 	
 	Private Sub S_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_3.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -321,7 +321,7 @@ EventExitSub:
 	
 	Private Sub S_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_4.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -341,7 +341,7 @@ EventExitSub:
 	
 	Private Sub S_Deceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_3.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -361,7 +361,7 @@ EventExitSub:
 	
 	Private Sub S_Deceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_4.TextChanged
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         On Error GoTo ErrHandler
 		
@@ -380,7 +380,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		' Only the button that became checked acts. Its partner's unchecking also raises
 		' CheckedChanged and must not overwrite the mode.
 		If eventSender.Checked Then
@@ -389,28 +389,28 @@ EventExitSub:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Repeat_Mode(intChoiceAxisNo4) = 0
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Repeat_Mode(intChoiceAxisNo3) = 1
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Repeat_Mode(intChoiceAxisNo4) = 1
 		End If
 	End Sub
 	
 	Private Sub Vel_T_Curve_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Choosing the T-curve sets Curve_Mode to 0, so the branch below disables the S-curve
         ' acceleration and deceleration boxes for slot 3.
         If eventSender.Checked Then
@@ -426,7 +426,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub Vel_T_Curve_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             Curve_Mode(intChoiceAxisNo4) = 0
             If Curve_Mode(intChoiceAxisNo4) = 0 Then
@@ -440,7 +440,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub Vel_S_Curve_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_3.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Choosing the S-curve sets Curve_Mode to 1, so the branch below enables the S-curve boxes
         ' for slot 3.
         If eventSender.Checked Then
@@ -456,7 +456,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub Vel_S_Curve_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_4.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             Curve_Mode(intChoiceAxisNo4) = 1
             If Curve_Mode(intChoiceAxisNo4) = 0 Then
@@ -470,7 +470,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub grp_SVON_logic_C_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_C_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' C_0 switches the slot-3 servo on and C_1 switches it off. SVON_State is set to the same
         ' value sent to W_8134_Set_SVON so the two stay in step.
         If eventSender.Checked Then
@@ -480,7 +480,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub grp_SVON_logic_D_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_D_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' D_0 and D_1 do the same for slot 4.
         If eventSender.Checked Then
             SVON_State(intChoiceAxisNo4) = 1
@@ -489,7 +489,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub grp_SVON_logic_C_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_C_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             SVON_State(intChoiceAxisNo3) = 0
             Call W_8134_Set_SVON(intChoiceAxisNo3, 0)
@@ -497,7 +497,7 @@ EventExitSub:
 	End Sub
 	
 	Private Sub grp_SVON_logic_D_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_D_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             SVON_State(intChoiceAxisNo4) = 0
             Call W_8134_Set_SVON(intChoiceAxisNo4, 0)
@@ -507,7 +507,7 @@ EventExitSub:
 	Private Sub Next_Card_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_3.Click
 		Dim Index As Integer
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' para_flag stays 1 through ConfigurateData3 and DisplayData, so the TextChanged handlers
         ' do not write while the boxes change.
@@ -540,7 +540,7 @@ EventExitSub:
 	Private Sub Next_Card_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_4.Click
 		Dim Index As Integer
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' Same sequence as Next_Card_3, for slot 4, skipping slots 1, 2 and 3.
         para_flag = 1
@@ -567,7 +567,7 @@ EventExitSub:
 	Private Sub Next_Axis_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_3.Click
 		Dim Index As Integer
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' Same sequence as Next_Card_3, but steps with NextCoiceAxisNo.
         para_flag = 1
@@ -595,7 +595,7 @@ EventExitSub:
 	Private Sub Next_Axis_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_4.Click
 		Dim Index As Integer
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' Axis step for slot 4, skipping slots 1, 2 and 3.
         para_flag = 1
@@ -621,7 +621,7 @@ EventExitSub:
 	
 	Private Sub cmd_GO_UP_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_3.Click
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' Locks card and axis selection, Frame10, both jog buttons, Save_Config and Close_Renamed
         ' before the move starts. This keeps the slot from being changed, saved or closed while it
@@ -639,7 +639,7 @@ EventExitSub:
 	
 	Private Sub cmd_GO_UP_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_4.Click
 		
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         Next_Card_4.Enabled = False
 		Next_Axis_4.Enabled = False

@@ -4,7 +4,7 @@ Partial Friend Class fouraxisoperate34
 	Inherits System.Windows.Forms.Form
 
     Private Sub cmd_STOP_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_STOP_3.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         in_move(2) = 0 '立即停止3軸移動
@@ -35,7 +35,7 @@ Partial Friend Class fouraxisoperate34
 
 
     Private Sub cmd_STOP_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_STOP_4.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         in_move(3) = 0 '立即停止4軸移動
@@ -60,7 +60,7 @@ Partial Friend Class fouraxisoperate34
 
 
     Private Sub cmd_GO_DOWN_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_DOWN_3.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         ' Locked before the move starts; cmd_STOP_3_Click re-enables this same set of controls.
@@ -76,7 +76,7 @@ Partial Friend Class fouraxisoperate34
 
 
     Private Sub cmd_GO_DOWN_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_GO_DOWN_4.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         ' cmd_STOP_4_Click re-enables this same set of controls.
@@ -92,7 +92,7 @@ Partial Friend Class fouraxisoperate34
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Position and command counters are both set to 0, so they agree afterward. This handler
-        ' has no IsInitializing check.
+        ' has no IsLoaded check.
         Pci_8134.set_position(intChoiceAxisNo3, 0)
         Pci_8134.set_command(intChoiceAxisNo3, 0)
     End Sub

@@ -25,17 +25,17 @@ Partial Friend Class fouraxisoperate34
 	''' Buttons therefore do nothing until the saved parameters are applied and the four threads are
 	''' running.
 	''' </summary>
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 
 	Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' While axis 1 moves, card and axis selection, save and close are disabled so the moving
 		' axis cannot be reselected or reconfigured. Only the matching stop button re-enables
 		' them.
@@ -51,7 +51,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' para_flag stays 1 while the new axis is configured and displayed, and goes back to 0
 		' afterwards.
 		para_flag = 1
@@ -80,7 +80,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Slot 1's move flag and its axis's repeat mode are cleared together with the stop.
 		in_move(0) = 0
 		ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo1) = 0
@@ -101,7 +101,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Next_Card_1.Enabled = False
 		Next_Axis_1.Enabled = False
 		Frame6.Enabled = False
@@ -114,7 +114,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' While axis 2 moves, its selection, save and close are disabled until its stop button is
 		' pressed.
 		Next_Card_2.Enabled = False
@@ -129,7 +129,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		in_move(1) = 0
 		ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo2) = 0
 		Pci_8134.v_stop(intChoiceAxisNo2, 0.1)
@@ -148,7 +148,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Next_Card_2.Enabled = False
 		Next_Axis_2.Enabled = False
 		Frame8.Enabled = False
@@ -160,7 +160,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo2
 		intChoiceAxisNo = intChoiceAxisNo2
@@ -333,7 +333,7 @@ Partial Friend Class fouraxisoperate34
 		Thread_1.Start()
 		Thread_2.Start()
 		Thread_3.Start()
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	''' <summary>

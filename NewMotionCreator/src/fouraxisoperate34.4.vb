@@ -345,7 +345,7 @@ Partial Friend Class fouraxisoperate34
     ''' <summary>
     ''' Refreshes I/O status, signed speeds, the velocity chart and positions for the four chosen
     ''' axes. It also re-enables a panel's controls once its single move ends. Work is done only for
-    ''' the PCI-8134 card type while DefInstance.IsInitializing is true.
+    ''' the PCI-8134 card type while DefInstance.IsLoaded is true.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim i As Integer
@@ -355,7 +355,7 @@ Partial Friend Class fouraxisoperate34
         ' not locked out.
         On Error GoTo AbleToClose
         If ChoiceCardType = "PCI-8134" Then
-            If DefInstance.IsInitializing Then
+            If DefInstance.IsLoaded Then
                 ' This check comes before timer1go is set, so skipping a tick during data transfer
                 ' leaves the busy flag clear.
                 If bolInRWData Then Exit Sub

@@ -144,7 +144,7 @@ Partial Friend Class fouraxisoperate34
 	End Sub
 	
 	Private Sub Start_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' A conversion error anywhere below shows the message and skips the rest of the handler,
 		' so the stored value keeps its last good number.
 		On Error GoTo Start_tLimit_err
@@ -165,7 +165,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub Maximum_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		
@@ -198,7 +198,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub Distance21_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		Exit Sub
@@ -207,7 +207,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub T_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		
@@ -224,7 +224,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub T_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 
@@ -239,7 +239,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		
@@ -255,7 +255,7 @@ Start_tLimit_err:
 	End Sub
 	
 	Private Sub Maximum_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		
@@ -284,7 +284,7 @@ Start_tLimit_err:
 	End Sub
 	
 	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		
@@ -299,7 +299,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo Start_tLimit_err
 		If para_flag = 1 Then Exit Sub
 		
@@ -316,7 +316,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Checked. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		If eventSender.Checked Then
 			Repeat_Mode(intChoiceAxisNo2) = 0
@@ -324,7 +324,7 @@ Start_tLimit_err:
 	End Sub
 
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Checked. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		If eventSender.Checked Then
 			Repeat_Mode(intChoiceAxisNo2) = 1

@@ -82,8 +82,8 @@ Partial Friend Class fouraxisoperate34
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
         bolfouraxisoperate34a = False
         ' Cleared before Me.Close so that handlers fired during closing exit at their
-        ' IsInitializing check.
-        fouraxisoperate34.DefInstance.IsInitializing = False
+        ' IsLoaded check.
+        fouraxisoperate34.DefInstance.IsLoaded = False
         Me.Close()
 
         ' in_move is cleared for four axes after Close, so it must hold at least four entries.
@@ -94,9 +94,9 @@ Partial Friend Class fouraxisoperate34
     End Sub
         
     Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-        ' Handlers act only while DefInstance.IsInitializing is True. Close_Renamed_Click clears
+        ' Handlers act only while DefInstance.IsLoaded is True. Close_Renamed_Click clears
         ' it before closing, so events raised afterwards return here.
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         On Error GoTo Errblk
@@ -121,7 +121,7 @@ Errblk:
     End Sub
 
     Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         On Error GoTo Errblk
@@ -162,7 +162,7 @@ Errblk:
     End Sub
 
     Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         On Error GoTo Errblk
@@ -182,7 +182,7 @@ Errblk:
     End Sub
 
     Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         On Error GoTo Errblk
@@ -201,7 +201,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' Checking one radio button unchecks its partner, which raises CheckedChanged with Checked
@@ -222,7 +222,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -239,7 +239,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -257,7 +257,7 @@ Errblk:
 
 
     Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventSender.Checked Then
@@ -275,7 +275,7 @@ Errblk:
     Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
         Dim i As Integer
 
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' While para_flag is 1 every TextChanged handler returns at once. Text written into the
@@ -313,7 +313,7 @@ Errblk:
     Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
         Dim i As Integer
 
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         para_flag = 1
@@ -343,7 +343,7 @@ Errblk:
 
 
     Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         ' Only the right button opens help. The key passed to frmhelp_txt is the control's own
@@ -354,7 +354,7 @@ Errblk:
     End Sub
 
     Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -363,7 +363,7 @@ Errblk:
     End Sub
 
     Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -372,7 +372,7 @@ Errblk:
     End Sub
 
     Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -381,7 +381,7 @@ Errblk:
     End Sub
 
     Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -390,7 +390,7 @@ Errblk:
     End Sub
 
     Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -399,7 +399,7 @@ Errblk:
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -408,7 +408,7 @@ Errblk:
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -417,7 +417,7 @@ Errblk:
     End Sub
 
     Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -426,7 +426,7 @@ Errblk:
     End Sub
 
     Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -435,7 +435,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -444,7 +444,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -453,7 +453,7 @@ Errblk:
     End Sub
 
     Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -462,7 +462,7 @@ Errblk:
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -471,7 +471,7 @@ Errblk:
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -480,7 +480,7 @@ Errblk:
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -489,7 +489,7 @@ Errblk:
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -498,7 +498,7 @@ Errblk:
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -507,7 +507,7 @@ Errblk:
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -516,7 +516,7 @@ Errblk:
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -525,7 +525,7 @@ Errblk:
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -534,7 +534,7 @@ Errblk:
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -543,7 +543,7 @@ Errblk:
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -552,7 +552,7 @@ Errblk:
     End Sub
 
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -561,7 +561,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_T_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then
@@ -570,7 +570,7 @@ Errblk:
     End Sub
 
     Private Sub Vel_S_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-        If fouraxisoperate34.DefInstance.IsInitializing = False Then
+        If fouraxisoperate34.DefInstance.IsLoaded = False Then
             Exit Sub
         End If
         If eventArgs.Button = MouseButtons.Right Then

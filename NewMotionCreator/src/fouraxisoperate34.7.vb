@@ -146,9 +146,9 @@ Partial Friend Class fouraxisoperate34
     End Sub
 
     Private Sub Position1_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
-        ' Despite its name, IsInitializing must be True for an edit to be stored. The close
+        ' Despite its name, IsLoaded must be True for an edit to be stored. The close
         ' handler sets it False, so these handlers ignore text changes after the screen closes.
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
         ' While para_flag is 1, the typed value is not stored and the field is left as it is.
         If para_flag = 1 Then Exit Sub
@@ -173,7 +173,7 @@ ErrHandler:
     ''' This is the same rule as Position1_1, applied to the second position of the panel 1 axis.
     ''' </summary>
     Private Sub Position1_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Position1_2.Text)) Then
@@ -189,7 +189,7 @@ ErrHandler:
     ''' Panel 2 fields index by intChoiceAxisNo2 but store into the same arrays as panel 1.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Position2_1.Text)) Then
@@ -202,7 +202,7 @@ ErrHandler:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Position2_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
-        If IsInitializing = False Then Exit Sub
+        If IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
         If para_flag = 1 Then Exit Sub
         If (IsNumeric(Position2_2.Text)) Then
@@ -222,7 +222,7 @@ ErrHandler:
     Private Sub Position1_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
         ' This checks the default instance's flag, not this instance's. A second instance follows
         ' the default one's state.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Position1_1")
@@ -230,7 +230,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position1_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Position1_2")
@@ -238,7 +238,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Position2_1")
@@ -246,7 +246,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Position2_2")
@@ -276,6 +276,6 @@ ErrHandler:
         bolfouraxisoperate34a = False
         ' Clearing this flag turns the TextChanged and MouseDown handlers into no-ops for the
         ' default instance.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 End Class

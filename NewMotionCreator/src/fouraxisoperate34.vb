@@ -253,7 +253,7 @@ Partial Friend Class fouraxisoperate34
 
     ''' <summary>
     ''' Unlike the shared guard above, this flag is per instance, so each form object tracks its own
-    ''' initialization.
+    ''' loaded state.
     ''' </summary>
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
 End Class

@@ -18,12 +18,12 @@ Partial Friend Class fouraxisoperate44
     End Property
 #Disable Warning BC42105 ' 函数并非所有的路径都返回值
 #Disable Warning BC42105 ' 函数并非所有的路径都返回值
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 #Enable Warning BC42105 ' 函数并非所有的路径都返回值
@@ -140,7 +140,7 @@ Partial Friend Class fouraxisoperate44
         Thread_3.Start()
         ' This flag opens the timer and the TextChanged handlers. It is set last so that nothing
         ' is written back while Load fills the fields.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
     ''' <summary>
     ''' This starts a move on panel Index (0 to 3) and is the only path that does so. plus = 1 moves
@@ -271,9 +271,9 @@ Partial Friend Class fouraxisoperate44
         If ChoiceCardType = "PCI-8144" Then
 
 
-            ' IsInitializing is set True only at the end of Load, so every tick before the form
+            ' IsLoaded is set True only at the end of Load, so every tick before the form
             ' has finished loading returns here and polls nothing.
-            If DefInstance.IsInitializing = False Then Exit Sub
+            If DefInstance.IsLoaded = False Then Exit Sub
             ' timer1go stops a tick from running while the previous one is still busy. Both exits
             ' above come before it is set, so they never leave it stuck at True.
             If timer1go = True Then Exit Sub
@@ -556,7 +556,7 @@ Timer1_Tick_Error:
     End Sub
 
     Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
@@ -570,7 +570,7 @@ L0:
     End Sub
 
     Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         ' The maximum speed is stored without being compared with the start speed.
@@ -581,7 +581,7 @@ L0:
     End Sub
 
     Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo L0
         If para_flag = 1 Then Exit Sub
         Single_axis_move_time_acc(intChoiceAxisNo1) = CDbl(T_Acceleration_1.Text)

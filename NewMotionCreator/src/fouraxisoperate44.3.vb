@@ -284,10 +284,10 @@ Partial Friend Class fouraxisoperate44
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
-        ' Both flags are cleared before Close, so every handler guarded by IsInitializing returns
+        ' Both flags are cleared before Close, so every handler guarded by IsLoaded returns
         ' at once during teardown.
         bolfouraxisoperate44a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
 #Region " GUI Entry Checking Subroutine "
@@ -296,9 +296,9 @@ Partial Friend Class fouraxisoperate44
 
     Private Sub Distance4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance4.TextChanged
 
-        ' Handlers act only while IsInitializing is True. Close_Renamed_Click sets it False, so
+        ' Handlers act only while IsLoaded is True. Close_Renamed_Click sets it False, so
         ' events raised while the form closes change nothing.
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         On Error GoTo Distance4_Err
         ' para_flag is 1 while Next_Card_1_Click refreshes the boxes, so text put in by
         ' DisplayData is not written back into the arrays.
@@ -313,7 +313,7 @@ Distance4_Err:
     End Sub
     Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         On Error GoTo Distance2_Err
         If (para_flag = 1) Then Exit Sub
         Single_axis_move_position_rel(intChoiceAxisNo2) = Distance2.Text
@@ -328,7 +328,7 @@ Distance2_Err:
     ''' </summary>
     Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         On Error GoTo Distance1_Err
         If (para_flag = 1) Then Exit Sub
         Single_axis_move_position_rel(intChoiceAxisNo1) = Distance1.Text
@@ -347,7 +347,7 @@ Distance1_Err:
     ''' </summary>
     Private Sub Move_Delay_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         On Error GoTo VelDelay_Err
         If (para_flag = 1) Then Exit Sub
         ' The typed value is scaled by 1000 before it is stored, so typing 0.25 stores 250, and
@@ -365,7 +365,7 @@ VelDelay_Err:
 
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         ' Only the newly checked button writes. The button losing its check also fires but is
         ' ignored, so one click sets the profile once. T curve stores 0 and S curve stores 1.
         If sender.Checked Then
@@ -376,7 +376,7 @@ VelDelay_Err:
 
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If sender.Checked Then
             Single_axis_move_profile(intChoiceAxisNo1) = 1
         End If
@@ -392,7 +392,7 @@ VelDelay_Err:
     Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
         Dim i As Integer
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         ' para_flag = 1 mutes the TextChanged handlers while DisplayData fills the boxes for the
         ' new axis. It is cleared only after the refresh.
         para_flag = 1
@@ -426,14 +426,14 @@ VelDelay_Err:
     ''' passes its own control's name as the help key.
     ''' </summary>
     Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity_1")
         End If
     End Sub
     Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_1")
@@ -443,7 +443,7 @@ VelDelay_Err:
 
     Private Sub Move_Delay_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_1")
         End If
@@ -451,7 +451,7 @@ VelDelay_Err:
     End Sub
     Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_1")
         End If
@@ -459,7 +459,7 @@ VelDelay_Err:
     End Sub
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_1")
         End If
@@ -467,7 +467,7 @@ VelDelay_Err:
     End Sub
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_1")
         End If
@@ -475,7 +475,7 @@ VelDelay_Err:
     End Sub
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_1")
         End If
@@ -483,7 +483,7 @@ VelDelay_Err:
     End Sub
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_1")
         End If
@@ -495,7 +495,7 @@ VelDelay_Err:
 #Region " Axis 2 Moving Rule Info Get Focus "
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity_2")
         End If
@@ -503,7 +503,7 @@ VelDelay_Err:
     End Sub
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_2")
@@ -512,7 +512,7 @@ VelDelay_Err:
     End Sub
     Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_2")
         End If
@@ -520,27 +520,27 @@ VelDelay_Err:
     End Sub
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_2")
         End If
 
     End Sub
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_2")
         End If
     End Sub
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_2")
         End If
     End Sub
     Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_2")
         End If
@@ -548,7 +548,7 @@ VelDelay_Err:
     End Sub
     Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_2")
         End If
@@ -561,7 +561,7 @@ VelDelay_Err:
 #Region " Axis 3 Moving Rule Info Get Focus "
     Private Sub Start_Velocity_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_3.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity_3")
         End If
@@ -570,7 +570,7 @@ VelDelay_Err:
 
     Private Sub Maximum_Velocity_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_3.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_3")
@@ -579,7 +579,7 @@ VelDelay_Err:
     End Sub
     Private Sub Move_Delay_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_3.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_3")
         End If
@@ -587,7 +587,7 @@ VelDelay_Err:
     End Sub
     Private Sub T_Acceleration_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_3.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_3")
         End If
@@ -596,21 +596,21 @@ VelDelay_Err:
     Private Sub Repeat_Mode_OFF_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_3.MouseDown
 
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_3")
         End If
 
     End Sub
     Private Sub Repeat_Mode_ON_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_3.MouseDown
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_3")
         End If
     End Sub
     Private Sub Vel_T_Curve_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_3.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_3")
         End If
@@ -618,7 +618,7 @@ VelDelay_Err:
     End Sub
     Private Sub Vel_S_Curve_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_3.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_3")
         End If
@@ -630,7 +630,7 @@ VelDelay_Err:
 #Region " Axis 4 Moving Rule Info Get Focus "
     Private Sub Start_Velocity_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_4.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity_4")
         End If
@@ -638,7 +638,7 @@ VelDelay_Err:
     End Sub
     Private Sub Maximum_Velocity_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_4.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_4")
@@ -647,7 +647,7 @@ VelDelay_Err:
     End Sub
     Private Sub Move_Delay_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_4.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_4")
         End If
@@ -655,7 +655,7 @@ VelDelay_Err:
     End Sub
     Private Sub T_Acceleration_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_4.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_4")
         End If
@@ -664,21 +664,21 @@ VelDelay_Err:
     Private Sub Repeat_Mode_OFF_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_4.MouseDown
 
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_4")
         End If
 
     End Sub
     Private Sub Repeat_Mode_ON_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_4.MouseDown
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_4")
         End If
     End Sub
     Private Sub Vel_T_Curve_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_4.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_4")
         End If
@@ -686,7 +686,7 @@ VelDelay_Err:
     End Sub
     Private Sub Vel_S_Curve_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_4.MouseDown
 
-        If (DefInstance.IsInitializing = False) Then Exit Sub
+        If (DefInstance.IsLoaded = False) Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_4")
         End If

@@ -5,7 +5,7 @@ Partial Friend Class fouraxisoperate44
 	Inherits System.Windows.Forms.Form
 	
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim i2 As Integer
 		' While para_flag is 1, the TextChanged handlers exit at once. This stops DisplayData from
 		' writing the values it puts into the text boxes back into the per-axis arrays. It must be
@@ -36,7 +36,7 @@ Partial Friend Class fouraxisoperate44
 	End Sub
 	
 	Private Sub Next_Card_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_3.Click
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim i2 As Integer
 		para_flag = 1
 		' Same as slot 2, but the working pair is loaded from slot 3, and only slot 3 is written
@@ -61,7 +61,7 @@ Partial Friend Class fouraxisoperate44
 	End Sub
 	
 	Private Sub Next_Card_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_4.Click
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim i2 As Integer
 		para_flag = 1
 		' Same as slot 2, but the working pair is loaded from slot 4, and only slot 4 is written
@@ -86,7 +86,7 @@ Partial Friend Class fouraxisoperate44
 	End Sub
 	
 	Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -102,7 +102,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Start_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_3.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -113,7 +113,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Start_Velocity_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_4.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -124,7 +124,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Maximum_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -137,7 +137,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Maximum_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_3.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -148,7 +148,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Maximum_Velocity_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_4.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -159,7 +159,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -172,7 +172,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub T_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_3.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -183,7 +183,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub T_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_4.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -194,7 +194,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -208,7 +208,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Move_Delay_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_3.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -219,7 +219,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Move_Delay_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_4.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -230,7 +230,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Distance3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance3.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		On Error GoTo err_Renamed
 		If para_flag = 1 Then Exit Sub
@@ -243,7 +243,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' CheckedChanged fires on both radio buttons of the pair: on the one being cleared and on
 		' the one being set. Only the newly checked one writes, so the cleared button cannot
 		' overwrite the mode.
@@ -255,42 +255,42 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_3.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo3) = 0
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_4.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo4) = 0
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_3.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo3) = 1
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_4.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo4) = 1
 		End If
 	End Sub
 	
 	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			' Profile 0 goes with the T-curve button and 1 with the S-curve button. The same
 			' values are used for every slot.
@@ -299,35 +299,35 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Vel_T_Curve_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_3.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo3) = 0
 		End If
 	End Sub
 	
 	Private Sub Vel_T_Curve_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_4.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo4) = 0
 		End If
 	End Sub
 	
 	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 1
 		End If
 	End Sub
 	
 	Private Sub Vel_S_Curve_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_3.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo3) = 1
 		End If
 	End Sub
 	
 	Private Sub Vel_S_Curve_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_4.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo4) = 1
 		End If
@@ -438,7 +438,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Distance1_MouseDown1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' MouseButtons.Right is &H200000 and MouseButtons.Left is &H100000, so integer division
 		' gives 2 for a right click and 1 for a left click. Only the right button opens help.
 		Dim Button As Short = eventArgs.Button \ &H100000
@@ -453,7 +453,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Distance2_MouseDown1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -462,7 +462,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Distance3_MouseDown1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance3.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -471,7 +471,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Distance4_MouseDown1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance4.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -480,7 +480,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub cmd_STOP_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_3.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -489,7 +489,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -498,7 +498,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -507,7 +507,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub cmd_STOP_4_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_4.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -516,7 +516,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Next_Card_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown, Next_Card_2.MouseDown, Next_Card_3.MouseDown, Next_Card_4.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -543,7 +543,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Reset_RemainingPulse0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Reset_RemainingPulse0.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -552,7 +552,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Reset_RemainingPulse1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Reset_RemainingPulse1.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -561,7 +561,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Reset_RemainingPulse2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Reset_RemainingPulse2.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -570,7 +570,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Reset_RemainingPulse3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Reset_RemainingPulse3.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -579,7 +579,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub RemainingPulse3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RemainingPulse3.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -588,7 +588,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub RemainingPulse0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RemainingPulse0.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -597,7 +597,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub RemainingPulse1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RemainingPulse1.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -606,7 +606,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub RemainingPulse2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RemainingPulse2.MouseDown
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
@@ -615,7 +615,7 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			' Slot 1 follows the same rule: only the button being checked writes the mode.
 			Single_axis_move_repeat_mode(intChoiceAxisNo1) = 0
@@ -623,14 +623,14 @@ err_Renamed:
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
 		End If
 	End Sub
 	
 	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		Dim i2 As Integer
 		para_flag = 1
 		' The axis is advanced instead of the card. Apart from that, the working pair, the three

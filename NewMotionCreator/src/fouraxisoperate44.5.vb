@@ -8,7 +8,7 @@ Partial Friend Class fouraxisoperate44
 		
 		Dim i As Integer
 		
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			para_flag = 1
 			' Load this slot's pair into the working pair that the clash loop compares after each
 			' NextCoiceAxisNo call.
@@ -41,7 +41,7 @@ Partial Friend Class fouraxisoperate44
 		
 		Dim i As Integer
 		
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			para_flag = 1
 			intChoiceCardNo = intChoiceCardNo3
 			intChoiceAxisNo = intChoiceAxisNo3
@@ -68,7 +68,7 @@ Partial Friend Class fouraxisoperate44
 		
 		Dim i As Integer
 		
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			para_flag = 1
 			intChoiceCardNo = intChoiceCardNo4
 			intChoiceAxisNo = intChoiceAxisNo4

@@ -119,6 +119,6 @@ Partial Friend Class fouraxisoperate44
         Thread_2.Abort()
         Thread_3.Abort()
         bolfouraxisoperate44a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 End Class

@@ -80,7 +80,7 @@ Partial Friend Class fouraxisoperate44
 	Dim in_move(3) As Integer
 	Dim intChoiceAxisNoa(3) As Integer
 	Dim intSelectedIndexa(3) As Integer
-	Dim m_IsInitializing As Boolean = False
+	Dim m_IsLoaded As Boolean = False
 
 #Region "Windows Form Designer generated code "
 	Public Sub New()

@@ -188,17 +188,17 @@ Partial Friend Class fouraxisoperate54
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
-        ' Clearing IsInitializing here makes every handler on this form that checks it return at
+        ' Clearing IsLoaded here makes every handler on this form that checks it return at
         ' once from now on.
         bolfouraxisoperate54a = False
 
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
 
     Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-        ' Edits are applied only while DefInstance.IsInitializing is True.
-        If DefInstance.IsInitializing = False Then Return
+        ' Edits are applied only while DefInstance.IsLoaded is True.
+        If DefInstance.IsLoaded = False Then Return
         ' IsNumeric can accept text that CDbl still fails on, such as a value too large for a
         ' Double. That error jumps to TestErr, and the stored distance stays as it was.
         On Error GoTo TestErr
@@ -219,7 +219,7 @@ TestErr:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo TestErr
 
         If para_flag = 1 Then Exit Sub
@@ -267,7 +267,7 @@ TestErr:
         DChart1.ClearPlots()
     End Sub
     Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         On Error GoTo TestErr
 
@@ -286,7 +286,7 @@ TestErr:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         On Error GoTo TestErr
 
@@ -307,7 +307,7 @@ TestErr:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         ' CheckedChanged fires on the button being unchecked as well as the one being checked, so
         ' only the checked one acts. Reading Checked through Object is a late-bound call and needs
@@ -327,7 +327,7 @@ TestErr:
         End If
     End Sub
     Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If CType(eventSender, Object).Checked Then
 
@@ -345,7 +345,7 @@ TestErr:
         End If
     End Sub
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If CType(eventSender, Object).Checked Then
 
@@ -362,7 +362,7 @@ TestErr:
         End If
     End Sub
     Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If CType(eventSender, Object).Checked Then
             ' Profile 1 enables the S-curve acceleration and deceleration fields for slot 2.
@@ -385,7 +385,7 @@ TestErr:
     ''' checked against the other slots.
     ''' </summary>
     Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         Dim InnerLoop1 As Integer
 
@@ -420,7 +420,7 @@ TestErr:
     ''' 2 to 4.
     ''' </summary>
     Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         Dim InnerLoop1 As Integer
 
@@ -452,7 +452,7 @@ TestErr:
     ''' mouse buttons do nothing.
     ''' </summary>
     Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -461,7 +461,7 @@ TestErr:
         End If
     End Sub
     Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -470,7 +470,7 @@ TestErr:
     End Sub
 
     Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -478,7 +478,7 @@ TestErr:
         End If
     End Sub
     Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -486,7 +486,7 @@ TestErr:
         End If
     End Sub
     Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -494,7 +494,7 @@ TestErr:
         End If
     End Sub
     Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -502,7 +502,7 @@ TestErr:
         End If
     End Sub
     Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -510,7 +510,7 @@ TestErr:
         End If
     End Sub
     Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -518,7 +518,7 @@ TestErr:
         End If
     End Sub
     Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -526,7 +526,7 @@ TestErr:
         End If
     End Sub
     Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -534,7 +534,7 @@ TestErr:
         End If
     End Sub
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -542,7 +542,7 @@ TestErr:
         End If
     End Sub
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -550,7 +550,7 @@ TestErr:
         End If
     End Sub
     Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -558,7 +558,7 @@ TestErr:
         End If
     End Sub
     Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -566,7 +566,7 @@ TestErr:
         End If
     End Sub
     Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -574,7 +574,7 @@ TestErr:
         End If
     End Sub
     Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -583,7 +583,7 @@ TestErr:
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -591,7 +591,7 @@ TestErr:
         End If
     End Sub
     Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 

@@ -109,7 +109,7 @@ Partial Friend Class fouraxisoperate54
 			t.IsBackground = True
 			t.Start()
 		Next
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	''' <summary>
@@ -275,7 +275,7 @@ Partial Friend Class fouraxisoperate54
 	''' </summary>
 	Private Sub NextPanel(ByVal panel As Integer, ByVal card As Boolean)
 		Dim i As Integer
-		If DefInstance.IsInitializing = False Then Return
+		If DefInstance.IsLoaded = False Then Return
 		para_flag = 1
 		intChoiceAxisNo = PanelAxis(panel)
 		Select Case panel
@@ -325,7 +325,7 @@ Partial Friend Class fouraxisoperate54
 	''' back to the stored value, as the screen's other setting boxes do.
 	''' </summary>
 	Private Sub StoreSetting(ByVal box As System.Windows.Forms.TextBox, ByVal arr() As Double, ByVal scale As Double)
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If para_flag = 1 Then Exit Sub
 		Dim ax As Integer = PanelAxis(CInt(Microsoft.VisualBasic.Mid(box.Name, box.Name.IndexOfAny("1234".ToCharArray()) + 1, 1)))
 		If IsNumeric(box.Text) Then
@@ -341,7 +341,7 @@ Partial Friend Class fouraxisoperate54
 
 	Private Sub Maximum_Velocity_n_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_1.TextChanged, Maximum_Velocity_3.TextChanged, Maximum_Velocity_4.TextChanged
 		Call StoreSetting(eventSender, Single_axis_move_speed_max, 1)
-		If DefInstance.IsInitializing And para_flag = 0 Then Call ChartRange()
+		If DefInstance.IsLoaded And para_flag = 0 Then Call ChartRange()
 	End Sub
 
 	Private Sub T_Acceleration_n_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_1.TextChanged, T_Acceleration_3.TextChanged, T_Acceleration_4.TextChanged
@@ -377,13 +377,13 @@ Partial Friend Class fouraxisoperate54
 	End Sub
 
 	Private Sub Repeat_Mode_n_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged, Repeat_Mode_OFF_1.CheckedChanged, Repeat_Mode_ON_3.CheckedChanged, Repeat_Mode_OFF_3.CheckedChanged, Repeat_Mode_ON_4.CheckedChanged, Repeat_Mode_OFF_4.CheckedChanged
-		If DefInstance.IsInitializing = False Or Not eventSender.Checked Then Exit Sub
+		If DefInstance.IsLoaded = False Or Not eventSender.Checked Then Exit Sub
 		Dim name As String = eventSender.Name
 		Single_axis_move_repeat_mode(PanelAxis(CInt(Microsoft.VisualBasic.Right(name, 1)))) = IIf(name.StartsWith("Repeat_Mode_ON"), 1, 0)
 	End Sub
 
 	Private Sub Vel_Curve_n_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_3.CheckedChanged, Vel_S_Curve_3.CheckedChanged, Vel_T_Curve_4.CheckedChanged, Vel_S_Curve_4.CheckedChanged
-		If DefInstance.IsInitializing = False Or Not eventSender.Checked Then Exit Sub
+		If DefInstance.IsLoaded = False Or Not eventSender.Checked Then Exit Sub
 		Dim panel As Integer = CInt(Microsoft.VisualBasic.Right(eventSender.Name, 1))
 		Dim s As Boolean = eventSender.Name.StartsWith("Vel_S")
 		Single_axis_move_profile(PanelAxis(panel)) = IIf(s, 1, 0)
@@ -392,7 +392,7 @@ Partial Friend Class fouraxisoperate54
 	End Sub
 
 	Private Sub grp_SVON_logic_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged, grp_SVON_logic_A_1.CheckedChanged, grp_SVON_logic_B_0.CheckedChanged, grp_SVON_logic_B_1.CheckedChanged, grp_SVON_logic_C_0.CheckedChanged, grp_SVON_logic_C_1.CheckedChanged, grp_SVON_logic_D_0.CheckedChanged, grp_SVON_logic_D_1.CheckedChanged
-		If DefInstance.IsInitializing = False Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
+		If DefInstance.IsLoaded = False Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
 		Dim name As String = eventSender.Name
 		Dim ax As Integer = PanelAxis("ABCD".IndexOf(name.Chars(15)) + 1)
 		SVON_logic(ax) = CInt(Microsoft.VisualBasic.Right(name, 1))
@@ -405,7 +405,7 @@ Partial Friend Class fouraxisoperate54
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		On Error GoTo merror
-		If Not DefInstance.IsInitializing Or timer1go Then Exit Sub
+		If Not DefInstance.IsLoaded Or timer1go Then Exit Sub
 		timer1go = True
 		Dim Cpos, ioStatus, i, b, ax As Integer
 		Dim Speed As Double

@@ -7,11 +7,11 @@ Partial Friend Class fouraxisoperate54
 	Public WithEvents Maximum_Velocity_1 As System.Windows.Forms.TextBox
 
 	''' <summary>
-	''' Acts only while DefInstance.IsInitializing is True and para_flag is not 1; otherwise the
+	''' Acts only while DefInstance.IsLoaded is True and para_flag is not 1; otherwise the
 	''' typed text is not copied into the array.
 	''' </summary>
 	Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		On Error GoTo Here
 		' While para_flag is 1, text written into the box is left out of
 		' Single_axis_move_speed_min, so filling the box does not feed back into the array.
@@ -29,7 +29,7 @@ Here:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		On Error GoTo Here
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(Maximum_Velocity_2.Text) = True Then
@@ -60,7 +60,7 @@ Here:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		On Error GoTo Here
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(T_Acceleration_2.Text) = True Then
@@ -75,7 +75,7 @@ Here:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		On Error GoTo Here
 		If para_flag = 1 Then Exit Sub
 		If IsNumeric(T_Deceleration_2.Text) = True Then
@@ -90,7 +90,7 @@ Here:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' Both radio buttons raise CheckedChanged when the choice flips; only the newly checked
 		' one writes, so the unchecked one cannot overwrite the mode. OFF stores 0.
 		If sender.Checked Then
@@ -98,7 +98,7 @@ Here:
 		End If
 	End Sub
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		' ON stores 1; the paired OFF handler ignores its own uncheck event.
 		If sender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1

@@ -243,7 +243,7 @@ Partial Friend Class fouraxisoperate54
 	Dim Thread1_plus As Integer
 	Dim Thread2_plus As Integer
 	Dim Thread3_plus As Integer
-	Dim m_IsInitializing As Boolean
+	Dim m_IsLoaded As Boolean
 	Public Shared Property DefInstance() As fouraxisoperate54
 		Get
 			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
@@ -257,12 +257,12 @@ Partial Friend Class fouraxisoperate54
 			m_vb6FormDefInstance = Value
 		End Set
 	End Property
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	

@@ -364,9 +364,9 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-		' These handlers act only while DefInstance.IsInitializing is True. Otherwise the change
+		' These handlers act only while DefInstance.IsLoaded is True. Otherwise the change
 		' is ignored and nothing is sent to the card.
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			' Only the option that becomes checked sends a call. The one being unchecked fires
 			' too, but writes nothing, so each change reaches set_servo once.
 			If eventSender.Checked Then
@@ -379,7 +379,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo1) = 1
 				B_8158_set_servo(CShort(intChoiceAxisNo1), CShort(SVON_logic(intChoiceAxisNo1)))
@@ -388,7 +388,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo2) = 0
 				B_8158_set_servo(CShort(intChoiceAxisNo2), CShort(SVON_logic(intChoiceAxisNo2)))
@@ -397,7 +397,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo2) = 1
 				B_8158_set_servo(CShort(intChoiceAxisNo2), CShort(SVON_logic(intChoiceAxisNo2)))
@@ -406,7 +406,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				' The repeat mode is stored per card axis number, not per slot.
 				Single_axis_move_repeat_mode(intChoiceAxisNo1) = 0
@@ -415,7 +415,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
 			End If
@@ -423,7 +423,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub Start_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_3.TextChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			On Error GoTo ErrHandler
 			' While para_flag is 1, text changes are not stored. This lets code fill the box
 			' without writing the value back.
@@ -445,7 +445,7 @@ Partial Friend Class fouraxisoperate58
 	End Sub
 	
 	Private Sub Start_Velocity_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_4.TextChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			On Error GoTo ErrHandler
 			If para_flag = 1 Then Exit Sub
 			' This works the same as for Start_Velocity_3, but for the axis in intChoiceAxisNo4.

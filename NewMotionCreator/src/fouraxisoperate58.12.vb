@@ -7,9 +7,9 @@ Partial Friend Class fouraxisoperate58
 	
 	'軸速度(最大)
 	Private Sub Maximum_Velocity_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_3.TextChanged
-		' This handler returns at once unless DefInstance.IsInitializing is True, so the value is
+		' This handler returns at once unless DefInstance.IsLoaded is True, so the value is
 		' stored only while that flag is set.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' Any conversion error in this handler is reported through the message box below. This
 		' includes CDbl on non-numeric text in another axis's speed box during the chart
@@ -53,7 +53,7 @@ UserVel3:
 	Private Sub Maximum_Velocity_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_4.TextChanged
 		' Same flow as axis 3: store or restore the entry, then rescale the chart to the fastest
 		' axis.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo UserVel4
 		If para_flag = 1 Then Exit Sub
@@ -86,7 +86,7 @@ UserVel4:
 	Private Sub T_Acceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_3.TextChanged
 		' Acceleration time is stored exactly as typed, with no scaling and no range check. Zero
 		' and negative values are accepted.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Taccel3
 		If para_flag = 1 Then Exit Sub
@@ -104,7 +104,7 @@ Taccel3:
 	
 	
 	Private Sub T_Acceleration_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Taccel4
 		If para_flag = 1 Then Exit Sub
@@ -124,7 +124,7 @@ Taccel4:
 	Private Sub T_Deceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_3.TextChanged
 		' Deceleration time follows the same rules as acceleration time: stored as typed, restored
 		' on non-numeric text.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Tdecel3
 		If para_flag = 1 Then Exit Sub
@@ -141,7 +141,7 @@ Tdecel3:
 	End Sub
 	
 	Private Sub T_Deceleration_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Tdecel4
 		If para_flag = 1 Then Exit Sub
@@ -159,7 +159,7 @@ Tdecel4:
 	
 	'待ち時間
 	Private Sub Move_Delay_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_3.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Tmove_del3
 		If para_flag = 1 Then Exit Sub
@@ -180,7 +180,7 @@ Tmove_del3:
 	End Sub
 	
 	Private Sub Move_Delay_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Tmove_del4
 		If para_flag = 1 Then Exit Sub
@@ -199,7 +199,7 @@ Tmove_del4:
 	
 	'移動距離
 	Private Sub Distance3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance3.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Rel3
 		If para_flag = 1 Then Exit Sub
@@ -216,7 +216,7 @@ Rel3:
 	End Sub
 	
 	Private Sub Distance4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo Rel4
 		If para_flag = 1 Then Exit Sub
@@ -233,7 +233,7 @@ Rel4:
 	
 	'絶対位置
 	Private Sub Position3_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position3_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo PosAbs3
 		If para_flag = 1 Then Exit Sub
@@ -251,7 +251,7 @@ PosAbs3:
 	End Sub
 	
 	Private Sub Position4_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position4_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo PosAbs4
 		If para_flag = 1 Then Exit Sub
@@ -267,7 +267,7 @@ PosAbs4:
 	End Sub
 	
 	Private Sub Position3_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position3_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo PosInpo3
 		If para_flag = 1 Then Exit Sub
@@ -285,7 +285,7 @@ PosInpo3:
 	End Sub
 	
 	Private Sub Position4_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position4_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo PosInpo4
 		If para_flag = 1 Then Exit Sub
@@ -305,7 +305,7 @@ PosInpo4:
 	''' the stored value is kept when the profile changes.
 	''' </summary>
 	Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Acc_VS1
 		If para_flag = 1 Then Exit Sub
@@ -324,7 +324,7 @@ S_Acc_VS1:
 	End Sub
 	
 	Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Acc_VS2
 		If para_flag = 1 Then Exit Sub
@@ -342,7 +342,7 @@ S_Acc_VS2:
 	End Sub
 	
 	Private Sub S_Acceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_3.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Acc_VS3
 		If para_flag = 1 Then Exit Sub
@@ -360,7 +360,7 @@ S_Acc_VS3:
 	End Sub
 	
 	Private Sub S_Acceleration_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Acc_VS4
 		If para_flag = 1 Then Exit Sub
@@ -380,7 +380,7 @@ S_Acc_VS4:
 	''' S-curve deceleration value, with the same enable rule as the S-curve acceleration boxes.
 	''' </summary>
 	Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs1
 		If para_flag = 1 Then Exit Sub
@@ -398,7 +398,7 @@ S_Decel_Vs1:
 	End Sub
 	
 	Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs2
 		If para_flag = 1 Then Exit Sub
@@ -415,7 +415,7 @@ S_Decel_Vs2:
 	End Sub
 	
 	Private Sub S_Deceleration_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_3.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs3
 		If para_flag = 1 Then Exit Sub
@@ -432,7 +432,7 @@ S_Decel_Vs3:
 	End Sub
 	
 	Private Sub S_Deceleration_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		On Error GoTo S_Decel_Vs4
 		If para_flag = 1 Then Exit Sub
@@ -449,7 +449,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' CheckedChanged fires for the button that is cleared as well as for the one that is set.
 		' Only the checked button writes, so the mode changes once per switch.
@@ -460,7 +460,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo4) = 0
@@ -468,7 +468,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo3) = 1
@@ -476,7 +476,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo4) = 1
@@ -484,7 +484,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Vel_T_Curve_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			' Profile 0 is the T-curve choice.
@@ -502,7 +502,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Vel_T_Curve_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo4) = 0
@@ -518,7 +518,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Vel_S_Curve_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			' Profile 1 is the S-curve choice. The test below always enables the S-curve boxes.
@@ -535,7 +535,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub Vel_S_Curve_4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo4) = 1
@@ -551,7 +551,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub grp_SVON_logic_C_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_C_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		' sender is late-bound here, so reading Checked depends on Option Strict Off.
 		If sender.Checked Then
@@ -564,7 +564,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub grp_SVON_logic_D_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_D_0.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			' Group D drives axis 4. Logic level 0 is stored, then sent to the servo.
@@ -575,7 +575,7 @@ S_Decel_Vs4:
 	End Sub
 	
 	Private Sub grp_SVON_logic_C_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_C_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		
 		If sender.Checked Then
 			' Logic level 1 is stored for axis 3, then sent straight to the servo through

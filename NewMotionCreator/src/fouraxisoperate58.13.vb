@@ -13,7 +13,7 @@ Partial Friend Class fouraxisoperate58
 	Public WithEvents cmd_GO_DOWN_4 As System.Windows.Forms.Button
 	
 	Private Sub grp_SVON_logic_D_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_D_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then
 			' Only the checked state acts here: it records 1 for slot 4's axis and sends it to the
 			' card. Unchecking sends nothing.
@@ -24,7 +24,7 @@ Partial Friend Class fouraxisoperate58
 
 	Private Sub Next_Card_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_3.Click
 		Dim i As Integer
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' para_flag stays 1 while the shared selection is repurposed and DisplayData runs; it
 		' returns to 0 only if nothing before it throws.
 		para_flag = 1
@@ -54,7 +54,7 @@ Partial Friend Class fouraxisoperate58
 	
 	Private Sub Next_Card_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_4.Click
 		Dim i As Integer
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo4
 		intChoiceAxisNo = intChoiceAxisNo4
@@ -76,7 +76,7 @@ Partial Friend Class fouraxisoperate58
 	
 	Private Sub Next_Axis_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_3.Click
 		Dim i As Integer
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo3
 		intChoiceAxisNo = intChoiceAxisNo3
@@ -98,7 +98,7 @@ Partial Friend Class fouraxisoperate58
 	
 	Private Sub Next_Axis_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_4.Click
 		Dim i As Integer
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo4
 		intChoiceAxisNo = intChoiceAxisNo4

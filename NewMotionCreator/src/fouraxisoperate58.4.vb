@@ -40,12 +40,12 @@ Partial Friend Class fouraxisoperate58
 			m_vb6FormDefInstance = Value
 		End Set
 	End Property
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			IsInitializing = m_IsInitializing
+			IsLoaded = m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 
@@ -67,9 +67,9 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
 		Dim i As Integer
 
-		' IsInitializing becomes True only at the end of the Load handler, so this guard ignores
+		' IsLoaded becomes True only at the end of the Load handler, so this guard ignores
 		' clicks that arrive before loading has finished.
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -184,7 +184,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
 		Dim i As Integer
 
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -278,7 +278,7 @@ Partial Friend Class fouraxisoperate58
 
 		' This is set last, so the Next_Card and Next_Axis handlers only act on a fully loaded
 		' form.
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 
 	End Sub
 

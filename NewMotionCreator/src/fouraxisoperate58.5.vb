@@ -14,7 +14,7 @@ Partial Friend Class fouraxisoperate58
         On Error GoTo err_Timer1_Tick
         ' The reads below all go through PCI_8158, so nothing is done for any other card type.
         If ChoiceCardType <> "PCI-8158" Then Exit Sub
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         ' Skip the tick while bolInRWData is set, so the card is not polled during that work.
         If bolInRWData = True Then Exit Sub
         ' Guard against re-entry. The flag is set before any card call and must be cleared on
@@ -461,12 +461,12 @@ err_Timer1_Tick:
 
 
     ''' <summary>
-    ''' Stores an edited start velocity for slot 1. Input is ignored until IsInitializing is
+    ''' Stores an edited start velocity for slot 1. Input is ignored until IsLoaded is
     ''' nonzero and while para_flag is 1.
     ''' </summary>
     Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
         ' This test runs before On Error is set, so it can never reach the message box.
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_Start_Velocity1
         If (para_flag = 1) Then Exit Sub
         ' IsNumeric is False for an empty box, so clearing the field restores the stored value
@@ -490,7 +490,7 @@ err_Start_Velocity1:
     ''' maximum velocity of the four slots.
     ''' </summary>
     Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_Maximum_Velocity1
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Maximum_Velocity_1.Text) Then
@@ -523,7 +523,7 @@ err_Maximum_Velocity1:
     ''' Only applies the same guards as the other handlers. Nothing is stored here.
     ''' </summary>
     Private Sub Distance21_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_Distance_1
         If (para_flag = 1) Then Exit Sub
 
@@ -537,7 +537,7 @@ err_Distance_1:
     ''' time, and other text reverts to the stored value.
     ''' </summary>
     Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_T_Deceleration1
         If (para_flag = 1) Then Exit Sub
         If IsNumeric(T_Deceleration_1.Text) Then
@@ -555,7 +555,7 @@ err_T_Deceleration1:
     ''' value.
     ''' </summary>
     Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_T_Acceleration1
         If (para_flag = 1) Then Exit Sub
         If IsNumeric(T_Acceleration_1.Text) Then

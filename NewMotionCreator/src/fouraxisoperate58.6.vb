@@ -11,9 +11,9 @@ Partial Friend Class fouraxisoperate58
     Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 
 
-        ' Every edit handler below returns at once unless DefInstance.IsInitializing is True, so
+        ' Every edit handler below returns at once unless DefInstance.IsLoaded is True, so
         ' edits count only while that flag holds.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
         ' While para_flag is 1, text changes are not stored in the per-axis arrays.
@@ -39,7 +39,7 @@ MsgBoxErr:
     ''' four axes.
     ''' </summary>
     Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
         If para_flag = 1 Then Exit Sub
@@ -81,7 +81,7 @@ MsgBoxErr:
 
     End Sub
     Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
         If para_flag = 1 Then Exit Sub
@@ -98,7 +98,7 @@ MsgBoxErr:
 
     End Sub
 	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		On Error GoTo MsgBoxErr
 
 		If para_flag = 1 Then Exit Sub
@@ -119,11 +119,11 @@ MsgBoxErr:
 	''' writes the repeat mode: 0 from this button, 1 from the ON button.
 	''' </summary>
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If CBool(sender.Checked) = True Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 0
 	End Sub
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If CBool(sender.Checked) = True Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1
 	End Sub
     '-----------------------------------------------------------------------------------------------

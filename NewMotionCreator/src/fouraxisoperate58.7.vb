@@ -222,14 +222,14 @@ Partial Friend Class fouraxisoperate58
 		' Both flags are cleared before Close so handlers fired during closing take their early
 		' exit.
 		bolfouraxisoperate58a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Close()
 	End Sub
 	
 	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-		' Handlers do nothing unless DefInstance.IsInitializing is True. Close_Renamed_Click sets
+		' Handlers do nothing unless DefInstance.IsLoaded is True. Close_Renamed_Click sets
 		' it to False, so events raised while the form closes are ignored.
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		' If CDbl fails, for example on a number too large for Double, the stored value is left
@@ -255,7 +255,7 @@ L0:
 	End Sub
 	
 	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		On Error GoTo L0
@@ -302,7 +302,7 @@ L0:
 	End Sub
 	
 	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		On Error GoTo L0
@@ -318,7 +318,7 @@ L0:
 	End Sub
 	
 	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		On Error GoTo L0
@@ -334,7 +334,7 @@ L0:
 	End Sub
 	
 	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		' CheckedChanged fires on both the button being checked and the one being unchecked.
@@ -355,7 +355,7 @@ L0:
 	End Sub
 	
 	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If eventSender.Checked Then
@@ -371,7 +371,7 @@ L0:
 	End Sub
 	
 	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If eventSender.Checked Then
@@ -389,7 +389,7 @@ L0:
 	End Sub
 	
 	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If eventSender.Checked Then
@@ -408,7 +408,7 @@ L0:
 	End Sub
 	
 	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -438,7 +438,7 @@ L0:
 	End Sub
 	
 	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -470,7 +470,7 @@ L0:
 		' 4, so Button = 2 below means the right button. The same test is repeated in every
 		' MouseDown handler in this form.
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -480,7 +480,7 @@ L0:
 	
 	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -490,7 +490,7 @@ L0:
 	
 	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -500,7 +500,7 @@ L0:
 	
 	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -510,7 +510,7 @@ L0:
 	
 	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -520,7 +520,7 @@ L0:
 	
 	Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -530,7 +530,7 @@ L0:
 	
 	Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -540,7 +540,7 @@ L0:
 	
 	Private Sub Distance1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -550,7 +550,7 @@ L0:
 	
 	Private Sub Next_Card_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -560,7 +560,7 @@ L0:
 	
 	Private Sub Next_Axis_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -570,7 +570,7 @@ L0:
 	
 	Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -580,7 +580,7 @@ L0:
 	
 	Private Sub Repeat_Mode_ON_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -590,7 +590,7 @@ L0:
 	
 	Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -600,7 +600,7 @@ L0:
 	
 	Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -610,7 +610,7 @@ L0:
 	
 	Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -620,7 +620,7 @@ L0:
 	
 	Private Sub Maximum_Velocity_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -630,7 +630,7 @@ L0:
 	
 	Private Sub Move_Delay_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then
@@ -640,7 +640,7 @@ L0:
 	
 	Private Sub T_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
 		Dim Button As Short = eventArgs.Button \ &H100000
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 		If Button = 2 Then

@@ -47,9 +47,9 @@ Partial Friend Class fouraxisoperate58
 		' test for 2 below reacts to the right button alone.
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		' These handlers act only while DefInstance.IsInitializing is True. The close handler
+		' These handlers act only while DefInstance.IsLoaded is True. The close handler
 		' clears it last, so any event that arrives after closing does nothing.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("T_Deceleration_2")
 		End If
@@ -58,7 +58,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub S_Acceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("S_Acceleration_2")
 		End If
@@ -67,7 +67,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub S_Deceleration_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("S_Deceleration_2")
 		End If
@@ -76,7 +76,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Distance2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Distance2")
 		End If
@@ -85,7 +85,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Next_Card_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Next_Card_2")
 		End If
@@ -94,7 +94,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Next_Axis_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Next_Axis_2")
 		End If
@@ -103,7 +103,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Repeat_Mode_OFF_2")
 		End If
@@ -112,7 +112,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Repeat_Mode_ON_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Repeat_Mode_ON_2")
 		End If
@@ -121,7 +121,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Vel_T_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Vel_T_Curve_2")
 		End If
@@ -130,7 +130,7 @@ Partial Friend Class fouraxisoperate58
 	Private Sub Vel_S_Curve_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
 		Dim Button As Integer = eventArgs.Button \ &H100000
 
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If Button = 2 Then
 			frmhelp_txt("Vel_S_Curve_2")
 		End If
@@ -226,7 +226,7 @@ Partial Friend Class fouraxisoperate58
     ''' message, whatever the real cause.
     ''' </summary>
     Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo labError
         ' While para_flag is 1, typed text is not stored. This lets code fill the boxes without
         ' writing back into the arrays.
@@ -248,7 +248,7 @@ labError:
     End Sub
 
     Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo labError
 
         ' Same rule as Position1_1: while para_flag is 1, typed text is not stored.
@@ -273,7 +273,7 @@ labError:
     ''' intChoiceAxisNo1. If both panels pick the same axis, they edit the same array entries.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo labError
 
         If para_flag = 1 Then Exit Sub
@@ -291,7 +291,7 @@ labError:
     End Sub
 
     Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo labError
 
 
@@ -315,7 +315,7 @@ labError:
         ' Same button decoding as above: 2 means the right button.
         Dim Button As Integer = eventArgs.Button \ &H100000
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If Button = 2 Then
             frmhelp_txt("Position1_1")
         End If
@@ -324,7 +324,7 @@ labError:
     Private Sub Position1_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
         Dim Button As Integer = eventArgs.Button \ &H100000
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If Button = 2 Then
             frmhelp_txt("Position1_2")
         End If
@@ -333,7 +333,7 @@ labError:
     Private Sub Position2_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
         Dim Button As Integer = eventArgs.Button \ &H100000
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If Button = 2 Then
             frmhelp_txt("Position2_1")
         End If
@@ -342,7 +342,7 @@ labError:
     Private Sub Position2_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
         Dim Button As Integer = eventArgs.Button \ &H100000
 
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If Button = 2 Then
             frmhelp_txt("Position2_2")
         End If
@@ -369,6 +369,6 @@ labError:
 		bolfouraxisoperate58a = False
 		' Clearing this last makes every MouseDown and TextChanged handler on this form return at
 		' once from now on.
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 	End Sub
 End Class

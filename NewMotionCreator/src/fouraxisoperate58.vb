@@ -218,7 +218,7 @@ Friend Partial Class fouraxisoperate58
     ''' </summary>
     Public ToolTip1 As System.Windows.Forms.ToolTip
 
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
 
     ''' <summary>
     ''' All per-axis arrays from here on are declared without bounds, so each one is Nothing until
@@ -339,7 +339,7 @@ Friend Partial Class fouraxisoperate58
     Private Shared m_vb6FormDefInstance As fouraxisoperate58
     ''' <summary>
     ''' This is Shared like the field above, so it is one flag for all instances, separate from the
-    ''' per-instance m_IsInitializing.
+    ''' per-instance m_IsLoaded.
     ''' </summary>
     Private Shared m_InitializingDefInstance As Boolean
 End Class

@@ -381,9 +381,9 @@ Partial Friend Class fouraxisoperate64
 	''' Servo-on logic 0 for slot 1's axis.
 	''' </summary>
 	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-		' The handler proceeds only while DefInstance.IsInitializing is True. Otherwise the event
+		' The handler proceeds only while DefInstance.IsLoaded is True. Otherwise the event
 		' is ignored.
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		' CheckedChanged fires for both the button being cleared and the one being set. Only the
 		' newly checked one writes. Checked is resolved late-bound under Option Strict Off.
@@ -397,7 +397,7 @@ Partial Friend Class fouraxisoperate64
 	''' Servo-on logic 1 for slot 1's axis. The same rules apply as for the 0 button.
 	''' </summary>
 	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
 		If eventSender.Checked Then
             SVON_logic(intChoiceAxisNo1) = 1
@@ -412,7 +412,7 @@ Partial Friend Class fouraxisoperate64
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
         Dim i As Integer
 		
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		
         ' Blocks the Start_Velocity handlers while DisplayData rewrites the text boxes, so
         ' refreshed values are not stored back as operator input.
@@ -447,7 +447,7 @@ Partial Friend Class fouraxisoperate64
     Private Sub Next_Card_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_3.Click
         Dim i As Integer
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo3
@@ -475,7 +475,7 @@ Partial Friend Class fouraxisoperate64
     Private Sub Next_Card_4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_4.Click
         Dim i As Integer
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo4
@@ -501,7 +501,7 @@ Partial Friend Class fouraxisoperate64
     ''' </summary>
     Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_2.TextChanged
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Text that CDbl cannot convert jumps to the message and leaves the stored value
         ' unchanged. CDbl parses with the current culture.
         On Error GoTo error_proc
@@ -522,7 +522,7 @@ error_proc:
 	''' Same as Start_Velocity_2, for slot 3's axis.
 	''' </summary>
 	Private Sub Start_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_3.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error_proc
 
         If para_flag = 1 Then Exit Sub
@@ -538,7 +538,7 @@ error_proc:
 	''' Same as Start_Velocity_2, for slot 4's axis.
 	''' </summary>
 	Private Sub Start_Velocity_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_4.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo error_proc
 
         If para_flag = 1 Then Exit Sub

@@ -5,11 +5,11 @@ Partial Friend Class fouraxisoperate64
 	
 	''' <summary>
 	''' Stores axis 2's maximum speed, then rescales the speed chart to the largest of the four
-	''' maximum speed boxes. The handler acts only while DefInstance.IsInitializing is True and
+	''' maximum speed boxes. The handler acts only while DefInstance.IsLoaded is True and
 	''' para_flag is not 1. Otherwise the text is neither stored nor charted.
 	''' </summary>
 	Private Sub Maximum_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		Dim val1 As Double
 		
 		' CDbl raises on text that is not a number, and control jumps to the message below. The
@@ -54,7 +54,7 @@ control_value_Renamed:
 	''' boxes, so changing this box can move the chart to another axis's value.
 	''' </summary>
 	Private Sub Maximum_Velocity_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		Dim val1 As Double
 		
 		On Error GoTo control_value_Renamed
@@ -90,7 +90,7 @@ control_value_Renamed:
 	''' other three.
 	''' </summary>
 	Private Sub Maximum_Velocity_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		Dim val1 As Double
 		
 		On Error GoTo control_value_Renamed
@@ -126,7 +126,7 @@ control_value_Renamed:
 	''' delays.
 	''' </summary>
 	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -140,7 +140,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub T_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -154,7 +154,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub T_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -171,7 +171,7 @@ control_value_Renamed:
 	''' Deceleration times are stored unscaled, as the acceleration times are.
 	''' </summary>
 	Private Sub T_Deceleration_2_TextChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -185,7 +185,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub T_Deceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -199,7 +199,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub T_Deceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -217,7 +217,7 @@ control_value_Renamed:
 	''' in place.
 	''' </summary>
 	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 
@@ -233,7 +233,7 @@ control_value_Renamed:
 	End Sub
 
 	Private Sub Move_Delay_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 
@@ -248,7 +248,7 @@ control_value_Renamed:
 	End Sub
 
 	Private Sub Move_Delay_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 
@@ -266,7 +266,7 @@ control_value_Renamed:
 	''' Stores axis 2's relative distance as entered. Non-numeric text keeps the previous distance.
 	''' </summary>
 	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -280,7 +280,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Distance3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -294,7 +294,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Distance4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -313,7 +313,7 @@ control_value_Renamed:
 	''' Position3_1 writes axis 3's first position.
 	''' </summary>
 	Private Sub Position3_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position3_1.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -327,7 +327,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Position4_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position4_1.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -341,7 +341,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_1.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -358,7 +358,7 @@ control_value_Renamed:
 	''' The second position for axis 1 goes to Single_axis_move_position_abs2.
 	''' </summary>
 	Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -372,7 +372,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -386,7 +386,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Position3_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position3_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -400,7 +400,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Position4_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position4_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -418,7 +418,7 @@ control_value_Renamed:
 	''' raised while the box is disabled, so the value is stored whenever the guards allow it.
 	''' </summary>
 	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -432,7 +432,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -446,7 +446,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub S_Acceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -460,7 +460,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub S_Acceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -477,7 +477,7 @@ control_value_Renamed:
 	''' Stores axis 1's S-curve deceleration value under the same guards as the acceleration box.
 	''' </summary>
 	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -491,7 +491,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -505,7 +505,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub S_Deceleration_3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_3.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -519,7 +519,7 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub S_Deceleration_4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_4.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		On Error GoTo control_value_Renamed
 		If para_flag = 1 Then Exit Sub
 		
@@ -537,7 +537,7 @@ control_value_Renamed:
 	''' checked writes, so the one being cleared cannot overwrite the mode.
 	''' </summary>
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			' Repeat mode 0 is off, and 1 is on.
 			Single_axis_move_repeat_mode(intChoiceAxisNo2) = 0
@@ -545,21 +545,21 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo3) = 0
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_OFF_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo4) = 0
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			' Checking the on button stores 1 for axis 2.
 			Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1
@@ -567,14 +567,14 @@ control_value_Renamed:
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo3) = 1
 		End If
 	End Sub
 	
 	Private Sub Repeat_Mode_ON_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_repeat_mode(intChoiceAxisNo4) = 1
 		End If
@@ -585,7 +585,7 @@ control_value_Renamed:
 	''' already in those boxes and in the S-curve arrays are not cleared.
 	''' </summary>
 	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 0
 			' The first branch is always taken here because the profile was just set to 0. The
@@ -604,7 +604,7 @@ control_value_Renamed:
 	''' Axis 3 T-curve: stores profile 0 and disables the axis 3 S-curve boxes.
 	''' </summary>
 	Private Sub Vel_T_Curve_3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_3.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo3) = 0
 			If Single_axis_move_profile(intChoiceAxisNo3) = 0 Then
@@ -621,7 +621,7 @@ control_value_Renamed:
 	''' Axis 4 T-curve: stores profile 0 and disables the axis 4 S-curve boxes.
 	''' </summary>
 	Private Sub Vel_T_Curve_4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_4.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo4) = 0
 			If Single_axis_move_profile(intChoiceAxisNo4) = 0 Then
@@ -639,7 +639,7 @@ control_value_Renamed:
 	''' deceleration boxes. Their earlier values become editable again unchanged.
 	''' </summary>
 	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 1
 			' With the profile just set to 1, only the Else branch runs.

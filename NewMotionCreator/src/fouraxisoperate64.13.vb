@@ -8,7 +8,7 @@ Partial Friend Class fouraxisoperate64
 #End Region
 
     Private Sub Vel_S_Curve_3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_3.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				' Profile 1 marks the S-curve for the axis held by window 3. Clearing the box does
 				' nothing here, so the stored profile stays as it was.
@@ -25,7 +25,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub Vel_S_Curve_4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_4.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				Single_axis_move_profile(intChoiceAxisNo4) = 1
 				If Single_axis_move_profile(intChoiceAxisNo4) = 0 Then
@@ -40,7 +40,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				' Servo-on logic 0 for the axis held by window 2. It goes to the card at once, not
 				' on save.
@@ -51,7 +51,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub grp_SVON_logic_C_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_C_0.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				SVON_logic(intChoiceAxisNo3) = 0
 				PCI_8164.B_8164_set_servo(intChoiceAxisNo3, SVON_logic(intChoiceAxisNo3))
@@ -60,7 +60,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub grp_SVON_logic_D_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_D_0.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				SVON_logic(intChoiceAxisNo4) = 0
 				PCI_8164.B_8164_set_servo(intChoiceAxisNo4, SVON_logic(intChoiceAxisNo4))
@@ -69,7 +69,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				' Servo-on logic 1 for the axis held by window 2. Like the 0 case, it is written
 				' to the card straight away.
@@ -80,7 +80,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub grp_SVON_logic_C_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_C_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				SVON_logic(intChoiceAxisNo3) = 1
 				PCI_8164.B_8164_set_servo(intChoiceAxisNo3, SVON_logic(intChoiceAxisNo3))
@@ -89,7 +89,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub grp_SVON_logic_D_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_D_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If sender.Checked Then
 				SVON_logic(intChoiceAxisNo4) = 1
 				PCI_8164.B_8164_set_servo(intChoiceAxisNo4, SVON_logic(intChoiceAxisNo4))
@@ -214,9 +214,9 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub Next_Axis_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Next_Axis_1.Click
-        ' All four Next_Axis handlers act only while DefInstance.IsInitializing is True. At other
+        ' All four Next_Axis handlers act only while DefInstance.IsLoaded is True. At other
         ' times the click changes nothing.
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             Dim i As Integer
             i = 0
             para_flag = 1
@@ -247,7 +247,7 @@ Partial Friend Class fouraxisoperate64
     End Sub
 
     Private Sub Next_Axis_2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Next_Axis_2.Click
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			Dim i As Integer
 			i = 0
 			para_flag = 1
@@ -271,7 +271,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub Next_Axis_3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Next_Axis_3.Click
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			Dim i As Integer
 			para_flag = 1
             intChoiceCardNo = intChoiceCardNo3
@@ -294,7 +294,7 @@ Partial Friend Class fouraxisoperate64
 	End Sub
 
     Private Sub Next_Axis_4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Next_Axis_4.Click
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			Dim i As Integer
 			para_flag = 1
             intChoiceCardNo = intChoiceCardNo4

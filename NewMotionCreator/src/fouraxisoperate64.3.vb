@@ -38,12 +38,12 @@ Partial Friend Class fouraxisoperate64
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 #End Region
@@ -197,7 +197,7 @@ Partial Friend Class fouraxisoperate64
         Thread_2.Start()
         Thread_3.Start()
         ' This sets the flag on the shared default instance, which is not necessarily Me.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
 End Class

@@ -18,8 +18,8 @@ Partial Friend Class fouraxisoperate64
         ' other card the timer does nothing.
         If ChoiceCardType = "PCI-8164" Then
             ' This handler, like every handler in this form, returns at once unless
-            ' DefInstance.IsInitializing is True.
-            If Not DefInstance.IsInitializing Then
+            ' DefInstance.IsLoaded is True.
+            If Not DefInstance.IsLoaded Then
                 Exit Sub
             End If
 
@@ -200,7 +200,7 @@ Errsub:
         grp_SVON_logic_A_1.Checked = (SVON_logic(intChoiceAxisNo1) <> 0)
         grp_SVON_logic_A_0.Checked = (SVON_logic(intChoiceAxisNo1) = 0)
         ' Setting Text raises the TextChanged handlers, which store the parsed text back into the
-        ' arrays unless para_flag is 1 or the IsInitializing guard returns.
+        ' arrays unless para_flag is 1 or the IsLoaded guard returns.
         Distance1.Text = Str(Single_axis_move_position_rel(intChoiceAxisNo1))
         Position1_1.Text = Str(Single_axis_move_position_abs1(intChoiceAxisNo1))
         Position1_2.Text = Str(Single_axis_move_position_abs2(intChoiceAxisNo1))
@@ -323,7 +323,7 @@ Errsub:
 
     'Input Start Velocity of Axis 1
     Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 
@@ -342,7 +342,7 @@ Errsub:
 
     'Input Maximum Velocity of Axis 1
     Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 
@@ -375,7 +375,7 @@ Errsub:
 
 
     Private Sub Distance21_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 
@@ -390,7 +390,7 @@ Errsub:
 
     'Input T-Curve Deceleration Time of Axis 1
     Private Sub T_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 
@@ -405,7 +405,7 @@ Errsub:
 
     'Input T-Curve Acceleration Time of Axis 1
     Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 
@@ -420,7 +420,7 @@ Errsub:
 
     'Select Repeat Mode OFF of Axis 1
     Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         ' Only the button that becomes checked writes the mode. The button being unchecked leaves
@@ -432,7 +432,7 @@ Errsub:
 
     'Select Repeat Mode ON of Axis 1
     Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         ' Repeat ON always stores 1, whatever nonzero value was loaded before.
@@ -443,7 +443,7 @@ Errsub:
 
     'Input T-Curve Deceleration Time of Axis 2
     Private Sub T_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
 

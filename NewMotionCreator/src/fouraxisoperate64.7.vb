@@ -266,17 +266,17 @@ Partial Friend Class fouraxisoperate64
     End Sub
 
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
-        ' Clearing IsInitializing before Close makes every change and mouse handler below return
+        ' Clearing IsLoaded before Close makes every change and mouse handler below return
         ' at once, so nothing writes into the arrays while the form is torn down.
         bolfouraxisoperate64a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Close()
     End Sub
 
 
     Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
-        ' All handlers on this form act only while IsInitializing is True.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        ' All handlers on this form act only while IsLoaded is True.
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' CDbl raises an error on empty or non-numeric text. The handler then jumps to ChkErr, and
         ' the stored distance keeps its previous value.
         On Error GoTo ChkErr
@@ -324,7 +324,7 @@ ChkErr:
 
 
     Private Sub Move_Delay_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo ChkErr
         If para_flag = 1 Then Exit Sub
         ' The stored delay is 1000 times the typed value. For example, typing 1.5 stores 1500, and
@@ -336,7 +336,7 @@ ChkErr:
         Exit Sub
     End Sub
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' CheckedChanged fires both on the control being cleared and on the one being set. Only
         ' the control that became checked writes the profile.
         If sender.Checked Then
@@ -354,7 +354,7 @@ ChkErr:
         End If
     End Sub
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             ' Profile 1 is the S-curve, which re-enables the S-curve acceleration and deceleration
             ' fields.
@@ -427,7 +427,7 @@ ChkErr:
 
 
     Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         para_flag = 1
         ' NextChoiceCardNo works on the shared intChoiceCardNo and intChoiceAxisNo. Panel 1's
         ' selection is copied in here, and the result is copied back after the search.
@@ -477,127 +477,127 @@ ChkErr:
         End If
     End Sub
     Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' A right-click opens help keyed by the control's name. The string passed must match the
         ' help entry's key, so renaming a control does not rename its help.
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Start_Velocity_1")
     End Sub
 
     Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Maximum_Velocity_1")
     End Sub
 
     Private Sub Move_Delay_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Move_Delay_1")
     End Sub
 
     Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Acceleration_1")
     End Sub
 
     Private Sub T_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Deceleration_1")
     End Sub
 
     Private Sub S_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Acceleration_1")
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Deceleration_1")
     End Sub
     Private Sub Distance1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Distance1")
     End Sub
 
     Private Sub Next_Card_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Card_1")
     End Sub
     '***************************************************************************
     Private Sub Next_Axis_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Axis_1")
     End Sub
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_OFF_1")
     End Sub
 
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_ON_1")
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Vel_T_Curve_1")
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Vel_S_Curve_1")
     End Sub
 
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Start_Velocity_2")
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Maximum_Velocity_2")
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Move_Delay_2")
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Acceleration_2")
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("T_Deceleration_2")
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Acceleration_2")
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("S_Deceleration_2")
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Distance2")
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Card_2")
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Next_Axis_2")
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_OFF_2")
     End Sub
 

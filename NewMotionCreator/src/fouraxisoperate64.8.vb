@@ -16,23 +16,23 @@ Partial Friend Class fouraxisoperate64
 	Public WithEvents Move_Delay_2 As System.Windows.Forms.TextBox
 	
 	Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-		' The handler acts only while DefInstance.IsInitializing is True; the Closed handler sets
+		' The handler acts only while DefInstance.IsLoaded is True; the Closed handler sets
 		' it False.
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Repeat_Mode_ON_2")
 		End If
 	End Sub
 	
 	Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Vel_T_Curve_2")
 		End If
 	End Sub
 	
 	Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Vel_S_Curve_2")
 		End If
@@ -133,7 +133,7 @@ Partial Friend Class fouraxisoperate64
 	''' para_flag is 1 the text changes but nothing is stored.
 	''' </summary>
 	Private Sub Position1_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		' Text that CDbl cannot convert, including an empty box, jumps to the message below and
 		' leaves the stored position as it was.
 		On Error GoTo errorhandler
@@ -145,28 +145,28 @@ errorhandler:
 	End Sub
 	
 	Private Sub Position1_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position1_1")
 		End If
 	End Sub
 	
 	Private Sub Position1_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position1_2")
 		End If
 	End Sub
 	
 	Private Sub Position2_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position2_1")
 		End If
 	End Sub
 	
 	Private Sub Position2_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-		If Not DefInstance.IsInitializing Then Return
+		If Not DefInstance.IsLoaded Then Return
 		If e.Button = Windows.Forms.MouseButtons.Right Then
 			frmhelp_txt("Position2_2")
 		End If
@@ -189,9 +189,9 @@ errorhandler:
 		
 		bolfouraxisoperate64a = False
 		
-		' Clearing this flag makes every handler guarded by DefInstance.IsInitializing return at
+		' Clearing this flag makes every handler guarded by DefInstance.IsLoaded return at
 		' once from now on, so help and position edits do nothing after close.
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		
 	End Sub
 End Class

@@ -286,6 +286,6 @@ Partial Friend Class fouraxisoperate64
     ''' Unlike the Shared initializing flag, this one belongs to each form instance and starts
     ''' False.
     ''' </summary>
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
 
 End Class

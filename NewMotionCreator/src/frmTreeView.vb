@@ -42,17 +42,17 @@ Public Class frmTreeView
 
 #Region " Class Code "
 
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
     ''' <summary>
     ''' Once True, AfterSelect acts on selections. Load sets it at its end, and nothing here sets it
     ''' back to False.
     ''' </summary>
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     ''' <summary>
@@ -349,7 +349,7 @@ Public Class frmTreeView
 
         ' Set last, so the selection left by the final MakeItem call opens nothing. Sub-windows
         ' open only on later selections.
-        IsInitializing = True
+        IsLoaded = True
 
     End Sub
     ''' <summary>
@@ -475,10 +475,10 @@ Public Class frmTreeView
         Dim szFullPath, arySplit() As String
         Dim i As Integer
 
-        ' IsInitializing becomes True only as the last step of Load. Until then every SelectedNode
+        ' IsLoaded becomes True only as the last step of Load. Until then every SelectedNode
         ' assignment made while building the tree raises AfterSelect and returns here, so no
         ' windows open and no choice globals change during construction.
-        If Not IsInitializing Then
+        If Not IsLoaded Then
             Exit Sub
         End If
 

@@ -166,16 +166,16 @@ Partial Friend Class twoaxisoperate02
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		' Both flags are cleared before Close. Events raised while the form closes then exit at
-		' their IsInitializing check.
+		' their IsLoaded check.
 		boltwoaxisoperate02a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Me.Close()
 	End Sub
 	
 	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-		' These handlers act only while DefInstance.IsInitializing is True. Close_Renamed_Click
+		' These handlers act only while DefInstance.IsLoaded is True. Close_Renamed_Click
 		' clears it, so later events are ignored.
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		' A runtime error, such as CDbl overflowing, shows the message. It leaves the stored value
@@ -202,7 +202,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -252,7 +252,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -272,7 +272,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -292,7 +292,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -312,7 +312,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -332,7 +332,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -353,7 +353,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo Err_Renamed
@@ -373,7 +373,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		' CheckedChanged fires for both the button being checked and the one being unchecked. Only
@@ -394,7 +394,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If CBool(eventSender.Checked) Then
@@ -411,7 +411,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If CBool(eventSender.Checked) Then
@@ -429,7 +429,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If CBool(eventSender.Checked) Then
@@ -477,7 +477,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		para_flag = 1
@@ -498,7 +498,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		para_flag = 1
@@ -517,7 +517,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		' Only a right click opens help, keyed by the control's name. Left clicks are passed over.
@@ -527,7 +527,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -536,7 +536,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -545,7 +545,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -554,7 +554,7 @@ Err_Renamed:
 	End Sub
 	
 	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then

@@ -82,21 +82,21 @@ Partial Friend Class twoaxisoperate02
     ''' Case there exactly, or the help window keeps its previous text.
     ''' </summary>
     Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_1")
         End If
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_1")
         End If
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance1")
         End If
@@ -104,140 +104,140 @@ Partial Friend Class twoaxisoperate02
 
 
     Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card_1")
         End If
     End Sub
 
     Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis_1")
         End If
     End Sub
 
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_1")
         End If
     End Sub
 
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_1")
         End If
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_1")
         End If
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_1")
         End If
     End Sub
 
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity_2")
         End If
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_2")
         End If
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_2")
         End If
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_2")
         End If
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Deceleration_2")
         End If
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_2")
         End If
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_2")
         End If
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance2")
         End If
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card_2")
         End If
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis_2")
         End If
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_2")
         End If
     End Sub
 
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_2")
         End If
     End Sub
 
     Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_2")
         End If
     End Sub
 
     Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_2")
         End If
@@ -415,7 +415,7 @@ Partial Friend Class twoaxisoperate02
     ''' message. An empty field fails IsNumeric, so clearing it puts the old value back.
     ''' </summary>
     Private Sub Position1_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' A runtime error while storing the value, such as a failed CDbl, goes to the same message
         ' as non-numeric text.
         On Error GoTo err_Renamed
@@ -440,7 +440,7 @@ err_Renamed:
     ''' the first chosen axis.
     ''' </summary>
     Private Sub Position1_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo err_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Position1_2.Text) = True Then
@@ -460,7 +460,7 @@ err_Renamed:
     ''' the axis chosen as the second axis.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo err_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Position2_1.Text) = True Then
@@ -480,7 +480,7 @@ err_Renamed:
     ''' the second chosen axis.
     ''' </summary>
     Private Sub Position2_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo err_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Position2_2.Text) = True Then
@@ -495,28 +495,28 @@ err_Renamed:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1_1")
         End If
     End Sub
 
     Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1_2")
         End If
     End Sub
 
     Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position2_1")
         End If
     End Sub
 
     Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position2_2")
         End If
@@ -534,10 +534,10 @@ err_Renamed:
         Call HSL_Motion.B_8102_sd_stop(CShort(intChoiceAxisNo2), Single_axis_move_time_dec(intChoiceAxisNo2))
         Thread_0.Abort()
         Thread_1.Abort()
-        ' Clearing IsInitializing makes every handler guarded by DefInstance.IsInitializing do
+        ' Clearing IsLoaded makes every handler guarded by DefInstance.IsLoaded do
         ' nothing after the form closes.
         boltwoaxisoperate02a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
 End Class

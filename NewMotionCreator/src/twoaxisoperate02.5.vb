@@ -27,7 +27,7 @@ Partial Friend Class twoaxisoperate02
         para_flag = 0
         Thread_0.Start()
         Thread_1.Start()
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     ' Starts one move of panel Index (0 = axis 1, 1 = axis 2); plus 1 is the up button, 0 the down button.
@@ -109,7 +109,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
         Frame6.Enabled = False
@@ -121,7 +121,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
         Frame6.Enabled = False
@@ -133,7 +133,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         in_move(0) = 0
         If B_8102_motion_done(intChoiceAxisNo1) = 14 Then
             B_8102_emg_stop(intChoiceAxisNo1)
@@ -152,7 +152,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Start_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Start_Velocity_1.Text) Then
             Single_axis_move_speed_min(intChoiceAxisNo1) = CDbl(Start_Velocity_1.Text)
@@ -162,7 +162,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Maximum_Velocity_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Maximum_Velocity_1.Text) Then
             Single_axis_move_speed_max(intChoiceAxisNo1) = CDbl(Maximum_Velocity_1.Text)
@@ -172,7 +172,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub T_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Acceleration_1.Text) Then
             Single_axis_move_time_acc(intChoiceAxisNo1) = CDbl(T_Acceleration_1.Text)
@@ -182,7 +182,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub T_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Deceleration_1.Text) Then
             Single_axis_move_time_dec(intChoiceAxisNo1) = CDbl(T_Deceleration_1.Text)
@@ -192,17 +192,17 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
     End Sub
 
     Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo1) = 0
     End Sub
 
     Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             SVON_logic(intChoiceAxisNo1) = 0
             B_8102_set_servo(intChoiceAxisNo1, SVON_logic(intChoiceAxisNo1))
@@ -210,7 +210,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             SVON_logic(intChoiceAxisNo1) = 1
             B_8102_set_servo(intChoiceAxisNo1, SVON_logic(intChoiceAxisNo1))
@@ -218,7 +218,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         B_8102_set_position(intChoiceAxisNo1, 0)
         B_8102_set_command(intChoiceAxisNo1, 0)
         B_8102_reset_error_counter(intChoiceAxisNo1)
@@ -226,7 +226,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
         Frame8.Enabled = False
@@ -238,7 +238,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
         Frame8.Enabled = False
@@ -250,7 +250,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         in_move(1) = 0
         If B_8102_motion_done(intChoiceAxisNo2) = 14 Then
             B_8102_emg_stop(intChoiceAxisNo2)
@@ -269,7 +269,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Start_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Start_Velocity_2.Text) Then
             Single_axis_move_speed_min(intChoiceAxisNo2) = CDbl(Start_Velocity_2.Text)
@@ -279,7 +279,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Maximum_Velocity_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Maximum_Velocity_2.Text) Then
             Single_axis_move_speed_max(intChoiceAxisNo2) = CDbl(Maximum_Velocity_2.Text)
@@ -289,7 +289,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Acceleration_2.Text) Then
             Single_axis_move_time_acc(intChoiceAxisNo2) = CDbl(T_Acceleration_2.Text)
@@ -299,7 +299,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Deceleration_2.Text) Then
             Single_axis_move_time_dec(intChoiceAxisNo2) = CDbl(T_Deceleration_2.Text)
@@ -309,17 +309,17 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 0
     End Sub
 
     Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             SVON_logic(intChoiceAxisNo2) = 0
             B_8102_set_servo(intChoiceAxisNo2, SVON_logic(intChoiceAxisNo2))
@@ -327,7 +327,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventSender.Checked Then
             SVON_logic(intChoiceAxisNo2) = 1
             B_8102_set_servo(intChoiceAxisNo2, SVON_logic(intChoiceAxisNo2))
@@ -335,7 +335,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         B_8102_set_position(intChoiceAxisNo2, 0)
         B_8102_set_command(intChoiceAxisNo2, 0)
         B_8102_reset_error_counter(intChoiceAxisNo2)
@@ -343,7 +343,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo2
         intChoiceAxisNo = intChoiceAxisNo2
@@ -358,7 +358,7 @@ Partial Friend Class twoaxisoperate02
     End Sub
 
     Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo2
         intChoiceAxisNo = intChoiceAxisNo2
@@ -379,7 +379,7 @@ Partial Friend Class twoaxisoperate02
         Dim ioStatus, Cpos, k As Integer
         Dim AxisVelocity As Double
         On Error GoTo merror
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If timer1go Or bolInRWData Then Exit Sub
         timer1go = True
         Call B_8102_get_io_status(intChoiceAxisNo1, ioStatus)
@@ -432,62 +432,62 @@ merror:
     End Sub
 
     Private Sub Command_Position_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("Command_Position_1")
     End Sub
 
     Private Sub Command_Position_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("Command_Position_2")
     End Sub
 
     Private Sub Show_Vel_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("Show_Vel_1")
     End Sub
 
     Private Sub Show_Vel_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("Show_Vel_2")
     End Sub
 
     Private Sub cmd_STOP_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("cmd_STOP_1")
     End Sub
 
     Private Sub cmd_STOP_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("cmd_STOP_2")
     End Sub
 
     Private Sub Button1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("Button1")
     End Sub
 
     Private Sub Button2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("Button2")
     End Sub
 
     Private Sub grp_SVON_logic_A_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_A_0")
     End Sub
 
     Private Sub grp_SVON_logic_A_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_A_1")
     End Sub
 
     Private Sub grp_SVON_logic_B_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_B_0")
     End Sub
 
     Private Sub grp_SVON_logic_B_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_B_1")
     End Sub
 

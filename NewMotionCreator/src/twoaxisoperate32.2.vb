@@ -78,7 +78,7 @@ Partial Friend Class twoaxisoperate32
     Dim switch4 As Boolean
     Public enc_ratio32() As Double
     Private enc_ratio_base As New System.Collections.Generic.Dictionary(Of Integer, Double)
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
     Dim timer1go As Boolean
     Dim velcityarray(1) As Double
     ' OLE colours (0x00BBGGRR) of VB6's vbRed, vbGreen and vbBlack, for ColorTranslator.FromOle.
@@ -119,17 +119,17 @@ Partial Friend Class twoaxisoperate32
         End Set
     End Property
 
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 
     Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' While an axis moves, its selection buttons, its parameter frame, both of its move
         ' buttons, Save and Close are disabled. Only the matching stop handler enables them again,
         ' so the dialog cannot be closed during a move.
@@ -146,7 +146,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' para_flag stays 1 only while the new axis is configured and shown, and is cleared
         ' afterwards.
         para_flag = 1
@@ -168,7 +168,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' in_move is indexed by side, not by axis. Slot 0 belongs to side 1 and slot 1 to side 2.
         in_move(0) = 0
         ' Repeat mode is cleared before the stop command is sent to the selected axis.
@@ -188,7 +188,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_1.Enabled = False
         Next_Axis_1.Enabled = False
         Frame6.Enabled = False
@@ -200,7 +200,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
         Frame8.Enabled = False
@@ -212,7 +212,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Slot 1 belongs to side 2, matching stratmove(1, ...).
         in_move(1) = 0
         ABSOLUTE_Move_Repeat_Mode(intChoiceAxisNo2) = 0
@@ -231,7 +231,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         Next_Card_2.Enabled = False
         Next_Axis_2.Enabled = False
         Frame8.Enabled = False
@@ -243,7 +243,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo2
         intChoiceAxisNo = intChoiceAxisNo2
@@ -366,10 +366,10 @@ Partial Friend Class twoaxisoperate32
         para_flag = 0
         Thread_0.Start()
         Thread_1.Start()
-        ' IsInitializing becomes True only here, after the hardware is configured and both threads
+        ' IsLoaded becomes True only here, after the hardware is configured and both threads
         ' have started. Every button handler exits while it is False, so no click can move or
         ' reconfigure an axis before loading finishes.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
     Private Sub ConfigurateData1()
         ' Every hardware setting is taken from the *_320 arrays at the index of the selected axis,

@@ -303,7 +303,7 @@ Partial Friend Class twoaxisoperate32
     ''' <summary>
     ''' Polls the card on each tick: I/O state for both axes, signed speed for the labels and chart,
     ''' command positions, and the end of non-repeat moves. It does nothing unless the card type is
-    ''' "PCI-8132", DefInstance.IsInitializing is True and bolInRWData is False.
+    ''' "PCI-8132", DefInstance.IsLoaded is True and bolInRWData is False.
     ''' </summary>
     Private Sub Timer1_Tick(eventSender As Object, eventArgs As EventArgs) Handles Timer1.Tick
         Dim DIO_DATA As Integer
@@ -317,7 +317,7 @@ Partial Friend Class twoaxisoperate32
         On Error GoTo timeerr
         If ChoiceCardType <> "PCI-8132" Then Exit Sub
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If bolInRWData Then Exit Sub
         ' Re-entry guard: a tick that arrives while another is still running leaves at once. Every
@@ -460,10 +460,10 @@ Partial Friend Class twoaxisoperate32
 
     ''' <summary>
     ''' Stores an edited start velocity for the first axis. It acts only while
-    ''' DefInstance.IsInitializing is True and para_flag is not 1.
+    ''' DefInstance.IsLoaded is True and para_flag is not 1.
     ''' </summary>
     Private Sub Start_Velocity_1_TextChanged(sender As Object, e As EventArgs) Handles Start_Velocity_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
         ' Non-numeric text is replaced by the stored value. The setting therefore never holds
@@ -484,7 +484,7 @@ Partial Friend Class twoaxisoperate32
     ''' Stores an edited maximum velocity for the first axis, then rescales the chart.
     ''' </summary>
     Private Sub Maximum_Velocity_1_TextChanged(sender As Object, e As EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
@@ -510,7 +510,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 
     Private Sub Distance21_TextChanged(sender As Object, e As EventArgs)
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
@@ -524,7 +524,7 @@ Partial Friend Class twoaxisoperate32
     ''' stratmove uses.
     ''' </summary>
     Private Sub T_Deceleration_1_TextChanged(sender As Object, e As EventArgs) Handles T_Deceleration_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
@@ -543,7 +543,7 @@ Partial Friend Class twoaxisoperate32
     ''' applies Math.Abs in most of its calls.
     ''' </summary>
     Private Sub T_Acceleration_1_TextChanged(sender As Object, e As EventArgs) Handles T_Acceleration_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
@@ -562,7 +562,7 @@ Partial Friend Class twoaxisoperate32
     ''' axis.
     ''' </summary>
     Private Sub Start_Velocity_2_TextChanged(sender As Object, e As EventArgs) Handles Start_Velocity_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo err
         If para_flag = 1 Then Exit Sub
@@ -581,7 +581,7 @@ Partial Friend Class twoaxisoperate32
     ''' chart rescale.
     ''' </summary>
     Private Sub Maximum_Velocity_2_TextChanged(sender As Object, e As EventArgs) Handles Maximum_Velocity_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         On Error GoTo err
         If para_flag = 1 Then Exit Sub

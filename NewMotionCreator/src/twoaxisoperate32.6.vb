@@ -463,9 +463,9 @@ Partial Friend Class twoaxisoperate32
     ''' with Option Strict Off.
     ''' </summary>
     Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-        ' Acts only while DefInstance.IsInitializing is True; otherwise the change reaches neither
+        ' Acts only while DefInstance.IsLoaded is True; otherwise the change reaches neither
         ' SVON_State nor the card.
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 ' SVON_State records the value sent to the card, 1 for servo on.
                 SVON_State(intChoiceAxisNo1) = 1
@@ -478,7 +478,7 @@ Partial Friend Class twoaxisoperate32
     ''' Servo off for the first axis: writes 0 to both SVON_State and the card.
     ''' </summary>
     Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 SVON_State(intChoiceAxisNo1) = 0
                 Call Pci_8132.B_8132_Set_SVON(intChoiceAxisNo1, 0)
@@ -490,7 +490,7 @@ Partial Friend Class twoaxisoperate32
     ''' Servo off for the second axis, which is intChoiceAxisNo2.
     ''' </summary>
     Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 SVON_State(intChoiceAxisNo2) = 0
                 Call Pci_8132.B_8132_Set_SVON(intChoiceAxisNo2, 0)
@@ -502,7 +502,7 @@ Partial Friend Class twoaxisoperate32
     ''' Servo on for the second axis.
     ''' </summary>
     Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 SVON_State(intChoiceAxisNo2) = 1
                 Call Pci_8132.B_8132_Set_SVON(intChoiceAxisNo2, 1)
@@ -516,7 +516,7 @@ Partial Friend Class twoaxisoperate32
     ''' ABSOLUTE_Move_Repeat_Mode flags.
     ''' </summary>
     Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_11.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 Repeat_Mode(intChoiceAxisNo1) = 0
             End If
@@ -525,11 +525,11 @@ Partial Friend Class twoaxisoperate32
 
 
     ''' <summary>
-    ''' Sets Repeat_Mode for the first axis, under the same IsInitializing condition as the servo
+    ''' Sets Repeat_Mode for the first axis, under the same IsLoaded condition as the servo
     ''' options.
     ''' </summary>
     Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_11.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If sender.Checked Then
                 Repeat_Mode(intChoiceAxisNo1) = 1
             End If

@@ -271,11 +271,11 @@ Partial Friend Class twoaxisoperate32
 	
 	''' <summary>
 	''' A right-click passes the control's own name to frmhelp_txt, so renaming the control means
-	''' renaming this key too. The handler returns at once unless DefInstance.IsInitializing is
+	''' renaming this key too. The handler returns at once unless DefInstance.IsLoaded is
 	''' true.
 	''' </summary>
 	Private Sub Repeat_Mode_OFF_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_11.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         ' Only the right button is handled here, so a left click does nothing in this handler.
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -284,7 +284,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub Repeat_Mode_ON_11_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_11.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Repeat_Mode_ON_11")
@@ -292,7 +292,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub grp_SVON_logic_A_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_A_0")
@@ -300,7 +300,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub grp_SVON_logic_A_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_A_1")
@@ -308,7 +308,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub grp_SVON_logic_B_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_B_0")
@@ -316,7 +316,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub grp_SVON_logic_B_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("grp_SVON_logic_B_1")
@@ -324,7 +324,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub cmd_STOP_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("cmd_STOP_1")
@@ -332,7 +332,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub cmd_STOP_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("cmd_STOP_2")
@@ -340,7 +340,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
     Private Sub Button1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Button1")
@@ -349,7 +349,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 	
 	Private Sub Button2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Button2")
         End If
@@ -357,7 +357,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 	
 	Private Sub Command_Position_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Command_Position_1")
@@ -365,7 +365,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
 	Private Sub Command_Position_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Command_Position_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			Call frmhelp_txt("Command_Position_2")
@@ -373,7 +373,7 @@ Partial Friend Class twoaxisoperate32
 		
 	End Sub
     Private Sub Show_Vel_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Show_Vel_1")
@@ -382,7 +382,7 @@ Partial Friend Class twoaxisoperate32
     End Sub
 	
 	Private Sub Show_Vel_2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
 
         If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
             Call frmhelp_txt("Show_Vel_2")

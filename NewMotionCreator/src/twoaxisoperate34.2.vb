@@ -45,12 +45,12 @@ Partial Friend Class twoaxisoperate34
 		End Set
 	End Property
 	
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
@@ -60,7 +60,7 @@ Partial Friend Class twoaxisoperate34
     ''' while the axis moves.
     ''' </summary>
     Private Sub cmd_GO_UP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_1.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         Next_Card_1.Enabled = False
@@ -76,7 +76,7 @@ Partial Friend Class twoaxisoperate34
 	End Sub
 	
 	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         para_flag = 1
@@ -104,7 +104,7 @@ Partial Friend Class twoaxisoperate34
 	''' re-enabled.
 	''' </summary>
 	Private Sub cmd_STOP_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_1.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         in_move(0) = 0
@@ -124,7 +124,7 @@ Partial Friend Class twoaxisoperate34
 	End Sub
 	
     Private Sub cmd_GO_DOWN_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_1.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         Next_Card_1.Enabled = False
@@ -138,7 +138,7 @@ Partial Friend Class twoaxisoperate34
 	End Sub
 	
 	Private Sub cmd_GO_DOWN_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_DOWN_2.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         Next_Card_2.Enabled = False
@@ -156,7 +156,7 @@ Partial Friend Class twoaxisoperate34
 	''' switch4.
 	''' </summary>
 	Private Sub cmd_STOP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_STOP_2.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         in_move(1) = 0
@@ -176,7 +176,7 @@ Partial Friend Class twoaxisoperate34
 	End Sub
 	
 	Private Sub cmd_GO_UP_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_GO_UP_2.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         Next_Card_2.Enabled = False
@@ -190,7 +190,7 @@ Partial Friend Class twoaxisoperate34
 	End Sub
 	
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         para_flag = 1
@@ -209,7 +209,7 @@ Partial Friend Class twoaxisoperate34
     End Sub
 
     Private Sub frmtwoaxesoperate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' Handlers test IsInitializing and do nothing until it is True, which only happens as the
+        ' Handlers test IsLoaded and do nothing until it is True, which only happens as the
         ' last step of this Load routine.
         Dim i, j As Byte
 
@@ -354,7 +354,7 @@ Partial Friend Class twoaxisoperate34
         Thread_0.Start()
         Thread_1.Start()
 
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
 	End Sub
 
     ''' <summary>

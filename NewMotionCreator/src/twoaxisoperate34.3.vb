@@ -255,10 +255,10 @@ Partial Friend Class twoaxisoperate34
         ' Any error jumps to the end, which clears timer1go. Without that, one failed read would
         ' leave the guard set and every later tick would do nothing.
         On Error GoTo Exit_Renamed
-        ' Only the PCI-8134 card is polled. Work is done only while DefInstance.IsInitializing is
+        ' Only the PCI-8134 card is polled. Work is done only while DefInstance.IsLoaded is
         ' True and bolInRWData is False.
         If ChoiceCardType = "PCI-8134" Then
-            If Not DefInstance.IsInitializing Then Return
+            If Not DefInstance.IsLoaded Then Return
             If bolInRWData = False Then
                 ' timer1go stops a tick from running while a previous tick is still in progress.
                 ' It is set before the card reads and cleared at the end or on error.
@@ -443,7 +443,7 @@ Exit_Renamed:
     ''' replaced by the stored value, which raises TextChanged again with numeric text.
     ''' </summary>
     Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
 
         ' While para_flag is 1, edits are not copied into the parameters.
@@ -468,7 +468,7 @@ Exit_Renamed:
     ''' maximum velocities.
     ''' </summary>
     Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Maximum_Velocity_1.Text) Then
@@ -490,7 +490,7 @@ Exit_Renamed:
         MsgBox("Float Number required ")
     End Sub
     Private Sub Distance21_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
         Exit Sub
@@ -503,7 +503,7 @@ Exit_Renamed:
     ''' stratmove use the symmetric profile calls.
     ''' </summary>
     Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Deceleration_1.Text) Then
@@ -523,7 +523,7 @@ Exit_Renamed:
     ''' deceleration in stratmove to pick the profile call.
     ''' </summary>
     Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(T_Acceleration_1.Text) Then
@@ -542,7 +542,7 @@ Exit_Renamed:
     ''' Same rules as the first axis's start velocity, applied to the second panel's axis.
     ''' </summary>
     Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
 
@@ -562,7 +562,7 @@ Exit_Renamed:
     ''' larger of the two.
     ''' </summary>
     Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-        If Not DefInstance.IsInitializing Then Return
+        If Not DefInstance.IsLoaded Then Return
         On Error GoTo Exit_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Maximum_Velocity_2.Text) Then

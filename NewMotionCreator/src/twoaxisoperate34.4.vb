@@ -4,9 +4,9 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class twoaxisoperate34
 	Inherits System.Windows.Forms.Form
 	Private Sub T_Acceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles T_Acceleration_2.TextChanged
-		' Every handler acts only while IsInitializing is True. The close handler clears it before
+		' Every handler acts only while IsLoaded is True. The close handler clears it before
 		' Me.Close, so events raised while the form shuts down change nothing.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -25,7 +25,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub T_Deceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles T_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -40,7 +40,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' This event fires for the radio being cleared as well as the one being set. Only the
 		' checked one may write Repeat_Mode, or the cleared one would overwrite it.
 		If CBool(eventSender.Checked) Then
@@ -48,7 +48,7 @@ Inputerr:
 		End If
 	End Sub
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			Repeat_Mode(intChoiceAxisNo2) = 1
 		End If
@@ -197,17 +197,17 @@ Inputerr:
 		End Try
 	End Sub
 	Private Sub Close_Renamed_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Close_Renamed.Click
-		' Clearing IsInitializing before Close keeps the handlers from acting on events raised
+		' Clearing IsLoaded before Close keeps the handlers from acting on events raised
 		' during teardown.
 		boltwoaxisoperate34a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Me.Close()
 		' The in_move flags for both panels are reset only after the form has closed.
 		in_move(0) = 0
 		in_move(1) = 0
 	End Sub
 	Private Sub Distance1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Distance1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -222,7 +222,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Distance2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Distance2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -258,7 +258,7 @@ Inputerr:
 		DChart1.ClearPlots()
 	End Sub
 	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -273,7 +273,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -288,7 +288,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -303,7 +303,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles S_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -318,7 +318,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Move_Delay_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -336,7 +336,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Move_Delay_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'error handling
 		On Error GoTo Inputerr
 		'loop prevent
@@ -351,7 +351,7 @@ Inputerr:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Only the radio being checked acts. T-curve sets Curve_Mode to 0 and disables the S-curve
 		' boxes for this axis.
 		If CBool(eventSender.Checked) Then
@@ -366,7 +366,7 @@ Inputerr:
 		End If
 	End Sub
 	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			Curve_Mode(intChoiceAxisNo2) = 0
 			If Curve_Mode(intChoiceAxisNo2) = 0 Then
@@ -379,7 +379,7 @@ Inputerr:
 		End If
 	End Sub
 	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			' S-curve sets Curve_Mode to 1 and enables the S-curve boxes for this axis.
 			Curve_Mode(intChoiceAxisNo1) = 1
@@ -393,7 +393,7 @@ Inputerr:
 		End If
 	End Sub
 	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If CBool(eventSender.Checked) Then
 			Curve_Mode(intChoiceAxisNo2) = 1
 			If Curve_Mode(intChoiceAxisNo2) = 0 Then
@@ -410,7 +410,7 @@ Inputerr:
 	''' to NextChoiceCardNo, and then copied back to panel 1.
 	''' </summary>
 	Private Sub Next_Card_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Card_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'loop prevent
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo1
@@ -429,7 +429,7 @@ Inputerr:
 		para_flag = 0
 	End Sub
 	Private Sub Next_Axis_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Axis_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		'loop prevent
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo1
@@ -451,91 +451,91 @@ Inputerr:
 	''' renaming a control needs a matching help entry.
 	''' </summary>
 	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Start_Velocity_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Start_Velocity_1")
 		End If
 	End Sub
 	
 	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Maximum_Velocity_1")
 		End If
 	End Sub
 	
 	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Move_Delay_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Move_Delay_1")
 		End If
 	End Sub
 	
 	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles T_Acceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("T_Acceleration_1")
 		End If
 	End Sub
 	
 	Private Sub T_Deceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles T_Deceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("T_Deceleration_1")
 		End If
 	End Sub
 	
 	Private Sub S_Acceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles S_Acceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("S_Acceleration_1")
 		End If
 	End Sub
 	
 	Private Sub S_Deceleration_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles S_Deceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("S_Deceleration_1")
 		End If
 	End Sub
 	
 	Private Sub Distance1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Distance1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Distance1")
 		End If
 	End Sub
 	
 	Private Sub Next_Card_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Next_Card_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Next_Card_1")
 		End If
 	End Sub
 	
 	Private Sub Next_Axis_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Next_Axis_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Next_Axis_1")
 		End If
 	End Sub
 	
 	Private Sub Vel_T_Curve_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Vel_T_Curve_1")
 		End If
 	End Sub
 	
 	Private Sub Vel_S_Curve_1_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Vel_S_Curve_1")
 		End If
 	End Sub
 	
 	Private Sub Start_Velocity_2_MouseDown(ByVal eventSender As Object, ByVal eventArgs As MouseEventArgs) Handles Start_Velocity_2.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventArgs.Button = MouseButtons.Right Then
 			frmhelp_txt("Start_Velocity_2")
 		End If

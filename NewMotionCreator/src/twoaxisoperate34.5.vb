@@ -43,9 +43,9 @@ Partial Friend Class twoaxisoperate34
     Public WithEvents Repeat_Mode_OFF_11 As System.Windows.Forms.RadioButton
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        ' A right click does nothing unless DefInstance.IsInitializing is True, the same guard
+        ' A right click does nothing unless DefInstance.IsLoaded is True, the same guard
         ' every handler here uses.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             ' The string passed must match a Case in frmhelp_txt exactly, or the help window keeps
             ' its old text.
@@ -54,84 +54,84 @@ Partial Friend Class twoaxisoperate34
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Move_Delay_2")
         End If
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_2")
         End If
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("T_Deceleration_2")
         End If
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_2")
         End If
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_2")
         End If
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Distance2")
         End If
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Next_Card_2")
         End If
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Next_Axis_2")
         End If
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_2")
         End If
     End Sub
 
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_2")
         End If
     End Sub
 
     Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_2")
         End If
     End Sub
 
     Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_2")
         End If
@@ -288,9 +288,9 @@ Partial Friend Class twoaxisoperate34
     ''' or OM_Position2.
     ''' </summary>
     Private Sub Position1_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_1.TextChanged
-        ' The handler only runs while DefInstance.IsInitializing is True. The Closed handler sets
+        ' The handler only runs while DefInstance.IsLoaded is True. The Closed handler sets
         ' it False, which turns every guarded handler on this form into a no-op.
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Any runtime error in the body ends up in this message, not just a bad number. That
         ' includes an axis number outside the bounds of OM_Position1.
         On Error GoTo Err_Renamed
@@ -317,7 +317,7 @@ Err_Renamed:
     ''' OM_Position2.
     ''' </summary>
     Private Sub Position1_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position1_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Err_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Position1_2.Text) Then
@@ -334,7 +334,7 @@ Err_Renamed:
     ''' Same rules, writing the first target of the side 2 axis, indexed by intChoiceAxisNo2.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_1.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Err_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Position2_1.Text) Then
@@ -351,7 +351,7 @@ Err_Renamed:
     ''' Same rules, writing the second target of the side 2 axis into OM_Position2.
     ''' </summary>
     Private Sub Position2_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Position2_2.TextChanged
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         On Error GoTo Err_Renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Position2_2.Text) Then
@@ -365,28 +365,28 @@ Err_Renamed:
     End Sub
 
     Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position1_1")
         End If
     End Sub
 
     Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position1_2")
         End If
     End Sub
 
     Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position2_1")
         End If
     End Sub
 
     Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = MouseButtons.Right Then
             frmhelp_txt("Position2_2")
         End If
@@ -407,6 +407,6 @@ Err_Renamed:
         boltwoaxisoperate34a = False
         ' Clearing the flag last makes every guarded handler exit at once, including any event
         ' that still fires while the form is torn down.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 End Class

@@ -434,11 +434,11 @@ Partial Friend Class twoaxisoperate34
     End Sub
 
     ''' <summary>
-    ''' Changes apply only while DefInstance.IsInitializing is True; otherwise the click writes
+    ''' Changes apply only while DefInstance.IsLoaded is True; otherwise the click writes
     ''' nothing.
     ''' </summary>
     Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             ' CheckedChanged fires for the button losing its check as well as the one gaining it.
             ' Acting only when Checked is True gives one servo write per change. Checked is read
             ' late-bound, so eventSender must expose that property.
@@ -452,7 +452,7 @@ Partial Friend Class twoaxisoperate34
         End If
     End Sub
     Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array SVON_State was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
                 SVON_State(intChoiceAxisNo1) = 0
@@ -466,7 +466,7 @@ Partial Friend Class twoaxisoperate34
     ''' This is the same pattern as group A, acting on the axis in intChoiceAxisNo2.
     ''' </summary>
     Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array SVON_State was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
                 SVON_State(intChoiceAxisNo2) = 0
@@ -475,7 +475,7 @@ Partial Friend Class twoaxisoperate34
         End If
     End Sub
     Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array SVON_State was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
                 SVON_State(intChoiceAxisNo2) = 1
@@ -489,7 +489,7 @@ Partial Friend Class twoaxisoperate34
     ''' Repeat_Mode; its leg order comes from ABSOLUTE_Move_Repeat_Mode.
     ''' </summary>
     Private Sub Repeat_Mode_OFF_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_11.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array Repeat_Mode was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
                 Repeat_Mode(intChoiceAxisNo1) = 0
@@ -501,7 +501,7 @@ Partial Friend Class twoaxisoperate34
     ''' Same condition as the OFF option; this one stores 1 for the axis in intChoiceAxisNo1.
     ''' </summary>
     Private Sub Repeat_Mode_ON_11_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_11.CheckedChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If CBool(eventSender.Checked) Then
                 'UPGRADE_WARNING: Lower bound of array Repeat_Mode was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-AE7C-46E6-B9E5-8B99DE8A4FCE"'
                 Repeat_Mode(intChoiceAxisNo1) = 1

@@ -244,77 +244,77 @@ Partial Friend Class twoaxisoperate34
     ''' Name, so renaming the control does not change which help entry opens.
     ''' </summary>
     Private Sub Repeat_Mode_OFF_11_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_11.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         ' Any other mouse button is ignored, so a left click never opens help.
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_OFF_11")
     End Sub
 
     Private Sub Repeat_Mode_ON_11_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_11.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Repeat_Mode_ON_11")
     End Sub
 
     Private Sub grp_SVON_logic_A_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_A_0")
     End Sub
 
     Private Sub grp_SVON_logic_A_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_A_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_A_1")
     End Sub
 
     Private Sub grp_SVON_logic_B_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_0.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_B_0")
     End Sub
 
     Private Sub grp_SVON_logic_B_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grp_SVON_logic_B_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("grp_SVON_logic_B_1")
     End Sub
 
     Private Sub cmd_STOP_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("cmd_STOP_1")
     End Sub
 
     Private Sub cmd_STOP_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmd_STOP_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("cmd_STOP_2")
     End Sub
 
     Private Sub Button1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Button1")
     End Sub
 
     Private Sub Button2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Button2")
     End Sub
 
     ''' <summary>
     ''' Unlike the other help handlers here, this one is attached with a Handles clause. It opens
-    ''' help only while DefInstance.IsInitializing is true.
+    ''' help only while DefInstance.IsLoaded is true.
     ''' </summary>
     Private Sub Command_Position_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Command_Position_1")
     End Sub
 
     Private Sub Command_Position_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command_Position_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Command_Position_2")
     End Sub
 
     Private Sub Show_Vel_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Show_Vel_1")
     End Sub
 
     Private Sub Show_Vel_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
-        If Not DefInstance.IsInitializing Then Exit Sub
+        If Not DefInstance.IsLoaded Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then frmhelp_txt("Show_Vel_2")
     End Sub
 End Class

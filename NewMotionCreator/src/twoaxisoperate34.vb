@@ -222,6 +222,6 @@ Partial Friend Class twoaxisoperate34
     Dim switch4 As Boolean
 
     Public enc_ratio34(48) As Double
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
 End Class

@@ -130,14 +130,14 @@ Partial Friend Class twoaxisoperate54
 	
 	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
 		boltwoaxisoperate54a = False
-		DefInstance.IsInitializing = False
+		DefInstance.IsLoaded = False
 		Me.Close()
 	End Sub
 	
 	Private Sub Distance1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance1.TextChanged
-		' Handlers act only while IsInitializing is True. Close sets it to False first, so events
+		' Handlers act only while IsLoaded is True. Close sets it to False first, so events
 		' raised while the form closes change nothing.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' Any runtime error after this point, including a failed conversion, ends in the message
 		' box instead of leaving the handler.
 		On Error GoTo W_error
@@ -161,7 +161,7 @@ W_error:
 	End Sub
 	
 	Private Sub Distance2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Distance2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -208,7 +208,7 @@ W_error:
 	End Sub
 	
 	Private Sub S_Acceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -224,7 +224,7 @@ W_error:
 	End Sub
 	
 	Private Sub S_Deceleration_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -240,7 +240,7 @@ W_error:
 	End Sub
 	
 	Private Sub S_Acceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -256,7 +256,7 @@ W_error:
 	End Sub
 	
 	Private Sub S_Deceleration_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles S_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -272,7 +272,7 @@ W_error:
 	End Sub
 	
 	Private Sub Move_Delay_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_1.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -288,7 +288,7 @@ W_error:
 	End Sub
 	
 	Private Sub Move_Delay_2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Move_Delay_2.TextChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		On Error GoTo W_error
 		If para_flag = 1 Then Exit Sub
 		
@@ -304,7 +304,7 @@ W_error:
 	End Sub
 	
 	Private Sub Vel_T_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' CheckedChanged fires for the button being cleared as well as the one being set. Only the
 		' newly checked button changes the profile.
 		If eventSender.Checked Then
@@ -322,7 +322,7 @@ W_error:
 	End Sub
 	
 	Private Sub Vel_T_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 0
 			If Single_axis_move_profile(intChoiceAxisNo2) = 0 Then
@@ -336,7 +336,7 @@ W_error:
 	End Sub
 	
 	Private Sub Vel_S_Curve_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			' Profile 1 is the S-curve, which enables its acceleration and deceleration boxes.
 			Single_axis_move_profile(intChoiceAxisNo1) = 1
@@ -351,7 +351,7 @@ W_error:
 	End Sub
 	
 	Private Sub Vel_S_Curve_2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If eventSender.Checked Then
 			Single_axis_move_profile(intChoiceAxisNo2) = 1
 			If Single_axis_move_profile(intChoiceAxisNo2) = 0 Then
@@ -394,7 +394,7 @@ W_error:
 	End Sub
 	
 	Private Sub Next_Card_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo1
 		intChoiceAxisNo = intChoiceAxisNo1
@@ -414,7 +414,7 @@ W_error:
 	End Sub
 	
 	Private Sub Next_Axis_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_1.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo1
 		intChoiceAxisNo = intChoiceAxisNo1
@@ -432,7 +432,7 @@ W_error:
 	End Sub
 	
 	Private Sub Start_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		' MouseButtons values are bit flags, so Left (&H100000) divides to 1 and Right (&H200000)
 		' divides to 2. Help opens only on a right-click.
 		Dim Button As Short = eventArgs.Button \ &H100000
@@ -441,21 +441,21 @@ W_error:
 		End If
 	End Sub
 	Private Sub Maximum_Velocity_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If Button = 2 Then
 			Call frmhelp_txt("Maximum_Velocity_1")
 		End If
 	End Sub
 	Private Sub Move_Delay_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If Button = 2 Then
 			Call frmhelp_txt("Move_Delay_1")
 		End If
 	End Sub
 	Private Sub T_Acceleration_1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		Dim Button As Short = eventArgs.Button \ &H100000
 		If Button = 2 Then
 			Call frmhelp_txt("T_Acceleration_1")

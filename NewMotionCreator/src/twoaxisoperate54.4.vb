@@ -5,13 +5,13 @@ Partial Friend Class twoaxisoperate54
 
     ''' <summary>
     ''' Each MouseDown handler below follows one pattern: it acts only while
-    ''' DefInstance.IsInitializing is True, and only on the right button, passing its own field name
-    ''' as the help key. The Closed handler sets IsInitializing to False, so after closing, none of
+    ''' DefInstance.IsLoaded is True, and only on the right button, passing its own field name
+    ''' as the help key. The Closed handler sets IsLoaded to False, so after closing, none of
     ''' these handlers show help. A new handler needs a matching Case in frmhelp_txt, with the exact
     ''' same spelling.
     ''' </summary>
     Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Deceleration_1")
@@ -20,7 +20,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_1")
@@ -29,7 +29,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_1")
@@ -38,7 +38,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance1")
@@ -47,7 +47,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card_1")
@@ -56,7 +56,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis_1")
@@ -65,7 +65,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_1")
@@ -74,7 +74,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_1")
@@ -83,7 +83,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_1")
@@ -92,7 +92,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_1")
@@ -101,7 +101,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Start_Velocity_2")
@@ -110,7 +110,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_2")
@@ -119,7 +119,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_2")
@@ -128,7 +128,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_2")
@@ -137,7 +137,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Deceleration_2")
@@ -146,7 +146,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Acceleration_2")
@@ -155,7 +155,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("S_Deceleration_2")
@@ -164,7 +164,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Distance2")
@@ -173,7 +173,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Card_2")
@@ -182,7 +182,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Next_Axis_2")
@@ -191,7 +191,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_OFF_2")
@@ -200,7 +200,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Repeat_Mode_ON_2")
@@ -209,7 +209,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_T_Curve_2")
@@ -218,7 +218,7 @@ Partial Friend Class twoaxisoperate54
     End Sub
 
     Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Vel_S_Curve_2")
@@ -400,7 +400,7 @@ Partial Friend Class twoaxisoperate54
     ''' For example, typing 12.5 stores 12.5, and clearing the box puts 12.5 back.
     ''' </summary>
     Private Sub Position1_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Any runtime error in this handler shows the message box and leaves the stored target
         ' unchanged.
         On Error GoTo ErrHandler
@@ -424,7 +424,7 @@ ErrHandler:
     ''' Same rules as Position1_1, but the text is written to abs2 for axis 1.
     ''' </summary>
     Private Sub Position1_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
 
         If para_flag = 1 Then Exit Sub
@@ -446,7 +446,7 @@ ErrHandler:
     ''' intChoiceAxisNo2.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
 
         If para_flag = 1 Then Exit Sub
@@ -468,7 +468,7 @@ ErrHandler:
     ''' intChoiceAxisNo2.
     ''' </summary>
     Private Sub Position2_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo ErrHandler
 
         If para_flag = 1 Then Exit Sub
@@ -486,7 +486,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1_1")
@@ -495,7 +495,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position1_2")
@@ -504,7 +504,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position2_1")
@@ -513,7 +513,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Position2_2")
@@ -524,7 +524,7 @@ ErrHandler:
     ''' <summary>
     ''' Shutdown order on close. Both axes first get a decelerating stop, each with its own
     ''' deceleration time. Next both worker threads are aborted, then the open flag is cleared.
-    ''' IsInitializing is cleared last, so the field handlers stop responding.
+    ''' IsLoaded is cleared last, so the field handlers stop responding.
     ''' </summary>
     Private Sub twoaxisoperate54_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 
@@ -538,6 +538,6 @@ ErrHandler:
         ' This flag is cleared only after both threads have been aborted.
         boltwoaxisoperate54a = False
 
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 End Class

@@ -95,7 +95,7 @@ Partial Friend Class twoaxisoperate54
 		Thread_1.IsBackground = True
 		Thread_0.Start()
 		Thread_1.Start()
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
 	''' <summary>
@@ -252,7 +252,7 @@ Partial Friend Class twoaxisoperate54
 	End Sub
 
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo2
 		intChoiceAxisNo = intChoiceAxisNo2
@@ -267,7 +267,7 @@ Partial Friend Class twoaxisoperate54
 	End Sub
 
 	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		para_flag = 1
 		intChoiceCardNo = intChoiceCardNo2
 		intChoiceAxisNo = intChoiceAxisNo2
@@ -294,35 +294,35 @@ Partial Friend Class twoaxisoperate54
 
 	Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
 		' As Repeat_Mode_OFF_2_CheckedChanged, for panel 1.
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo1) = 0
 	End Sub
 
 	Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
-		If Not DefInstance.IsInitializing Then Exit Sub
+		If Not DefInstance.IsLoaded Then Exit Sub
 		If sender.Checked Then Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
 	End Sub
 
 	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-		If Not DefInstance.IsInitializing Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
+		If Not DefInstance.IsLoaded Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
 		SVON_logic(intChoiceAxisNo1) = 0
 		PCI_8154.B_8154_set_servo(intChoiceAxisNo1, SVON_logic(intChoiceAxisNo1))
 	End Sub
 
 	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-		If Not DefInstance.IsInitializing Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
+		If Not DefInstance.IsLoaded Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
 		SVON_logic(intChoiceAxisNo1) = 1
 		PCI_8154.B_8154_set_servo(intChoiceAxisNo1, SVON_logic(intChoiceAxisNo1))
 	End Sub
 
 	Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-		If Not DefInstance.IsInitializing Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
+		If Not DefInstance.IsLoaded Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
 		SVON_logic(intChoiceAxisNo2) = 0
 		PCI_8154.B_8154_set_servo(intChoiceAxisNo2, SVON_logic(intChoiceAxisNo2))
 	End Sub
 
 	Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-		If Not DefInstance.IsInitializing Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
+		If Not DefInstance.IsLoaded Or para_flag = 1 Or Not eventSender.Checked Then Exit Sub
 		SVON_logic(intChoiceAxisNo2) = 1
 		PCI_8154.B_8154_set_servo(intChoiceAxisNo2, SVON_logic(intChoiceAxisNo2))
 	End Sub
@@ -333,7 +333,7 @@ Partial Friend Class twoaxisoperate54
 	''' </summary>
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		On Error GoTo merror
-		If Not DefInstance.IsInitializing Or timer1go Then Exit Sub
+		If Not DefInstance.IsLoaded Or timer1go Then Exit Sub
 		timer1go = True
 		Dim Cpos, ioStatus, i, b As Integer
 		Dim Speed As Double

@@ -32,7 +32,7 @@ Partial Friend Class twoaxisoperate54
 	Dim Thread_1 As New System.Threading.Thread(AddressOf Thread_repeat_mode_1)
 	Private Shared m_vb6FormDefInstance As twoaxisoperate54
 	Private Shared m_InitializingDefInstance As Boolean
-	Private m_IsInitializing As Boolean
+	Private m_IsLoaded As Boolean
 	Public Shared Property DefInstance() As twoaxisoperate54
 		Get
 			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
@@ -46,12 +46,12 @@ Partial Friend Class twoaxisoperate54
 			m_vb6FormDefInstance = Value
 		End Set
 	End Property
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 
@@ -192,7 +192,7 @@ Private Sub DisplayData()
 End Sub
 
 Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
-	If Not DefInstance.IsInitializing Then
+	If Not DefInstance.IsLoaded Then
 		Exit Sub
 	End If
 	On Error GoTo ErrHandler
@@ -214,7 +214,7 @@ ErrHandler:
 End Sub
 
 	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo ErrHandler
@@ -243,7 +243,7 @@ End Sub
 
 
 Private Sub Distance21_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-	If Not DefInstance.IsInitializing Then
+	If Not DefInstance.IsLoaded Then
 		Exit Sub
 	End If
 	On Error GoTo ErrHandler
@@ -257,7 +257,7 @@ ErrHandler:
 End Sub
 
 Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
-	If Not DefInstance.IsInitializing Then
+	If Not DefInstance.IsLoaded Then
 		Exit Sub
 	End If
 	On Error GoTo ErrHandler
@@ -275,7 +275,7 @@ ErrHandler:
 End Sub
 
 	Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo ErrHandler
@@ -294,7 +294,7 @@ ErrHandler:
 End Sub
 
 Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
-	If Not DefInstance.IsInitializing Then
+	If Not DefInstance.IsLoaded Then
 		Exit Sub
 	End If
 	On Error GoTo ErrHandler
@@ -312,7 +312,7 @@ ErrHandler:
 End Sub
 
 	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo ErrHandler
@@ -337,7 +337,7 @@ ErrHandler:
 		MsgBox("Float Number required ")
 	End Sub
 	Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo ErrHandler
@@ -356,7 +356,7 @@ ErrHandler:
 	End Sub
 
 	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		On Error GoTo ErrHandler
@@ -375,7 +375,7 @@ ErrHandler:
 	End Sub
 
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 
@@ -388,7 +388,7 @@ ErrHandler:
 	End Sub
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 

@@ -192,15 +192,15 @@ Partial Friend Class twoaxisoperate58
     Private Sub Close_Renamed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Renamed.Click
         ' Both flags are cleared before closing, so no handler on this form acts during teardown.
         boltwoaxisoperate58a = False
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
         Me.Close()
     End Sub
     Private Sub Distance1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance1.TextChanged
 
 
-        ' Edits are taken only while IsInitializing is True. Otherwise the handler returns at
+        ' Edits are taken only while IsLoaded is True. Otherwise the handler returns at
         ' once.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         ' para_flag is 1 while DisplayData fills the boxes, so programmatic text is not written
         ' back into the arrays.
@@ -222,7 +222,7 @@ err_renamed:
     Private Sub Distance2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Distance2.TextChanged
 
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Distance2.Text) = True Then
@@ -271,9 +271,9 @@ err_renamed:
     Private Sub S_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_1.TextChanged
 
 
-        ' The same guards apply as in the distance handlers: initializing state, para_flag, and
+        ' The same guards apply as in the distance handlers: IsLoaded, para_flag, and
         ' restoring the stored value on non-numeric text.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Acceleration_1.Text) = True Then
@@ -291,7 +291,7 @@ err_renamed:
     Private Sub S_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_1.TextChanged
 
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Deceleration_1.Text) = True Then
@@ -308,7 +308,7 @@ err_renamed:
     Private Sub S_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Acceleration_2.TextChanged
 
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Acceleration_2.Text) = True Then
@@ -326,7 +326,7 @@ err_renamed:
     Private Sub S_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S_Deceleration_2.TextChanged
 
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(S_Deceleration_2.Text) = True Then
@@ -344,7 +344,7 @@ err_renamed:
     Private Sub Move_Delay_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_1.TextChanged
 
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Move_Delay_1.Text) = True Then
@@ -362,7 +362,7 @@ err_renamed:
 
     Private Sub Move_Delay_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Delay_2.TextChanged
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo err_renamed
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Move_Delay_2.Text) = True Then
@@ -381,7 +381,7 @@ err_renamed:
 
     Private Sub Vel_T_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_1.CheckedChanged
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' CheckedChanged fires on both the button losing and the one gaining the check. Only the
         ' newly checked one acts.
         If sender.Checked Then
@@ -401,7 +401,7 @@ err_renamed:
     Private Sub Vel_T_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_T_Curve_2.CheckedChanged
 
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Single_axis_move_profile(intChoiceAxisNo2) = 0
             If Single_axis_move_profile(intChoiceAxisNo2) = 0 Then
@@ -418,7 +418,7 @@ err_renamed:
 
     Private Sub Vel_S_Curve_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_1.CheckedChanged
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             ' Profile 1 is the S-curve, which enables the S acceleration and deceleration boxes.
             Single_axis_move_profile(intChoiceAxisNo1) = 1
@@ -434,7 +434,7 @@ err_renamed:
 
     Private Sub Vel_S_Curve_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vel_S_Curve_2.CheckedChanged
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If sender.Checked Then
             Single_axis_move_profile(intChoiceAxisNo2) = 1
             If Single_axis_move_profile(intChoiceAxisNo2) = 0 Then
@@ -486,7 +486,7 @@ err_renamed:
 
     Private Sub Next_Card_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Card_1.Click
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' para_flag stays 1 until DisplayData has refreshed the boxes for the new selection.
         para_flag = 1
@@ -509,7 +509,7 @@ err_renamed:
     End Sub
     Private Sub Next_Axis_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_Axis_1.Click
 
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         para_flag = 1
         intChoiceCardNo = intChoiceCardNo1
@@ -527,7 +527,7 @@ err_renamed:
     End Sub
 
     Private Sub Start_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         ' Only the right button opens help, keyed by the control's name. Other clicks pass
         ' through.
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -536,21 +536,21 @@ err_renamed:
         End If
     End Sub
     Private Sub Maximum_Velocity_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Maximum_Velocity_1")
         End If
     End Sub
 
     Private Sub Move_Delay_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Move_Delay_1")
         End If
     End Sub
 
     Private Sub T_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("T_Acceleration_1")
         End If

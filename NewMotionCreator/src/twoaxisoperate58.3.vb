@@ -5,11 +5,11 @@ Partial Friend Class twoaxisoperate58
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Help lookup runs only while DefInstance.IsInitializing is True and only for the right
+    ''' Help lookup runs only while DefInstance.IsLoaded is True and only for the right
     ''' button. Left clicks and clicks after the form is closed do nothing here.
     ''' </summary>
     Private Sub T_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("T_Deceleration_1")
             End If
@@ -18,7 +18,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub S_Acceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("S_Acceleration_1")
             End If
@@ -26,7 +26,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("S_Deceleration_1")
             End If
@@ -34,7 +34,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Distance1")
             End If
@@ -42,7 +42,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Next_Card_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Card_1")
             End If
@@ -50,7 +50,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Next_Axis_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Axis_1")
             End If
@@ -58,7 +58,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_OFF_1")
             End If
@@ -66,7 +66,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_ON_1")
             End If
@@ -74,7 +74,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Vel_T_Curve_1")
             End If
@@ -82,7 +82,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Vel_S_Curve_1")
             End If
@@ -90,7 +90,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Start_Velocity_2")
             End If
@@ -98,7 +98,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Maximum_Velocity_2")
             End If
@@ -106,7 +106,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Move_Delay_2")
             End If
@@ -114,7 +114,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("T_Acceleration_2")
             End If
@@ -122,7 +122,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("T_Deceleration_2")
             End If
@@ -130,7 +130,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("S_Acceleration_2")
             End If
@@ -138,7 +138,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("S_Deceleration_2")
             End If
@@ -146,7 +146,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Distance2")
             End If
@@ -154,7 +154,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Card_2")
             End If
@@ -163,7 +163,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Next_Axis_2")
             End If
@@ -171,7 +171,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_OFF_2")
             End If
@@ -179,7 +179,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Repeat_Mode_ON_2")
             End If
@@ -187,7 +187,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Vel_T_Curve_2")
             End If
@@ -195,7 +195,7 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Vel_S_Curve_2")
             End If
@@ -360,10 +360,10 @@ Partial Friend Class twoaxisoperate58
     End Sub
 
     Private Sub Position1_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
-        ' The handler is armed only after the IsInitializing check. From here on, any runtime
+        ' The handler is armed only after the IsLoaded check. From here on, any runtime
         ' error in the conversion or in the array store jumps to the message, and the stored
         ' position keeps its old value.
         On Error GoTo Exit_Renamed
@@ -397,7 +397,7 @@ Exit_Renamed:
     ''' Same rules as Position1_1, but the value goes to the second absolute target of axis 1.
     ''' </summary>
     Private Sub Position1_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         On Error GoTo Exit_Renamed
@@ -423,7 +423,7 @@ Exit_Renamed:
     ''' intChoiceAxisNo2.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         On Error GoTo Exit_Renamed
@@ -449,7 +449,7 @@ Exit_Renamed:
     ''' intChoiceAxisNo2.
     ''' </summary>
     Private Sub Position2_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
-        If Not DefInstance.IsInitializing Then
+        If Not DefInstance.IsLoaded Then
             Exit Sub
         End If
         On Error GoTo Exit_Renamed
@@ -475,14 +475,14 @@ Exit_Renamed:
     ''' Case in frmhelp_txt.
     ''' </summary>
     Private Sub Position1_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Position1_1")
             End If
         End If
     End Sub
     Private Sub Position1_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Position1_2")
             End If
@@ -490,14 +490,14 @@ Exit_Renamed:
     End Sub
 
     Private Sub Position2_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Position2_1")
             End If
         End If
     End Sub
     Private Sub Position2_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 Call frmhelp_txt("Position2_2")
             End If
@@ -518,9 +518,9 @@ Exit_Renamed:
         Thread_0.Abort()
         Thread_1.Abort()
         boltwoaxisoperate58a = False
-        ' With IsInitializing False, every MouseDown and TextChanged handler on this form returns
+        ' With IsLoaded False, every MouseDown and TextChanged handler on this form returns
         ' without acting.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Partial Friend Class twoaxisoperate58
 	Dim velcityarray() As Double
 
 	Private Sub twoaxisoperate58_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' This window is the one the handlers, the curve window and IsInitializing refer to.
+		' This window is the one the handlers, the curve window and IsLoaded refer to.
 		DefInstance = Me
 		Dim n As Integer = 8 * MAX_CARDS_PCI_8158
 		ReDim move_direction(n), alm_logic(n), alm_mode(n), inp_logic(n), inp_enable(n), SVON_logic(n), LIMIT_Logic(n)
@@ -47,7 +47,7 @@ Partial Friend Class twoaxisoperate58
 		Thread_1.IsBackground = True
 		Thread_0.Start()
 		Thread_1.Start()
-		DefInstance.IsInitializing = True
+		DefInstance.IsLoaded = True
 	End Sub
 
     ''' <summary>
@@ -63,7 +63,7 @@ Partial Friend Class twoaxisoperate58
         On Error GoTo err_Timer1_Tick
         ' The reads below all go through PCI_8158, so nothing is done for any other card type.
         If ChoiceCardType <> "PCI-8158" Then Exit Sub
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         ' Skip the tick while bolInRWData is set, so the card is not polled during that work.
         If bolInRWData = True Then Exit Sub
         ' Guard against re-entry. The flag is set before any card call and must be cleared on
@@ -495,7 +495,7 @@ err_Timer1_Tick:
 	Private Sub Next_Card_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Card_2.Click
 		Dim i As Integer
 
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -521,9 +521,9 @@ err_Timer1_Tick:
 	Private Sub Next_Axis_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Next_Axis_2.Click
 		Dim i As Integer
 
-		' IsInitializing becomes True only at the end of the Load handler, so this guard ignores
+		' IsLoaded becomes True only at the end of the Load handler, so this guard ignores
 		' clicks that arrive before loading has finished.
-		If DefInstance.IsInitializing = False Then
+		If DefInstance.IsLoaded = False Then
 			Exit Sub
 		End If
 
@@ -569,9 +569,9 @@ err_Timer1_Tick:
 	End Sub
 
 	Private Sub grp_SVON_logic_A_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged
-		' These handlers act only while DefInstance.IsInitializing is True. Otherwise the change
+		' These handlers act only while DefInstance.IsLoaded is True. Otherwise the change
 		' is ignored and nothing is sent to the card.
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			' Only the option that becomes checked sends a call. The one being unchecked fires
 			' too, but writes nothing, so each change reaches set_servo once.
 			If eventSender.Checked Then
@@ -584,7 +584,7 @@ err_Timer1_Tick:
 	End Sub
 
 	Private Sub grp_SVON_logic_A_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_A_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo1) = 1
 				B_8158_set_servo(CShort(intChoiceAxisNo1), CShort(SVON_logic(intChoiceAxisNo1)))
@@ -593,7 +593,7 @@ err_Timer1_Tick:
 	End Sub
 
 	Private Sub grp_SVON_logic_B_0_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_0.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo2) = 0
 				B_8158_set_servo(CShort(intChoiceAxisNo2), CShort(SVON_logic(intChoiceAxisNo2)))
@@ -602,7 +602,7 @@ err_Timer1_Tick:
 	End Sub
 
 	Private Sub grp_SVON_logic_B_1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grp_SVON_logic_B_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				SVON_logic(intChoiceAxisNo2) = 1
 				B_8158_set_servo(CShort(intChoiceAxisNo2), CShort(SVON_logic(intChoiceAxisNo2)))
@@ -611,7 +611,7 @@ err_Timer1_Tick:
 	End Sub
 
 	Private Sub Repeat_Mode_OFF_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				' The repeat mode is stored per card axis number, not per slot.
 				Single_axis_move_repeat_mode(intChoiceAxisNo1) = 0
@@ -620,7 +620,7 @@ err_Timer1_Tick:
 	End Sub
 
 	Private Sub Repeat_Mode_ON_1_CheckedChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
-		If DefInstance.IsInitializing Then
+		If DefInstance.IsLoaded Then
 			If eventSender.Checked Then
 				Single_axis_move_repeat_mode(intChoiceAxisNo1) = 1
 			End If
@@ -632,22 +632,22 @@ err_Timer1_Tick:
 	''' writes the repeat mode: 0 from this button, 1 from the ON button.
 	''' </summary>
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If CBool(sender.Checked) = True Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 0
 	End Sub
 
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If CBool(sender.Checked) = True Then Single_axis_move_repeat_mode(intChoiceAxisNo2) = 1
 	End Sub
 
     ''' <summary>
-    ''' Stores an edited start velocity for slot 1. Input is ignored until IsInitializing is
+    ''' Stores an edited start velocity for slot 1. Input is ignored until IsLoaded is
     ''' nonzero and while para_flag is 1.
     ''' </summary>
     Private Sub Start_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
         ' This test runs before On Error is set, so it can never reach the message box.
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_Start_Velocity1
         If (para_flag = 1) Then Exit Sub
         ' IsNumeric is False for an empty box, so clearing the field restores the stored value
@@ -671,7 +671,7 @@ err_Start_Velocity1:
     ''' maximum velocity of the four slots.
     ''' </summary>
     Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_Maximum_Velocity1
         If para_flag = 1 Then Exit Sub
         If IsNumeric(Maximum_Velocity_1.Text) Then
@@ -700,7 +700,7 @@ err_Maximum_Velocity1:
     ''' value.
     ''' </summary>
     Private Sub T_Acceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_T_Acceleration1
         If (para_flag = 1) Then Exit Sub
         If IsNumeric(T_Acceleration_1.Text) Then
@@ -718,7 +718,7 @@ err_T_Acceleration1:
     ''' time, and other text reverts to the stored value.
     ''' </summary>
     Private Sub T_Deceleration_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
-        If IsInitializing = 0 Then Exit Sub
+        If IsLoaded = 0 Then Exit Sub
         On Error GoTo err_T_Deceleration1
         If (para_flag = 1) Then Exit Sub
         If IsNumeric(T_Deceleration_1.Text) Then
@@ -734,9 +734,9 @@ err_T_Deceleration1:
     Private Sub Start_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 
 
-        ' Every edit handler below returns at once unless DefInstance.IsInitializing is True, so
+        ' Every edit handler below returns at once unless DefInstance.IsLoaded is True, so
         ' edits count only while that flag holds.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
         ' While para_flag is 1, text changes are not stored in the per-axis arrays.
@@ -763,7 +763,7 @@ MsgBoxErr:
     ''' four axes.
     ''' </summary>
     Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
         If para_flag = 1 Then Exit Sub
@@ -793,7 +793,7 @@ MsgBoxErr:
     End Sub
 
     Private Sub T_Acceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         On Error GoTo MsgBoxErr
 
         If para_flag = 1 Then Exit Sub
@@ -811,7 +811,7 @@ MsgBoxErr:
     End Sub
 
 	Private Sub T_Deceleration_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		On Error GoTo MsgBoxErr
 
 		If para_flag = 1 Then Exit Sub
@@ -1190,14 +1190,14 @@ MsgBoxErr:
 	End Sub
 
     Private Sub Show_Vel_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_1.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Show_Vel_1")
         End If
     End Sub
 
     Private Sub Show_Vel_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Show_Vel_2.MouseDown
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             frmhelp_txt("Show_Vel_2")
         End If

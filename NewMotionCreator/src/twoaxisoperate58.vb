@@ -13,7 +13,7 @@ Partial Friend Class twoaxisoperate58
     Private components As System.ComponentModel.IContainer
     Private Shared m_vb6FormDefInstance As twoaxisoperate58
     Private Shared m_InitializingDefInstance As Boolean
-    Private m_IsInitializing As Boolean = False
+    Private m_IsLoaded As Boolean = False
 
     Public Shared Property DefInstance() As twoaxisoperate58
         Get
@@ -28,12 +28,12 @@ Partial Friend Class twoaxisoperate58
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
 	

@@ -41,7 +41,7 @@ Partial Friend Class twoaxisoperate64
     Private in_move(1) As Integer   '是否在做循环运动
     Private intChoiceAxisNoa(1) As Integer
     Private intSelectedIndexa(1) As Integer
-    Private m_IsInitializing As Boolean
+    Private m_IsLoaded As Boolean
     Public WithEvents cmd_GO_DOWN_1 As System.Windows.Forms.Button
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
     Public WithEvents cmd_GO_UP_2 As System.Windows.Forms.Button
@@ -74,12 +74,12 @@ Partial Friend Class twoaxisoperate64
             m_vb6FormDefInstance = Value
         End Set
     End Property
-    Public Property IsInitializing() As Boolean
+    Public Property IsLoaded() As Boolean
         Get
-            Return m_IsInitializing
+            Return m_IsLoaded
         End Get
         Set(ByVal Value As Boolean)
-            m_IsInitializing = Value
+            m_IsLoaded = Value
         End Set
     End Property
     Private Sub cmd_GO_UP_1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_GO_UP_1.Click
@@ -97,8 +97,8 @@ Partial Friend Class twoaxisoperate64
         Me.stratmove(0, 1)
     End Sub
     Private Sub Next_Axis_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Axis_2.Click
-        ' This is ignored until Load has finished and set IsInitializing to True.
-        If DefInstance.IsInitializing = False Then Exit Sub
+        ' This is ignored until Load has finished and set IsLoaded to True.
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         ' para_flag 1 marks the card and axis selection as unusable while it changes, and it is
         ' reset to 0 at the end.
@@ -204,7 +204,7 @@ Partial Friend Class twoaxisoperate64
         Me.stratmove(1, 1)
     End Sub
     Private Sub Next_Card_2_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Next_Card_2.Click
-        If DefInstance.IsInitializing = False Then Exit Sub
+        If DefInstance.IsLoaded = False Then Exit Sub
 
         para_flag = 1
         ' NextChoiceCardNo also works on the shared card and axis values, so panel 2's pick is
@@ -248,11 +248,11 @@ Partial Friend Class twoaxisoperate64
             DChartMaxMin(Single_axis_move_speed_max(intChoiceAxisNo2))
         End If
         para_flag = 0
-        ' The worker threads start only after the display and chart are set up. IsInitializing is
+        ' The worker threads start only after the display and chart are set up. IsLoaded is
         ' set last, so selection clicks are ignored until then.
         Thread_0.Start()
         Thread_1.Start()
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
     ''' <summary>
     ''' Index 0 is panel 1 and 1 is panel 2. Plus 1 means GO UP and 0 means GO DOWN. A panel mode of

@@ -64,8 +64,8 @@ Partial Friend Class twoaxisoperate64
 		On Error GoTo merror
         ' Only the PCI-8164 card type is polled. For any other type, every tick does nothing.
         If ChoiceCardType = "PCI-8164" Then
-            ' The tick does nothing unless IsInitializing is True.
-            If Not Me.IsInitializing Then
+            ' The tick does nothing unless IsLoaded is True.
+            If Not Me.IsLoaded Then
                 Exit Sub
             End If
             Dim Cpos As Integer
@@ -272,8 +272,8 @@ merror:
 	
 	Private Sub Start_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_1.TextChanged
 		
-		' The handler acts only while IsInitializing is True.
-		If Not Me.IsInitializing Then
+		' The handler acts only while IsLoaded is True.
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -297,7 +297,7 @@ PROC_ERR:
 	
 	Private Sub Maximum_Velocity_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_1.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -328,7 +328,7 @@ PROC_ERR:
 	
 	Private Sub Distance21_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -346,7 +346,7 @@ PROC_ERR:
 	
 	Private Sub T_Deceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Deceleration_1.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -368,7 +368,7 @@ PROC_ERR:
 	
 	Private Sub T_Acceleration_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_1.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -388,7 +388,7 @@ PROC_ERR:
 	
 	Private Sub Repeat_Mode_OFF_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_1.CheckedChanged
 		
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -404,7 +404,7 @@ PROC_ERR:
 	
 	Private Sub Repeat_Mode_ON_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_1.CheckedChanged
 		
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -417,7 +417,7 @@ PROC_ERR:
 	
 	Private Sub Start_Velocity_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Start_Velocity_2.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -439,7 +439,7 @@ PROC_ERR:
 	
 	Private Sub Maximum_Velocity_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Maximum_Velocity_2.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -467,7 +467,7 @@ PROC_ERR:
 	
 	Private Sub T_Acceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Acceleration_2.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -487,7 +487,7 @@ PROC_ERR:
 	
 	Private Sub T_Deceleration_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Deceleration_2.TextChanged
 		
-		If Not Me.IsInitializing Then
+		If Not Me.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -507,7 +507,7 @@ PROC_ERR:
 	
 	Private Sub Repeat_Mode_OFF_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_OFF_2.CheckedChanged
 		
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -521,7 +521,7 @@ PROC_ERR:
 	
 	Private Sub Repeat_Mode_ON_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Repeat_Mode_ON_2.CheckedChanged
 		
-		If Not DefInstance.IsInitializing Then
+		If Not DefInstance.IsLoaded Then
 			Exit Sub
 		End If
 		
@@ -546,7 +546,7 @@ PROC_ERR:
 	' Servo On Low/High (grp_SVON_logic_<panel A or B>_<logic>): the newly checked button's logic
 	' goes to the card at once.
 	Private Sub grp_SVON_logic_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grp_SVON_logic_A_0.CheckedChanged, grp_SVON_logic_A_1.CheckedChanged, grp_SVON_logic_B_0.CheckedChanged, grp_SVON_logic_B_1.CheckedChanged
-		If DefInstance.IsInitializing = False Then Exit Sub
+		If DefInstance.IsLoaded = False Then Exit Sub
 		If sender.Checked Then
 			Dim axis As Integer = IIf(Mid(sender.Name, 16, 1) = "A", intChoiceAxisNo1, intChoiceAxisNo2)
 			SVON_logic(axis) = CInt(Mid(sender.Name, 18, 1))

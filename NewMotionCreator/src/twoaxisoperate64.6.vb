@@ -9,12 +9,12 @@ Partial Friend Class twoaxisoperate64
     Public WithEvents cmd_STOP_2 As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' The MouseDown handlers act only on a right click and only while DefInstance.IsInitializing
+    ''' The MouseDown handlers act only on a right click and only while DefInstance.IsLoaded
     ''' is True. A left click, or any click after the screen closes, does nothing. The suffix 1 or 2
     ''' picks which axis selection the help text refers to.
     ''' </summary>
     Private Sub T_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("T_Deceleration_1")
             End If
@@ -22,7 +22,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub S_Acceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Acceleration_1")
             End If
@@ -30,7 +30,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub S_Deceleration_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Deceleration_1")
             End If
@@ -38,7 +38,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Distance1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Distance1")
             End If
@@ -46,7 +46,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Next_Card_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Card_1")
             End If
@@ -54,7 +54,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Next_Axis_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Axis_1")
             End If
@@ -62,7 +62,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Repeat_Mode_OFF_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_OFF_1")
             End If
@@ -70,7 +70,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Repeat_Mode_ON_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_ON_1")
             End If
@@ -78,7 +78,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Vel_T_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_T_Curve_1")
             End If
@@ -86,7 +86,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Vel_S_Curve_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_S_Curve_1")
             End If
@@ -94,7 +94,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Start_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Start_Velocity_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Start_Velocity_2")
             End If
@@ -102,7 +102,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Maximum_Velocity_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Maximum_Velocity_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Maximum_Velocity_2")
             End If
@@ -110,7 +110,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Move_Delay_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Move_Delay_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Move_Delay_2")
             End If
@@ -118,7 +118,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub T_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("T_Acceleration_2")
             End If
@@ -126,7 +126,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub T_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("T_Deceleration_2")
             End If
@@ -134,7 +134,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub S_Acceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Acceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Acceleration_2")
             End If
@@ -142,7 +142,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub S_Deceleration_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles S_Deceleration_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("S_Deceleration_2")
             End If
@@ -150,7 +150,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Distance2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Distance2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Distance2")
             End If
@@ -158,7 +158,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Next_Card_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Card_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Card_2")
             End If
@@ -166,7 +166,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Next_Axis_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Next_Axis_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Next_Axis_2")
             End If
@@ -174,7 +174,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Repeat_Mode_OFF_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_OFF_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_OFF_2")
             End If
@@ -182,7 +182,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Repeat_Mode_ON_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Repeat_Mode_ON_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Repeat_Mode_ON_2")
             End If
@@ -190,7 +190,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Vel_T_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_T_Curve_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_T_Curve_2")
             End If
@@ -198,7 +198,7 @@ Partial Friend Class twoaxisoperate64
     End Sub
 
     Private Sub Vel_S_Curve_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Vel_S_Curve_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Vel_S_Curve_2")
             End If
@@ -344,10 +344,10 @@ Partial Friend Class twoaxisoperate64
 
     ''' <summary>
     ''' Stores the first absolute position for the first axis on every keystroke. Handlers like this
-    ''' act only while DefInstance.IsInitializing is True.
+    ''' act only while DefInstance.IsLoaded is True.
     ''' </summary>
     Private Sub Position1_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1_1.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             ' Any error in the conversion or the store jumps to the message below. The array then
             ' keeps its previous value.
             On Error GoTo ErrHandler
@@ -368,7 +368,7 @@ ErrHandler:
     ''' Same rule as above, for the second absolute position of the first axis.
     ''' </summary>
     Private Sub Position1_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position1_2.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo ErrHandler
 
             If para_flag = 1 Then Exit Sub
@@ -383,7 +383,7 @@ ErrHandler:
     ''' The second axis writes the same arrays as the first, at intChoiceAxisNo2.
     ''' </summary>
     Private Sub Position2_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2_1.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo ErrHandler
 
             If para_flag = 1 Then Exit Sub
@@ -395,7 +395,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Position2_2.TextChanged
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             On Error GoTo ErrHandler
 
             If para_flag = 1 Then Exit Sub
@@ -407,7 +407,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position1_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position1_1")
             End If
@@ -415,7 +415,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position1_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position1_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position1_2")
             End If
@@ -423,7 +423,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_1.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position2_1")
             End If
@@ -431,7 +431,7 @@ ErrHandler:
     End Sub
 
     Private Sub Position2_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Position2_2.MouseDown
-        If DefInstance.IsInitializing Then
+        If DefInstance.IsLoaded Then
             If e.Button = System.Windows.Forms.MouseButtons.Right Then 'press mouse right button
                 Call frmhelp_txt("Position2_2")
             End If
@@ -453,9 +453,9 @@ ErrHandler:
         Thread_1.Abort()
         ' Within this file, only this handler clears the flag.
         boltwoaxisoperate64a = False
-        ' From here on, every handler guarded by DefInstance.IsInitializing does nothing, so
+        ' From here on, every handler guarded by DefInstance.IsLoaded does nothing, so
         ' events arriving after close cannot store values or open help.
-        DefInstance.IsInitializing = False
+        DefInstance.IsLoaded = False
     End Sub
 
 End Class

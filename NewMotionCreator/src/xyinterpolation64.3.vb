@@ -28,12 +28,12 @@ Partial Friend Class XYInterpolation64
 		End Set
 	End Property
 
-	Public Property IsInitializing() As Boolean
+	Public Property IsLoaded() As Boolean
 		Get
-			Return m_IsInitializing
+			Return m_IsLoaded
 		End Get
 		Set(ByVal Value As Boolean)
-			m_IsInitializing = Value
+			m_IsLoaded = Value
 		End Set
 	End Property
 	
@@ -60,13 +60,13 @@ Partial Friend Class XYInterpolation64
         para_flag = 0
         ' The TextChanged handlers and the timer return early until this flag is True, so any
         ' edits made during Load are ignored.
-        DefInstance.IsInitializing = True
+        DefInstance.IsLoaded = True
     End Sub
 
     Private Sub T_Acceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Acceleration.TextChanged
         ' A conversion error jumps to the message box and leaves the stored value unchanged; an
         ' empty or non-numeric field therefore keeps the previous value.
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo field1_error
         If (para_flag = 1) Then Exit Sub
         ' Timing and speed edits are stored only in the first axis's slot.
@@ -78,7 +78,7 @@ field1_error:
     End Sub
 
     Private Sub T_Deceleration_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles T_Deceleration.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo field1_error
         If (para_flag = 1) Then Exit Sub
         Single_axis_move_time_dec(intChoiceAxisNo1) = CDbl(T_Deceleration.Text)
@@ -89,7 +89,7 @@ field1_error:
     End Sub
 
     Private Sub Pos_Center_X_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_X.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo field1_error
         If (para_flag = 1) Then Exit Sub
         dblCenterX = CDbl(Pos_Center_X.Text)
@@ -100,7 +100,7 @@ field1_error:
     End Sub
 
     Private Sub Pos_Center_Y_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pos_Center_Y.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo field1_error
         If (para_flag = 1) Then Exit Sub
         dblCenterY = CDbl(Pos_Center_Y.Text)
@@ -111,7 +111,7 @@ field1_error:
     End Sub
 
     Private Sub Start_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Start_Velocity.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo field1_error
         If (para_flag = 1) Then Exit Sub
         Single_axis_move_speed_min(intChoiceAxisNo1) = CDbl(Start_Velocity.Text)
@@ -122,7 +122,7 @@ field1_error:
     End Sub
 
     Private Sub Maximum_Velocity_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Maximum_Velocity.TextChanged
-        If DefInstance.IsInitializing = False Then Return
+        If DefInstance.IsLoaded = False Then Return
         On Error GoTo field1_error
         If (para_flag = 1) Then Exit Sub
         Single_axis_move_speed_max(intChoiceAxisNo1) = CDbl(Maximum_Velocity.Text)
@@ -140,7 +140,7 @@ field1_error:
         Dim Act_velocity As Double
         On Error GoTo label1
         If ChoiceCardType = "PCI-8164" Then
-            If DefInstance.IsInitializing = False Then Return
+            If DefInstance.IsLoaded = False Then Return
             ' Guards against re-entry: a tick that arrives while the previous one is still running
             ' returns at once.
             If timer1go = True Then Exit Sub
