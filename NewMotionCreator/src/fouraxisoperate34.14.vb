@@ -25,7 +25,7 @@ Partial Friend Class fouraxisoperate34
         cmd_GO_DOWN_3.Enabled = True
         ' Save_Config and Close_Renamed are shared by all four panels, so they come back only once
         ' no panel moves.
-        If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+        If AllPanelsIdle() Then
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
         End If
@@ -51,7 +51,7 @@ Partial Friend Class fouraxisoperate34
         Frame12.Enabled = True
         cmd_GO_UP_4.Enabled = True
         cmd_GO_DOWN_4.Enabled = True
-        If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+        If AllPanelsIdle() Then
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
         End If

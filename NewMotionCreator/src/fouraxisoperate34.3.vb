@@ -94,7 +94,7 @@ Partial Friend Class fouraxisoperate34
 		Frame6.Enabled = True
 		cmd_GO_UP_1.Enabled = True
 		cmd_GO_DOWN_1.Enabled = True
-		If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If
@@ -141,7 +141,7 @@ Partial Friend Class fouraxisoperate34
 		Frame8.Enabled = True
 		cmd_GO_UP_2.Enabled = True
 		cmd_GO_DOWN_2.Enabled = True
-		If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If
@@ -419,4 +419,9 @@ Partial Friend Class fouraxisoperate34
 		End If
 		If m_encScaledAxes.Add(intChoiceAxisNo4) Then enc_ratio34(intChoiceAxisNo4) = enc_ratio34(intChoiceAxisNo4) * SCALING_factor_ratio_340(intChoiceAxisNo4)
 	End Sub
+
+	' True once no panel moves: each panel's frame is disabled while its axis moves.
+	Private Function AllPanelsIdle() As Boolean
+		Return Frame6.Enabled And Frame8.Enabled And Frame10.Enabled And Frame12.Enabled
+	End Function
 End Class

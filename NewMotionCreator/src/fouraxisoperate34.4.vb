@@ -417,7 +417,7 @@ Partial Friend Class fouraxisoperate34
                             cmd_GO_DOWN_1.Enabled = True
                             ' Save_Config and Close_Renamed are shared by all panels and are
                             ' re-enabled only once no panel's axis moves.
-                            If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                            If AllPanelsIdle() Then
                                 Save_Config.Enabled = True
                                 Close_Renamed.Enabled = True
                             End If
@@ -431,7 +431,7 @@ Partial Friend Class fouraxisoperate34
                             Frame8.Enabled = True
                             cmd_GO_UP_2.Enabled = True
                             cmd_GO_DOWN_2.Enabled = True
-                            If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                            If AllPanelsIdle() Then
                                 Save_Config.Enabled = True
                                 Close_Renamed.Enabled = True
                             End If
@@ -445,7 +445,7 @@ Partial Friend Class fouraxisoperate34
                             Frame10.Enabled = True
                             cmd_GO_UP_3.Enabled = True
                             cmd_GO_DOWN_3.Enabled = True
-                            If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                            If AllPanelsIdle() Then
                                 Save_Config.Enabled = True
                                 Close_Renamed.Enabled = True
                             End If
@@ -459,7 +459,7 @@ Partial Friend Class fouraxisoperate34
                             Frame12.Enabled = True
                             cmd_GO_UP_4.Enabled = True
                             cmd_GO_DOWN_4.Enabled = True
-                            If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                            If AllPanelsIdle() Then
                                 Save_Config.Enabled = True
                                 Close_Renamed.Enabled = True
                             End If

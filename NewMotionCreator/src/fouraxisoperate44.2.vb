@@ -58,7 +58,7 @@ Partial Friend Class fouraxisoperate44
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+        If AllPanelsIdle() Then
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
         End If
@@ -95,7 +95,7 @@ Partial Friend Class fouraxisoperate44
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+        If AllPanelsIdle() Then
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
         End If
@@ -351,7 +351,7 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_1.Enabled = True
                 cmd_GO_DOWN_1.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -364,7 +364,7 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_2.Enabled = True
                 cmd_GO_DOWN_2.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -377,7 +377,7 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_3.Enabled = True
                 cmd_GO_DOWN_3.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -390,7 +390,7 @@ Partial Friend Class fouraxisoperate44
                 cmd_GO_UP_4.Enabled = True
                 cmd_GO_DOWN_4.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -590,4 +590,8 @@ L0:
         MsgBox("Float Number required ")
     End Sub
 
+    ' True once no panel moves: each panel's frame is disabled while its axis moves.
+    Private Function AllPanelsIdle() As Boolean
+        Return Frame6.Enabled And Frame8.Enabled And Frame10.Enabled And Frame12.Enabled
+    End Function
 End Class

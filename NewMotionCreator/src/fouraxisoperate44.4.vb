@@ -385,7 +385,7 @@ err_Renamed:
 		cmd_GO_UP_3.Enabled = True
 		cmd_GO_DOWN_3.Enabled = True
 		cbo_Operation_Mode.Enabled = True
-		If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If
@@ -407,7 +407,7 @@ err_Renamed:
 		cmd_GO_UP_4.Enabled = True
 		cmd_GO_DOWN_4.Enabled = True
 		cbo_Operation_Mode.Enabled = True
-		If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If

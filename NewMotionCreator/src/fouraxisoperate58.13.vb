@@ -175,7 +175,7 @@ Partial Friend Class fouraxisoperate58
 		
 		'In the excute data
 		
-		If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If
@@ -198,7 +198,7 @@ Partial Friend Class fouraxisoperate58
 		
 		'In the excute data
 		
-		If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If

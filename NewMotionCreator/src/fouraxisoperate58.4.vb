@@ -117,7 +117,7 @@ Partial Friend Class fouraxisoperate58
 		Frame6.Enabled = True
 		cmd_GO_UP_1.Enabled = True
 		cmd_GO_DOWN_1.Enabled = True
-		If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If
@@ -162,7 +162,7 @@ Partial Friend Class fouraxisoperate58
 		Frame8.Enabled = True
 		cmd_GO_UP_2.Enabled = True
 		cmd_GO_DOWN_2.Enabled = True
-		If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+		If AllPanelsIdle() Then
 			Save_Config.Enabled = True
 			Close_Renamed.Enabled = True
 		End If
@@ -493,4 +493,9 @@ Partial Friend Class fouraxisoperate58
 		End If
 
 	End Sub
+
+	' True once no panel moves: each panel's frame is disabled while its axis moves.
+	Private Function AllPanelsIdle() As Boolean
+		Return Frame6.Enabled And Frame8.Enabled And Frame10.Enabled And Frame12.Enabled
+	End Function
 End Class

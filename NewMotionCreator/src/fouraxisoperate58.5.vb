@@ -205,7 +205,7 @@ Partial Friend Class fouraxisoperate58
             cmd_GO_DOWN_1.Enabled = True
             ' Save_Config and Close_Renamed are shared by all four slots, so they come back only
             ' once no slot moves.
-            If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+            If AllPanelsIdle() Then
                 Save_Config.Enabled = True
                 Close_Renamed.Enabled = True
             End If
@@ -217,7 +217,7 @@ Partial Friend Class fouraxisoperate58
             Frame8.Enabled = True
             cmd_GO_UP_2.Enabled = True
             cmd_GO_DOWN_2.Enabled = True
-            If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+            If AllPanelsIdle() Then
                 Save_Config.Enabled = True
                 Close_Renamed.Enabled = True
             End If
@@ -228,7 +228,7 @@ Partial Friend Class fouraxisoperate58
             Frame10.Enabled = True
             cmd_GO_UP_3.Enabled = True
             cmd_GO_DOWN_3.Enabled = True
-            If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+            If AllPanelsIdle() Then
                 Save_Config.Enabled = True
                 Close_Renamed.Enabled = True
             End If
@@ -239,7 +239,7 @@ Partial Friend Class fouraxisoperate58
             Frame12.Enabled = True
             cmd_GO_UP_4.Enabled = True
             cmd_GO_DOWN_4.Enabled = True
-            If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+            If AllPanelsIdle() Then
                 Save_Config.Enabled = True
                 Close_Renamed.Enabled = True
             End If

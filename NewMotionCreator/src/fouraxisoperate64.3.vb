@@ -89,7 +89,7 @@ Partial Friend Class fouraxisoperate64
         cmd_GO_UP_1.Enabled = True
         cmd_GO_DOWN_1.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+        If AllPanelsIdle() Then
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
         End If
@@ -134,7 +134,7 @@ Partial Friend Class fouraxisoperate64
         cmd_GO_UP_2.Enabled = True
         cmd_GO_DOWN_2.Enabled = True
         cbo_Operation_Mode.Enabled = True
-        If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+        If AllPanelsIdle() Then
             Save_Config.Enabled = True
             Close_Renamed.Enabled = True
         End If
@@ -200,4 +200,8 @@ Partial Friend Class fouraxisoperate64
         DefInstance.IsLoaded = True
     End Sub
 
+    ' True once no panel moves: each panel's frame is disabled while its axis moves.
+    Private Function AllPanelsIdle() As Boolean
+        Return Frame6.Enabled And Frame8.Enabled And Frame10.Enabled And Frame12.Enabled
+    End Function
 End Class

@@ -131,7 +131,7 @@ Partial Friend Class fouraxisoperate64
                 ' cbo_Operation_Mode comes back as soon as any one axis with repeat off finishes;
                 ' Save_Config and Close_Renamed only once no other axis moves.
                 cbo_Operation_Mode.Enabled = True
-                If Frame8.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -144,7 +144,7 @@ Partial Friend Class fouraxisoperate64
                 cmd_GO_UP_2.Enabled = True
                 cmd_GO_DOWN_2.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame6.Enabled And Frame10.Enabled And Frame12.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -157,7 +157,7 @@ Partial Friend Class fouraxisoperate64
                 cmd_GO_UP_3.Enabled = True
                 cmd_GO_DOWN_3.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame6.Enabled And Frame8.Enabled And Frame12.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
@@ -170,7 +170,7 @@ Partial Friend Class fouraxisoperate64
                 cmd_GO_UP_4.Enabled = True
                 cmd_GO_DOWN_4.Enabled = True
                 cbo_Operation_Mode.Enabled = True
-                If Frame6.Enabled And Frame8.Enabled And Frame10.Enabled Then
+                If AllPanelsIdle() Then
                     Save_Config.Enabled = True
                     Close_Renamed.Enabled = True
                 End If
