@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Collections.Generic
 Partial Friend Class fouraxisoperate34
 	Inherits System.Windows.Forms.Form
 
@@ -357,11 +356,11 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo1, 0)
 		End If
-		If m_encScaledAxes.Add(intChoiceAxisNo1) Then enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
+		If enc_scaled_axes.Add(intChoiceAxisNo1) Then enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
 	End Sub
 
 	' Axes whose encoder ratio this form has already scaled.
-	Private m_encScaledAxes As New HashSet(Of Integer)
+	Private enc_scaled_axes As New System.Collections.Generic.HashSet(Of Integer)
 
 	Private Sub ConfigurateData2()
 		Pci_8134.set_cnt_src(intChoiceAxisNo2, CNT_src_340(intChoiceAxisNo2))
@@ -379,7 +378,7 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo2, 0)
 		End If
-		If m_encScaledAxes.Add(intChoiceAxisNo2) Then enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
+		If enc_scaled_axes.Add(intChoiceAxisNo2) Then enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
 	End Sub
 
 	Private Sub ConfigurateData3()
@@ -398,7 +397,7 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo3, 0)
 		End If
-		If m_encScaledAxes.Add(intChoiceAxisNo3) Then enc_ratio34(intChoiceAxisNo3) = enc_ratio34(intChoiceAxisNo3) * SCALING_factor_ratio_340(intChoiceAxisNo3)
+		If enc_scaled_axes.Add(intChoiceAxisNo3) Then enc_ratio34(intChoiceAxisNo3) = enc_ratio34(intChoiceAxisNo3) * SCALING_factor_ratio_340(intChoiceAxisNo3)
 	End Sub
 
 	Private Sub ConfigurateData4()
@@ -417,7 +416,7 @@ Partial Friend Class fouraxisoperate34
 		Else
 			Pci_8134.W_8134_Set_SVON(intChoiceAxisNo4, 0)
 		End If
-		If m_encScaledAxes.Add(intChoiceAxisNo4) Then enc_ratio34(intChoiceAxisNo4) = enc_ratio34(intChoiceAxisNo4) * SCALING_factor_ratio_340(intChoiceAxisNo4)
+		If enc_scaled_axes.Add(intChoiceAxisNo4) Then enc_ratio34(intChoiceAxisNo4) = enc_ratio34(intChoiceAxisNo4) * SCALING_factor_ratio_340(intChoiceAxisNo4)
 	End Sub
 
 	' True once no panel moves: each panel's frame is disabled while its axis moves.

@@ -77,7 +77,8 @@ Partial Friend Class twoaxisoperate32
     Dim switch3 As Boolean
     Dim switch4 As Boolean
     Public enc_ratio32() As Double
-    Private enc_ratio_base As New System.Collections.Generic.Dictionary(Of Integer, Double)
+    ' Axes whose encoder ratio this form has already scaled.
+    Private enc_scaled_axes As New System.Collections.Generic.HashSet(Of Integer)
     Private m_IsLoaded As Boolean
     Dim timer1go As Boolean
     Dim velcityarray(1) As Double
@@ -390,7 +391,7 @@ Partial Friend Class twoaxisoperate32
         Else
             B_8132_Set_SVON(intChoiceAxisNo1, 0)
         End If
-        ApplyEncRatio(intChoiceAxisNo1)
+        If enc_scaled_axes.Add(intChoiceAxisNo1) Then enc_ratio32(intChoiceAxisNo1) = enc_ratio32(intChoiceAxisNo1) * SCALING_factor_ratio_320(intChoiceAxisNo1)
     End Sub
     Private Sub ConfigurateData2()
         B_8132_set_cnt_src(intChoiceAxisNo2, CNT_src_320(intChoiceAxisNo2))
@@ -408,11 +409,6 @@ Partial Friend Class twoaxisoperate32
         Else
             B_8132_Set_SVON(intChoiceAxisNo2, 0)
         End If
-        ApplyEncRatio(intChoiceAxisNo2)
-    End Sub
-    Private Sub ApplyEncRatio(ByVal axis As Integer)
-        ' The unscaled ratio is kept on first use so that configuring an axis again does not compound.
-        If Not enc_ratio_base.ContainsKey(axis) Then enc_ratio_base.Add(axis, enc_ratio32(axis))
-        enc_ratio32(axis) = enc_ratio_base(axis) * SCALING_factor_ratio_320(axis)
+        If enc_scaled_axes.Add(intChoiceAxisNo2) Then enc_ratio32(intChoiceAxisNo2) = enc_ratio32(intChoiceAxisNo2) * SCALING_factor_ratio_320(intChoiceAxisNo2)
     End Sub
 End Class

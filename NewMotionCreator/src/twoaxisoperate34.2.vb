@@ -10,7 +10,8 @@ Partial Friend Class twoaxisoperate34
 	''' </summary>
 	Private Shared m_vb6FormDefInstance As twoaxisoperate34
 	Private Shared m_InitializingDefInstance As Boolean
-	Private enc_scaled_axes As New System.Collections.Generic.List(Of Integer)
+	' Axes whose encoder ratio this form has already scaled.
+	Private enc_scaled_axes As New System.Collections.Generic.HashSet(Of Integer)
 	
 	
     Public WithEvents cmd_GO_UP_1 As System.Windows.Forms.Button
@@ -378,10 +379,7 @@ Partial Friend Class twoaxisoperate34
         Else
             W_8134_Set_SVON(intChoiceAxisNo1, 0)
         End If
-        If Not enc_scaled_axes.Contains(intChoiceAxisNo1) Then
-            enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
-            enc_scaled_axes.Add(intChoiceAxisNo1)
-        End If
+        If enc_scaled_axes.Add(intChoiceAxisNo1) Then enc_ratio34(intChoiceAxisNo1) = enc_ratio34(intChoiceAxisNo1) * SCALING_factor_ratio_340(intChoiceAxisNo1)
     End Sub
     ''' <summary>
     ''' Same sequence as ConfigurateData1, for panel 2's axis.
@@ -402,9 +400,6 @@ Partial Friend Class twoaxisoperate34
         Else
             W_8134_Set_SVON(intChoiceAxisNo2, 0)
         End If
-        If Not enc_scaled_axes.Contains(intChoiceAxisNo2) Then
-            enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
-            enc_scaled_axes.Add(intChoiceAxisNo2)
-        End If
+        If enc_scaled_axes.Add(intChoiceAxisNo2) Then enc_ratio34(intChoiceAxisNo2) = enc_ratio34(intChoiceAxisNo2) * SCALING_factor_ratio_340(intChoiceAxisNo2)
     End Sub
 End Class
