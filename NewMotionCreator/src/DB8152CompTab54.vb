@@ -392,8 +392,8 @@ Friend Class DB8152CompTab54
 		
 		For i = 0 To 7
 			
-			' Only enabled comparators reach the card. For a disabled one no data, mode or logic
-			' call is made at all, although its values are still kept in the arrays above.
+			' Enabled comparators get their data, mode and logic. A disabled one is only set to
+			' mode 0 (Turn OFF) for both registers; its values are still kept in the arrays above.
 			If DB8152Operate54a.DB8152_cmp_enable(intChoiceCardNo, i) = 1 Then
 				' The third argument picks the compare register: 0 goes with the RCMPA value and
 				' mode, 1 with the RCMPB value and mode.
@@ -415,6 +415,9 @@ Friend Class DB8152CompTab54
 				End If
 				'Set logic
 				Call PCI_8154.B_8154_db52_set_comparator_do(intChoiceCardNo, i, DB8152Operate54a.DB8152_cmp_logic(intChoiceCardNo, i))
+			Else
+				Call PCI_8154.B_8154_db52_set_comparator_mode(intChoiceCardNo, i, 0, 0)
+				Call PCI_8154.B_8154_db52_set_comparator_mode(intChoiceCardNo, i, 1, 0)
 			End If
 		Next 
 		

@@ -380,8 +380,8 @@ Friend Class DB8152CompTab58
 
         Dim i As Integer
         For i = 0 To 7
-            ' Only enabled comparators are written. A disabled one gets no call at all, so the
-            ' card keeps whatever it last held for it.
+            ' Enabled comparators get their data, mode and logic. A disabled one is only set to
+            ' mode 0 (Turn OFF) for both A and B, so it stops comparing.
             If (DB8152Operate58a.DB8152_cmp_enable(intChoiceCardNo, i) = 1) Then
 
                 ' In these calls 0 goes with the A value and mode, and 1 with the B value and
@@ -407,6 +407,9 @@ Friend Class DB8152CompTab58
 
                 ' Negative is sent as 0 and Positive as 1.
                 PCI_8158.B_8158_db52_set_comparator_do(intChoiceCardNo, i, DB8152Operate58a.DB8152_cmp_logic(intChoiceCardNo, i))
+            Else
+                PCI_8158.B_8158_db52_set_comparator_mode(intChoiceCardNo, i, 0, 0)
+                PCI_8158.B_8158_db52_set_comparator_mode(intChoiceCardNo, i, 1, 0)
             End If
         Next
 

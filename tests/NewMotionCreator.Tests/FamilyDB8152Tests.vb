@@ -327,6 +327,14 @@ Public Class FamilyDB8152Tests
         c.Btn_Set.PerformClick()
         Assert.Equal(1.0, Card("B_8154_db52_set_comparator_do", 3))
         Assert.Equal(CDbl(DB8152Operate54a.DB8152_rcmpb(intChoiceCardNo, 2)), Card("B_8154_db52_set_comparator_data", 4))
+        ' Unchecked after being set, comparator 7 (the loop's last) is turned off: mode 0.
+        c.chk_cmp7.Checked = True
+        c.cbo_rcmpb7.SelectedIndex = 1
+        c.Btn_Set.PerformClick()
+        c.chk_cmp7.Checked = False
+        c.Btn_Set.PerformClick()
+        Assert.Equal(7.0, Card("B_8154_db52_set_comparator_mode", 2))
+        Assert.Equal(0.0, Card("B_8154_db52_set_comparator_mode", 4))
     End Sub
 
     ' An empty compare value is refused before any setting is stored.
@@ -350,6 +358,14 @@ Public Class FamilyDB8152Tests
         c.Btn_Set.PerformClick()
         Assert.Equal(5.0, Card("B_8158_db52_set_comparator_do", 2))
         Assert.Equal(1.0, Card("B_8158_db52_set_comparator_do", 3))
+        ' Unchecked after being set, comparator 7 (the loop's last) is turned off: mode 0.
+        c.chk_cmp7.Checked = True
+        c.cbo_rcmpb7.SelectedIndex = 1
+        c.Btn_Set.PerformClick()
+        c.chk_cmp7.Checked = False
+        c.Btn_Set.PerformClick()
+        Assert.Equal(7.0, Card("B_8158_db52_set_comparator_mode", 2))
+        Assert.Equal(0.0, Card("B_8158_db52_set_comparator_mode", 4))
     End Sub
 
     ' A table file cut short fails to load but leaves no file open: a save and load follow.
