@@ -481,11 +481,12 @@ Module [Global]
 
     ''' <summary>
     ''' The screens' worker threads call this where they would pump window messages: only the thread
-    ''' that owns the screen pumps them (Mono's X11 crashes when a worker thread runs DoEvents); a
-    ''' worker thread yields instead.
+    ''' that owns the screen and runs its message loop pumps them (Mono's X11 crashes when a worker
+    ''' thread runs DoEvents); a worker thread yields instead. Mono raises an MDI child's Load, where
+    ''' the workers start, before the screen records its thread, so InvokeRequired alone is False there.
     ''' </summary>
     Public Sub DoEventsOnUIThread(ByVal Screen As System.Windows.Forms.Control)
-        If Screen.IsHandleCreated AndAlso Not Screen.InvokeRequired Then
+        If Screen.IsHandleCreated AndAlso Not Screen.InvokeRequired AndAlso System.Windows.Forms.Application.MessageLoop Then
             System.Windows.Forms.Application.DoEvents()
         Else
             System.Threading.Thread.Sleep(1)
